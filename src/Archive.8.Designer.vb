@@ -1,0 +1,4 @@
+Partial Class Archive
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class BillingSoA
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,81 @@
+Partial Class CA_DMV
+    Inherits System.Windows.Forms.Form
+
+#Region "Forms Base Code"
+    Friend WithEvents PENcolResponseModel As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PENcolResponseYear As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PENbtnUpdate As System.Windows.Forms.Button
+    Friend WithEvents PENbtnCancel As System.Windows.Forms.Button
+    Friend WithEvents PENbtnProcessResponse As System.Windows.Forms.Button
+    Friend WithEvents DA_Impounds As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DS_IMP_Information1 As TowAdmin.DS_IMP_Information
+    Friend WithEvents NEWtxtType As System.Windows.Forms.TextBox
+    Friend WithEvents NEWlblType As System.Windows.Forms.Label
+    Friend WithEvents DA_DLSData As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents DS_DLSData1 As TowAdmin.DS_DLSData
+    Friend WithEvents NEWcolQueueType As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NEWcolQueuePriority As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PENcolPendingPriority As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PENcolPendingType As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PENcolResponsePriority As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PENcolResponseType As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NEWcolPendingDateUpload As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NEWcolResponseDateUpload As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NEWcolResponseDateDownload As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DETpnlBase3 As System.Windows.Forms.Panel
+    Friend WithEvents DETchkLOInfo As System.Windows.Forms.CheckBox
+    Friend WithEvents DETchkVehicleInfo As System.Windows.Forms.CheckBox
+    Friend WithEvents DETchkROInfo As System.Windows.Forms.CheckBox
+    Friend WithEvents DETpnlBase2 As System.Windows.Forms.Panel
+    Friend WithEvents DETpnlBase202 As System.Windows.Forms.Panel
+    Friend WithEvents DETgbxAdditionalInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents DETtxtAdditionalInfo As System.Windows.Forms.TextBox
+    Friend WithEvents DETsplBase201Base202 As System.Windows.Forms.Splitter
+    Friend WithEvents DETpnlBase201 As System.Windows.Forms.Panel
+    Friend WithEvents DETgbxVehicleInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents DETpnlBase1 As System.Windows.Forms.Panel
+    Friend WithEvents DETpnlBase102 As System.Windows.Forms.Panel
+    Friend WithEvents DETgbxIP As System.Windows.Forms.GroupBox
+    Friend WithEvents DETlvwIP As System.Windows.Forms.ListView
+    Friend WithEvents DETsplBase101Base102 As System.Windows.Forms.Splitter
+    Friend WithEvents DETpnlBase101 As System.Windows.Forms.Panel
+    Friend WithEvents DETgbxDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents DETlblRO As System.Windows.Forms.Label
+    Friend WithEvents DETtxtDataROLine5 As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataLOLine4 As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataLOLine3 As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataLOLine2 As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataROLine4 As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataROLine3 As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataROLine2 As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataLOZip As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataLOCity As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataLOName As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataROZip As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataROCity As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataROName As System.Windows.Forms.TextBox
+    Friend WithEvents DETcolIPName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DETcolIPCity As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DETsplBase2Base3 As System.Windows.Forms.Splitter
+    Friend WithEvents DETlblBody As System.Windows.Forms.Label
+    Friend WithEvents DETlblYearModel As System.Windows.Forms.Label
+    Friend WithEvents DETlblLicense As System.Windows.Forms.Label
+    Friend WithEvents DETlblMake As System.Windows.Forms.Label
+    Friend WithEvents DETlblEIN As System.Windows.Forms.Label
+    Friend WithEvents DETlblVIN As System.Windows.Forms.Label
+    Friend WithEvents DETtxtDataYearModel As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataMake As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataBody As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataLicensePlate As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataEIN As System.Windows.Forms.TextBox
+    Friend WithEvents DETtxtDataVIN As System.Windows.Forms.TextBox
+    Friend WithEvents DETsplBase1Base2 As System.Windows.Forms.Splitter
+    Friend WithEvents DETlblLO As System.Windows.Forms.Label
+    Friend WithEvents DETcolIPZip As System.Windows.Forms.ColumnHeader
+#End Region
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class CalculatorMileage
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,50 @@
+Imports System.Threading
+
+Public Class ClassConfigWizard
+
+    'Somewhere there has to be some global variables for
+    'all the data.  I'll just use whatever TowAdmin uses.
+    'Sigh....Need to redo that one of these days.  Rather
+    'quickly.... But the Program seems to work well.  I
+    'guess VB is also the most forgiving...
+    '
+    '	Cannot have global data here, all models are in 
+    '	models directory but use a common file for globals.
+    '
+    '
+
+    Dim ID As Integer
+    Dim Thread As Thread
+
+    ''' <summary>
+    ''' Nothing runs until Start; a second Start throws ThreadStateException.
+    ''' </summary>
+    Public Sub New(ByVal ThreadID As Integer)
+        ID = ThreadID
+        Thread = New Thread(AddressOf Run)
+    End Sub
+
+    Public Sub Start()
+        Thread.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Runs on its own foreground thread, so the process stays alive until this modal wizard is
+    ''' closed.
+    ''' </summary>
+    Private Sub Run()
+        Dim ConfigWizIntro As New ConfigWizIntro
+
+        'Thread safe:
+        ConfigWizIntro.ShowDialog()
+
+        'At this point, ConfigWizIntro has finished its job so we may
+        'dispose of it.
+
+        ConfigWizIntro = Nothing
+
+        'Cleanup and collect the garbage
+        GC.Collect()
+    End Sub
+
+End Class

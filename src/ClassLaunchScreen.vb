@@ -1,0 +1,49 @@
+Imports System.Threading
+
+Public Class ClassLaunchScreen
+
+    'Somewhere there has to be some global variables for
+    'all the data.  I'll just use whatever TowAdmin uses.
+    'Sigh....Need to redo that one of these days.  Rather
+    'quickly.... But the Program seems to work well.  I
+    'guess VB is also the most forgiving...
+    '
+    '	Cannot have global data here, all models are in 
+    '	models directory but use a common file for globals.
+    '
+    '
+
+    Dim ID As Integer
+    Dim Thread As Thread
+
+    ''' <summary>
+    ''' Nothing runs until Start; a second Start throws ThreadStateException.
+    ''' </summary>
+    Public Sub New(ByVal ThreadID As Integer)
+        ID = ThreadID
+        Thread = New Thread(AddressOf Run)
+    End Sub
+
+    Public Sub Start()
+        Thread.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Blocks its own foreground thread until the launch window closes, so the process does not
+    ''' exit before that.
+    ''' </summary>
+    Private Sub Run()
+        Dim LaunchWindow As New LaunchWindow
+
+        'Thread safe:
+        LaunchWindow.ShowDialog()
+
+
+        'At this point, LaunchWindow has finished its job so we may
+        'dispose of it.
+
+        LaunchWindow = Nothing
+
+    End Sub
+
+End Class

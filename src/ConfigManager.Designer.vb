@@ -1,0 +1,77 @@
+Imports System.Data.OleDb
+
+Partial Class ConfigManager
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CRTgbxCourtInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents DA_tbl_EMPLOYEE As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbSelectCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand2 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DS_tbl_EMPLOYEE1 As DS_tbl_EMPLOYEE
+    Friend WithEvents DA_tbl_TRUCK As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbSelectCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DS_tbl_TRUCK1 As DS_tbl_TRUCK
+    Friend WithEvents DA_tbl_AGENCY As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbSelectCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand4 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DS_tbl_AGENCY1 As DS_tbl_AGENCY
+    Friend WithEvents OleDbSelectCommand5 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand5 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand5 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand5 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DS_tbl_COURT1 As DS_tbl_COURT
+    Friend WithEvents DA_tbl_COURT As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents COMcolCompanyName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COMcolPhone As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COMcolStAddress As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COMcolStCity As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COMcolState As System.Windows.Forms.ColumnHeader
+    Friend WithEvents COMcolZip As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EMPcolID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EMPcolName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EMPcolTextMsg As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EMPcolHomePhone As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EMPcolAddress As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EMPcolCity As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EMPcolState As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EMPcolZip As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNlvwAgencyInfo As System.Windows.Forms.ListView
+    Friend WithEvents AGNcolID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolPhone As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolAddress As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolCity As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolState As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolZip As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CRTlvwCourtInfo As System.Windows.Forms.ListView
+    Friend WithEvents CRTcolID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CRTcolName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CRTcolPhone As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CRTcolAddress As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CRTcolCity As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CRTcolState As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CRTcolZIP As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolHourlyRate As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolDailyRate As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chkShowInactive As System.Windows.Forms.CheckBox
+    Friend WithEvents CRTcolActive As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VEHcolID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VEHcolLicense As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VEHcolVIN As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VEHcolBody As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VEHcolActive As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VEHcolComments As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AGNcolActive As ColumnHeader
+    Friend WithEvents EMPcolActive As ColumnHeader
+    Friend WithEvents COMpnlBase2 As Panel
+    Friend WithEvents COMpnlBase201 As Panel
+    Friend WithEvents COMpnlBase202 As Panel
+End Class

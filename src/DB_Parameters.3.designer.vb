@@ -1,0 +1,4 @@
+Partial Class DB_Parameters
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,34 @@
+Partial Class DSPInformation
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+#Region "Webbrowser Tab Page"
+#Region "Tow Tab Page"
+#End Region
+
+#Region "Billing Tab Page"
+#End Region
+
+#Region "Misc Tab Page"
+#End Region
+
+#Region "Location and Date"
+#End Region
+
+#End Region
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class DSPInformation
+    Inherits System.Windows.Forms.Form
+
+End Class

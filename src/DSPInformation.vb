@@ -1,0 +1,3 @@
+Partial Public Class DSPInformation
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+Partial Class DSPNewImpound1
+    Inherits System.Windows.Forms.Form
+
+End Class

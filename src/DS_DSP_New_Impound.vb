@@ -1,0 +1,2 @@
+Partial Class DS_DSP_New_Impound
+End Class

@@ -1,0 +1,2 @@
+Partial Class DS_DSP_Queue_Single
+End Class

@@ -1,0 +1,2 @@
+Partial Class DS_FIN_IMP_AR
+End Class

@@ -1,0 +1,2 @@
+Partial Class DS_TRN_Information
+End Class

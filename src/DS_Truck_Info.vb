@@ -1,0 +1,2 @@
+Partial Class DS_Truck_Info
+End Class

@@ -1,0 +1,369 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class DS_qry_TRANSPORT_INFO
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class qry_TRANSPORT_INFODataTable
+        Inherits Global.System.Data.TypedTableBase(Of qry_TRANSPORT_INFORow)
+        
+        Private columnBASE_RATE As Global.System.Data.DataColumn
+        
+        Private columnBILLING_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnBILLING_BILLING_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnBILLING_BILLING_CITY As Global.System.Data.DataColumn
+        
+        Private columnBILLING_BILLING_STATE As Global.System.Data.DataColumn
+        
+        Private columnBILLING_BILLING_ZIP As Global.System.Data.DataColumn
+        
+        Private columnBILLING_CITY As Global.System.Data.DataColumn
+        
+        Private columnBILLING_FAX As Global.System.Data.DataColumn
+        
+        Private columnBILLING_MAILING_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnBILLING_MAILING_CITY As Global.System.Data.DataColumn
+        
+        Private columnBILLING_MAILING_STATE As Global.System.Data.DataColumn
+        
+        Private columnBILLING_MAILING_ZIP As Global.System.Data.DataColumn
+        
+        Private columnBILLING_NAME As Global.System.Data.DataColumn
+        
+        Private columnBILLING_PHONE As Global.System.Data.DataColumn
+        
+        Private columnBILLING_STATE As Global.System.Data.DataColumn
+        
+        Private columnBILLING_ZIP As Global.System.Data.DataColumn
+        
+        Private columnCOMMENTS As Global.System.Data.DataColumn
+        
+        Private columnCOMMISSION As Global.System.Data.DataColumn
+        
+        Private columnCOMPANY_NAME As Global.System.Data.DataColumn
+        
+        Private columnCONTACT_NAME As Global.System.Data.DataColumn
+        
+        Private columnCONTACT_PHONE As Global.System.Data.DataColumn
+        
+        Private columnDROP_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnDROP_CITY As Global.System.Data.DataColumn
+        
+        Private columnDROP_STATE As Global.System.Data.DataColumn
+        
+        Private columnDROP_ZIP As Global.System.Data.DataColumn
+        
+        Private columnDROP_LOCATION As Global.System.Data.DataColumn
+        
+        Private columnEMPLOYEE_CODE As Global.System.Data.DataColumn
+        
+        Private columnEXTRA_MILES As Global.System.Data.DataColumn
+        
+        Private columnEXTRA_MILES_RATE As Global.System.Data.DataColumn
+        
+        Private columnINVOICE_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnMILES_CHARGED As Global.System.Data.DataColumn
+        
+        Private columnPAYMENT_BASE_AMOUNT As Global.System.Data.DataColumn
+        
+        Private columnPAYMENT_TAX_PAID As Global.System.Data.DataColumn
+        
+        Private columnPAYMENTS_TOTAL As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_CITY As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_STATE As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_ZIP As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_LOCATION As Global.System.Data.DataColumn
+        
+        Private columnPO_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnTAX_RATE As Global.System.Data.DataColumn
+        
+        Private columnTOTAL_ALL As Global.System.Data.DataColumn
+        
+        Private columnTOTAL_CHARGE As Global.System.Data.DataColumn
+        
+        Private columnTOTAL_DISTANCE As Global.System.Data.DataColumn
+        
+        Private columnTOTAL_TAX As Global.System.Data.DataColumn
+        
+        Private columnTOW_END As Global.System.Data.DataColumn
+        
+        Private columnTOW_START As Global.System.Data.DataColumn
+        
+        Private columnTRUCK_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_BODY As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_COLOR As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_DRIVER_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_DRIVER_STATE As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_LICENSE_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_LICENSE_STATE As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_LICENSE_TYPE As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_LICENSE_YEAR As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_MAKE As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_MODEL As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_VIN As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_YEAR As Global.System.Data.DataColumn
+        
+        Private columnCOLLECTIONS As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_DISTANCE As Global.System.Data.DataColumn
+        
+        Private columnDROP_DISTANCE As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_RATE As Global.System.Data.DataColumn
+        
+        Private columnDROP_RATE As Global.System.Data.DataColumn
+        
+        Private columnCALL_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnOWNER_NAME As Global.System.Data.DataColumn
+        
+        Private columnOWNER_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnOWNER_CITY As Global.System.Data.DataColumn
+        
+        Private columnOWNER_STATE As Global.System.Data.DataColumn
+        
+        Private columnOWNER_ZIP As Global.System.Data.DataColumn
+        
+        Private columnOWNER_PHONE As Global.System.Data.DataColumn
+        
+        Private columnCALL_TIME As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_TIME_REQUESTED As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_TIME_ESTIMATED As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_TIME_ACTUAL As Global.System.Data.DataColumn
+        
+        Private columnDROP_TIME_ESTIMATED As Global.System.Data.DataColumn
+        
+        Private columnDROP_TIME_ACTUAL As Global.System.Data.DataColumn
+        
+        Private columnODOMETER_END As Global.System.Data.DataColumn
+        
+        Private columnODOMETER_START As Global.System.Data.DataColumn
+        
+        Private columnTRANS_LAST_UPDATED As Global.System.Data.DataColumn
+        
+        Private columnIS_PAID As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Function Addqry_TRANSPORT_INFORow( _
+                    ByVal BASE_RATE As Decimal, _
+                    ByVal BILLING_ADDRESS As String, _
+                    ByVal BILLING_BILLING_ADDRESS As String, _
+                    ByVal BILLING_BILLING_CITY As String, _
+                    ByVal BILLING_BILLING_STATE As String, _
+                    ByVal BILLING_BILLING_ZIP As String, _
+                    ByVal BILLING_CITY As String, _
+                    ByVal BILLING_FAX As String, _
+                    ByVal BILLING_MAILING_ADDRESS As String, _
+                    ByVal BILLING_MAILING_CITY As String, _
+                    ByVal BILLING_MAILING_STATE As String, _
+                    ByVal BILLING_MAILING_ZIP As String, _
+                    ByVal BILLING_NAME As String, _
+                    ByVal BILLING_PHONE As String, _
+                    ByVal BILLING_STATE As String, _
+                    ByVal BILLING_ZIP As String, _
+                    ByVal COMMENTS As String, _
+                    ByVal COMMISSION As Boolean, _
+                    ByVal COMPANY_NAME As String, _
+                    ByVal CONTACT_NAME As String, _
+                    ByVal CONTACT_PHONE As String, _
+                    ByVal DROP_ADDRESS As String, _
+                    ByVal DROP_CITY As String, _
+                    ByVal DROP_STATE As String, _
+                    ByVal DROP_ZIP As String, _
+                    ByVal DROP_LOCATION As String, _
+                    ByVal EMPLOYEE_CODE As String, _
+                    ByVal EXTRA_MILES As Single, _
+                    ByVal EXTRA_MILES_RATE As Decimal, _
+                    ByVal INVOICE_NUMBER As String, _
+                    ByVal MILES_CHARGED As Double, _
+                    ByVal PAYMENT_BASE_AMOUNT As Decimal, _
+                    ByVal PAYMENT_TAX_PAID As Decimal, _
+                    ByVal PAYMENTS_TOTAL As Decimal, _
+                    ByVal PICKUP_ADDRESS As String, _
+                    ByVal PICKUP_CITY As String, _
+                    ByVal PICKUP_STATE As String, _
+                    ByVal PICKUP_ZIP As String, _
+                    ByVal PICKUP_LOCATION As String, _
+                    ByVal PO_NUMBER As String, _
+                    ByVal TAX_RATE As Single, _
+                    ByVal TOTAL_ALL As Double, _
+                    ByVal TOTAL_CHARGE As Double, _
+                    ByVal TOTAL_DISTANCE As Single, _
+                    ByVal TOTAL_TAX As Double, _
+                    ByVal TOW_END As Date, _
+                    ByVal TOW_START As Date, _
+                    ByVal TRUCK_NUMBER As String, _
+                    ByVal VEHICLE_BODY As String, _
+                    ByVal VEHICLE_COLOR As String, _
+                    ByVal VEHICLE_DRIVER_NUMBER As String, _
+                    ByVal VEHICLE_DRIVER_STATE As String, _
+                    ByVal VEHICLE_LICENSE_NUMBER As String, _
+                    ByVal VEHICLE_LICENSE_STATE As String, _
+                    ByVal VEHICLE_LICENSE_TYPE As String, _
+                    ByVal VEHICLE_LICENSE_YEAR As String, _
+                    ByVal VEHICLE_MAKE As String, _
+                    ByVal VEHICLE_MODEL As String, _
+                    ByVal VEHICLE_VIN As String, _
+                    ByVal VEHICLE_YEAR As String, _
+                    ByVal COLLECTIONS As Decimal, _
+                    ByVal PICKUP_DISTANCE As Single, _
+                    ByVal DROP_DISTANCE As Single, _
+                    ByVal PICKUP_RATE As Decimal, _
+                    ByVal DROP_RATE As Decimal, _
+                    ByVal CALL_NUMBER As String, _
+                    ByVal OWNER_NAME As String, _
+                    ByVal OWNER_ADDRESS As String, _
+                    ByVal OWNER_CITY As String, _
+                    ByVal OWNER_STATE As String, _
+                    ByVal OWNER_ZIP As String, _
+                    ByVal OWNER_PHONE As String, _
+                    ByVal CALL_TIME As Date, _
+                    ByVal PICKUP_TIME_REQUESTED As Date, _
+                    ByVal PICKUP_TIME_ESTIMATED As Date, _
+                    ByVal PICKUP_TIME_ACTUAL As Date, _
+                    ByVal DROP_TIME_ESTIMATED As Date, _
+                    ByVal DROP_TIME_ACTUAL As Date, _
+                    ByVal ODOMETER_END As Double, _
+                    ByVal ODOMETER_START As Double, _
+                    ByVal TRANS_LAST_UPDATED As Date, _
+                    ByVal IS_PAID As Boolean) As qry_TRANSPORT_INFORow
+            Dim rowqry_TRANSPORT_INFORow As qry_TRANSPORT_INFORow = CType(Me.NewRow,qry_TRANSPORT_INFORow)
+            Dim columnValuesArray() As Object = New Object() {BASE_RATE, BILLING_ADDRESS, BILLING_BILLING_ADDRESS, BILLING_BILLING_CITY, BILLING_BILLING_STATE, BILLING_BILLING_ZIP, BILLING_CITY, BILLING_FAX, BILLING_MAILING_ADDRESS, BILLING_MAILING_CITY, BILLING_MAILING_STATE, BILLING_MAILING_ZIP, BILLING_NAME, BILLING_PHONE, BILLING_STATE, BILLING_ZIP, COMMENTS, COMMISSION, COMPANY_NAME, CONTACT_NAME, CONTACT_PHONE, DROP_ADDRESS, DROP_CITY, DROP_STATE, DROP_ZIP, DROP_LOCATION, EMPLOYEE_CODE, EXTRA_MILES, EXTRA_MILES_RATE, INVOICE_NUMBER, MILES_CHARGED, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENTS_TOTAL, PICKUP_ADDRESS, PICKUP_CITY, PICKUP_STATE, PICKUP_ZIP, PICKUP_LOCATION, PO_NUMBER, TAX_RATE, TOTAL_ALL, TOTAL_CHARGE, TOTAL_DISTANCE, TOTAL_TAX, TOW_END, TOW_START, TRUCK_NUMBER, VEHICLE_BODY, VEHICLE_COLOR, VEHICLE_DRIVER_NUMBER, VEHICLE_DRIVER_STATE, VEHICLE_LICENSE_NUMBER, VEHICLE_LICENSE_STATE, VEHICLE_LICENSE_TYPE, VEHICLE_LICENSE_YEAR, VEHICLE_MAKE, VEHICLE_MODEL, VEHICLE_VIN, VEHICLE_YEAR, COLLECTIONS, PICKUP_DISTANCE, DROP_DISTANCE, PICKUP_RATE, DROP_RATE, CALL_NUMBER, OWNER_NAME, OWNER_ADDRESS, OWNER_CITY, OWNER_STATE, OWNER_ZIP, OWNER_PHONE, CALL_TIME, PICKUP_TIME_REQUESTED, PICKUP_TIME_ESTIMATED, PICKUP_TIME_ACTUAL, DROP_TIME_ESTIMATED, DROP_TIME_ACTUAL, ODOMETER_END, ODOMETER_START, TRANS_LAST_UPDATED, IS_PAID}
+            rowqry_TRANSPORT_INFORow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowqry_TRANSPORT_INFORow)
+            Return rowqry_TRANSPORT_INFORow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As qry_TRANSPORT_INFODataTable = CType(MyBase.Clone,qry_TRANSPORT_INFODataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New qry_TRANSPORT_INFODataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnBASE_RATE = MyBase.Columns("BASE_RATE")
+            Me.columnBILLING_ADDRESS = MyBase.Columns("BILLING_ADDRESS")
+            Me.columnBILLING_BILLING_ADDRESS = MyBase.Columns("BILLING_BILLING_ADDRESS")
+            Me.columnBILLING_BILLING_CITY = MyBase.Columns("BILLING_BILLING_CITY")
+            Me.columnBILLING_BILLING_STATE = MyBase.Columns("BILLING_BILLING_STATE")
+            Me.columnBILLING_BILLING_ZIP = MyBase.Columns("BILLING_BILLING_ZIP")
+            Me.columnBILLING_CITY = MyBase.Columns("BILLING_CITY")
+            Me.columnBILLING_FAX = MyBase.Columns("BILLING_FAX")
+            Me.columnBILLING_MAILING_ADDRESS = MyBase.Columns("BILLING_MAILING_ADDRESS")
+            Me.columnBILLING_MAILING_CITY = MyBase.Columns("BILLING_MAILING_CITY")
+            Me.columnBILLING_MAILING_STATE = MyBase.Columns("BILLING_MAILING_STATE")
+            Me.columnBILLING_MAILING_ZIP = MyBase.Columns("BILLING_MAILING_ZIP")
+            Me.columnBILLING_NAME = MyBase.Columns("BILLING_NAME")
+            Me.columnBILLING_PHONE = MyBase.Columns("BILLING_PHONE")
+            Me.columnBILLING_STATE = MyBase.Columns("BILLING_STATE")
+            Me.columnBILLING_ZIP = MyBase.Columns("BILLING_ZIP")
+            Me.columnCOMMENTS = MyBase.Columns("COMMENTS")
+            Me.columnCOMMISSION = MyBase.Columns("COMMISSION")
+            Me.columnCOMPANY_NAME = MyBase.Columns("COMPANY_NAME")
+            Me.columnCONTACT_NAME = MyBase.Columns("CONTACT_NAME")
+            Me.columnCONTACT_PHONE = MyBase.Columns("CONTACT_PHONE")
+            Me.columnDROP_ADDRESS = MyBase.Columns("DROP_ADDRESS")
+            Me.columnDROP_CITY = MyBase.Columns("DROP_CITY")
+            Me.columnDROP_STATE = MyBase.Columns("DROP_STATE")
+            Me.columnDROP_ZIP = MyBase.Columns("DROP_ZIP")
+            Me.columnDROP_LOCATION = MyBase.Columns("DROP_LOCATION")
+            Me.columnEMPLOYEE_CODE = MyBase.Columns("EMPLOYEE_CODE")
+            Me.columnEXTRA_MILES = MyBase.Columns("EXTRA_MILES")
+            Me.columnEXTRA_MILES_RATE = MyBase.Columns("EXTRA_MILES_RATE")
+            Me.columnINVOICE_NUMBER = MyBase.Columns("INVOICE_NUMBER")
+            Me.columnMILES_CHARGED = MyBase.Columns("MILES_CHARGED")
+            Me.columnPAYMENT_BASE_AMOUNT = MyBase.Columns("PAYMENT_BASE_AMOUNT")
+            Me.columnPAYMENT_TAX_PAID = MyBase.Columns("PAYMENT_TAX_PAID")
+            Me.columnPAYMENTS_TOTAL = MyBase.Columns("PAYMENTS_TOTAL")
+            Me.columnPICKUP_ADDRESS = MyBase.Columns("PICKUP_ADDRESS")
+            Me.columnPICKUP_CITY = MyBase.Columns("PICKUP_CITY")
+            Me.columnPICKUP_STATE = MyBase.Columns("PICKUP_STATE")
+            Me.columnPICKUP_ZIP = MyBase.Columns("PICKUP_ZIP")
+            Me.columnPICKUP_LOCATION = MyBase.Columns("PICKUP_LOCATION")
+            Me.columnPO_NUMBER = MyBase.Columns("PO_NUMBER")
+            Me.columnTAX_RATE = MyBase.Columns("TAX_RATE")
+            Me.columnTOTAL_ALL = MyBase.Columns("TOTAL_ALL")
+            Me.columnTOTAL_CHARGE = MyBase.Columns("TOTAL_CHARGE")
+            Me.columnTOTAL_DISTANCE = MyBase.Columns("TOTAL_DISTANCE")
+            Me.columnTOTAL_TAX = MyBase.Columns("TOTAL_TAX")
+            Me.columnTOW_END = MyBase.Columns("TOW_END")
+            Me.columnTOW_START = MyBase.Columns("TOW_START")
+            Me.columnTRUCK_NUMBER = MyBase.Columns("TRUCK_NUMBER")
+            Me.columnVEHICLE_BODY = MyBase.Columns("VEHICLE_BODY")
+            Me.columnVEHICLE_COLOR = MyBase.Columns("VEHICLE_COLOR")
+            Me.columnVEHICLE_DRIVER_NUMBER = MyBase.Columns("VEHICLE_DRIVER_NUMBER")
+            Me.columnVEHICLE_DRIVER_STATE = MyBase.Columns("VEHICLE_DRIVER_STATE")
+            Me.columnVEHICLE_LICENSE_NUMBER = MyBase.Columns("VEHICLE_LICENSE_NUMBER")
+            Me.columnVEHICLE_LICENSE_STATE = MyBase.Columns("VEHICLE_LICENSE_STATE")
+            Me.columnVEHICLE_LICENSE_TYPE = MyBase.Columns("VEHICLE_LICENSE_TYPE")
+            Me.columnVEHICLE_LICENSE_YEAR = MyBase.Columns("VEHICLE_LICENSE_YEAR")
+            Me.columnVEHICLE_MAKE = MyBase.Columns("VEHICLE_MAKE")
+            Me.columnVEHICLE_MODEL = MyBase.Columns("VEHICLE_MODEL")
+            Me.columnVEHICLE_VIN = MyBase.Columns("VEHICLE_VIN")
+            Me.columnVEHICLE_YEAR = MyBase.Columns("VEHICLE_YEAR")
+            Me.columnCOLLECTIONS = MyBase.Columns("COLLECTIONS")
+            Me.columnPICKUP_DISTANCE = MyBase.Columns("PICKUP_DISTANCE")
+            Me.columnDROP_DISTANCE = MyBase.Columns("DROP_DISTANCE")
+            Me.columnPICKUP_RATE = MyBase.Columns("PICKUP_RATE")
+            Me.columnDROP_RATE = MyBase.Columns("DROP_RATE")
+            Me.columnCALL_NUMBER = MyBase.Columns("CALL_NUMBER")
+            Me.columnOWNER_NAME = MyBase.Columns("OWNER_NAME")
+            Me.columnOWNER_ADDRESS = MyBase.Columns("OWNER_ADDRESS")
+            Me.columnOWNER_CITY = MyBase.Columns("OWNER_CITY")
+            Me.columnOWNER_STATE = MyBase.Columns("OWNER_STATE")
+            Me.columnOWNER_ZIP = MyBase.Columns("OWNER_ZIP")
+            Me.columnOWNER_PHONE = MyBase.Columns("OWNER_PHONE")
+            Me.columnCALL_TIME = MyBase.Columns("CALL_TIME")
+            Me.columnPICKUP_TIME_REQUESTED = MyBase.Columns("PICKUP_TIME_REQUESTED")
+            Me.columnPICKUP_TIME_ESTIMATED = MyBase.Columns("PICKUP_TIME_ESTIMATED")
+            Me.columnPICKUP_TIME_ACTUAL = MyBase.Columns("PICKUP_TIME_ACTUAL")
+            Me.columnDROP_TIME_ESTIMATED = MyBase.Columns("DROP_TIME_ESTIMATED")
+            Me.columnDROP_TIME_ACTUAL = MyBase.Columns("DROP_TIME_ACTUAL")
+            Me.columnODOMETER_END = MyBase.Columns("ODOMETER_END")
+            Me.columnODOMETER_START = MyBase.Columns("ODOMETER_START")
+            Me.columnTRANS_LAST_UPDATED = MyBase.Columns("TRANS_LAST_UPDATED")
+            Me.columnIS_PAID = MyBase.Columns("IS_PAID")
+        End Sub
+        
+    End Class
+    
+End Class

@@ -1,0 +1,476 @@
+Partial Public Class DS_tbl_IMPOUNDS
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class tbl_IMPOUNDSDataTable
+        Inherits Global.System.Data.TypedTableBase(Of tbl_IMPOUNDSRow)
+        
+        Private columnABANDONED As Global.System.Data.DataColumn
+        
+        Private columnAGENCY_DAILY_RATE As Global.System.Data.DataColumn
+        
+        Private columnAGENCY_HOURLY_RATE As Global.System.Data.DataColumn
+        
+        Private columnAGENCY_NAME As Global.System.Data.DataColumn
+        
+        Private columnAGENT_NAME As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_ADVERTISED As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_DATE As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_DRIVER_LICENSE As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_NAME As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_NAME_CITY As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_NAME_PHONE As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_NAME_STATE As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_NAME_STREET As Global.System.Data.DataColumn
+        
+        Private columnAUCTION_NAME_ZIP As Global.System.Data.DataColumn
+        
+        Private columnAUTHORIZED_AGENT As Global.System.Data.DataColumn
+        
+        Private columnAVR_RETURNED As Global.System.Data.DataColumn
+        
+        Private columnBILLING_NAME As Global.System.Data.DataColumn
+        
+        Private columnCALL_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnCERTIFIED_MAIL As Global.System.Data.DataColumn
+        
+        Private columnCOLLECTIONS As Global.System.Data.DataColumn
+        
+        Private columnCOMMENTS As Global.System.Data.DataColumn
+        
+        Private columnCOMMISSION As Global.System.Data.DataColumn
+        
+        Private columnCOMPANY_NAME As Global.System.Data.DataColumn
+        
+        Private columnCOURT_NAME As Global.System.Data.DataColumn
+        
+        Private columnDROP_DISTANCE As Global.System.Data.DataColumn
+        
+        Private columnDROP_RATE As Global.System.Data.DataColumn
+        
+        Private columnEMPLOYEE_NAME As Global.System.Data.DataColumn
+        
+        Private columnHOLD_TIME As Global.System.Data.DataColumn
+        
+        Private columnIMPOUND_END As Global.System.Data.DataColumn
+        
+        Private columnIMPOUND_LOC As Global.System.Data.DataColumn
+        
+        Private columnIMPOUND_LOC_CITY As Global.System.Data.DataColumn
+        
+        Private columnIMPOUND_LOC_ST_ADD As Global.System.Data.DataColumn
+        
+        Private columnIMPOUND_LOC_STATE As Global.System.Data.DataColumn
+        
+        Private columnIMPOUND_LOC_ZIP As Global.System.Data.DataColumn
+        
+        Private columnIMPOUND_START As Global.System.Data.DataColumn
+        
+        Private columnINCIDENT_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnINFRACTION_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnINVOICE_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnJUNK As Global.System.Data.DataColumn
+        
+        Private columnLO_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnLO_CITY As Global.System.Data.DataColumn
+        
+        Private columnLO_NAME As Global.System.Data.DataColumn
+        
+        Private columnLO_PHONE As Global.System.Data.DataColumn
+        
+        Private columnLO_STATE As Global.System.Data.DataColumn
+        
+        Private columnLO_ZIP As Global.System.Data.DataColumn
+        
+        Private columnNO_STORAGE_LIMIT As Global.System.Data.DataColumn
+        
+        Private columnOFFICER_BADGE As Global.System.Data.DataColumn
+        
+        Private columnOFFICER_NAME As Global.System.Data.DataColumn
+        
+        Private columnPAYMENT_DEPOSIT As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_DISTANCE As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_RATE As Global.System.Data.DataColumn
+        
+        Private columnPO_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnPRINT_AVR As Global.System.Data.DataColumn
+        
+        Private columnPRINT_NOCAS As Global.System.Data.DataColumn
+        
+        Private columnPRINT_NOI As Global.System.Data.DataColumn
+        
+        Private columnPRIVATE_TOW As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_ALIAS As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_DATE As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_DRIVER_LICENSE As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_NAME As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_NAME_CITY As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_NAME_PHONE As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_NAME_STATE As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_NAME_STREET As Global.System.Data.DataColumn
+        
+        Private columnRELEASE_NAME_ZIP As Global.System.Data.DataColumn
+        
+        Private columnREMOVE_INVENTORY As Global.System.Data.DataColumn
+        
+        Private columnREMOVE_STORAGE As Global.System.Data.DataColumn
+        
+        Private columnRFI As Global.System.Data.DataColumn
+        
+        Private columnRO_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnRO_CITY As Global.System.Data.DataColumn
+        
+        Private columnRO_NAME As Global.System.Data.DataColumn
+        
+        Private columnRO_PHONE As Global.System.Data.DataColumn
+        
+        Private columnRO_STATE As Global.System.Data.DataColumn
+        
+        Private columnRO_ZIP As Global.System.Data.DataColumn
+        
+        Private columnSALVAGE_VALUE As Global.System.Data.DataColumn
+        
+        Private columnSO_ADDRESS As Global.System.Data.DataColumn
+        
+        Private columnSO_CITY As Global.System.Data.DataColumn
+        
+        Private columnSO_NAME As Global.System.Data.DataColumn
+        
+        Private columnSO_PHONE As Global.System.Data.DataColumn
+        
+        Private columnSO_STATE As Global.System.Data.DataColumn
+        
+        Private columnSO_ZIP As Global.System.Data.DataColumn
+        
+        Private columnSTORAGE_LOT As Global.System.Data.DataColumn
+        
+        Private columnTAX_RATE As Global.System.Data.DataColumn
+        
+        Private columnTRUCK_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_BODY As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_COLOR As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_DRIVER_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_DRIVER_STATE As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_ENGINE_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_LICENSE_NUMBER As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_LICENSE_STATE As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_LICENSE_TYPE As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_LICENSE_YEAR As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_MAKE As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_MODEL As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_VIN As Global.System.Data.DataColumn
+        
+        Private columnVEHICLE_YEAR As Global.System.Data.DataColumn
+        
+        Private columnCALL_TIME As Global.System.Data.DataColumn
+        
+        Private columnDROP_TIME_ACTUAL As Global.System.Data.DataColumn
+        
+        Private columnDROP_TIME_ESTIMATED As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_TIME_ACTUAL As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_TIME_ESTIMATED As Global.System.Data.DataColumn
+        
+        Private columnPICKUP_TIME_REQUESTED As Global.System.Data.DataColumn
+        
+        Private columnODOMETER_END As Global.System.Data.DataColumn
+        
+        Private columnODOMETER_START As Global.System.Data.DataColumn
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Public Event tbl_IMPOUNDSRowDeleting As tbl_IMPOUNDSRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Public Event tbl_IMPOUNDSRowDeleted As tbl_IMPOUNDSRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Public Overloads Sub Addtbl_IMPOUNDSRow(ByVal row As tbl_IMPOUNDSRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Public Overloads Function Addtbl_IMPOUNDSRow( _
+                    ByVal ABANDONED As Boolean,  _
+                    ByVal AGENCY_DAILY_RATE As Decimal,  _
+                    ByVal AGENCY_HOURLY_RATE As Decimal,  _
+                    ByVal AGENCY_NAME As String,  _
+                    ByVal AGENT_NAME As String,  _
+                    ByVal AUCTION_ADVERTISED As Date,  _
+                    ByVal AUCTION_DATE As Date,  _
+                    ByVal AUCTION_DRIVER_LICENSE As String,  _
+                    ByVal AUCTION_NAME As String,  _
+                    ByVal AUCTION_NAME_CITY As String,  _
+                    ByVal AUCTION_NAME_PHONE As String,  _
+                    ByVal AUCTION_NAME_STATE As String,  _
+                    ByVal AUCTION_NAME_STREET As String,  _
+                    ByVal AUCTION_NAME_ZIP As String,  _
+                    ByVal AUTHORIZED_AGENT As String,  _
+                    ByVal AVR_RETURNED As Date,  _
+                    ByVal BILLING_NAME As String,  _
+                    ByVal CALL_NUMBER As String,  _
+                    ByVal CERTIFIED_MAIL As String,  _
+                    ByVal COLLECTIONS As Decimal,  _
+                    ByVal COMMENTS As String,  _
+                    ByVal COMMISSION As Boolean,  _
+                    ByVal COMPANY_NAME As String,  _
+                    ByVal COURT_NAME As String,  _
+                    ByVal DROP_DISTANCE As Single,  _
+                    ByVal DROP_RATE As Decimal,  _
+                    ByVal EMPLOYEE_NAME As String,  _
+                    ByVal HOLD_TIME As Single,  _
+                    ByVal IMPOUND_END As Date,  _
+                    ByVal IMPOUND_LOC As String,  _
+                    ByVal IMPOUND_LOC_CITY As String,  _
+                    ByVal IMPOUND_LOC_ST_ADD As String,  _
+                    ByVal IMPOUND_LOC_STATE As String,  _
+                    ByVal IMPOUND_LOC_ZIP As String,  _
+                    ByVal IMPOUND_START As Date,  _
+                    ByVal INCIDENT_NUMBER As String,  _
+                    ByVal INFRACTION_NUMBER As String,  _
+                    ByVal INVOICE_NUMBER As String,  _
+                    ByVal JUNK As Boolean,  _
+                    ByVal LO_ADDRESS As String,  _
+                    ByVal LO_CITY As String,  _
+                    ByVal LO_NAME As String,  _
+                    ByVal LO_PHONE As String,  _
+                    ByVal LO_STATE As String,  _
+                    ByVal LO_ZIP As String,  _
+                    ByVal NO_STORAGE_LIMIT As Boolean,  _
+                    ByVal OFFICER_BADGE As String,  _
+                    ByVal OFFICER_NAME As String,  _
+                    ByVal PAYMENT_DEPOSIT As Boolean,  _
+                    ByVal PICKUP_DISTANCE As Single,  _
+                    ByVal PICKUP_RATE As Decimal,  _
+                    ByVal PO_NUMBER As String,  _
+                    ByVal PRINT_AVR As Boolean,  _
+                    ByVal PRINT_NOCAS As Boolean,  _
+                    ByVal PRINT_NOI As Boolean,  _
+                    ByVal PRIVATE_TOW As Boolean,  _
+                    ByVal RELEASE_ALIAS As String,  _
+                    ByVal RELEASE_DATE As Date,  _
+                    ByVal RELEASE_DRIVER_LICENSE As String,  _
+                    ByVal RELEASE_NAME As String,  _
+                    ByVal RELEASE_NAME_CITY As String,  _
+                    ByVal RELEASE_NAME_PHONE As String,  _
+                    ByVal RELEASE_NAME_STATE As String,  _
+                    ByVal RELEASE_NAME_STREET As String,  _
+                    ByVal RELEASE_NAME_ZIP As String,  _
+                    ByVal REMOVE_INVENTORY As Boolean,  _
+                    ByVal REMOVE_STORAGE As Single,  _
+                    ByVal RFI As String,  _
+                    ByVal RO_ADDRESS As String,  _
+                    ByVal RO_CITY As String,  _
+                    ByVal RO_NAME As String,  _
+                    ByVal RO_PHONE As String,  _
+                    ByVal RO_STATE As String,  _
+                    ByVal RO_ZIP As String,  _
+                    ByVal SALVAGE_VALUE As Decimal,  _
+                    ByVal SO_ADDRESS As String,  _
+                    ByVal SO_CITY As String,  _
+                    ByVal SO_NAME As String,  _
+                    ByVal SO_PHONE As String,  _
+                    ByVal SO_STATE As String,  _
+                    ByVal SO_ZIP As String,  _
+                    ByVal STORAGE_LOT As String,  _
+                    ByVal TAX_RATE As Single,  _
+                    ByVal TRUCK_NUMBER As String,  _
+                    ByVal VEHICLE_BODY As String,  _
+                    ByVal VEHICLE_COLOR As String,  _
+                    ByVal VEHICLE_DRIVER_NUMBER As String,  _
+                    ByVal VEHICLE_DRIVER_STATE As String,  _
+                    ByVal VEHICLE_ENGINE_NUMBER As String,  _
+                    ByVal VEHICLE_LICENSE_NUMBER As String,  _
+                    ByVal VEHICLE_LICENSE_STATE As String,  _
+                    ByVal VEHICLE_LICENSE_TYPE As String,  _
+                    ByVal VEHICLE_LICENSE_YEAR As String,  _
+                    ByVal VEHICLE_MAKE As String,  _
+                    ByVal VEHICLE_MODEL As String,  _
+                    ByVal VEHICLE_VIN As String,  _
+                    ByVal VEHICLE_YEAR As String,  _
+                    ByVal CALL_TIME As Date,  _
+                    ByVal DROP_TIME_ACTUAL As Date,  _
+                    ByVal DROP_TIME_ESTIMATED As Date,  _
+                    ByVal PICKUP_TIME_ACTUAL As Date,  _
+                    ByVal PICKUP_TIME_ESTIMATED As Date,  _
+                    ByVal PICKUP_TIME_REQUESTED As Date,  _
+                    ByVal ODOMETER_END As Single,  _
+                    ByVal ODOMETER_START As Single) As tbl_IMPOUNDSRow
+            Dim rowtbl_IMPOUNDSRow As tbl_IMPOUNDSRow = CType(Me.NewRow,tbl_IMPOUNDSRow)
+            Dim columnValuesArray() As Object = New Object() {ABANDONED, AGENCY_DAILY_RATE, AGENCY_HOURLY_RATE, AGENCY_NAME, AGENT_NAME, AUCTION_ADVERTISED, AUCTION_DATE, AUCTION_DRIVER_LICENSE, AUCTION_NAME, AUCTION_NAME_CITY, AUCTION_NAME_PHONE, AUCTION_NAME_STATE, AUCTION_NAME_STREET, AUCTION_NAME_ZIP, AUTHORIZED_AGENT, AVR_RETURNED, BILLING_NAME, CALL_NUMBER, CERTIFIED_MAIL, COLLECTIONS, COMMENTS, COMMISSION, COMPANY_NAME, COURT_NAME, DROP_DISTANCE, DROP_RATE, EMPLOYEE_NAME, HOLD_TIME, IMPOUND_END, IMPOUND_LOC, IMPOUND_LOC_CITY, IMPOUND_LOC_ST_ADD, IMPOUND_LOC_STATE, IMPOUND_LOC_ZIP, IMPOUND_START, INCIDENT_NUMBER, INFRACTION_NUMBER, INVOICE_NUMBER, JUNK, LO_ADDRESS, LO_CITY, LO_NAME, LO_PHONE, LO_STATE, LO_ZIP, NO_STORAGE_LIMIT, OFFICER_BADGE, OFFICER_NAME, PAYMENT_DEPOSIT, PICKUP_DISTANCE, PICKUP_RATE, PO_NUMBER, PRINT_AVR, PRINT_NOCAS, PRINT_NOI, PRIVATE_TOW, RELEASE_ALIAS, RELEASE_DATE, RELEASE_DRIVER_LICENSE, RELEASE_NAME, RELEASE_NAME_CITY, RELEASE_NAME_PHONE, RELEASE_NAME_STATE, RELEASE_NAME_STREET, RELEASE_NAME_ZIP, REMOVE_INVENTORY, REMOVE_STORAGE, RFI, RO_ADDRESS, RO_CITY, RO_NAME, RO_PHONE, RO_STATE, RO_ZIP, SALVAGE_VALUE, SO_ADDRESS, SO_CITY, SO_NAME, SO_PHONE, SO_STATE, SO_ZIP, STORAGE_LOT, TAX_RATE, TRUCK_NUMBER, VEHICLE_BODY, VEHICLE_COLOR, VEHICLE_DRIVER_NUMBER, VEHICLE_DRIVER_STATE, VEHICLE_ENGINE_NUMBER, VEHICLE_LICENSE_NUMBER, VEHICLE_LICENSE_STATE, VEHICLE_LICENSE_TYPE, VEHICLE_LICENSE_YEAR, VEHICLE_MAKE, VEHICLE_MODEL, VEHICLE_VIN, VEHICLE_YEAR, CALL_TIME, DROP_TIME_ACTUAL, DROP_TIME_ESTIMATED, PICKUP_TIME_ACTUAL, PICKUP_TIME_ESTIMATED, PICKUP_TIME_REQUESTED, ODOMETER_END, ODOMETER_START}
+            rowtbl_IMPOUNDSRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowtbl_IMPOUNDSRow)
+            Return rowtbl_IMPOUNDSRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Public Function FindByINVOICE_NUMBER(ByVal INVOICE_NUMBER As String) As tbl_IMPOUNDSRow
+            Return CType(Me.Rows.Find(New Object() {INVOICE_NUMBER}),tbl_IMPOUNDSRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As tbl_IMPOUNDSDataTable = CType(MyBase.Clone,tbl_IMPOUNDSDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New tbl_IMPOUNDSDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Friend Sub InitVars()
+            Me.columnABANDONED = MyBase.Columns("ABANDONED")
+            Me.columnAGENCY_DAILY_RATE = MyBase.Columns("AGENCY_DAILY_RATE")
+            Me.columnAGENCY_HOURLY_RATE = MyBase.Columns("AGENCY_HOURLY_RATE")
+            Me.columnAGENCY_NAME = MyBase.Columns("AGENCY_NAME")
+            Me.columnAGENT_NAME = MyBase.Columns("AGENT_NAME")
+            Me.columnAUCTION_ADVERTISED = MyBase.Columns("AUCTION_ADVERTISED")
+            Me.columnAUCTION_DATE = MyBase.Columns("AUCTION_DATE")
+            Me.columnAUCTION_DRIVER_LICENSE = MyBase.Columns("AUCTION_DRIVER_LICENSE")
+            Me.columnAUCTION_NAME = MyBase.Columns("AUCTION_NAME")
+            Me.columnAUCTION_NAME_CITY = MyBase.Columns("AUCTION_NAME_CITY")
+            Me.columnAUCTION_NAME_PHONE = MyBase.Columns("AUCTION_NAME_PHONE")
+            Me.columnAUCTION_NAME_STATE = MyBase.Columns("AUCTION_NAME_STATE")
+            Me.columnAUCTION_NAME_STREET = MyBase.Columns("AUCTION_NAME_STREET")
+            Me.columnAUCTION_NAME_ZIP = MyBase.Columns("AUCTION_NAME_ZIP")
+            Me.columnAUTHORIZED_AGENT = MyBase.Columns("AUTHORIZED_AGENT")
+            Me.columnAVR_RETURNED = MyBase.Columns("AVR_RETURNED")
+            Me.columnBILLING_NAME = MyBase.Columns("BILLING_NAME")
+            Me.columnCALL_NUMBER = MyBase.Columns("CALL_NUMBER")
+            Me.columnCERTIFIED_MAIL = MyBase.Columns("CERTIFIED_MAIL")
+            Me.columnCOLLECTIONS = MyBase.Columns("COLLECTIONS")
+            Me.columnCOMMENTS = MyBase.Columns("COMMENTS")
+            Me.columnCOMMISSION = MyBase.Columns("COMMISSION")
+            Me.columnCOMPANY_NAME = MyBase.Columns("COMPANY_NAME")
+            Me.columnCOURT_NAME = MyBase.Columns("COURT_NAME")
+            Me.columnDROP_DISTANCE = MyBase.Columns("DROP_DISTANCE")
+            Me.columnDROP_RATE = MyBase.Columns("DROP_RATE")
+            Me.columnEMPLOYEE_NAME = MyBase.Columns("EMPLOYEE_NAME")
+            Me.columnHOLD_TIME = MyBase.Columns("HOLD_TIME")
+            Me.columnIMPOUND_END = MyBase.Columns("IMPOUND_END")
+            Me.columnIMPOUND_LOC = MyBase.Columns("IMPOUND_LOC")
+            Me.columnIMPOUND_LOC_CITY = MyBase.Columns("IMPOUND_LOC_CITY")
+            Me.columnIMPOUND_LOC_ST_ADD = MyBase.Columns("IMPOUND_LOC_ST_ADD")
+            Me.columnIMPOUND_LOC_STATE = MyBase.Columns("IMPOUND_LOC_STATE")
+            Me.columnIMPOUND_LOC_ZIP = MyBase.Columns("IMPOUND_LOC_ZIP")
+            Me.columnIMPOUND_START = MyBase.Columns("IMPOUND_START")
+            Me.columnINCIDENT_NUMBER = MyBase.Columns("INCIDENT_NUMBER")
+            Me.columnINFRACTION_NUMBER = MyBase.Columns("INFRACTION_NUMBER")
+            Me.columnINVOICE_NUMBER = MyBase.Columns("INVOICE_NUMBER")
+            Me.columnJUNK = MyBase.Columns("JUNK")
+            Me.columnLO_ADDRESS = MyBase.Columns("LO_ADDRESS")
+            Me.columnLO_CITY = MyBase.Columns("LO_CITY")
+            Me.columnLO_NAME = MyBase.Columns("LO_NAME")
+            Me.columnLO_PHONE = MyBase.Columns("LO_PHONE")
+            Me.columnLO_STATE = MyBase.Columns("LO_STATE")
+            Me.columnLO_ZIP = MyBase.Columns("LO_ZIP")
+            Me.columnNO_STORAGE_LIMIT = MyBase.Columns("NO_STORAGE_LIMIT")
+            Me.columnOFFICER_BADGE = MyBase.Columns("OFFICER_BADGE")
+            Me.columnOFFICER_NAME = MyBase.Columns("OFFICER_NAME")
+            Me.columnPAYMENT_DEPOSIT = MyBase.Columns("PAYMENT_DEPOSIT")
+            Me.columnPICKUP_DISTANCE = MyBase.Columns("PICKUP_DISTANCE")
+            Me.columnPICKUP_RATE = MyBase.Columns("PICKUP_RATE")
+            Me.columnPO_NUMBER = MyBase.Columns("PO_NUMBER")
+            Me.columnPRINT_AVR = MyBase.Columns("PRINT_AVR")
+            Me.columnPRINT_NOCAS = MyBase.Columns("PRINT_NOCAS")
+            Me.columnPRINT_NOI = MyBase.Columns("PRINT_NOI")
+            Me.columnPRIVATE_TOW = MyBase.Columns("PRIVATE_TOW")
+            Me.columnRELEASE_ALIAS = MyBase.Columns("RELEASE_ALIAS")
+            Me.columnRELEASE_DATE = MyBase.Columns("RELEASE_DATE")
+            Me.columnRELEASE_DRIVER_LICENSE = MyBase.Columns("RELEASE_DRIVER_LICENSE")
+            Me.columnRELEASE_NAME = MyBase.Columns("RELEASE_NAME")
+            Me.columnRELEASE_NAME_CITY = MyBase.Columns("RELEASE_NAME_CITY")
+            Me.columnRELEASE_NAME_PHONE = MyBase.Columns("RELEASE_NAME_PHONE")
+            Me.columnRELEASE_NAME_STATE = MyBase.Columns("RELEASE_NAME_STATE")
+            Me.columnRELEASE_NAME_STREET = MyBase.Columns("RELEASE_NAME_STREET")
+            Me.columnRELEASE_NAME_ZIP = MyBase.Columns("RELEASE_NAME_ZIP")
+            Me.columnREMOVE_INVENTORY = MyBase.Columns("REMOVE_INVENTORY")
+            Me.columnREMOVE_STORAGE = MyBase.Columns("REMOVE_STORAGE")
+            Me.columnRFI = MyBase.Columns("RFI")
+            Me.columnRO_ADDRESS = MyBase.Columns("RO_ADDRESS")
+            Me.columnRO_CITY = MyBase.Columns("RO_CITY")
+            Me.columnRO_NAME = MyBase.Columns("RO_NAME")
+            Me.columnRO_PHONE = MyBase.Columns("RO_PHONE")
+            Me.columnRO_STATE = MyBase.Columns("RO_STATE")
+            Me.columnRO_ZIP = MyBase.Columns("RO_ZIP")
+            Me.columnSALVAGE_VALUE = MyBase.Columns("SALVAGE_VALUE")
+            Me.columnSO_ADDRESS = MyBase.Columns("SO_ADDRESS")
+            Me.columnSO_CITY = MyBase.Columns("SO_CITY")
+            Me.columnSO_NAME = MyBase.Columns("SO_NAME")
+            Me.columnSO_PHONE = MyBase.Columns("SO_PHONE")
+            Me.columnSO_STATE = MyBase.Columns("SO_STATE")
+            Me.columnSO_ZIP = MyBase.Columns("SO_ZIP")
+            Me.columnSTORAGE_LOT = MyBase.Columns("STORAGE_LOT")
+            Me.columnTAX_RATE = MyBase.Columns("TAX_RATE")
+            Me.columnTRUCK_NUMBER = MyBase.Columns("TRUCK_NUMBER")
+            Me.columnVEHICLE_BODY = MyBase.Columns("VEHICLE_BODY")
+            Me.columnVEHICLE_COLOR = MyBase.Columns("VEHICLE_COLOR")
+            Me.columnVEHICLE_DRIVER_NUMBER = MyBase.Columns("VEHICLE_DRIVER_NUMBER")
+            Me.columnVEHICLE_DRIVER_STATE = MyBase.Columns("VEHICLE_DRIVER_STATE")
+            Me.columnVEHICLE_ENGINE_NUMBER = MyBase.Columns("VEHICLE_ENGINE_NUMBER")
+            Me.columnVEHICLE_LICENSE_NUMBER = MyBase.Columns("VEHICLE_LICENSE_NUMBER")
+            Me.columnVEHICLE_LICENSE_STATE = MyBase.Columns("VEHICLE_LICENSE_STATE")
+            Me.columnVEHICLE_LICENSE_TYPE = MyBase.Columns("VEHICLE_LICENSE_TYPE")
+            Me.columnVEHICLE_LICENSE_YEAR = MyBase.Columns("VEHICLE_LICENSE_YEAR")
+            Me.columnVEHICLE_MAKE = MyBase.Columns("VEHICLE_MAKE")
+            Me.columnVEHICLE_MODEL = MyBase.Columns("VEHICLE_MODEL")
+            Me.columnVEHICLE_VIN = MyBase.Columns("VEHICLE_VIN")
+            Me.columnVEHICLE_YEAR = MyBase.Columns("VEHICLE_YEAR")
+            Me.columnCALL_TIME = MyBase.Columns("CALL_TIME")
+            Me.columnDROP_TIME_ACTUAL = MyBase.Columns("DROP_TIME_ACTUAL")
+            Me.columnDROP_TIME_ESTIMATED = MyBase.Columns("DROP_TIME_ESTIMATED")
+            Me.columnPICKUP_TIME_ACTUAL = MyBase.Columns("PICKUP_TIME_ACTUAL")
+            Me.columnPICKUP_TIME_ESTIMATED = MyBase.Columns("PICKUP_TIME_ESTIMATED")
+            Me.columnPICKUP_TIME_REQUESTED = MyBase.Columns("PICKUP_TIME_REQUESTED")
+            Me.columnODOMETER_END = MyBase.Columns("ODOMETER_END")
+            Me.columnODOMETER_START = MyBase.Columns("ODOMETER_START")
+        End Sub
+        
+    End Class
+    
+End Class

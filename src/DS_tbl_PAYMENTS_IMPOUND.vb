@@ -1,0 +1,2 @@
+Partial Public Class DS_tbl_PAYMENTS_IMPOUND
+End Class

@@ -1,0 +1,4 @@
+Partial Class IMPPaymentsEdit
+    Inherits System.Windows.Forms.Form
+
+End Class

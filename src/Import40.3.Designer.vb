@@ -1,0 +1,4 @@
+Partial Class Import40
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class LienManagement
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class LienProcessing
+    Inherits System.Windows.Forms.Form
+
+End Class

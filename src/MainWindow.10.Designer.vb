@@ -1,0 +1,55 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TRNVehicleInformation As System.Windows.Forms.LinkLabel
+    Friend WithEvents TRNlblDriverTruck As System.Windows.Forms.Label
+    Friend WithEvents TRNlblTimeWorked As System.Windows.Forms.Label
+    Friend WithEvents TRNTowInformation As System.Windows.Forms.LinkLabel
+    Friend WithEvents TRNlblCompanyName As System.Windows.Forms.Label
+    Friend WithEvents TRNlblInvoiceNumber As System.Windows.Forms.Label
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents FNDTRNbtnPrintReport As System.Windows.Forms.Button
+    Friend WithEvents FNDTRNbtnViewAll As System.Windows.Forms.Button
+    Friend WithEvents FNDTRNlblTotalTaxData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblROData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblColorData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblTotalChargeData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblMileageRateData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblMileageData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblTaxRateData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblBaseRateData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblTotalPaymentsData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblModelData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblMakeData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblLicenseData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblVINData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblTowEndData As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNbtnDetails As System.Windows.Forms.Button
+    Friend WithEvents FNDTRNlblQueryType As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblCurrentQuery As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlvwInventory As System.Windows.Forms.ListView
+    Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents FNDTRNchkOR7 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNchkOR6 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNchkOR5 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNchkOR4 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNchkOR3 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNchkOR2 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNlblUse As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNlblOr As System.Windows.Forms.Label
+    Friend WithEvents FNDTRNbtnExecuteSearch As System.Windows.Forms.Button
+    Friend WithEvents FNDTRNtxtCriteria7 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDTRNcboOperand7 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDTRNcboDBSelect7 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDTRNchkUse7 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNtxtCriteria6 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDTRNcboOperand6 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDTRNcboDBSelect6 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDTRNchkUse6 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNtxtCriteria5 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDTRNcboOperand5 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDTRNcboDBSelect5 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDTRNchkUse5 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDTRNtxtCriteria4 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FNDTRNcboOperand4 As ComboBox
+    Friend WithEvents FNDTRNcboDBSelect4 As ComboBox
+    Friend WithEvents FNDTRNchkUse4 As CheckBox
+    Friend WithEvents FNDTRNtxtCriteria3 As TextBox
+    Friend WithEvents FNDTRNcboOperand3 As ComboBox
+    Friend WithEvents FNDTRNcboDBSelect3 As ComboBox
+    Friend WithEvents FNDTRNchkUse3 As CheckBox
+    Friend WithEvents FNDTRNtxtCriteria2 As TextBox
+    Friend WithEvents FNDTRNcboOperand2 As ComboBox
+    Friend WithEvents FNDTRNcboDBSelect2 As ComboBox
+    Friend WithEvents FNDTRNchkUse2 As CheckBox
+    Friend WithEvents FNDTRNtxtCriteria1 As TextBox
+    Friend WithEvents FNDTRNcboOperand1 As ComboBox
+    Friend WithEvents FNDTRNcboDBSelect1 As ComboBox
+    Friend WithEvents FNDTRNchkUse1 As CheckBox
+    Friend WithEvents FNDTRNchkUseDateRange As CheckBox
+    Friend WithEvents FNDTRNlblDropRate As Label
+    Friend WithEvents FNDTRNlblDropDist As Label
+    Friend WithEvents FNDTRNlblPickupRate As Label
+    Friend WithEvents FNDTRNlblPickupDist As Label
+    Friend WithEvents FNDTRNlblCollectionsData As Label
+    Friend WithEvents FNDTRNlblEndDate As Label
+    Friend WithEvents FNDTRNlblStartDate As Label
+    Friend WithEvents FNDTRNdtpEndDate As DateTimePicker
+    Friend WithEvents FNDTRNdtpStartDate As DateTimePicker
+    Friend WithEvents FNDTRNbtnDateRange As Button
+    Friend WithEvents FNDTRNbtnDate As Button
+    Friend WithEvents FNDTRNbtnInvoiceRange As Button
+    Friend WithEvents FNDTRNbtnAllInvoices As Button
+    Friend WithEvents FNDTRNbtnQuickFind As Button
+    Friend WithEvents FNDTRNtxtQuickFind As TextBox
+    Friend WithEvents TRNlvwInvoice As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TRNlvwTowDate As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TRNlvwVIN As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TRNlvwLicense As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TRNlvwMake As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TRNlvwModel As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TRNlvwColor As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TRNlvwContact As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TRNlvwBalance As System.Windows.Forms.ColumnHeader
+    Friend WithEvents GroupBox13 As GroupBox
+    Friend WithEvents DSPDrivingDirections As LinkLabel
+    Friend WithEvents DSPQueueStatus As LinkLabel
+    Friend WithEvents DSPbtnDelete As Button
+    Friend WithEvents DSPlblMileageRateData As Label
+    Friend WithEvents DSPlblBaseRateData As Label
+    Friend WithEvents DSPlblDistChargedData As Label
+    Friend WithEvents DSPlblDistTravelledData As Label
+    Friend WithEvents DSPlblPONumberData As Label
+    Friend WithEvents DSPlblBillingNameData As Label
+    Friend WithEvents DSPlblBillingInfo As Label
+    Friend WithEvents DSPlblDistanceInfo As Label
+    Friend WithEvents DSPlblBaseMileage As Label
+End Class

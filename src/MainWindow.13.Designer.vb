@@ -1,0 +1,55 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FNDDSPlblUse As System.Windows.Forms.Label
+    Friend WithEvents FNDDSPbtnExecuteSearch As System.Windows.Forms.Button
+    Friend WithEvents FNDDSPtxtCriteria7 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDDSPcboOperand7 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPcboDBSelect7 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPchkUse7 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPtxtCriteria6 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDDSPcboOperand6 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPcboDBSelect6 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPchkUse6 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPtxtCriteria5 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDDSPcboOperand5 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPcboDBSelect5 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPchkUse5 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPtxtCriteria4 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDDSPcboOperand4 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPcboDBSelect4 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPchkUse4 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPtxtCriteria3 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDDSPcboOperand3 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPcboDBSelect3 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPchkUse3 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPtxtCriteria2 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDDSPcboOperand2 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPcboDBSelect2 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPchkUse2 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPtxtCriteria1 As System.Windows.Forms.TextBox
+    Friend WithEvents FNDDSPcboOperand1 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPcboDBSelect1 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDDSPchkUse1 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPchkUseDateRange As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPtxtQuickFind As System.Windows.Forms.TextBox
+    Friend WithEvents FNDDSPchkCurrentInventory As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDDSPdtpEndDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents FNDDSPdtpStartDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents DSPlblQueueSingleDropAddressData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueSinglePickupAddressData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueSingleDropTimeEstData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueSingleDropTimeActData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueSinglePickupTimeEstData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueSinglePickupTimeActData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueSingleStatusData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueSingleCallNumberData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueAllQueueOrderCurrentData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueAllDropTimeEstData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueAllPickupTimeActData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueAllPickupTimeEstData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueAllCallNumberData As System.Windows.Forms.Label
+    Friend WithEvents DSPlblQueueAllTruckNumberData As System.Windows.Forms.Label
+    Friend WithEvents DSPtvwCallQueue As System.Windows.Forms.TreeView
+End Class

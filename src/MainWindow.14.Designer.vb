@@ -1,0 +1,51 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DSPlvwQueueSum As System.Windows.Forms.ListView
+    Friend WithEvents mnuAuctionReports As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem21 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem23 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuViewAVR As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTransportLog As System.Windows.Forms.MenuItem
+    Friend WithEvents MAINtxtDSPQuickFind As System.Windows.Forms.TextBox
+    Friend WithEvents MAINbtnDSPQuickFind As System.Windows.Forms.Button
+    Friend WithEvents mnuView As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuMainMenu As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuInventory As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuImpound As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTransport As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDispatch As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuResources As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuImpoundDetails As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuImpoundSearch As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTransportDetails As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTransportSearch As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDispatchSummary As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDispatchDetails As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDispatchSearch As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCalendar As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuInternet As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeBRL_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeROL_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeLOL_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeSROL_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeBRC_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeROC_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeLOC_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeSROC_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeBRR_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeROR_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeLOR_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeSROR_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem48 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem49 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem50 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem51 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeWORABRL_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeWORAROL_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeWORALOL_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeWORASROL_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeWORABRC_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeWORAROC_SM As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnvelopeWORALOC_SM As System.Windows.Forms.MenuItem
+End Class

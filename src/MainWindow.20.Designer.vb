@@ -1,0 +1,52 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents INVbtnFilter As System.Windows.Forms.Button
+    Friend WithEvents DA_tbl_IMPOUNDS_MultiUse As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbSelectCommand23 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DS_tbl_IMPOUNDS_storage_lot1 As TowAdmin.DS_tbl_IMPOUNDS_storage_lot
+    Friend WithEvents mnuLabelAddressRO As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLabelAddressLO As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLabelAddressSO As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceivePayments As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem59 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLabelAddressBilling As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTestMode As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem60 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransportMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpound As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransport As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem61 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem62 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundBillingMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundROMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundLOMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundSOMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundReleaseMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundAuctionMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransportINMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransportROMail As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundBilling As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundRO As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundLO As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundSO As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundRelease As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundAuction As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransportIN As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransportRO As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDSPRefresh As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem63 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnhancedReceiptWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptBillingWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptBillingImpoundWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptBillingTransportWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptStdROWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptROWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptLOWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptSOWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptReleaseWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptAuctionWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnhancedReceiptROWSB As System.Windows.Forms.MenuItem
+End Class

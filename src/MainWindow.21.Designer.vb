@@ -1,0 +1,56 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuEnhancedReceiptLOWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnhancedReceiptSROWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnhancedReceiptReleaseWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnhancedReceiptAuctionWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuInvoiceSummaryTRNnoBilling As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuInvoiceSummaryIMPnoBilling As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuInvoiceSummaryDSP As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem64 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuVerifyDatabase As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCARemovalNoticePrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCARemovalNotice As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPrintCertificateofMailing As System.Windows.Forms.MenuItem
+    Friend WithEvents DSPcolZone As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DSPcolAcct As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DSPcolPDC As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DSPcolDept As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DSPcolReason As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuItemizedImpoundSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransportSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptAuctionSale As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransportINSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedTransportROSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundBillingSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundROSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundLOSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundSOSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundReleaseSig As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuItemizedImpoundAuctionSig As System.Windows.Forms.MenuItem
+    Friend WithEvents FNDchkShowLienStatus As System.Windows.Forms.CheckBox
+    Friend WithEvents DSPbtnTakeAction As System.Windows.Forms.Button
+    Friend WithEvents DSPbtnCreateNew As System.Windows.Forms.Button
+    Friend WithEvents mnuAddressVerify As System.Windows.Forms.MenuItem
+    Friend WithEvents DA_tbl_RC_DATA As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents DS_tbl_RC_DATA1 As DS_tbl_RC_DATA
+    Friend WithEvents OleDbSelectCommand25 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand12 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand12 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand12 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DA_tbl_LIEN_SALE As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents DS_tbl_LIEN_SALE1 As DS_tbl_LIEN_SALE
+    Friend WithEvents mnuStrictDBLocking As System.Windows.Forms.MenuItem
+    Friend WithEvents IMPlblCommentsData As System.Windows.Forms.TextBox
+    Friend WithEvents TRNlblCommentsData As System.Windows.Forms.TextBox
+    Friend WithEvents DSPlblCommentsData1 As System.Windows.Forms.TextBox
+    Friend WithEvents mnuLienManagement As System.Windows.Forms.MenuItem
+    Friend WithEvents IMPlvwYear As System.Windows.Forms.ColumnHeader
+    Friend WithEvents INVlvwYear As System.Windows.Forms.ColumnHeader
+    Friend WithEvents INVlblYearData As System.Windows.Forms.Label
+    Friend WithEvents FNDIMPlblYearData As System.Windows.Forms.Label
+    Friend WithEvents FNDcolDSPYear As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuCAWarrantyPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCAWarranty As System.Windows.Forms.MenuItem
+End Class

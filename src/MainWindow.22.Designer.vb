@@ -1,0 +1,55 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuReceiptROShort As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptLOShort As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptSOShort As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptReleaseShort As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptAuctionShort As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuREG262Print As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuREG262 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptShort As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptShortWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptROShortWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptLOShortWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptSOShortWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptReleaseShortWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReceiptAuctionShortWSB As System.Windows.Forms.MenuItem
+    Friend WithEvents DSPcolPickupLoc As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuIAImpoundFormsPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIAImpoundForms As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLAImpoundFormsPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLAImpoundForms As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLAInitialPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLAFinalPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLAInitial As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuLAFinal As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIAAVRPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIAAVR As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIAATVPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIAATV As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIAAoS As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIAAoSPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCARelease As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCAReleasePrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCAReleaseData As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCAReleaseDataPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents OleDbSelectCommand24 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand11 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand11 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand11 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents IMPlblRemoveInventory As System.Windows.Forms.Label
+    Friend WithEvents IMPlblCollectionDate As System.Windows.Forms.Label
+    Friend WithEvents DA_tbl_SECURITY As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbSelectCommand12 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand13 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand13 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand13 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents DS_tbl_SECURITY1 As TowAdmin.DS_tbl_SECURITY
+    Friend WithEvents IMPlnkAddNote As System.Windows.Forms.LinkLabel
+    Friend WithEvents TRNlnkAddNote As System.Windows.Forms.LinkLabel
+    Friend WithEvents DSPlnkAddNote As System.Windows.Forms.LinkLabel
+    Friend WithEvents mnuREG656PrintPH As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuREG656PH As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuAVRPrintNoLien As System.Windows.Forms.MenuItem
+End Class

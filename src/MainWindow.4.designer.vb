@@ -1,0 +1,56 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuReturnedCheckRO As MenuItem
+    Friend WithEvents mnuEnvelopeBRL As MenuItem
+    Friend WithEvents mnuEnvelopeBRC As MenuItem
+    Friend WithEvents mnuEnvelopeBRR As MenuItem
+    Friend WithEvents mnuEnvelopeROL As MenuItem
+    Friend WithEvents mnuEnvelopeROC As MenuItem
+    Friend WithEvents mnuEnvelopeROR As MenuItem
+    Friend WithEvents mnuEnvelopeLOL As MenuItem
+    Friend WithEvents mnuEnvelopeLOC As MenuItem
+    Friend WithEvents mnuEnvelopeLOR As MenuItem
+    Friend WithEvents mnuEnvelopeSROL As MenuItem
+    Friend WithEvents mnuEnvelopeSROC As MenuItem
+    Friend WithEvents mnuEnvelopeSROR As MenuItem
+    Friend WithEvents mnuEnvelopeWORABRL As MenuItem
+    Friend WithEvents mnuEnvelopeWORABRC As MenuItem
+    Friend WithEvents mnuEnvelopeWORABRR As MenuItem
+    Friend WithEvents mnuEnvelopeWORAROL As MenuItem
+    Friend WithEvents mnuEnvelopeWORAROC As MenuItem
+    Friend WithEvents mnuEnvelopeWORAROR As MenuItem
+    Friend WithEvents mnuEnvelopeWORALOL As MenuItem
+    Friend WithEvents mnuEnvelopeWORALOC As MenuItem
+    Friend WithEvents mnuEnvelopeWORALOR As MenuItem
+    Friend WithEvents mnuEnvelopeWORASROL As MenuItem
+    Friend WithEvents mnuEnvelopeWORASROC As MenuItem
+    Friend WithEvents mnuEnvelopeWORASROR As MenuItem
+    Friend WithEvents TPMainMenu As TabPage
+    Friend WithEvents TPInventory As TabPage
+    Friend WithEvents INVlvwInvoice As ColumnHeader
+    Friend WithEvents INVlvwImpoundDate As ColumnHeader
+    Friend WithEvents INVlvwVIN As ColumnHeader
+    Friend WithEvents INVlvwLicense As ColumnHeader
+    Friend WithEvents INVlvwMake As ColumnHeader
+    Friend WithEvents INVlvwModel As ColumnHeader
+    Friend WithEvents INVlvwBalance As ColumnHeader
+    Friend WithEvents INVlvwStorage As ColumnHeader
+    Friend WithEvents INVlvwLot As ColumnHeader
+    Friend WithEvents INVlvwHold As ColumnHeader
+    Friend WithEvents DS_IMP_Find_Results1 As DS_IMP_Find_Results
+    Friend WithEvents DS_TRN_Find_Results1 As DS_TRN_Find_Results
+    Friend WithEvents INVchkTimeLimitData As CheckBox
+    Friend WithEvents INVlvwColor As ColumnHeader
+    Friend WithEvents INVlvwRO As ColumnHeader
+    Friend WithEvents INVlblColorData As Label
+    Friend WithEvents INVlblROData As Label
+    Friend WithEvents mnuTools As MenuItem
+    Friend WithEvents mnuImpoundCalculator As MenuItem
+    Friend WithEvents mnuInvoiceSummaryIMPAdvance As MenuItem
+    Friend WithEvents MenuItem33 As MenuItem
+    Friend WithEvents MenuItem37 As MenuItem
+    Friend WithEvents MenuItem41 As MenuItem
+    Friend WithEvents MenuItem34 As MenuItem
+    Friend WithEvents mnuAdditionalForms As MenuItem
+End Class

@@ -1,0 +1,59 @@
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FNDIMPcboOperand1 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDIMPcboDBSelect1 As System.Windows.Forms.ComboBox
+    Friend WithEvents FNDIMPchkUse1 As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDIMPchkUseDateRange As System.Windows.Forms.CheckBox
+    Friend WithEvents FNDIMPlblCollectionsData As System.Windows.Forms.Label
+    Friend WithEvents FNDIMPbtnAuctionDateRange As System.Windows.Forms.Button
+    Friend WithEvents FNDIMPbtnReleaseDateRange As System.Windows.Forms.Button
+    Friend WithEvents FNDIMPlblEndDate As System.Windows.Forms.Label
+    Friend WithEvents FNDIMPlblStartDate As System.Windows.Forms.Label
+    Friend WithEvents FNDIMPdtpEndDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents FNDIMPdtpStartDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents FNDIMPtxtQuickFind As System.Windows.Forms.TextBox
+    Friend WithEvents FNDIMPbtnReleaseDate As System.Windows.Forms.Button
+    Friend WithEvents FNDIMPbtnAuctionDate As System.Windows.Forms.Button
+    Friend WithEvents FNDIMPbtnImpoundDateRange As System.Windows.Forms.Button
+    Friend WithEvents FNDIMPbtnImpoundDate As System.Windows.Forms.Button
+    Friend WithEvents FNDIMPbtnInvoiceRange As System.Windows.Forms.Button
+    Friend WithEvents FNDIMPbtnQuickFind As System.Windows.Forms.Button
+    Friend WithEvents FNDIMPbtnAllInvoices As System.Windows.Forms.Button
+    Friend WithEvents IMPlvwInvoice As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwImpoundDate As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwVIN As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwLicense As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwMake As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwModel As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwColor As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwRO As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwBalance As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwStorage As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwLot As System.Windows.Forms.ColumnHeader
+    Friend WithEvents IMPlvwHold As System.Windows.Forms.ColumnHeader
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents RESCALlnkImpounds As System.Windows.Forms.LinkLabel
+    Friend WithEvents RESCALlnkTransports As System.Windows.Forms.LinkLabel
+    Friend WithEvents RESCALlnkDispatch As System.Windows.Forms.LinkLabel
+    Friend WithEvents RESCALlnkReleased As System.Windows.Forms.LinkLabel
+    Friend WithEvents RESCALlnkEmployees As System.Windows.Forms.LinkLabel
+    Friend WithEvents RESCALlnkAppointments As System.Windows.Forms.LinkLabel
+    Friend WithEvents RESCALlnkTasks As System.Windows.Forms.LinkLabel
+    Friend WithEvents RESCALlnkAuction As System.Windows.Forms.LinkLabel
+    Friend WithEvents RESCALlblImpounds As System.Windows.Forms.Label
+    Friend WithEvents RESCALlblTransports As System.Windows.Forms.Label
+    Friend WithEvents RESCALlblDispatch As System.Windows.Forms.Label
+    Friend WithEvents RESCALlblEmployees As System.Windows.Forms.Label
+    Friend WithEvents RESCALlblReleased As System.Windows.Forms.Label
+    Friend WithEvents RESCALlblAuction As System.Windows.Forms.Label
+    Friend WithEvents RESCALlblAppointments As System.Windows.Forms.Label
+    Friend WithEvents RESCALlblTasks As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents TRNlblCollectionsData As System.Windows.Forms.Label
+    Friend WithEvents TRNlblCollections As System.Windows.Forms.Label
+    Friend WithEvents TRNCollections As System.Windows.Forms.LinkLabel
+    Friend WithEvents TRNlblDropRateData As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class PrintManager
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class QBConfig
+    Inherits System.Windows.Forms.Form
+
+End Class

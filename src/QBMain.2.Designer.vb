@@ -1,0 +1,4 @@
+Partial Class QBMain
+    Inherits System.Windows.Forms.Form
+
+End Class

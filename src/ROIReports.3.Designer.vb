@@ -1,0 +1,4 @@
+Partial Class ROIReports
+    Inherits System.Windows.Forms.Form
+
+End Class

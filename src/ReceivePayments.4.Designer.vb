@@ -1,0 +1,4 @@
+Partial Class ReceivePayments
+    Inherits System.Windows.Forms.Form
+
+End Class

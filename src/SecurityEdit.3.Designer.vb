@@ -1,0 +1,4 @@
+Partial Class SecurityEdit
+    Inherits System.Windows.Forms.Form
+
+End Class

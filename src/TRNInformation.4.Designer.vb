@@ -1,0 +1,57 @@
+Partial Class TRNInformation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MSClblTimeCallTaken As System.Windows.Forms.Label
+    Friend WithEvents MSCdtpActDropTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MSCdtpActPickUpTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MSClblTimeDrop As System.Windows.Forms.Label
+    Friend WithEvents MSClblTimePickup As System.Windows.Forms.Label
+    Friend WithEvents MSCdtpEstPickupTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MSCdtpCallTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MSClblTimeDispatched As System.Windows.Forms.Label
+    Friend WithEvents MSClblTimeTaken As System.Windows.Forms.Label
+    Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents MSCbtnReset As System.Windows.Forms.Button
+    Friend WithEvents MSClblDepartureTime As System.Windows.Forms.Label
+    Friend WithEvents MSCdtpDepartureTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents MSClblDeparture As System.Windows.Forms.Label
+    Friend WithEvents TOWtxtOdometerDrop As System.Windows.Forms.TextBox
+    Friend WithEvents TOWlblOdometerPickup As System.Windows.Forms.Label
+    Friend WithEvents TOWtxtOdometerPickup As System.Windows.Forms.TextBox
+    Friend WithEvents OWNgbxRO As System.Windows.Forms.GroupBox
+    Friend WithEvents OWNlblROPhone As System.Windows.Forms.Label
+    Friend WithEvents OWNlblROZip As System.Windows.Forms.Label
+    Friend WithEvents OWNlblROState As System.Windows.Forms.Label
+    Friend WithEvents OWNlblROCity As System.Windows.Forms.Label
+    Friend WithEvents OWNlblROAddress As System.Windows.Forms.Label
+    Friend WithEvents OWNlblROName As System.Windows.Forms.Label
+    Friend WithEvents OWNtxtROPhone As System.Windows.Forms.TextBox
+    Friend WithEvents OWNtxtROZip As System.Windows.Forms.TextBox
+    Friend WithEvents OWNtxtROState As System.Windows.Forms.TextBox
+    Friend WithEvents OWNtxtROCity As System.Windows.Forms.TextBox
+    Friend WithEvents OWNtxtROAddress As System.Windows.Forms.TextBox
+    Friend WithEvents OWNtxtROName As System.Windows.Forms.TextBox
+    Friend WithEvents OleDbSelectCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents TOWchkCAMPickup As System.Windows.Forms.CheckBox
+    Friend WithEvents TOWcboPAMPickup As System.Windows.Forms.ComboBox
+    Friend WithEvents TOWcboCAMPickup As System.Windows.Forms.ComboBox
+    Friend WithEvents TOWchkPAMPickup As System.Windows.Forms.CheckBox
+    Friend WithEvents TOWchkCAMDrop As System.Windows.Forms.CheckBox
+    Friend WithEvents TOWcboPAMDrop As System.Windows.Forms.ComboBox
+    Friend WithEvents TOWcboCAMDrop As System.Windows.Forms.ComboBox
+    Friend WithEvents TOWchkPAMDrop As System.Windows.Forms.CheckBox
+    Friend WithEvents TOWgbxDate As System.Windows.Forms.GroupBox
+    Friend WithEvents TOWtxtTaxRate As System.Windows.Forms.TextBox
+    Friend WithEvents TOWlblTaxRateText As System.Windows.Forms.Label
+    Friend WithEvents DA_tbl_BILLING As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents DS_tbl_BILLING1 As TowAdmin.DS_tbl_BILLING
+    Friend WithEvents DS_tbl_BILLING2 As TowAdmin.DS_tbl_BILLING
+    Friend WithEvents DS_tbl_PROPERTY2 As TowAdmin.DS_tbl_PROPERTY
+    Friend WithEvents MSCgbxCommission As System.Windows.Forms.GroupBox
+    Friend WithEvents MSCpnlCommission As System.Windows.Forms.Panel
+    Friend WithEvents MSClblCommissionBase As System.Windows.Forms.Label
+    Friend WithEvents MSCtxtCommissionMileage As System.Windows.Forms.TextBox
+End Class

@@ -6,7 +6,7 @@ Imports System.Net.Sockets
 ''' the link handlers, the IMAP diagnostic and the hidden batch-print commands reached by
 ''' double-clicking the picture.
 ''' </summary>
-Public Class AboutTALVETIA
+Public Partial Class AboutTALVETIA
 
     Private Sub AboutTALVETIA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' SubFormLoading brackets the load work: it is True on entry and set back to False once

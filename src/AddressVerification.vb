@@ -1,4 +1,4 @@
-Public Class AddressVerification
+Public Partial Class AddressVerification
 
     ''' <summary>
     ''' This form has no data to load at open. It only sets the connection string and runs the

@@ -1,4 +1,4 @@
-Public Class CalculatorStorage
+Public Partial Class CalculatorStorage
 
     Private Sub CalculatorStorage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True

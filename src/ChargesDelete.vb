@@ -1,6 +1,6 @@
 Imports System.Text
 
-Public Class ChargesDelete
+Public Partial Class ChargesDelete
 
     Private Sub ChargesDelete_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

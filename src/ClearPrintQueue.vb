@@ -3,7 +3,7 @@ Imports System.Text
 ''' Loads impound rows still waiting for one notice type and flags them as printed. It can also log
 ''' print dates, then saves and closes.
 ''' </summary>
-Public Class ClearPrintQueue
+Public Partial Class ClearPrintQueue
 
     Private Sub ClearPrintQueue_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim tSB As New StringBuilder

@@ -1,4 +1,4 @@
-Public Class ConfigWiz4
+Public Partial Class ConfigWiz4
 
     Private Sub TruckInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True

@@ -1,4 +1,4 @@
-Public Class ConfigWiz6
+Public Partial Class ConfigWiz6
 
     Private Sub AgentInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' SubFormLoading stays True for the whole load, including the record count check and the

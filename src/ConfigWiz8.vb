@@ -1,4 +1,4 @@
-Public Class ConfigWiz8
+Public Partial Class ConfigWiz8
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -1,4 +1,4 @@
-Public Class ConfigWizFinal
+Public Partial Class ConfigWizFinal
 
     Private Sub ConfigWizFinal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True

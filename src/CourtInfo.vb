@@ -3,7 +3,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 ''' Dialog that edits court records in tbl_COURT through the typed dataset DS_tbl_COURT1. The text
 ''' boxes are bound to its columns, and every save goes through DA_tbl_COURT.
 ''' </summary>
-Public Class CourtInfo
+Public Partial Class CourtInfo
 
     Public Sub New()
         MyBase.New()

@@ -1,4 +1,4 @@
-Public Class CustomForms
+Public Partial Class CustomForms
 
 
     ''' <summary>

@@ -1,4 +1,4 @@
-Public Class DLSConfig
+Public Partial Class DLSConfig
 
     ''' <summary>
     ''' Runs on every open. With no stored row it writes a default row and closes the form;

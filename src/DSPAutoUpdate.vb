@@ -1,4 +1,4 @@
-Public Class DSPAutoUpdate
+Public Partial Class DSPAutoUpdate
 
     Private Sub DSPAutoUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Nested loads are tracked here. The earlier SubFormLoading value is restored at the end,

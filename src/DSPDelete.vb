@@ -1,4 +1,4 @@
-Public Class DSPDelete
+Public Partial Class DSPDelete
 
     Private Sub IMPDelete_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True

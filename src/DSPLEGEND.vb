@@ -1,4 +1,4 @@
-Public Class DSPLegend
+Public Partial Class DSPLegend
 
 	Public Sub New()
 		MyBase.New()

@@ -4,7 +4,7 @@
 ''' was created, and DSPSQLCriteria holds its call number. Every database access uses the lock-retry
 ''' loop described in Load_tbl_DISPATCH.
 ''' </summary>
-Public Class DSPNewDispatch1
+Public Partial Class DSPNewDispatch1
 
 #Region " Windows Form Designer generated code "
 

@@ -1,4 +1,4 @@
-Public Class EmployeeInfo
+Public Partial Class EmployeeInfo
 
 #Region " Loading Controls "
     Private Sub EmployeeInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -5,7 +5,7 @@
 ''' data source, so moving a combo changes what those labels show. Field edits are queued through
 ''' GlobalAdd_tbl_SECLOG and written to tbl_SECLOG on Apply.
 ''' </summary>
-Public Class IMPChargeEdit
+Public Partial Class IMPChargeEdit
     Dim thisCoName As String = ""
 
     Public Sub New(parCoName As String)

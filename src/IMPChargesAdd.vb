@@ -8,7 +8,7 @@ Imports TowAdmin.DS_tbl_COMMISSION_RATE
 Imports System.ComponentModel
 
 
-Public Class IMPChargesAdd
+Public Partial Class IMPChargesAdd
 
 
     ''' <summary>

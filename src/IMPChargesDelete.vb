@@ -3,7 +3,7 @@
 ''' matching commission rows. Yes deletes both sets and writes an audit entry. No discards
 ''' everything. Enter triggers No because the form's AcceptButton is btnNo.
 ''' </summary>
-Public Class IMPChargesDelete
+Public Partial Class IMPChargesDelete
 
     ''' <summary>
     ''' XProcessCount counts nested processing callers. Only the outermost caller starts

@@ -7,7 +7,7 @@ Imports System.Text
 ''' discards everything. Every database step runs inside a lock-retry loop driven by the shared
 ''' DBLocked* globals.
 ''' </summary>
-Public Class IMPDelete
+Public Partial Class IMPDelete
 
     ''' <summary>
     ''' Sets the shared busy flags before any database work and fills every set for the one invoice.

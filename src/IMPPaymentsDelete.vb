@@ -3,7 +3,7 @@
 ''' deletes the payment, saves both, then removes the matching tbl_QB_PPE row. No discards changes
 ''' and writes nothing.
 ''' </summary>
-Public Class IMPPaymentsDelete
+Public Partial Class IMPPaymentsDelete
 
     Private Sub IMPPaymentsDelete_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True

@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 ''' Shows and edits the print dates of the three notices for the invoice in IMPSQLCriteria. Each
 ''' notice type has its own dataset, adapter, grid and save button.
 ''' </summary>
-Public Class IMPPrintHistory
+Public Partial Class IMPPrintHistory
 
     Private Sub IMPPrintHistory_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -1,4 +1,4 @@
-Public Class IMPPrintInventoryDispatch
+Public Partial Class IMPPrintInventoryDispatch
 
 
 

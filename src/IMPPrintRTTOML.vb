@@ -1,6 +1,6 @@
 Imports CrystalDecisions.CrystalReports.Engine
 Imports System.Data.OleDb
-Public Class IMPPrintRTTOML
+Public Partial Class IMPPrintRTTOML
 
     Private Sub IMPPrintRTTOML_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True

@@ -1,4 +1,4 @@
-Public Class IMPWSPRelease
+Public Partial Class IMPWSPRelease
 
     Private Sub IMPWSPRelease_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -1,4 +1,4 @@
-Public Class INTFavoriteAdd
+Public Partial Class INTFavoriteAdd
 
     Private Sub INTFavoriteAdd_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True

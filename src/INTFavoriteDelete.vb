@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 
-Public Class INTFavoriteDelete
+Public Partial Class INTFavoriteDelete
 
     ''' <summary>
     ''' A failed load is logged and shown but not rethrown, so SubFormLoading is always reset below.

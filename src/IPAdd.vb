@@ -1,4 +1,4 @@
-Public Class IPAdd
+Public Partial Class IPAdd
 
     Public Sub New()
         MyBase.New()

@@ -1,6 +1,6 @@
 Imports System.Data.SqlTypes
 Imports System.Data.OleDb
-Public Class IPDelete
+Public Partial Class IPDelete
 
     Private Sub IPDelete_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' SaveDataset does nothing while either of these flags is set, so no save can start while

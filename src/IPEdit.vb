@@ -2,7 +2,7 @@
 ''' Edits one tbl_INTERESTED_PARTIES row, picked by RowID and IPType. On Apply it saves the row with
 ''' lock retries, then writes the audit entries queued by the field Leave handlers.
 ''' </summary>
-Public Class IPEdit
+Public Partial Class IPEdit
 
     Private Sub IPEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Enter clicks btnClose rather than the wizard button, since the designer sets it as AcceptButton.
 ''' </summary>
-Public Class LaunchWindow
+Public Partial Class LaunchWindow
     Private Sub LaunchWindow_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Turn on the loading switch
         TowAdminGlobal.SubFormLoading = True

@@ -4,7 +4,7 @@ Option Explicit On
 ''' Dialog that collects print jobs for the invoice in IMPSQLCriteria. Jobs stay in the list view
 ''' until Execute writes them to tbl_PRINT_MGR; Close throws them away.
 ''' </summary>
-Public Class LienFormPrinting
+Public Partial Class LienFormPrinting
     Private Sub LienFormPrinting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' SubFormLoading keeps the TextChanged and CheckedChanged handlers from changing
         ' AcceptButton while the form fills itself.

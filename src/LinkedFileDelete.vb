@@ -4,7 +4,7 @@ Imports System.Data.OleDb, System.Text, System.Data
 ''' Confirmation dialog for one tbl_LINKED_FILES row chosen by RowID. Yes deletes only that database
 ''' row; the file named in it is left on disk.
 ''' </summary>
-Public Class LinkedFileDelete
+Public Partial Class LinkedFileDelete
 
     Private Sub LinkedFileDelete_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         SubFormLoading = True

@@ -1,4 +1,4 @@
-Public Class MDIRoot
+Public Partial Class MDIRoot
 
     ''' <summary>
     ''' Windows Forms requires a single-threaded apartment on the UI thread.

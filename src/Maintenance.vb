@@ -3,7 +3,7 @@ Imports System.Drawing.Printing
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 
-Public Class Maintenance
+Public Partial Class Maintenance
 
     Private Sub Maintenance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -1,4 +1,4 @@
-Public Class MaintenanceDelete
+Public Partial Class MaintenanceDelete
     Private Sub MaintenanceDelete_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True
 

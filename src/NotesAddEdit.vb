@@ -1,6 +1,6 @@
 Imports System.IO
 
-Public Class NotesAddEdit
+Public Partial Class NotesAddEdit
 
     Private Sub IMPNotesAdd_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' Replaces the connection string from the designer resources, so every command here uses

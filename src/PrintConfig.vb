@@ -4,7 +4,7 @@
 ''' are bound to its columns. The visible labels beside them only carry display text. A printer of
 ''' "." means use the default printer, and each tray column holds a paper-source number as text.
 ''' </summary>
-Public Class PrintConfig
+Public Partial Class PrintConfig
 
     ''' <summary>
     ''' Loads the row through the local connection and keeps the table at one row. Then it fills the

@@ -4,7 +4,7 @@
 ''' list. DS1 holds only distinct names for the summary tab; DS2 holds the full rows of the set
 ''' being viewed or edited.
 ''' </summary>
-Public Class PrintSetManager
+Public Partial Class PrintSetManager
     ' CLASS: PrintSetManager
     '
     ' Purpose: Container to allow user to construct a Print Set

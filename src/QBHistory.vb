@@ -1,4 +1,4 @@
-Public Class QBHistory
+Public Partial Class QBHistory
 
     Private Sub QBHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' These flags stay set for the whole of Load and are cleared together at its end.

@@ -8,7 +8,7 @@ Imports System.Object
 ''' Dialog that adds or edits one report code (types 1 to 4) or one custom commission rate (type
 ''' 101), as chosen by ReportCodeType and AddReportCode.
 ''' </summary>
-Public Class ReportCodeAddEdit
+Public Partial Class ReportCodeAddEdit
     Private Sub ReportCodeAddEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True
         NoEvents = True

@@ -2,7 +2,7 @@ Option Explicit On
 
 Imports System.reflection
 Imports System.io
-Public Class ReportCodeConfig
+Public Partial Class ReportCodeConfig
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "

@@ -1,4 +1,4 @@
-Public Class ReportCodeDelete
+Public Partial Class ReportCodeDelete
     Private Sub ReportCodeDelete_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True
         NoEvents = True

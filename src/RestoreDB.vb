@@ -5,7 +5,7 @@ Imports Microsoft.Win32
 ''' This form restores TowAdmin.mde in DBLocation from the last backup recorded in the registry or
 ''' from a file picked in the list. It keeps a time-stamped undo copy under BACKUP\UNDORSTR.
 ''' </summary>
-Public Class RestoreDB
+Public Partial Class RestoreDB
     Private Sub RestoreDB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strPath As String
 

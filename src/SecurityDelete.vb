@@ -2,7 +2,7 @@
 ''' Confirmation dialog that loads one tbl_SECURITY row by SECSQLCriteria, logs the deletion to
 ''' tbl_SECLOG, and then deletes the row.
 ''' </summary>
-Public Class SecurityDelete
+Public Partial Class SecurityDelete
 
     Public Sub New()
         MyBase.New()

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Public Class SecurityPasswordReset
+Public Partial Class SecurityPasswordReset
 
     Private Sub SecurityPasswordReset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -4,7 +4,7 @@
 ''' boxes also queue rows in the shared GDS_tbl_SECLOG; minimum length and the strong-password box
 ''' queue nothing.
 ''' </summary>
-Public Class SecurityPasswordRules
+Public Partial Class SecurityPasswordRules
 
 #Region "  Form Loading Events, Buttons, etc...  "
 

@@ -5,7 +5,7 @@ Imports CrystalDecisions.Shared
 ''' that still owe at least a cent, fills DS_306090_Over1 and prints one Crystal report. The printer
 ''' and tray come from row 0 of tbl_PRINT_CONFIG in the local database.
 ''' </summary>
-Public Class TRN3060Over
+Public Partial Class TRN3060Over
     Inherits System.Windows.Forms.Form
 
     Private Sub TRN3060Over_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -8,7 +8,7 @@ Imports System.Text
 ''' This dialog adds one charge line to the invoice in TRNSQLCriteria. The charge and its audit
 ''' entries are saved only through Apply.
 ''' </summary>
-Public Class TRNChargesAdd
+Public Partial Class TRNChargesAdd
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

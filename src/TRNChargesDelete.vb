@@ -1,6 +1,6 @@
 Imports System.Text
 
-Public Class TRNChargesDelete
+Public Partial Class TRNChargesDelete
 
     ''' <summary>
     ''' Loads the charge in TowAdminGlobal.RowID and its STD commissions, retrying while the

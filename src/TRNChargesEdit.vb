@@ -16,7 +16,7 @@ Imports Telerik.WinControls.Primitives
 ''' lookups. Moving cboChargeList moves their position, and their handlers copy values into the
 ''' edited row's boxes.
 ''' </summary>
-Public Class TRNChargesEdit
+Public Partial Class TRNChargesEdit
     Private thisCoName As String = ""
     ''' <summary>
     ''' thisCoName limits the tax-rate query to that company; an empty name loads every company.

@@ -1,4 +1,4 @@
-Public Class TRNDelete
+Public Partial Class TRNDelete
     ''' <summary>
     ''' Loads the invoice and its charges, payments and STD commissions for TRNSQLCriteria, retrying
     ''' while the database is locked. It then fills the prompt and applies the delete permission.

@@ -1,4 +1,4 @@
-Public Class TRNPaymentsAdd
+Public Partial Class TRNPaymentsAdd
     Private varCompanyName As String
     Public Sub New(ByVal inputCompanyName As String)
         InitializeComponent()

@@ -2,7 +2,7 @@
 ''' Confirmation window for deleting the transport payment selected by RowID, together with its
 ''' linked export entry.
 ''' </summary>
-Public Class TRNPaymentsDelete
+Public Partial Class TRNPaymentsDelete
 
 
     ''' <summary>

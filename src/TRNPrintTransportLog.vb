@@ -6,7 +6,7 @@ Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.Windows.Forms
 
 
-Public Class TRNPrintTransportLog
+Public Partial Class TRNPrintTransportLog
 
     ''' <summary>
     ''' Points the connection at the main database, loads the print config and the company list, and

@@ -1,4 +1,4 @@
-Public Class TalvetiaHelpSystem
+Public Partial Class TalvetiaHelpSystem
 
     Private Sub TalvetiaHelpSystem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -1,4 +1,4 @@
-Public Class TaskAddEdit
+Public Partial Class TaskAddEdit
 
 #Region "Load"
     Private Sub TaskAddEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -4,7 +4,7 @@ Imports Microsoft.VisualBasic.Constants
 Imports System.Text
 Imports System.Windows.Forms
 
-Public Class TaskDelete
+Public Partial Class TaskDelete
     Private Sub TaskDelete_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, _

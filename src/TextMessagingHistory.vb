@@ -1,4 +1,4 @@
-Public Class TextMessagingHistory
+Public Partial Class TextMessagingHistory
 
     Private Sub TextMessagingHistory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

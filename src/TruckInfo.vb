@@ -2,7 +2,7 @@
 ''' Edits tbl_TRUCK rows through DS_tbl_TRUCK1; which rows load is set by ConfigSQL. INACTIVE is
 ''' reached only through the hidden label lblInactiveData, because chkInactivate is not bound.
 ''' </summary>
-Public Class TruckInfo
+Public Partial Class TruckInfo
 
     Inherits System.Windows.Forms.Form
 

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Imports System.Drawing
 Imports System.Text
 
-Public Class VINDecoder
+Public Partial Class VINDecoder
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "

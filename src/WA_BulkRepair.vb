@@ -2,7 +2,7 @@
 ''' Screen with three grids over the impound, custody and AVR print-history tables. Edits stay in
 ''' the DataSets until Save All writes all three tables.
 ''' </summary>
-Public Class WA_BulkRepair
+Public Partial Class WA_BulkRepair
 
 
     Private Sub WA_BulkRepair_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -1,6 +1,6 @@
 Imports TowAdmin.TowAdminGlobal
 
-Public Class WS_TowWeb
+Public Partial Class WS_TowWeb
     ''' <summary>
     ''' Load runs the whole requested action before the form is shown, and TowWebType picks the
     ''' mode. Every mode closes the form when done, except EDIT with a matching history row, which

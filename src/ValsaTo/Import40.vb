@@ -1,5 +1,5 @@
 Imports TowAdmin
-Namespace Global.ValsaTo
+Namespace Global.TowAdmin
 Partial Public Class Import40
     Inherits System.Windows.Forms.Form
 
@@ -17,22 +17,22 @@ Partial Public Class Import40
         ' WorkingBit is raised before any work starts. Only the call that brings XProcessCount
         ' back to zero clears it, so while calls are nested or overlapping it stays raised until
         ' the last one ends.
-        ValsaToGlobal.WorkingBit = True
+        TowAdminGlobal.WorkingBit = True
         ' XProcessCount works as a nesting depth. Each call adds one here and takes one away after
         ' the Try block.
-        ValsaToGlobal.XProcessCount = ValsaToGlobal.XProcessCount + 1
+        TowAdminGlobal.XProcessCount = TowAdminGlobal.XProcessCount + 1
         ' The processing object is built on every call, but only the outermost call starts it
         ' below.
         Dim xProcessing As New ClassXProcessing(10)
         ' A count of 1 or less after the increment means no other call is in progress. Clamping to
         ' 1 absorbs a negative count left by an earlier unbalanced decrement: a stored -1 becomes
         ' 0 after the increment and is then set to 1 here.
-        If ValsaToGlobal.XProcessCount <= 1 Then
-            ValsaToGlobal.XProcessCount = 1
+        If TowAdminGlobal.XProcessCount <= 1 Then
+            TowAdminGlobal.XProcessCount = 1
             ' Progress starts at 1 of a maximum of 100. Nested calls skip this block, so they
             ' leave the outer call's progress values alone.
-            ValsaToGlobal.SplashProgressMax = 100
-            ValsaToGlobal.SplashProgress = 1
+            TowAdminGlobal.SplashProgressMax = 100
+            TowAdminGlobal.SplashProgress = 1
             xProcessing.Start()
         End If
 
@@ -65,7 +65,7 @@ Partial Public Class Import40
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
             ' GSBTickTock(False) follows every table's statement, 46 times in a full pass. The
             ' Finally then calls it once more with True.
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_AGENT
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_AGENT SET " &
             "tbl_AGENT.AGENT_NAME = IIf(IsNull([AGENT_NAME]),'.',[AGENT_NAME])" &
@@ -78,7 +78,7 @@ Partial Public Class Import40
             ", tbl_AGENT.AGENT_HOURLY_RATE = IIf(IsNull([AGENT_HOURLY_RATE]),0,[AGENT_HOURLY_RATE])" &
             ", tbl_AGENT.INACTIVE = IIf(IsNull([INACTIVE]),'.',[INACTIVE])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_BILLING
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_BILLING SET " &
             "tbl_BILLING.BILLING_NAME = IIf(IsNull([BILLING_NAME]),'.',[BILLING_NAME])" &
@@ -111,7 +111,7 @@ Partial Public Class Import40
             ' tbl_BILLING holds three address sets: the plain one, MAILING and BILLING_BILLING.
             ' Each column gets its own '.' default, and no set is copied into another.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_CHARGES
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_CHARGES SET " &
             "tbl_CHARGES.CHARGE_DESCRIPTION = IIf(IsNull([CHARGE_DESCRIPTION]),'.',[CHARGE_DESCRIPTION])" &
@@ -120,7 +120,7 @@ Partial Public Class Import40
             ' CHARGE_TAX is a yes/no flag in this table. The per-invoice charge tables hold a
             ' numeric CHARGE_TAX_RATE that defaults to 0 instead.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_CHARGES_IMPOUND
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_CHARGES_IMPOUND SET " &
             "tbl_CHARGES_IMPOUND.INVOICE_NUMBER = IIf(IsNull([INVOICE_NUMBER]),'.',[INVOICE_NUMBER])" &
@@ -133,7 +133,7 @@ Partial Public Class Import40
             ' whose quantity was NULL comes out as nothing: a base rate of 50 with a NULL quantity
             ' gives 50 × 0 = 0.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_CHARGES_TRANSPORT
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_CHARGES_TRANSPORT SET " &
             "tbl_CHARGES_TRANSPORT.INVOICE_NUMBER = IIf(IsNull([INVOICE_NUMBER]),'.',[INVOICE_NUMBER])" &
@@ -146,7 +146,7 @@ Partial Public Class Import40
             ' tables further down. A changed default has to be made in all four statements to stay
             ' consistent.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_COMPANY_INFO
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_COMPANY_INFO SET " &
             "tbl_COMPANY_INFO.COMPANY_PHONE = IIf(IsNull([COMPANY_PHONE]),'.',[COMPANY_PHONE])" &
@@ -187,7 +187,7 @@ Partial Public Class Import40
             ' names are unbracketed, which works the same because they contain no spaces or
             ' reserved words.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_COURT
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_COURT SET " &
             "tbl_COURT.COURT_NAME = IIf(IsNull([COURT_NAME]),'.',[COURT_NAME])" &
@@ -198,7 +198,7 @@ Partial Public Class Import40
             ", tbl_COURT.COURT_PHONE = IIf(IsNull([COURT_PHONE]),'.',[COURT_PHONE])" &
             ", tbl_COURT.INACTIVE = IIf(IsNull([INACTIVE]),False,[INACTIVE])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_DB_PARAMETERS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_DB_PARAMETERS SET " &
             "tbl_DB_PARAMETERS.EXPIRATION_CODE1 = IIf(IsNull([EXPIRATION_CODE1]),'.....',[EXPIRATION_CODE1])" &
@@ -221,7 +221,7 @@ Partial Public Class Import40
             ' used elsewhere. SQL_SERVER_ID and SQL_WORKSTATION_ID receive fixed placeholder
             ' names, not the names of any real machine.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_DEFAULT_SETTINGS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_DEFAULT_SETTINGS SET " &
             "tbl_DEFAULT_SETTINGS.DEFAULT_AUTOGEN_SEQ_IMP = IIf(IsNull([DEFAULT_AUTOGEN_SEQ_IMP]),False,[DEFAULT_AUTOGEN_SEQ_IMP])" &
@@ -242,7 +242,7 @@ Partial Public Class Import40
             ' The three AUTOGEN sequence flags default to False and their seeds to 0. A row that
             ' had NULLs in both ends with the flag off and a seed of 0.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_DISPATCH
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_DISPATCH, tbl_COMPANY_INFO SET " &
             "tbl_DISPATCH.INVOICE_NUMBER = IIf(IsNull([INVOICE_NUMBER]),'NONE',[INVOICE_NUMBER])" &
@@ -319,7 +319,7 @@ Partial Public Class Import40
             ' becomes 'QUEUED', so those rows match the same status text as rows given that status
             ' directly.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_DLSCONFIG
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_DLSCONFIG SET " &
             "tbl_DLSCONFIG.DLSCONFIG_IP = IIf(IsNull([DLSCONFIG_IP]),'.',[DLSCONFIG_IP])" &
@@ -339,7 +339,7 @@ Partial Public Class Import40
             ' Port, timeout and the other port column default to 0, which is not a port number.
             ' NULL user names and passwords become '.' like any other text.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_DLSDATA
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_DLSDATA SET " &
             "tbl_DLSDATA.DLSDATA_SEARCHID = IIf(IsNull([DLSDATA_SEARCHID]),0,[DLSDATA_SEARCHID])" &
@@ -359,7 +359,7 @@ Partial Public Class Import40
             ' The three DLSDATA date columns take the same early date as the trip tables, and the
             ' search id and status take 0.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_EMPLOYEE
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_EMPLOYEE SET " &
             "tbl_EMPLOYEE.EMPLOYEE_NAME = IIf(IsNull([EMPLOYEE_NAME]),'.',[EMPLOYEE_NAME])" &
@@ -378,7 +378,7 @@ Partial Public Class Import40
             ", tbl_EMPLOYEE.EMPLOYEE_RATE = IIf(IsNull([EMPLOYEE_RATE]),0,[EMPLOYEE_RATE])" &
             ", tbl_EMPLOYEE.EMPLOYEE_TDCOM_ID = IIf(IsNull([EMPLOYEE_TDCOM_ID]),0,[EMPLOYEE_TDCOM_ID])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_FAVORITE
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_FAVORITE SET " &
             "tbl_FAVORITE.FAVORITE_NAME = IIf(IsNull([FAVORITE_NAME]),'ValsaTo',[FAVORITE_NAME])" &
@@ -386,7 +386,7 @@ Partial Public Class Import40
             ' NULL favorite names and addresses are filled with fixed placeholder text rather than
             ' '.'.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_IMPOUNDS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_IMPOUNDS, tbl_COMPANY_INFO SET " &
             "tbl_IMPOUNDS.CALL_NUMBER = IIf(IsNull([CALL_NUMBER]),'.',[CALL_NUMBER])" &
@@ -501,7 +501,7 @@ Partial Public Class Import40
             ' while dispatch rows get 'Unassigned', so the two record types share no placeholder
             ' for a missing driver or truck.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_INTERESTED_PARTIES
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_INTERESTED_PARTIES SET " &
             "tbl_INTERESTED_PARTIES.IP_NAME = IIf(IsNull([IP_NAME]),'.',[IP_NAME])" &
@@ -514,7 +514,7 @@ Partial Public Class Import40
             ", tbl_INTERESTED_PARTIES.IP_TYPE = IIf(IsNull([IP_TYPE]),'.',[IP_TYPE])" &
             ", tbl_INTERESTED_PARTIES.IP_INVOICE_NUMBER = IIf(IsNull([IP_INVOICE_NUMBER]),'.',[IP_INVOICE_NUMBER])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_LIEN_CA
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_LIEN_CA SET " &
             "tbl_LIEN_CA.CA_INVOICE_NUMBER = IIf(IsNull([CA_INVOICE_NUMBER]),'.',[CA_INVOICE_NUMBER])" &
@@ -543,7 +543,7 @@ Partial Public Class Import40
             ' matching date. A row can end with a flag False beside a real date, or a flag True
             ' beside the early fill-in date.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_LIEN_IN
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_LIEN_IN SET " &
             "tbl_LIEN_IN.IN_INVOICE_NUMBER = IIf(IsNull([IN_INVOICE_NUMBER]),'.',[IN_INVOICE_NUMBER])" &
@@ -560,7 +560,7 @@ Partial Public Class Import40
             ' As with tbl_LIEN_CA, each flag goes to False and each date to the early fill-in date
             ' independently of the others.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_LINKED_FILES
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_LINKED_FILES SET " &
             "tbl_LINKED_FILES.LINKED_FILE_INVOICE_NUMBER = IIf(IsNull([LINKED_FILE_INVOICE_NUMBER]),'.',[LINKED_FILE_INVOICE_NUMBER])" &
@@ -568,7 +568,7 @@ Partial Public Class Import40
             ", tbl_LINKED_FILES.LINKED_FILE_LOCATION = IIf(IsNull([LINKED_FILE_LOCATION]),'.',[LINKED_FILE_LOCATION])" &
             ", tbl_LINKED_FILES.LINKED_FILE_TYPE = IIf(IsNull([LINKED_FILE_TYPE]),'.',[LINKED_FILE_TYPE])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_PAYMENTS_IMPOUND
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_PAYMENTS_IMPOUND SET " &
             "tbl_PAYMENTS_IMPOUND.INVOICE_NUMBER = IIf(IsNull([INVOICE_NUMBER]),'.',[INVOICE_NUMBER])" &
@@ -587,7 +587,7 @@ Partial Public Class Import40
             ' payment whose three flags were all NULL ends with all three False and keeps whatever
             ' amount it had, or 0 if the amount was NULL too.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_PAYMENTS_TRANSPORT
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_PAYMENTS_TRANSPORT SET " &
             "tbl_PAYMENTS_TRANSPORT.INVOICE_NUMBER = IIf(IsNull([INVOICE_NUMBER]),'.',[INVOICE_NUMBER])" &
@@ -604,7 +604,7 @@ Partial Public Class Import40
             ", tbl_PAYMENTS_TRANSPORT.PAYMENT_RECEIVED_ID = IIf(IsNull([PAYMENT_RECEIVED_ID]),'.',[PAYMENT_RECEIVED_ID])"
             ' The column list and defaults match tbl_PAYMENTS_IMPOUND.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_PRINT_CONFIG
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_PRINT_CONFIG SET " &
             "tbl_PRINT_CONFIG.PRINT_DEFAULT_PRINTER = IIf(IsNull([PRINT_DEFAULT_PRINTER]),'.',[PRINT_DEFAULT_PRINTER])" &
@@ -616,7 +616,7 @@ Partial Public Class Import40
             ' The tray defaults are the quoted text '7', so they are stored as text, not as a
             ' number.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_PRINT_MGR
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_PRINT_MGR SET " &
             "tbl_PRINT_MGR.PRINT_MGR_INVOICE = IIf(IsNull([PRINT_MGR_INVOICE]),'.',[PRINT_MGR_INVOICE])" &
@@ -627,7 +627,7 @@ Partial Public Class Import40
             ' PRINT_MGR_QTY defaults to 0 here, while PRINT_SET_QTY in tbl_TEMPLATE_PRINT_SET
             ' defaults to 1.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_PROPERTY
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_PROPERTY, tbl_COMPANY_INFO SET " &
             "tbl_PROPERTY.PROPERTY_NAME = IIf(IsNull([PROPERTY_NAME]),'.',[PROPERTY_NAME])" &
@@ -665,7 +665,7 @@ Partial Public Class Import40
             ' PROPERTY_EFFECTIVE_DATE and PROPERTY_RENEWAL_DATE get '.', the text default, rather
             ' than the fill-in date.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_QB_HISTORY
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_QB_HISTORY SET " &
             "tbl_QB_HISTORY.QB_HISTORY_TYPE = IIf(IsNull([QB_HISTORY_TYPE]),'.',[QB_HISTORY_TYPE])" &
@@ -675,7 +675,7 @@ Partial Public Class Import40
             ", tbl_QB_HISTORY.QB_HISTORY_ALIAS = IIf(IsNull([QB_HISTORY_ALIAS]),'.',[QB_HISTORY_ALIAS])" &
             ", tbl_QB_HISTORY.QB_HISTORY_STATUS = IIf(IsNull([QB_HISTORY_STATUS]),0,[QB_HISTORY_STATUS])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_QB_PARAMETERS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_QB_PARAMETERS SET " &
             "tbl_QB_PARAMETERS.QB_EXPORT_LOC = IIf(IsNull([QB_EXPORT_LOC]),'.',[QB_EXPORT_LOC])" &
@@ -697,7 +697,7 @@ Partial Public Class Import40
             ", tbl_QB_PARAMETERS.QB_SHOW_DISCLAIMER = IIf(IsNull([QB_SHOW_DISCLAIMER]),False,[QB_SHOW_DISCLAIMER])" &
             ", tbl_QB_PARAMETERS.QB_INVOICE_OVERLAP = IIf(IsNull([QB_INVOICE_OVERLAP]),False,[QB_INVOICE_OVERLAP])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_QB_PPE
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_QB_PPE SET " &
             "tbl_QB_PPE.QB_PPE_TYPE = IIf(IsNull([QB_PPE_TYPE]),'.',[QB_PPE_TYPE])" &
@@ -706,14 +706,14 @@ Partial Public Class Import40
             ", tbl_QB_PPE.QB_PPE_STATUS = IIf(IsNull([QB_PPE_STATUS]),0,[QB_PPE_STATUS])" &
             ", tbl_QB_PPE.QB_PPE_AMOUNT = IIf(IsNull([QB_PPE_AMOUNT]),0,[QB_PPE_AMOUNT])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_RC_DATA
-            DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = ValsaToGlobal.UpdateNULL_tbl_RC_DATA()
-            ' The tbl_RC_DATA statement comes from ValsaToGlobal.UpdateNULL_tbl_RC_DATA() instead
+            DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = TowAdminGlobal.UpdateNULL_tbl_RC_DATA()
+            ' The tbl_RC_DATA statement comes from TowAdminGlobal.UpdateNULL_tbl_RC_DATA() instead
             ' of being written inline, so its columns and defaults are kept there. If that text
             ' fails to run, every table after this one is skipped.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_REPORT_CODES
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_REPORT_CODES SET " &
             "tbl_REPORT_CODES.REPORT_CODES_CODE = IIf(IsNull([REPORT_CODES_CODE]),'.',[REPORT_CODES_CODE])" &
@@ -721,7 +721,7 @@ Partial Public Class Import40
             ", tbl_REPORT_CODES.REPORT_CODES_TYPE = IIf(IsNull([REPORT_CODES_TYPE]),0,[REPORT_CODES_TYPE])" &
             ", tbl_REPORT_CODES.REPORT_CODES_INACTIVE = IIf(IsNull([REPORT_CODES_INACTIVE]),False,[REPORT_CODES_INACTIVE])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_ROI_TRUCK
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_ROI_TRUCK SET " &
             "tbl_ROI_TRUCK.TRUCK_NUMBER = IIf(IsNull([TRUCK_NUMBER]),'.',[TRUCK_NUMBER])" &
@@ -735,7 +735,7 @@ Partial Public Class Import40
             ' BASE_RATE and MILEAGE_RATE also exist in tbl_COMPANY_INFO. They need no prefix here
             ' because this statement names only tbl_ROI_TRUCK.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_SECURITY
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_SECURITY SET " &
             "tbl_SECURITY.SECURITY_FIRST = IIf(IsNull([SECURITY_FIRST]),'0XlHKnpNJVvPuRVHjmXSlm6OD5G6Z5Dj/DADAi8cPEc=',[SECURITY_FIRST])" &
@@ -759,7 +759,7 @@ Partial Public Class Import40
             ", tbl_SECURITY.SECURITY_SECURITY = IIf(IsNull([SECURITY_SECURITY]),False,[SECURITY_SECURITY])" &
             ", tbl_SECURITY.SECURITY_ADVANCED = IIf(IsNull([SECURITY_ADVANCED]),False,[SECURITY_ADVANCED])" &
             ", tbl_SECURITY.SECURITY_LEVEL = IIf(IsNull([SECURITY_LEVEL]),'zrAXV9UThnZlmqWdaUuKf6bdak941lxwQZBxu+e0bEw=',[SECURITY_LEVEL])" &
-            ", tbl_SECURITY.SECURITY_EXPIRATION = IIf(IsNull([SECURITY_EXPIRATION]), '" & ValsaToGlobal.SecurityEncryptText(ValsaToGlobal.SecurityEncryptText(ValsaToGlobal.SecurityEncryptText("1/1/2101"))) & "', [SECURITY_EXPIRATION])"
+            ", tbl_SECURITY.SECURITY_EXPIRATION = IIf(IsNull([SECURITY_EXPIRATION]), '" & TowAdminGlobal.SecurityEncryptText(TowAdminGlobal.SecurityEncryptText(TowAdminGlobal.SecurityEncryptText("1/1/2101"))) & "', [SECURITY_EXPIRATION])"
             ' The name, password and level defaults are opaque encoded strings. Replace them only
             ' with text produced the same way, never with plain values. Every permission flag
             ' defaults to False, so a user row with NULL permissions ends with each of them off.
@@ -768,7 +768,7 @@ Partial Public Class Import40
             ' between single quotes without escaping, so the statement only parses if that output
             ' contains no apostrophe.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TASKS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TASKS SET " &
             "tbl_TASKS.TASK_START_TIME = IIf(IsNull([TASK_START_TIME]),#1/1/1901#,[TASK_START_TIME])" &
@@ -784,7 +784,7 @@ Partial Public Class Import40
             ' TASK_PRIORITY defaults to 0 and TASK_COMPLETE to False, so a NULL task ends up as
             ' open with priority 0.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TEMPLATE_CHARGES_IMPOUND
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_CHARGES_IMPOUND SET " &
             "tbl_TEMPLATE_CHARGES_IMPOUND.TEMPLATE_NAME = IIf(IsNull([TEMPLATE_NAME]),'.',[TEMPLATE_NAME])" &
@@ -794,7 +794,7 @@ Partial Public Class Import40
             ", tbl_TEMPLATE_CHARGES_IMPOUND.CHARGE_QTY = IIf(IsNull([CHARGE_QTY]),0,[CHARGE_QTY])" &
             ", tbl_TEMPLATE_CHARGES_IMPOUND.CHARGE_TAX_RATE = IIf(IsNull([CHARGE_TAX_RATE]),0,[CHARGE_TAX_RATE])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TEMPLATE_CHARGES_TRANSPORT
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_CHARGES_TRANSPORT SET " &
             "tbl_TEMPLATE_CHARGES_TRANSPORT.TEMPLATE_NAME = IIf(IsNull([TEMPLATE_NAME]),'.',[TEMPLATE_NAME])" &
@@ -805,7 +805,7 @@ Partial Public Class Import40
             ", tbl_TEMPLATE_CHARGES_TRANSPORT.CHARGE_TAX_RATE = IIf(IsNull([CHARGE_TAX_RATE]),0,[CHARGE_TAX_RATE])"
             ' The template charge tables use the same defaults as the live charge tables above.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TEMPLATE_DISPATCH
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_DISPATCH, tbl_COMPANY_INFO SET " &
             "tbl_TEMPLATE_DISPATCH.INVOICE_NUMBER = IIf(IsNull([INVOICE_NUMBER]),'NONE',[INVOICE_NUMBER])" &
@@ -865,7 +865,7 @@ Partial Public Class Import40
             ' odometer-free tracking and last-updated columns that only the live table has. An
             ' empty tbl_COMPANY_INFO leaves every template row untouched.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TEMPLATE_IMPOUNDS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS, tbl_COMPANY_INFO SET " &
             "tbl_TEMPLATE_IMPOUNDS.CALL_NUMBER = IIf(IsNull([CALL_NUMBER]),'.',[CALL_NUMBER])" &
@@ -976,7 +976,7 @@ Partial Public Class Import40
             ' shared columns carry the table prefix, and the same comma join decides whether any
             ' row is touched.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TEMPLATE_PRINT_SET
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_PRINT_SET SET " &
             "tbl_TEMPLATE_PRINT_SET.PRINT_SET_NAME = IIf(IsNull([PRINT_SET_NAME]),'UNKNOWN',[PRINT_SET_NAME])" &
@@ -985,7 +985,7 @@ Partial Public Class Import40
             ' NULL names become 'UNKNOWN' rather than '.', and a NULL quantity becomes 1 rather
             ' than 0.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TEMPLATE_TRANSPORTS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_TRANSPORTS, tbl_COMPANY_INFO SET " &
             "tbl_TEMPLATE_TRANSPORTS.CALL_NUMBER = IIf(IsNull([CALL_NUMBER]),'.',[CALL_NUMBER])" &
@@ -1049,7 +1049,7 @@ Partial Public Class Import40
             ' Transport templates get '.' for a missing EMPLOYEE_CODE and TRUCK_NUMBER, not the
             ' 'Unassigned' used by the dispatch tables.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TRANSPORTS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TRANSPORTS, tbl_COMPANY_INFO SET " &
             "tbl_TRANSPORTS.CALL_NUMBER = IIf(IsNull([CALL_NUMBER]),'.',[CALL_NUMBER])" &
@@ -1115,7 +1115,7 @@ Partial Public Class Import40
             ' with no company row nothing here is updated. COMPANY_NAME, TAX_RATE and BASE_RATE
             ' keep their table prefix for the same reason.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TRUCK
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TRUCK SET " &
             "tbl_TRUCK.TRUCK_VIN = IIf(IsNull([TRUCK_VIN]),'.',[TRUCK_VIN])" &
@@ -1132,7 +1132,7 @@ Partial Public Class Import40
             ", tbl_TRUCK.INACTIVE = IIf(IsNull([INACTIVE]),False,[INACTIVE])" &
             ", tbl_TRUCK.TRUCK_TDCOM_ID = IIf(IsNull([TRUCK_TDCOM_ID]),0,[TRUCK_TDCOM_ID])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TRUCK_MAINTENANCE
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TRUCK_MAINTENANCE SET " &
             "tbl_TRUCK_MAINTENANCE.MAINTENANCE_TRUCK_NUMBER = IIf(IsNull([MAINTENANCE_TRUCK_NUMBER]),'.',[MAINTENANCE_TRUCK_NUMBER])" &
@@ -1144,7 +1144,7 @@ Partial Public Class Import40
             ' MAINTENANCE_ODOMETER gets '.', the text default, while the odometer columns in the
             ' trip tables get 0.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_TXTMSGS
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_TXTMSGS SET " &
             "tbl_TXTMSGS.TXTMSG_DATE = IIf(IsNull([TXTMSG_DATE]),#1/1/1901#,[TXTMSG_DATE])" &
@@ -1154,7 +1154,7 @@ Partial Public Class Import40
             ", tbl_TXTMSGS.TXTMSG_BODY2 = IIf(IsNull([TXTMSG_BODY2]),'.',[TXTMSG_BODY2])" &
             ", tbl_TXTMSGS.TXTMSG_STATUS = IIf(IsNull([TXTMSG_STATUS]),0,[TXTMSG_STATUS])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_WS_AUCTION_HISTORY
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_WS_AUCTION_HISTORY SET " &
             "tbl_WS_AUCTION_HISTORY.WS_AUCTION_HISTORY_INVOICE_NUMBER = IIf(IsNull([WS_AUCTION_HISTORY_INVOICE_NUMBER]),'.',[WS_AUCTION_HISTORY_INVOICE_NUMBER])" &
@@ -1169,7 +1169,7 @@ Partial Public Class Import40
             ", tbl_WS_AUCTION_HISTORY.WS_AUCTION_HISTORY_STATUS = IIf(IsNull([WS_AUCTION_HISTORY_STATUS]),0,[WS_AUCTION_HISTORY_STATUS])" &
             ", tbl_WS_AUCTION_HISTORY.WS_AUCTION_HISTORY_INVENTORY_ID = IIf(IsNull([WS_AUCTION_HISTORY_INVENTORY_ID]),'.',[WS_AUCTION_HISTORY_INVENTORY_ID])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_WS_TOWWEB
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_WS_TOWWEB SET " &
             "tbl_WS_TOWWEB.WS_TOWWEB_AUCTION_ACTIVE = IIf(IsNull([WS_TOWWEB_AUCTION_ACTIVE]),False,[WS_TOWWEB_AUCTION_ACTIVE])" &
@@ -1184,7 +1184,7 @@ Partial Public Class Import40
             ", tbl_WS_TOWWEB.WS_TOWWEB_MEMBER_ID = IIf(IsNull([WS_TOWWEB_MEMBER_ID]),'.',[WS_TOWWEB_MEMBER_ID])" &
             ", tbl_WS_TOWWEB.WS_TOWWEB_LAST_SYNC = IIf(IsNull([WS_TOWWEB_LAST_SYNC]),#1/1/1901#,[WS_TOWWEB_LAST_SYNC])"
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
             '--Update fields in tbl_SECLOG
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.CommandText = "UPDATE tbl_SECLOG SET " &
             "SECLOG_ALIAS = IIf(IsNull([SECLOG_ALIAS]), 'Rx5gPx4PmQINHDFsr6XnYz1zDh3P9TQ617dFsfOUarQ=',[SECLOG_ALIAS])" &
@@ -1200,33 +1200,33 @@ Partial Public Class Import40
             ' later saves rows through DA_tbl_DEFAULT_SETTINGS has to set its UpdateCommand text
             ' again.
             DA_tbl_DEFAULT_SETTINGS.UpdateCommand.ExecuteNonQuery()
-            ValsaToGlobal.GSBTickTock(False)
+            TowAdminGlobal.GSBTickTock(False)
 
         Catch ex As Exception
             ' The exception is logged here and not rethrown, so a caller cannot tell a partial
             ' pass from a complete one.
-            ValsaToGlobal.AppendSB(Me.Name.ToString & ": " & "NULLCleanup_SQL")
-            ValsaToGlobal.AppendSB("Message: " & ex.Message)
-            ValsaToGlobal.AppendSB("Stack: " & ex.StackTrace)
+            TowAdminGlobal.AppendSB(Me.Name.ToString & ": " & "NULLCleanup_SQL")
+            TowAdminGlobal.AppendSB("Message: " & ex.Message)
+            TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
             ' LogGSB runs only after all three lines are appended, so the form and method name,
             ' message and stack are written together.
-            ValsaToGlobal.LogGSB()
+            TowAdminGlobal.LogGSB()
         Finally
             ' This runs after both success and failure. Closing an OleDbConnection that is already
             ' closed does not throw, so reaching here after a failed Open raises no second error.
             OleDbConnection1.Close()
             ' GSBTickTock(True) runs exactly once per call, whether or not a statement failed.
-            ValsaToGlobal.GSBTickTock(True)
+            TowAdminGlobal.GSBTickTock(True)
         End Try
 
         ' The decrement sits after the Try block, not inside the Finally. It runs after a
         ' swallowed exception, but it is skipped if the Catch or Finally itself throws.
-        ValsaToGlobal.XProcessCount = ValsaToGlobal.XProcessCount - 1
+        TowAdminGlobal.XProcessCount = TowAdminGlobal.XProcessCount - 1
         ' Only the call that brings the depth to zero clears WorkingBit. Clamping to 0 keeps a
         ' stray extra decrement from leaving a negative count for the next call.
-        If ValsaToGlobal.XProcessCount <= 0 Then
-            ValsaToGlobal.XProcessCount = 0
-            ValsaToGlobal.WorkingBit = False
+        If TowAdminGlobal.XProcessCount <= 0 Then
+            TowAdminGlobal.XProcessCount = 0
+            TowAdminGlobal.WorkingBit = False
             ' Only the outermost call drops its reference and forces a collection. Nested calls
             ' leave their processing objects to go out of scope normally.
             xProcessing = Nothing

@@ -7,7 +7,7 @@ Imports Microsoft.VisualBasic.FileIO.FileSystem
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 
-Namespace Global.ValsaTo
+Namespace Global.TowAdmin
 Partial Public Class MainWindow
     Inherits System.Windows.Forms.Form
 
@@ -66,7 +66,7 @@ Partial Public Class MainWindow
                 ' Only CA and IN copy StateSQL into a state-specific lien adapter. FL, TX, WA and
                 ' every other state leave those adapters unchanged. All adapter commands are set
                 ' before the load calls below run.
-                Select Case ValsaToWA.StateName
+                Select Case TowAdminWA.StateName
                     Case "FL", "TX", "WA"
                     Case "CA"
                         OleDbSelectCommand16.CommandText = StateSQL
@@ -83,7 +83,7 @@ Partial Public Class MainWindow
                 Call LoadDataSet()
                 Call StateFillDataSet()
                 KeepDBConnectionOpen = False
-                oConnValsaTo.Close()
+                oConnTowAdmin.Close()
 
                 ' DBLockedProceed gives the result of the load. On failure the tabs and labels are
                 ' left as they were, and OopsMessage supplies the detail shown to the user.

@@ -1,8 +1,8 @@
 Option Compare Text
 Imports TowAdmin
 Imports System.Web.Services
-Namespace Global.ValsaTo
-Partial Module ValsaToGlobal_Alt
+Namespace Global.TowAdmin
+Partial Module TowAdminGlobal_Alt
 
 #Region "VagNew DB feed - DO NOT EDIT"
 

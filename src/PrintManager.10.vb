@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports telerik = Telerik.WinControls
+'Imports telerik = Telerik.WinControls
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.Shared

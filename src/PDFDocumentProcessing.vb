@@ -1,6 +1,11 @@
 Partial Module TowAdminGlobal_NoObfuscate
 Partial Public Class PDFDocumentProcessing
 
+    ' The texts that the form getters compare the row's values with and build the fields from.
+    Private Const STRING_EMPTY As String = ""
+    Private Const STRING_PERIOD As String = "."
+    Private Const STRING_SPACE As String = " "
+
     ''' <summary>
     ''' Maps one text field name of the impound notice form to the text to print for the given tow
     ''' record. A column that is DBNull or holds "." counts as missing and prints "-". Field names

@@ -332,12 +332,12 @@ Namespace Global.ValsaTo.net.valsato_1111
         End Sub
         
         '''<remarks/>
-        Public ReadOnly Property Result() As DS_tbl_WS_AUCTION_HISTORY
+        Public ReadOnly Property Result() As TowAdmin.DS_tbl_WS_AUCTION_HISTORY
             Get
                 Me.RaiseExceptionIfNecessary
                 ' The first slot holds the returned dataset. A Nothing there comes back as
                 ' Nothing, not an empty set, so callers must test for it.
-                Return CType(Me.results(0),DS_tbl_WS_AUCTION_HISTORY)
+                Return CType(Me.results(0),TowAdmin.DS_tbl_WS_AUCTION_HISTORY)
             End Get
         End Property
         

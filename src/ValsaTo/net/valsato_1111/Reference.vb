@@ -745,14 +745,14 @@ Namespace Global.ValsaTo.net.valsato_1111
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://valsato.example/valsatows/valsato/ValsaToAuctionSynch", RequestNamespace:="http://valsato.example/valsatows/valsato", ResponseNamespace:="http://valsato.example/valsatows/valsato", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function ValsaToAuctionSynch(ByVal C0 As String, ByVal C1 As String, ByVal C2 As String, ByVal C3 As String, ByVal C4 As String, _
                     ByVal C5 As String, ByVal AV0 As String, ByVal AV1 As Integer, ByVal AV2 As Integer, ByVal AV3 As Integer, _
-                    ByVal AuctionPhone As String, ByRef RowsUpdated As Integer) As DS_tbl_WS_AUCTION_HISTORY
+                    ByVal AuctionPhone As String, ByRef RowsUpdated As Integer) As TowAdmin.DS_tbl_WS_AUCTION_HISTORY
             ' RowsUpdated is sent with the caller's current value and is also returned. The reply
             ' array holds the DataSet at index 0 and the new RowsUpdated at index 1.
             Dim results() As Object = Me.Invoke("ValsaToAuctionSynch", New Object() {C0, C1, C2, C3, C4, C5, AV0, AV1, AV2, AV3, AuctionPhone, RowsUpdated})
             ' The caller's RowsUpdated is overwritten before the result is cast. If that cast
             ' throws, the variable has already changed.
             RowsUpdated = CType(results(1),Integer)
-            Return CType(results(0),DS_tbl_WS_AUCTION_HISTORY)
+            Return CType(results(0),TowAdmin.DS_tbl_WS_AUCTION_HISTORY)
         End Function
         
         '''<remarks/>
@@ -766,13 +766,13 @@ Namespace Global.ValsaTo.net.valsato_1111
         End Function
         
         '''<remarks/>
-        Public Function EndValsaToAuctionSynch(ByVal asyncResult As System.IAsyncResult, ByRef RowsUpdated As Integer) As DS_tbl_WS_AUCTION_HISTORY
+        Public Function EndValsaToAuctionSynch(ByVal asyncResult As System.IAsyncResult, ByRef RowsUpdated As Integer) As TowAdmin.DS_tbl_WS_AUCTION_HISTORY
             Dim results() As Object = Me.EndInvoke(asyncResult)
             ' Index 1 is the returned RowsUpdated and index 0 the DataSet, as in the blocking
             ' form.
             RowsUpdated = CType(results(1),Integer)
             ' The DataSet may be Nothing if the reply carried none.
-            Return CType(results(0),DS_tbl_WS_AUCTION_HISTORY)
+            Return CType(results(0),TowAdmin.DS_tbl_WS_AUCTION_HISTORY)
         End Function
         
         '''<remarks/>
@@ -885,4 +885,19 @@ Namespace Global.ValsaTo.net.valsato_1111
         End Function
     End Class
     
+    Public Delegate Sub ValsaToPortalCompletedEventHandler(ByVal sender As Object, ByVal e As ValsaToPortalCompletedEventArgs)
+    Public Delegate Sub RegistgerValsaToCompletedEventHandler(ByVal sender As Object, ByVal e As RegistgerValsaToCompletedEventArgs)
+    Public Delegate Sub VerifyCodeCompletedEventHandler(ByVal sender As Object, ByVal e As VerifyCodeCompletedEventArgs)
+    Public Delegate Sub RenewTACompletedEventHandler(ByVal sender As Object, ByVal e As RenewTACompletedEventArgs)
+    Public Delegate Sub GetDistanceCompletedEventHandler(ByVal sender As Object, ByVal e As GetDistanceCompletedEventArgs)
+    Public Delegate Sub GetDirectionsCompletedEventHandler(ByVal sender As Object, ByVal e As GetDirectionsCompletedEventArgs)
+    Public Delegate Sub ValsaToGetDistanceCompletedEventHandler(ByVal sender As Object, ByVal e As ValsaToGetDistanceCompletedEventArgs)
+    Public Delegate Sub ValsaToGetDirectionsCompletedEventHandler(ByVal sender As Object, ByVal e As ValsaToGetDirectionsCompletedEventArgs)
+    Public Delegate Sub ValsaToPagingCompletedEventHandler(ByVal sender As Object, ByVal e As ValsaToPagingCompletedEventArgs)
+    Public Delegate Sub CommunicationTestCompletedEventHandler(ByVal sender As Object, ByVal e As CommunicationTestCompletedEventArgs)
+    Public Delegate Sub ValsaToPostAuctionCompletedEventHandler(ByVal sender As Object, ByVal e As ValsaToPostAuctionCompletedEventArgs)
+    Public Delegate Sub ValsaToUpdateAuctionCompletedEventHandler(ByVal sender As Object, ByVal e As ValsaToUpdateAuctionCompletedEventArgs)
+    Public Delegate Sub ValsaToAuctionSynchCompletedEventHandler(ByVal sender As Object, ByVal e As ValsaToAuctionSynchCompletedEventArgs)
+    Public Delegate Sub ValsaToAuctionSynchXMLCompletedEventHandler(ByVal sender As Object, ByVal e As ValsaToAuctionSynchXMLCompletedEventArgs)
+
 End Namespace

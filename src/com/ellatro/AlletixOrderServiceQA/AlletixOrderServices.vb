@@ -609,4 +609,15 @@ Namespace com.ellatro.AlletixOrderServiceQA
         End Function
     End Class
     
+    Public Delegate Sub validateUserCompletedEventHandler(ByVal sender As Object, ByVal e As validateUserCompletedEventArgs)
+    Public Delegate Sub changePasswordCompletedEventHandler(ByVal sender As Object, ByVal e As changePasswordCompletedEventArgs)
+    Public Delegate Sub getUserInfoCompletedEventHandler(ByVal sender As Object, ByVal e As getUserInfoCompletedEventArgs)
+    Public Delegate Sub calculateTotalLossCompletedEventHandler(ByVal sender As Object, ByVal e As calculateTotalLossCompletedEventArgs)
+    Public Delegate Sub sendDriverReleaseCompletedEventHandler(ByVal sender As Object, ByVal e As sendDriverReleaseCompletedEventArgs)
+    Public Delegate Sub sendOrdersCompletedEventHandler(ByVal sender As Object, ByVal e As sendOrdersCompletedEventArgs)
+    Public Delegate Sub sendBatchCompletedEventHandler(ByVal sender As Object, ByVal e As sendBatchCompletedEventArgs)
+    Public Delegate Sub searchReportsCompletedEventHandler(ByVal sender As Object, ByVal e As searchReportsCompletedEventArgs)
+    Public Delegate Sub reportErrorCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    Public Delegate Sub getListCompletedEventHandler(ByVal sender As Object, ByVal e As getListCompletedEventArgs)
+
 End Namespace

@@ -479,4 +479,11 @@ Namespace com.ellatro.AlletixOrderServiceQA_old
             End Get
         End Property
     End Class
+    Public Delegate Sub validateUserCompletedEventHandler(ByVal sender As Object, ByVal e As validateUserCompletedEventArgs)
+    Public Delegate Sub changePasswordCompletedEventHandler(ByVal sender As Object, ByVal e As changePasswordCompletedEventArgs)
+    Public Delegate Sub getUserInfoCompletedEventHandler(ByVal sender As Object, ByVal e As getUserInfoCompletedEventArgs)
+    Public Delegate Sub sendOrdersCompletedEventHandler(ByVal sender As Object, ByVal e As sendOrdersCompletedEventArgs)
+    Public Delegate Sub searchReportsCompletedEventHandler(ByVal sender As Object, ByVal e As searchReportsCompletedEventArgs)
+    Public Delegate Sub reportErrorCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+
 End Namespace

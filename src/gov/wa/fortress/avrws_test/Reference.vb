@@ -400,4 +400,10 @@ Namespace gov.wa.fortress.avrws_test
         End Property
     End Class
     
+    Public Delegate Sub InquiryCompletedEventHandler(ByVal sender As Object, ByVal e As InquiryCompletedEventArgs)
+    Public Delegate Sub LogonCompletedEventHandler(ByVal sender As Object, ByVal e As LogonCompletedEventArgs)
+    Public Delegate Sub LogoffCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    Public Delegate Sub RenewPasswordCompletedEventHandler(ByVal sender As Object, ByVal e As RenewPasswordCompletedEventArgs)
+    Public Delegate Sub SubmitAVSCompletedEventHandler(ByVal sender As Object, ByVal e As SubmitAVSCompletedEventArgs)
+
 End Namespace

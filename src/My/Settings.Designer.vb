@@ -79,6 +79,25 @@ Namespace My
                 Return CType(Me("TowAdmin_com_ellatro_AlletixOrderServiceQA_AlletixOrderServices"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.ellatro.com/DLOrderService/AlletixOrderService.asmx")>  _
+        Public ReadOnly Property TowAdmin_com_ellatro_AlletixOrderService_AlletixOrderServices() As String
+            Get
+                Return CType(Me("TowAdmin_com_ellatro_AlletixOrderService_AlletixOrderServices"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("legacy-services.example")>  _
+        Public ReadOnly Property restUriAddress() As String
+            Get
+                Return CType(Me("restUriAddress"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -38,14 +38,14 @@ Namespace com.ellatro.AlletixOrderService
         Private useDefaultCredentialsSetExplicitly As Boolean
         
         ''' <summary>
-        ''' Local endpoints get the Windows login automatically and stay unmarked, so a later Url
-        ''' change can take that back. The fixed endpoint here is https on its standard port, not
-        ''' localhost, so the Else branch runs and the Url setter will never touch
-        ''' UseDefaultCredentials.
+        ''' The endpoint comes from the web-service URL setting (TowAdmin.exe.config). Local
+        ''' endpoints (localhost, port 1024 or above) get the Windows login automatically and stay
+        ''' unmarked, so a later Url change can take that back; for any other endpoint the Else
+        ''' branch runs and the Url setter will never touch UseDefaultCredentials.
         ''' </summary>
         Public Sub New()
             MyBase.New
-            Me.Url = "https://www.ellatro.com/DLOrderService/AlletixOrderService.asmx"
+            Me.Url = Global.TowAdmin.My.MySettings.Default.TowAdmin_com_ellatro_AlletixOrderService_AlletixOrderServices
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 Me.useDefaultCredentialsSetExplicitly = false

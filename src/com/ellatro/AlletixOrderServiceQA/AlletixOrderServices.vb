@@ -67,7 +67,7 @@ Namespace com.ellatro.AlletixOrderServiceQA
             ' An absolute URL is required here. IsLocalFileSystemWebService parses it with New
             ' Uri, so a relative or malformed value would throw UriFormatException out of the
             ' constructor.
-            Me.Url = "https://www.orderservice.example/DLOrderService/AlletixOrderService.asmx"
+            Me.Url = Global.TowAdmin.My.MySettings.Default.TowAdmin_com_ellatro_AlletixOrderServiceQA_AlletixOrderServices
             ' Only a localhost endpoint on port 1024 or above turns on default credentials. The
             ' flag stays False so that a later move to a non-local URL can switch them off again.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then

@@ -1,0 +1,45 @@
+Public Class ServicesTests
+
+    ' Starts the service stand-ins (stubs/services.sh) when they are not running yet.
+    Private Shared Sub StartServices()
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
+            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        Dim start As New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False}
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(start)
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DmvOrderForAPlateOnRecordBringsBackItsOwnerWhereCaDmvReadsIt()
+        StartServices()
+        Dim order As New TowAdmin.DL_Orders.DL_OrdersDL_Order With {.Quoteback = "1001",
+            .VROrder = New TowAdmin.DL_Orders.DL_OrdersDL_OrderVROrder With {.Plate = "7ABC123", .VIN = "", .PlateType = ""}}
+        Dim orders As New TowAdmin.DL_Orders With {.DL_Order = {order}}
+        Dim xml As New IO.StringWriter
+        Dim ser As New Xml.Serialization.XmlSerializer(GetType(TowAdmin.DL_Orders))
+        ser.Serialize(xml, orders)
+
+        ' The proxy is reached late-bound: this project does not reference System.Web.Services.
+        Dim program As Reflection.Assembly = GetType(TowAdmin.DL_Orders).Assembly
+        Dim svc As Object = Activator.CreateInstance(program.GetType("TowAdmin.com.ellatro.AlletixOrderService.AlletixOrderServices"))
+        Dim auth As Object = Activator.CreateInstance(program.GetType("TowAdmin.com.ellatro.AlletixOrderService.Authorization"))
+        auth.AcctID = "A1"
+        auth.UserID = "U1"
+        svc.Url = "http://127.0.0.1:51972/DLOrderService/AlletixOrderService.asmx"
+        svc.AuthorizationValue = auth
+        Dim doc As New Xml.XmlDocument
+        doc.LoadXml(svc.sendOrders(xml.ToString))
+
+        ' CA_DMV takes the Response elements from this node (SetProcessResponseOrder).
+        Dim responses As Xml.XmlNode = doc.FirstChild.ChildNodes(2).FirstChild.FirstChild
+        Assert.Equal("Response", responses.FirstChild.Name)
+        Assert.Equal(1, doc.GetElementsByTagName("Valid").Count)
+        Assert.Equal("DOE JOHN Q", doc.GetElementsByTagName("RegOwnerName")(0).InnerText)
+        Assert.Equal("1FTFW1ET9DFA12345", doc.GetElementsByTagName("VIN")(0).InnerText)
+    End Sub
+
+End Class

@@ -336,7 +336,8 @@ Module Services
         Dim request As New System.Xml.XmlDocument
         request.LoadXml(envelope)
         Dim orders As New System.Xml.XmlDocument
-        orders.LoadXml(Tag(request, "inOrder"))
+        ' CA_DMV.ToXml leaves the byte order mark of its UTF-8 writer at the start of the order text.
+        orders.LoadXml(Tag(request, "inOrder").TrimStart(ChrW(&HFEFF)))
         Dim user As String = Tag(request, "UserID")
         Dim today As String = Now.ToString("MMddyy")
         Dim sb As New System.Text.StringBuilder("<DL_Results><AcctID>" & Esc(Tag(request, "AcctID")) & "</AcctID><UserID>" & Esc(user) & "</UserID><Orders>")

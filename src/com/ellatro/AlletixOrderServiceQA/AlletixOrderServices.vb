@@ -67,7 +67,7 @@ Namespace com.ellatro.AlletixOrderServiceQA
             ' An absolute URL is required here. IsLocalFileSystemWebService parses it with New
             ' Uri, so a relative or malformed value would throw UriFormatException out of the
             ' constructor.
-            Me.Url = "https://www.orderservice.example/DLOrderService/AlletixOrderService.asmx"
+            Me.Url = Global.TowAdmin.My.MySettings.Default.TowAdmin_com_ellatro_AlletixOrderServiceQA_AlletixOrderServices
             ' Only a localhost endpoint on port 1024 or above turns on default credentials. The
             ' flag stays False so that a later move to a non-local URL can switch them off again.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
@@ -609,4 +609,15 @@ Namespace com.ellatro.AlletixOrderServiceQA
         End Function
     End Class
     
+    Public Delegate Sub validateUserCompletedEventHandler(ByVal sender As Object, ByVal e As validateUserCompletedEventArgs)
+    Public Delegate Sub changePasswordCompletedEventHandler(ByVal sender As Object, ByVal e As changePasswordCompletedEventArgs)
+    Public Delegate Sub getUserInfoCompletedEventHandler(ByVal sender As Object, ByVal e As getUserInfoCompletedEventArgs)
+    Public Delegate Sub calculateTotalLossCompletedEventHandler(ByVal sender As Object, ByVal e As calculateTotalLossCompletedEventArgs)
+    Public Delegate Sub sendDriverReleaseCompletedEventHandler(ByVal sender As Object, ByVal e As sendDriverReleaseCompletedEventArgs)
+    Public Delegate Sub sendOrdersCompletedEventHandler(ByVal sender As Object, ByVal e As sendOrdersCompletedEventArgs)
+    Public Delegate Sub sendBatchCompletedEventHandler(ByVal sender As Object, ByVal e As sendBatchCompletedEventArgs)
+    Public Delegate Sub searchReportsCompletedEventHandler(ByVal sender As Object, ByVal e As searchReportsCompletedEventArgs)
+    Public Delegate Sub reportErrorCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    Public Delegate Sub getListCompletedEventHandler(ByVal sender As Object, ByVal e As getListCompletedEventArgs)
+
 End Namespace

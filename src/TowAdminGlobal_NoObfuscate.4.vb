@@ -234,7 +234,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                                         ' every remaining form.
                                         filename = itmlist(1)
                                     Case "Location"
-                                        fileaddress = itmlist(1)
+                                        fileaddress = ritem.Substring(ritem.IndexOf(":"c) + 1)
                                     Case Else
                                 End Select
                             Next
@@ -254,7 +254,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                                         ' The relative "TAFiles/" path is the same folder
                                         ' GeneratePDFStream reads from, so both depend on the
                                         ' current directory.
-                                        Using content As MemoryStream = New MemoryStream(destFile.DownloadData("https://" & fileaddress))
+                                        Using content As MemoryStream = New MemoryStream(destFile.DownloadData(restUriProtocol & fileaddress))
                                             Dim records As FileStream = New FileStream(filepath, FileMode.Create, FileAccess.Write)
                                             content.WriteTo(records)
                                             records.Close()

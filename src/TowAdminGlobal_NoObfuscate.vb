@@ -12,7 +12,7 @@ Partial Module TowAdminGlobal_NoObfuscate
 #End Region
 
     Friend restUriProtocol As String = "http://"
-    Friend restUriAddress As String = "legacy-services.example"
+    Friend restUriAddress As String = My.Settings.restUriAddress
 
     Partial Public Class AzureServices
 

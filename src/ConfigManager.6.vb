@@ -32,7 +32,7 @@ Partial Public Class ConfigManager
 
                     If Not tmpDS Is Nothing Then
                         Try
-                            If CheckDBConnection() = True Then
+                            If CheckDBConnection(True) = True Then
                                 OleDbConnection1.Open()
                                 DA_tbl_WS_AUCTION_HISTORY.Update(tmpDS)
                                 ' The update runs on the change copy, so its results are merged

@@ -121,6 +121,8 @@ Public Partial Class AgencyInfo
     ''' The check boxes are written into the current row, then the changes are saved.
     ''' </summary>
     Public Sub UpdateDataSet()
+        ' Validating writes each box into its column (Mono's EndCurrentEdit does not read them).
+        Me.ValidateChildren()
         Dim bm As System.Windows.Forms.BindingManagerBase = Me.BindingContext(DS_tbl_AGENCY1, "tbl_AGENCY")
         If bm.Count > 0 AndAlso bm.Position >= 0 AndAlso TypeOf bm.Current Is System.Data.DataRowView Then
             CType(bm.Current, System.Data.DataRowView)("AGENCY_FLAT") = chkAgencyFlat.Checked

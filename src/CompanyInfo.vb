@@ -69,6 +69,8 @@ Public Partial Class CompanyInfo
                 End If
             End If
         Next
+        ' Validating writes each box into its column (Mono's EndCurrentEdit does not read them).
+        Me.ValidateChildren()
     End Sub
 
     Private Sub btnNavPrev_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNavPrev.Click

@@ -640,6 +640,7 @@ Partial Public Class ConfigWiz3
     End Sub
 
     Sub UpdateDataSet()
+        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         'Determine value of control to Employee Information table Inactive field
         If chkInactive.Checked = True Then
             lblInactiveData.Text = "True"

@@ -361,6 +361,7 @@ Public Partial Class ConfigWiz4
     ''' into the bound label.
     ''' </summary>
     Public Sub UpdateDataSet()
+        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         If chkInactivate.Checked Then
             lblInactiveData.Text = "True"
         Else

@@ -454,6 +454,7 @@ Public Partial Class ConfigWiz6
     ''' errors.
     ''' </summary>
     Public Sub UpdateDataSet()
+        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         If chkInactive.Checked = True Then
             lblInactiveData.Text = "True"
         Else

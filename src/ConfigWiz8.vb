@@ -406,6 +406,7 @@ Public Partial Class ConfigWiz8
     ''' tell duplicate-key errors from other errors.
     ''' </summary>
     Public Sub UpdateDataSet()
+        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
 
         ' chkInactive is not bound. Its state reaches the INACTIVE column only through the hidden
         ' bound label, so it is copied there before the edit is committed.

@@ -331,6 +331,7 @@ Partial Public Class ConfigWiz9
 #Region " Database "
     'Update the datasource from the dataset
     Public Sub UpdateDataSet()
+        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         ' INACTIVE is bound to the hidden lblInactiveData, not to chkInactive, so the checkbox
         ' state must be copied into the label before EndCurrentEdit commits the row.
         If chkInactive.Checked = True Then

@@ -442,6 +442,7 @@ Public Partial Class CourtInfo
     'Update the actual Database with values in the Dataset' 
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Public Sub UpdateDataSet()
+        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         ' Copy the checkbox into the bound label before EndCurrentEdit, so the label's binding
         ' carries the Inactive value into the row that gets saved.
         If chkInactive.Checked Then

@@ -441,6 +441,7 @@ Partial Public Class CustomerAccountManager
     End Sub
 
     Sub UpdateDataSet()
+        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Dim CheckUpdates As New DS_tbl_BILLING
         Me.BindingContext(DS_tbl_BILLING2, "tbl_BILLING").EndCurrentEdit()
 

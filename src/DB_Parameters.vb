@@ -211,6 +211,8 @@ Partial Class DB_Parameters
     ''' </summary>
     Private Sub btnUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Try
+            ' Validating writes each box into its column (Mono's EndCurrentEdit does not read them).
+            Me.ValidateChildren()
             Me.BindingContext(DS_tbl_DB_PARAMETERS1, "tbl_DB_PARAMETERS").EndCurrentEdit()
             Me.BindingContext(DS_tbl_DEFAULT_SETTINGS1, "tbl_DEFAULT_SETTINGS").EndCurrentEdit()
 

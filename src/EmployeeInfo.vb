@@ -577,6 +577,7 @@ Public Partial Class EmployeeInfo
         End Try
     End Sub
     Public Sub UpdateDataSet()
+        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         'Enter any last second changes before updating
         If Me.chkInactive.Checked = True Then
             lblInactiveData.Text = "True"

@@ -245,7 +245,7 @@ Partial Module TowAdminGlobal
     Friend WorkingBit As Boolean '1 = running, 0 = stopped
     Friend ProcessingPause As Boolean
     'GlobalStringBuilder
-    Friend GlobalSB As System.Text.StringBuilder
+    Friend GlobalSB As New System.Text.StringBuilder
     'HelpFiles
     Friend HelpMinimize As Boolean
     'DATABASE LOCKED
@@ -319,7 +319,7 @@ Partial Module TowAdminGlobal
     Friend gvNotesID As Integer
     Friend gvSyncErrorCount As Integer
     'Current Dispatch Info
-    Friend GlobalSecSB As System.Text.StringBuilder
+    Friend GlobalSecSB As New System.Text.StringBuilder
     'Global Security Patch String
     Friend GlobalSecSubject As String
     Friend PrimaryName As String

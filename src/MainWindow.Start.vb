@@ -112,15 +112,26 @@ Partial Public Class MainWindow
         SplashProgress = 60
 
         '--- Licence: as the program calls it (no key is made; failures lock the client down)
+        Dim xCode(4) As String
+        If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS.Count > 0 Then
+            For xIndex As Integer = 0 To 4
+                xCode(xIndex) = DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0)("EXPIRATION_CODE" & (xIndex + 1)).ToString
+            Next
+        End If
+        Dim xPrimaryID As Integer = 0
         Try
-            Dim xPrimaryID As Integer = 0
-            Dim rowParam As DS_tbl_DB_PARAMETERS.tbl_DB_PARAMETERSRow = DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0)
-            SetPrimaryName(rowParam.EXPIRATION_CODE1.ToString, rowParam.EXPIRATION_CODE2.ToString, rowParam.EXPIRATION_CODE3.ToString, rowParam.EXPIRATION_CODE4.ToString, rowParam.EXPIRATION_CODE5.ToString, DS_Company_Info1.tbl_COMPANY_INFO.Count, xPrimaryID)
-            If DS_Company_Info1.tbl_COMPANY_INFO.Count > xPrimaryID Then
-                TowAdminWA.StateName = DS_Company_Info1.tbl_COMPANY_INFO(xPrimaryID)("COMPANY_STATE").ToString
-            End If
-            TowAdminCo.CompanyCount = CalculateCoCount(rowParam.EXPIRATION_CODE5.ToString, PrimaryName)
+            SetPrimaryName(xCode(0), xCode(1), xCode(2), xCode(3), xCode(4), DS_Company_Info1.tbl_COMPANY_INFO.Count, xPrimaryID)
+        Catch ex As Exception
+            PrimaryName = TowAdminCo.CompanyName1
+            AppendSB(Me.Name.ToString & ": Load Primary Name")
+            AppendSB("Message: " & ex.Message)
+        End Try
+        If DS_Company_Info1.tbl_COMPANY_INFO.Count > xPrimaryID Then
+            TowAdminWA.StateName = DS_Company_Info1.tbl_COMPANY_INFO(xPrimaryID)("COMPANY_STATE").ToString
+        End If
+        Try
             DBExpiration()
+            TowAdminCo.CompanyCount = CalculateCoCount(DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0)("EXPIRATION_CODE5").ToString, PrimaryName)
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": Load Expiration")
             AppendSB("Message: " & ex.Message)
@@ -276,6 +287,14 @@ Partial Public Class MainWindow
         End Try
         Return DBLockedProceed
     End Function
+
+    ''' <summary>
+    ''' Logs the code of a start that cannot go on (the caller then ends the process).
+    ''' </summary>
+    Private Sub SetLoadError(ByVal parErrorCode As Integer)
+        AppendSB("Load Tow Administrator Failure, Code " & parErrorCode.ToString)
+        LogGSB()
+    End Sub
 
 #End Region
 

@@ -60,6 +60,7 @@ Partial Public Class MainWindow
             AppendSB("Message: " & ex.Message)
         End Try
         mnuTestMode.Checked = TestMode
+        mnuStrictDBLocking.Checked = (DetectDBLockLevel > 0)
 
         '--- Database upgrade on the splash screen's thread (its timer runs ExecuteDBUpdate while
         '    UpdateInProgress is set and clears it when done)

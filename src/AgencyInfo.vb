@@ -122,7 +122,7 @@ Public Partial Class AgencyInfo
     ''' </summary>
     Public Sub UpdateDataSet()
         ' Validating writes each box into its column (Mono's EndCurrentEdit does not read them).
-        Me.ValidateChildren()
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None)
         Dim bm As System.Windows.Forms.BindingManagerBase = Me.BindingContext(DS_tbl_AGENCY1, "tbl_AGENCY")
         If bm.Count > 0 AndAlso bm.Position >= 0 AndAlso TypeOf bm.Current Is System.Data.DataRowView Then
             CType(bm.Current, System.Data.DataRowView)("AGENCY_FLAT") = chkAgencyFlat.Checked
@@ -134,7 +134,6 @@ Public Partial Class AgencyInfo
             Try
                 Me.OleDbConnection1.Open()
                 Me.DA_tbl_AGENCY.Update(DatasetChanged)
-                Me.DS_tbl_AGENCY1.Merge(DatasetChanged)
                 Me.DS_tbl_AGENCY1.AcceptChanges()
             Catch ex As Exception
                 AppendSB(Me.Name.ToString & ": UpdateDataset")

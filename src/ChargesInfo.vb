@@ -75,7 +75,7 @@ Public Partial Class ChargesInfo
     ''' </summary>
     Private Sub btnUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         ' Validating writes each box into its column (Mono's EndCurrentEdit does not read them).
-        Me.ValidateChildren()
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None)
         Me.BindingContext(DS_tbl_CHARGES1, "tbl_CHARGES").EndCurrentEdit()
         For Each row As System.Data.DataRow In DS_tbl_CHARGES1.tbl_CHARGES.Rows
             If row.RowState <> System.Data.DataRowState.Deleted Then

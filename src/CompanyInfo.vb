@@ -70,7 +70,7 @@ Public Partial Class CompanyInfo
             End If
         Next
         ' Validating writes each box into its column (Mono's EndCurrentEdit does not read them).
-        Me.ValidateChildren()
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None)
     End Sub
 
     Private Sub btnNavPrev_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNavPrev.Click
@@ -127,7 +127,6 @@ Public Partial Class CompanyInfo
             Try
                 OleDbConnection1.Open()
                 DA_tbl_COMPANY_INFO.Update(DatasetChanged)
-                DS_tbl_COMPANY_INFO1.Merge(DatasetChanged)
                 DS_tbl_COMPANY_INFO1.AcceptChanges()
             Catch ex As Exception
                 AppendSB(Me.Name.ToString & ": UpdateDataset")

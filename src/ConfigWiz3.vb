@@ -640,7 +640,6 @@ Partial Public Class ConfigWiz3
     End Sub
 
     Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         'Determine value of control to Employee Information table Inactive field
         If chkInactive.Checked = True Then
             lblInactiveData.Text = "True"
@@ -659,6 +658,7 @@ Partial Public Class ConfigWiz3
         ' EndCurrentEdit pulls every bound control's Text into the current row, including the
         ' hidden labels. So the two label assignments above must happen before this line, or
         ' the old flag values are saved.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").EndCurrentEdit()
         ' GetChanges returns only added or modified rows, and Nothing when there are none, in
         ' which case nothing is written.

@@ -361,7 +361,6 @@ Public Partial Class ConfigWiz4
     ''' into the bound label.
     ''' </summary>
     Public Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         If chkInactivate.Checked Then
             lblInactiveData.Text = "True"
         Else
@@ -372,6 +371,7 @@ Public Partial Class ConfigWiz4
 
         ' Ends the pending edit first so GetChanges includes it. GetChanges returns Nothing when
         ' nothing has changed, and then nothing is sent.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_TRUCK1, "tbl_TRUCK").EndCurrentEdit()
         ds_Changes = CType(DS_tbl_TRUCK1.GetChanges, DS_tbl_TRUCK)
         If Not ds_Changes Is Nothing Then

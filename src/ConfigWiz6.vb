@@ -454,7 +454,6 @@ Public Partial Class ConfigWiz6
     ''' errors.
     ''' </summary>
     Public Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         If chkInactive.Checked = True Then
             lblInactiveData.Text = "True"
         Else
@@ -462,6 +461,7 @@ Public Partial Class ConfigWiz6
         End If
 
         Dim ChangedRows As New DS_tbl_PROPERTY
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_PROPERTY1, "tbl_PROPERTY").EndCurrentEdit()
         ' GetChanges returns Nothing when no row was added, edited or deleted, and then no
         ' database call is made.

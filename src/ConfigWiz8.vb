@@ -406,7 +406,6 @@ Public Partial Class ConfigWiz8
     ''' tell duplicate-key errors from other errors.
     ''' </summary>
     Public Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
 
         ' chkInactive is not bound. Its state reaches the INACTIVE column only through the hidden
         ' bound label, so it is copied there before the edit is committed.
@@ -416,6 +415,7 @@ Public Partial Class ConfigWiz8
 
         ' Commits the bound controls' pending edit into the row. Without this, GetChanges would
         ' miss the values on screen.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_BILLING1, "tbl_BILLING").EndCurrentEdit()
         myChangedRecords = DS_tbl_BILLING1.GetChanges()
 

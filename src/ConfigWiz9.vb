@@ -331,7 +331,6 @@ Partial Public Class ConfigWiz9
 #Region " Database "
     'Update the datasource from the dataset
     Public Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         ' INACTIVE is bound to the hidden lblInactiveData, not to chkInactive, so the checkbox
         ' state must be copied into the label before EndCurrentEdit commits the row.
         If chkInactive.Checked = True Then
@@ -340,6 +339,7 @@ Partial Public Class ConfigWiz9
             lblInactiveData.Text = "False"
         End If
         Dim objDataSetChanges As New DS_tbl_COURT
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(Me.DS_tbl_COURT1, "tbl_COURT").EndCurrentEdit()
         ' GetChanges returns Nothing when no row was added, edited or deleted, so nothing is sent
         ' to the database in that case. The changed rows are saved first, then merged back and

@@ -442,7 +442,6 @@ Public Partial Class CourtInfo
     'Update the actual Database with values in the Dataset' 
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Public Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         ' Copy the checkbox into the bound label before EndCurrentEdit, so the label's binding
         ' carries the Inactive value into the row that gets saved.
         If chkInactive.Checked Then
@@ -452,6 +451,7 @@ Public Partial Class CourtInfo
         End If
         Dim DatasetChanged As New DS_tbl_COURT
 
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_COURT1, "tbl_COURT").EndCurrentEdit()
 
         ' GetChanges returns Nothing when no row was added, edited or deleted, and then the

@@ -441,8 +441,8 @@ Partial Public Class CustomerAccountManager
     End Sub
 
     Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Dim CheckUpdates As New DS_tbl_BILLING
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_BILLING2, "tbl_BILLING").EndCurrentEdit()
 
         CheckUpdates = DS_tbl_BILLING2.GetChanges()

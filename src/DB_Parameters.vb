@@ -3,7 +3,8 @@ Partial Class DB_Parameters
 
     ''' <summary>
     ''' Both tables live in the workstation's local database, as MainWindow reads them. The check
-    ''' boxes and radio buttons mirror the bound row; the hidden lbl*Data labels carry its flags.
+    ''' boxes and radio buttons mirror the bound row; the hidden lbl*Data labels carry its flags
+    ''' (a check box sets its label too, since the labels are written back on Apply).
     ''' </summary>
     Private Sub DB_Parameters_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubFormLoading = True
@@ -96,24 +97,28 @@ Partial Class DB_Parameters
     Private Sub chkUseNetwork_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUseNetwork.CheckedChanged
         If NoEvents Then Exit Sub
         If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS.Count > 0 Then DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0).USE_NETWORK = chkUseNetwork.Checked
+        lblUseNetworkData.Text = chkUseNetwork.Checked.ToString
         SetEnabled()
     End Sub
 
     Private Sub chkUseSQL_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUseSQL.CheckedChanged
         If NoEvents Then Exit Sub
         If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS.Count > 0 Then DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0).USE_SQL = chkUseSQL.Checked
+        lblDataUseSQL.Text = chkUseSQL.Checked.ToString
         SetEnabled()
     End Sub
 
     Private Sub chkLinkedFiles_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkLinkedFiles.CheckedChanged
         If NoEvents Then Exit Sub
         If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS.Count > 0 Then DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0).USE_NETWORK_LF = chkLinkedFiles.Checked
+        lblDataUseNetworkLF.Text = chkLinkedFiles.Checked.ToString
         SetEnabled()
     End Sub
 
     Private Sub chkShowHelp_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkShowHelp.CheckedChanged
         If NoEvents Then Exit Sub
         If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS.Count > 0 Then DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0).SHOW_HELP = chkShowHelp.Checked
+        lblShowHelp.Text = chkShowHelp.Checked.ToString
     End Sub
 
     Private Sub btnBrowse1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBrowse1.Click
@@ -212,7 +217,7 @@ Partial Class DB_Parameters
     Private Sub btnUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Try
             ' Validating writes each box into its column (Mono's EndCurrentEdit does not read them).
-            Me.ValidateChildren()
+            Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None)
             Me.BindingContext(DS_tbl_DB_PARAMETERS1, "tbl_DB_PARAMETERS").EndCurrentEdit()
             Me.BindingContext(DS_tbl_DEFAULT_SETTINGS1, "tbl_DEFAULT_SETTINGS").EndCurrentEdit()
 
@@ -236,12 +241,10 @@ Partial Class DB_Parameters
             OleDbConnection1.Open()
             If Not dsParams Is Nothing Then
                 DA_tbl_DB_PARAMETERS.Update(dsParams)
-                DS_tbl_DB_PARAMETERS1.Merge(dsParams)
                 DS_tbl_DB_PARAMETERS1.AcceptChanges()
             End If
             If Not dsDefaults Is Nothing Then
                 DA_tbl_DEFAULT_SETTINGS.Update(dsDefaults)
-                DS_tbl_DEFAULT_SETTINGS1.Merge(dsDefaults)
                 DS_tbl_DEFAULT_SETTINGS1.AcceptChanges()
             End If
             Me.Close()

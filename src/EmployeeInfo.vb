@@ -577,7 +577,6 @@ Public Partial Class EmployeeInfo
         End Try
     End Sub
     Public Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         'Enter any last second changes before updating
         If Me.chkInactive.Checked = True Then
             lblInactiveData.Text = "True"
@@ -595,6 +594,7 @@ Public Partial Class EmployeeInfo
         ' EndCurrentEdit pushes the bound controls, including the two hidden labels just set, into
         ' the current row. The labels must be set before this call, or the row keeps the old
         ' INACTIVE and EMPLOYEE_TEXT_ENABLED values.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").EndCurrentEdit()
         ' GetChanges returns Nothing when no row was added, changed or deleted, and then nothing
         ' is sent.

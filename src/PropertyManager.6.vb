@@ -142,7 +142,7 @@ Partial Public Class PropertyManager
             While DBLocked
                 Try
                     ' Accept Changes and Save/Update Property
-                    Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
+                    Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
                     Me.BindingContext(Me.DS_tbl_PROPERTY3, "tbl_PROPERTY").EndCurrentEdit()
                     Dim myDS1 As New DS_tbl_PROPERTY
                     ' GetChanges returns Nothing when no row was changed; the save is then skipped
@@ -254,7 +254,7 @@ Partial Public Class PropertyManager
             While DBLocked
                 Try
                     ' Accept Changes and Save/Update Property
-                    Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
+                    Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
                     Me.BindingContext(Me.DS_tbl_PROPERTY2, "tbl_PROPERTY").EndCurrentEdit()
                     Dim myDS1 As New DS_tbl_PROPERTY
                     myDS1 = Me.DS_tbl_PROPERTY2.GetChanges()

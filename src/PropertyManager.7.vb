@@ -334,7 +334,7 @@ Partial Public Class PropertyManager
                     FillIPListView()
                     DA_Linked_Files.SelectCommand.CommandText = "SELECT LINKED_FILE_ID, LINKED_FILE_INVOICE_NUMBER, LINKED_FILE_LOCATION, LINKED_FILE_NAME, LINKED_FILE_TYPE FROM tbl_LINKED_FILES WHERE LINKED_FILE_INVOICE_NUMBER = '" & SQLStringPrepSQL(PAMLFInvoice) & "' AND LINKED_FILE_TYPE = 'PAM'"
                     FillFileListView()
-                    Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
+                    Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
                     BindingContext(DS_tbl_PROPERTY2, "tbl_PROPERTY").EndCurrentEdit()
                     BindingContext(DS_tbl_PROPERTY2, "tbl_PROPERTY").AddNew()
                     GoIntoEdit()

@@ -462,7 +462,7 @@ Public Partial Class ReportCodeAddEdit
                 Try
                     ' EndCurrentEdit pushes the value still being typed in a bound text box into
                     ' the row; without it GetChanges can miss the last edit.
-                    Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
+                    Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
                     BindingContext(DS_tbl_REPORT_CODES1, "tbl_REPORT_CODES").EndCurrentEdit()
                     Dim myDS_tbl_REPORT_CODES As New DS_tbl_REPORT_CODES
                     ' GetChanges returns Nothing when no row was added or modified, so the update
@@ -566,7 +566,7 @@ Public Partial Class ReportCodeAddEdit
                 Try
                     ' Same rules as the report code save: commit the pending edit, send only the
                     ' changes, then mark them accepted.
-                    Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
+                    Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
                     BindingContext(DS_tbl_COMMISSION_RATE1, "tbl_COMMISSION_RATE").EndCurrentEdit()
                     Dim myDS_tbl_COMMISSION_RATE As New DS_tbl_COMMISSION_RATE
                     myDS_tbl_COMMISSION_RATE = DS_tbl_COMMISSION_RATE1.GetChanges()

@@ -495,11 +495,11 @@ Public Partial Class TruckInfo
     ''' database call is made. Errors are logged and rethrown, so the caller chooses the message.
     ''' </summary>
     Sub UpdateDataSet()
-        Me.ValidateChildren() ' writes the boxes into their columns; Mono's EndCurrentEdit does not
 
         Dim ChangedRecordsDataSet As New DS_tbl_TRUCK
         ' Ends the current edit so values typed into the boxes are in the row before changes are
         ' collected.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_TRUCK1, "tbl_TRUCK").EndCurrentEdit()
         ChangedRecordsDataSet = CType(DS_tbl_TRUCK1.GetChanges(), DS_tbl_TRUCK)
 

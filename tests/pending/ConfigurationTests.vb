@@ -9,6 +9,7 @@ Public Class ConfigurationTests
         ChDir(dir)
         TowAdmin.TowAdminGlobal.SQL_DatabaseType = "MDE"
         TowAdmin.TowAdminGlobal.DBLocation = dir
+        TowAdmin.TowAdminGlobal.NotExpired = True
     End Sub
 
     <Fact>

@@ -10,6 +10,7 @@ Public Partial Class AgencyInfo
     End Sub
 
     Private Sub AgencyInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
         OleDbSelectCommand1.CommandText = "SELECT " & FieldList_tbl_AGENCY() & " FROM tbl_AGENCY" & ConfigSQL

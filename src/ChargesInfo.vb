@@ -10,6 +10,7 @@ Public Partial Class ChargesInfo
     End Sub
 
     Private Sub ChargesInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
         LoadCharges()

@@ -303,7 +303,7 @@ Partial Public Class ConfigWiz3
         Me.lblDataTextEnabled.Name = "lblDataTextEnabled"
         Me.lblDataTextEnabled.Size = New System.Drawing.Size(0, 0)
         Me.lblDataTextEnabled.TabIndex = 32
-        Me.lblDataTextEnabled.Text = "Label1"
+        Me.lblDataTextEnabled.Text = ""
         '
         'lblEMPLOYEE_ADDRESS
         '
@@ -459,7 +459,7 @@ Partial Public Class ConfigWiz3
         Me.lblInactiveData.Name = "lblInactiveData"
         Me.lblInactiveData.Size = New System.Drawing.Size(0, 0)
         Me.lblInactiveData.TabIndex = 28
-        Me.lblInactiveData.Text = "lblInactiveData"
+        Me.lblInactiveData.Text = ""
         '
         'lblEMPLOYEE_NAME
         '

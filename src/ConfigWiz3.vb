@@ -16,6 +16,7 @@ Partial Public Class ConfigWiz3
 #Region "Load / UnLoad"
 
     Private Sub EmployeeInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
 
         ' While this is True, chkMessagingEnabled_CheckedChanged does nothing. TXTMSGExample
         ' below can therefore set the checkbox without writing to lblDataTextEnabled or moving

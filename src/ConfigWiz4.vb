@@ -1,6 +1,7 @@
 Public Partial Class ConfigWiz4
 
     Private Sub TruckInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         ' The connection string from the designer resources is replaced here, before any fill
         ' takes place.

@@ -1,6 +1,7 @@
 Public Partial Class ConfigWiz6
 
     Private Sub AgentInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         ' SubFormLoading stays True for the whole load, including the record count check and the
         ' security checks below.
         TowAdminGlobal.SubFormLoading = True

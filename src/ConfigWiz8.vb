@@ -6,6 +6,7 @@ Public Partial Class ConfigWiz8
     ''' replaced with one built from the current database settings before any fill.
     ''' </summary>
     Private Sub BillingInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, False)
 

@@ -358,7 +358,7 @@ Partial Class ConfigWiz9
         Me.lblInactiveData.Name = "lblInactiveData"
         Me.lblInactiveData.Size = New System.Drawing.Size(0, 0)
         Me.lblInactiveData.TabIndex = 39
-        Me.lblInactiveData.Text = "lblInactiveData"
+        Me.lblInactiveData.Text = ""
         '
         'chkInactive
         '

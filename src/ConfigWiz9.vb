@@ -19,6 +19,7 @@ Partial Public Class ConfigWiz9
 #Region " Code Modules "
 
     Private Sub CourtInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         ' SubFormLoading stays True for the whole load and is cleared at the end.
         TowAdminGlobal.SubFormLoading = True       'suspend people checking
         ' The designer's connection string is replaced at load time with one built from the global

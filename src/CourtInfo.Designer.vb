@@ -356,7 +356,7 @@ Partial Class CourtInfo
         Me.lblInactiveData.Name = "lblInactiveData"
         Me.lblInactiveData.Size = New System.Drawing.Size(0, 0)
         Me.lblInactiveData.TabIndex = 36
-        Me.lblInactiveData.Text = "lblInactiveData"
+        Me.lblInactiveData.Text = ""
         '
         'CourtInfo
         '

@@ -16,6 +16,7 @@ Public Partial Class CourtInfo
 
     'Add New record to the dataset and bring up a default Court
     Private Sub CourtInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
 
         ' SubFormLoading stays True until the load steps end, even when loading failed, because
         ' the error is caught below. Closed sets it True again.

@@ -4,6 +4,7 @@ Partial Public Class CustomerAccountManager
     Inherits System.Windows.Forms.Form
 
     Private Sub CustomerAccountManager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         NoEvents = True
         GlobalBool = True

@@ -7,6 +7,7 @@ Partial Class DB_Parameters
     ''' (a check box sets its label too, since the labels are written back on Apply).
     ''' </summary>
     Private Sub DB_Parameters_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         NoEvents = True
         OleDbConnection1.ConnectionString = SetConnectionString("MDE", "", "USELOCAL", False)

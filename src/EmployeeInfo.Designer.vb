@@ -329,7 +329,7 @@ Partial Class EmployeeInfo
         Me.lblDataTextEnabled.Name = "lblDataTextEnabled"
         Me.lblDataTextEnabled.Size = New System.Drawing.Size(0, 0)
         Me.lblDataTextEnabled.TabIndex = 33
-        Me.lblDataTextEnabled.Text = "Label1"
+        Me.lblDataTextEnabled.Text = ""
         '
         'lblEMPLOYEE_HOME_NUMBER
         '
@@ -621,7 +621,7 @@ Partial Class EmployeeInfo
         Me.lblInactiveData.Name = "lblInactiveData"
         Me.lblInactiveData.Size = New System.Drawing.Size(0, 0)
         Me.lblInactiveData.TabIndex = 28
-        Me.lblInactiveData.Text = "lblInactiveData"
+        Me.lblInactiveData.Text = ""
         '
         'lblTDcomIDText
         '

@@ -2,6 +2,7 @@ Public Partial Class EmployeeInfo
 
 #Region " Loading Controls "
     Private Sub EmployeeInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         ' Both flags stay True through the load, so the CheckedChanged handler ignores the
         ' checkbox changes made here.
         SubFormLoading = True

@@ -4,6 +4,7 @@ Partial Public Class PropertyManager
 #Region "Form"
 
     Private Sub PropertyManager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         TowAdminGlobal.SubFormLoading = True
         TowAdminGlobal.NoEvents = True
         TowAdminGlobal.GlobalBool = True

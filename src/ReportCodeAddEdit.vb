@@ -10,6 +10,7 @@ Imports System.Object
 ''' </summary>
 Public Partial Class ReportCodeAddEdit
     Private Sub ReportCodeAddEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         NoEvents = True
         WorkingBit = True

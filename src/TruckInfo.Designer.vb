@@ -573,7 +573,7 @@ Partial Class TruckInfo
         Me.lblInactiveData.Name = "lblInactiveData"
         Me.lblInactiveData.Size = New System.Drawing.Size(0, 0)
         Me.lblInactiveData.TabIndex = 33
-        Me.lblInactiveData.Text = "lblInactiveData"
+        Me.lblInactiveData.Text = ""
         '
         'TruckInfo
         '

@@ -7,6 +7,7 @@ Public Partial Class TruckInfo
     Inherits System.Windows.Forms.Form
 
     Private Sub TruckInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
 
         ' Both flags stay True for the whole load and are cleared at its end.
         SubFormLoading = True

@@ -1,0 +1,39 @@
+' Typed DataSet DS_IMP_Payments (tbl_PAYMENTS_IMPOUND), written from the code that uses it.
+Public Class DS_IMP_Payments
+    Inherits Global.System.Data.DataSet
+
+    Public Sub New()
+        Tables.Add(New tbl_PAYMENTS_IMPOUNDDataTable())
+    End Sub
+
+    Public ReadOnly Property tbl_PAYMENTS_IMPOUND() As tbl_PAYMENTS_IMPOUNDDataTable
+        Get
+            Return Tables("tbl_PAYMENTS_IMPOUND")
+        End Get
+    End Property
+
+    Public Class tbl_PAYMENTS_IMPOUNDDataTable
+        Inherits DSTable(Of tbl_PAYMENTS_IMPOUNDRow)
+
+        Public Sub New()
+            MyBase.New("tbl_PAYMENTS_IMPOUND", "PAYMENT_BASE_AMOUNT:Decimal")
+        End Sub
+    End Class
+
+    Public Class tbl_PAYMENTS_IMPOUNDRow
+        Inherits Global.System.Data.DataRow
+
+        Public Sub New(ByVal builder As Global.System.Data.DataRowBuilder)
+            MyBase.New(builder)
+        End Sub
+
+        Public Property [PAYMENT_BASE_AMOUNT]() As Decimal
+            Get
+                Return Me("PAYMENT_BASE_AMOUNT")
+            End Get
+            Set(ByVal value As Decimal)
+                Me("PAYMENT_BASE_AMOUNT") = value
+            End Set
+        End Property
+    End Class
+End Class

@@ -1,0 +1,4 @@
+' Typed DataSet DS_MAIN_Print_NOCAS (its adapters add the tables), written from the code that uses it.
+Public Class DS_MAIN_Print_NOCAS
+    Inherits Global.System.Data.DataSet
+End Class

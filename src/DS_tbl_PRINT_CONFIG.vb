@@ -1,0 +1,88 @@
+' Typed DataSet DS_tbl_PRINT_CONFIG (tbl_PRINT_CONFIG), written from the code that uses it.
+Public Class DS_tbl_PRINT_CONFIG
+    Inherits Global.System.Data.DataSet
+
+    Public Sub New()
+        Tables.Add(New tbl_PRINT_CONFIGDataTable())
+    End Sub
+
+    Public ReadOnly Property tbl_PRINT_CONFIG() As tbl_PRINT_CONFIGDataTable
+        Get
+            Return Tables("tbl_PRINT_CONFIG")
+        End Get
+    End Property
+
+    Public Class tbl_PRINT_CONFIGDataTable
+        Inherits DSTable(Of tbl_PRINT_CONFIGRow)
+
+        Public Sub New()
+            MyBase.New("tbl_PRINT_CONFIG", "PRINT_DEFAULT_PRINTER,PRINT_DEFAULT_TRAY,PRINT_ENV_PRINTER,PRINT_ENV_TRAY,PRINT_ID*:Int32,PRINT_LABEL_PRINTER,PRINT_LABEL_TRAY")
+        End Sub
+
+        Public Function Addtbl_PRINT_CONFIGRow(ByVal PRINT_DEFAULT_PRINTER As String, ByVal PRINT_DEFAULT_TRAY As String, ByVal PRINT_ENV_PRINTER As String, ByVal PRINT_ENV_TRAY As String, ByVal PRINT_LABEL_PRINTER As String, ByVal PRINT_LABEL_TRAY As String) As tbl_PRINT_CONFIGRow
+            Return AddRow(PRINT_DEFAULT_PRINTER, PRINT_DEFAULT_TRAY, PRINT_ENV_PRINTER, PRINT_ENV_TRAY, PRINT_LABEL_PRINTER, PRINT_LABEL_TRAY)
+        End Function
+    End Class
+
+    Public Class tbl_PRINT_CONFIGRow
+        Inherits Global.System.Data.DataRow
+
+        Public Sub New(ByVal builder As Global.System.Data.DataRowBuilder)
+            MyBase.New(builder)
+        End Sub
+
+        Public Property [PRINT_DEFAULT_PRINTER]() As String
+            Get
+                Return Me("PRINT_DEFAULT_PRINTER")
+            End Get
+            Set(ByVal value As String)
+                Me("PRINT_DEFAULT_PRINTER") = value
+            End Set
+        End Property
+
+        Public Property [PRINT_DEFAULT_TRAY]() As String
+            Get
+                Return Me("PRINT_DEFAULT_TRAY")
+            End Get
+            Set(ByVal value As String)
+                Me("PRINT_DEFAULT_TRAY") = value
+            End Set
+        End Property
+
+        Public Property [PRINT_ENV_PRINTER]() As String
+            Get
+                Return Me("PRINT_ENV_PRINTER")
+            End Get
+            Set(ByVal value As String)
+                Me("PRINT_ENV_PRINTER") = value
+            End Set
+        End Property
+
+        Public Property [PRINT_ENV_TRAY]() As String
+            Get
+                Return Me("PRINT_ENV_TRAY")
+            End Get
+            Set(ByVal value As String)
+                Me("PRINT_ENV_TRAY") = value
+            End Set
+        End Property
+
+        Public Property [PRINT_LABEL_PRINTER]() As String
+            Get
+                Return Me("PRINT_LABEL_PRINTER")
+            End Get
+            Set(ByVal value As String)
+                Me("PRINT_LABEL_PRINTER") = value
+            End Set
+        End Property
+
+        Public Property [PRINT_LABEL_TRAY]() As String
+            Get
+                Return Me("PRINT_LABEL_TRAY")
+            End Get
+            Set(ByVal value As String)
+                Me("PRINT_LABEL_TRAY") = value
+            End Set
+        End Property
+    End Class
+End Class

@@ -1,0 +1,928 @@
+' The members of typed DataSet DS_Inventory that none of its pieces declares, in the form of the generated ones.
+Partial Public Class DS_Inventory
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+    Private tableqry_IMPOUND_INFO As qry_IMPOUND_INFODataTable
+
+    Public ReadOnly Property qry_IMPOUND_INFO() As qry_IMPOUND_INFODataTable
+        Get
+            Return Me.tableqry_IMPOUND_INFO
+        End Get
+    End Property
+
+    Public Delegate Sub qry_IMPOUND_INFORowChangeEventHandler(ByVal sender As Object, ByVal e As qry_IMPOUND_INFORowChangeEvent)
+
+    Public Class qry_IMPOUND_INFORowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As qry_IMPOUND_INFORow
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As qry_IMPOUND_INFORow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As qry_IMPOUND_INFORow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
+    Private Sub InitClass()
+        Me.DataSetName = "DS_Inventory"
+        Me.tableqry_IMPOUND_INFO = New qry_IMPOUND_INFODataTable()
+        MyBase.Tables.Add(Me.tableqry_IMPOUND_INFO)
+    End Sub
+
+    Friend Sub InitVars()
+        Me.tableqry_IMPOUND_INFO = CType(MyBase.Tables("qry_IMPOUND_INFO"), qry_IMPOUND_INFODataTable)
+        If Me.tableqry_IMPOUND_INFO IsNot Nothing Then Me.tableqry_IMPOUND_INFO.InitVars()
+    End Sub
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As DS_Inventory = CType(MyBase.Clone(), DS_Inventory)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Partial Public Class qry_IMPOUND_INFODataTable
+        Private columnABANDONED As Global.System.Data.DataColumn
+        Private columnAGENCY_DAILY_RATE As Global.System.Data.DataColumn
+        Private columnAGENCY_HOURLY_RATE As Global.System.Data.DataColumn
+        Private columnAGENCY_NAME As Global.System.Data.DataColumn
+        Private columnAGENT_NAME As Global.System.Data.DataColumn
+        Private columnAUCTION_ADVERTISED As Global.System.Data.DataColumn
+        Private columnAUCTION_DATE As Global.System.Data.DataColumn
+        Private columnAUCTION_DRIVER_LICENSE As Global.System.Data.DataColumn
+        Private columnAUCTION_NAME As Global.System.Data.DataColumn
+        Private columnAUCTION_NAME_CITY As Global.System.Data.DataColumn
+        Private columnAUCTION_NAME_PHONE As Global.System.Data.DataColumn
+        Private columnAUCTION_NAME_STATE As Global.System.Data.DataColumn
+        Private columnAUCTION_NAME_STREET As Global.System.Data.DataColumn
+        Private columnAUCTION_NAME_ZIP As Global.System.Data.DataColumn
+        Private columnAUTHORIZED_AGENT As Global.System.Data.DataColumn
+        Private columnAVR_RETURNED As Global.System.Data.DataColumn
+        Private columnBILLING_ADDRESS As Global.System.Data.DataColumn
+        Private columnBILLING_BILLING_ADDRESS As Global.System.Data.DataColumn
+        Private columnBILLING_BILLING_CITY As Global.System.Data.DataColumn
+        Private columnBILLING_BILLING_STATE As Global.System.Data.DataColumn
+        Private columnBILLING_BILLING_ZIP As Global.System.Data.DataColumn
+        Private columnBILLING_CITY As Global.System.Data.DataColumn
+        Private columnBILLING_FAX As Global.System.Data.DataColumn
+        Private columnBILLING_MAILING_ADDRESS As Global.System.Data.DataColumn
+        Private columnBILLING_MAILING_CITY As Global.System.Data.DataColumn
+        Private columnBILLING_MAILING_STATE As Global.System.Data.DataColumn
+        Private columnBILLING_MAILING_ZIP As Global.System.Data.DataColumn
+        Private columnBILLING_NAME As Global.System.Data.DataColumn
+        Private columnBILLING_PHONE As Global.System.Data.DataColumn
+        Private columnBILLING_STATE As Global.System.Data.DataColumn
+        Private columnBILLING_ZIP As Global.System.Data.DataColumn
+        Private columnCALL_NUMBER As Global.System.Data.DataColumn
+        Private columnCERTIFIED_MAIL As Global.System.Data.DataColumn
+        Private columnCOLLECTIONS As Global.System.Data.DataColumn
+        Private columnCOMMENTS As Global.System.Data.DataColumn
+        Private columnCOMMISSION As Global.System.Data.DataColumn
+        Private columnCOMPANY_NAME As Global.System.Data.DataColumn
+        Private columnCOURT_NAME As Global.System.Data.DataColumn
+        Private columnDROP_DISTANCE As Global.System.Data.DataColumn
+        Private columnDROP_RATE As Global.System.Data.DataColumn
+        Private columnEMPLOYEE_NAME As Global.System.Data.DataColumn
+        Private columnHOLD_TIME As Global.System.Data.DataColumn
+        Private columnIMPOUND_END As Global.System.Data.DataColumn
+        Private columnIMPOUND_LOC As Global.System.Data.DataColumn
+        Private columnIMPOUND_LOC_CITY As Global.System.Data.DataColumn
+        Private columnIMPOUND_LOC_ST_ADD As Global.System.Data.DataColumn
+        Private columnIMPOUND_LOC_STATE As Global.System.Data.DataColumn
+        Private columnIMPOUND_LOC_ZIP As Global.System.Data.DataColumn
+        Private columnIMPOUND_START As Global.System.Data.DataColumn
+        Private columnINCIDENT_NUMBER As Global.System.Data.DataColumn
+        Private columnINFRACTION_NUMBER As Global.System.Data.DataColumn
+        Private columnINVOICE_NUMBER As Global.System.Data.DataColumn
+        Private columnJUNK As Global.System.Data.DataColumn
+        Private columnLO_ADDRESS As Global.System.Data.DataColumn
+        Private columnLO_CITY As Global.System.Data.DataColumn
+        Private columnLO_NAME As Global.System.Data.DataColumn
+        Private columnLO_PHONE As Global.System.Data.DataColumn
+        Private columnLO_STATE As Global.System.Data.DataColumn
+        Private columnLO_ZIP As Global.System.Data.DataColumn
+        Private columnNO_STORAGE_LIMIT As Global.System.Data.DataColumn
+        Private columnOFFICER_BADGE As Global.System.Data.DataColumn
+        Private columnOFFICER_NAME As Global.System.Data.DataColumn
+        Private columnPAYMENT_BASE_AMOUNT As Global.System.Data.DataColumn
+        Private columnPAYMENT_DEPOSIT As Global.System.Data.DataColumn
+        Private columnPAYMENTS_TOTAL As Global.System.Data.DataColumn
+        Private columnPICKUP_DISTANCE As Global.System.Data.DataColumn
+        Private columnPICKUP_RATE As Global.System.Data.DataColumn
+        Private columnPO_NUMBER As Global.System.Data.DataColumn
+        Private columnPRINT_AVR As Global.System.Data.DataColumn
+        Private columnPRINT_NOCAS As Global.System.Data.DataColumn
+        Private columnPRINT_NOI As Global.System.Data.DataColumn
+        Private columnPRIVATE_TOW As Global.System.Data.DataColumn
+        Private columnRELEASE_ALIAS As Global.System.Data.DataColumn
+        Private columnRELEASE_DATE As Global.System.Data.DataColumn
+        Private columnRELEASE_DRIVER_LICENSE As Global.System.Data.DataColumn
+        Private columnRELEASE_NAME As Global.System.Data.DataColumn
+        Private columnRELEASE_NAME_CITY As Global.System.Data.DataColumn
+        Private columnRELEASE_NAME_PHONE As Global.System.Data.DataColumn
+        Private columnRELEASE_NAME_STATE As Global.System.Data.DataColumn
+        Private columnRELEASE_NAME_STREET As Global.System.Data.DataColumn
+        Private columnRELEASE_NAME_ZIP As Global.System.Data.DataColumn
+        Private columnREMOVE_INVENTORY As Global.System.Data.DataColumn
+        Private columnREMOVE_STORAGE As Global.System.Data.DataColumn
+        Private columnRFI As Global.System.Data.DataColumn
+        Private columnRO_ADDRESS As Global.System.Data.DataColumn
+        Private columnRO_CITY As Global.System.Data.DataColumn
+        Private columnRO_NAME As Global.System.Data.DataColumn
+        Private columnRO_PHONE As Global.System.Data.DataColumn
+        Private columnRO_STATE As Global.System.Data.DataColumn
+        Private columnRO_ZIP As Global.System.Data.DataColumn
+        Private columnSALVAGE_VALUE As Global.System.Data.DataColumn
+        Private columnSO_ADDRESS As Global.System.Data.DataColumn
+        Private columnSO_CITY As Global.System.Data.DataColumn
+        Private columnSO_NAME As Global.System.Data.DataColumn
+        Private columnSO_PHONE As Global.System.Data.DataColumn
+        Private columnSO_STATE As Global.System.Data.DataColumn
+        Private columnSO_ZIP As Global.System.Data.DataColumn
+        Private columnSTORAGE_LOT As Global.System.Data.DataColumn
+        Private columnTAX_RATE As Global.System.Data.DataColumn
+        Private columnTOTAL_CHARGE As Global.System.Data.DataColumn
+        Private columnTOTAL_TAX As Global.System.Data.DataColumn
+        Private columnTRUCK_NUMBER As Global.System.Data.DataColumn
+        Private columnVEHICLE_BODY As Global.System.Data.DataColumn
+        Private columnVEHICLE_COLOR As Global.System.Data.DataColumn
+        Private columnVEHICLE_DRIVER_NUMBER As Global.System.Data.DataColumn
+        Private columnVEHICLE_DRIVER_STATE As Global.System.Data.DataColumn
+        Private columnVEHICLE_ENGINE_NUMBER As Global.System.Data.DataColumn
+        Private columnVEHICLE_LICENSE_NUMBER As Global.System.Data.DataColumn
+        Private columnVEHICLE_LICENSE_STATE As Global.System.Data.DataColumn
+        Private columnVEHICLE_LICENSE_TYPE As Global.System.Data.DataColumn
+        Private columnVEHICLE_LICENSE_YEAR As Global.System.Data.DataColumn
+        Private columnVEHICLE_MAKE As Global.System.Data.DataColumn
+        Private columnVEHICLE_MODEL As Global.System.Data.DataColumn
+        Private columnVEHICLE_VIN As Global.System.Data.DataColumn
+        Private columnVEHICLE_YEAR As Global.System.Data.DataColumn
+        Private columnCALL_TIME As Global.System.Data.DataColumn
+        Private columnDROP_TIME_ACTUAL As Global.System.Data.DataColumn
+        Private columnDROP_TIME_ESTIMATED As Global.System.Data.DataColumn
+        Private columnPICKUP_TIME_ACTUAL As Global.System.Data.DataColumn
+        Private columnPICKUP_TIME_ESTIMATED As Global.System.Data.DataColumn
+        Private columnPICKUP_TIME_REQUESTED As Global.System.Data.DataColumn
+        Private columnODOMETER_END As Global.System.Data.DataColumn
+        Private columnODOMETER_START As Global.System.Data.DataColumn
+        Private columnAGENCY_FLAT As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "qry_IMPOUND_INFO"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property ABANDONEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnABANDONED
+            End Get
+        End Property
+
+        Public ReadOnly Property AGENCY_DAILY_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAGENCY_DAILY_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property AGENCY_HOURLY_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAGENCY_HOURLY_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property AGENCY_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAGENCY_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property AGENT_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAGENT_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_ADVERTISEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_ADVERTISED
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_DATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_DATE
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_DRIVER_LICENSEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_DRIVER_LICENSE
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_NAME_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_NAME_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_NAME_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_NAME_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_NAME_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_NAME_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_NAME_STREETColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_NAME_STREET
+            End Get
+        End Property
+
+        Public ReadOnly Property AUCTION_NAME_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUCTION_NAME_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property AUTHORIZED_AGENTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAUTHORIZED_AGENT
+            End Get
+        End Property
+
+        Public ReadOnly Property AVR_RETURNEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAVR_RETURNED
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_BILLING_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_BILLING_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_BILLING_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_BILLING_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_BILLING_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_BILLING_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_BILLING_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_BILLING_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_FAXColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_FAX
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_MAILING_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_MAILING_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_MAILING_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_MAILING_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_MAILING_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_MAILING_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_MAILING_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_MAILING_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property CALL_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCALL_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property CERTIFIED_MAILColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCERTIFIED_MAIL
+            End Get
+        End Property
+
+        Public ReadOnly Property COLLECTIONSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOLLECTIONS
+            End Get
+        End Property
+
+        Public ReadOnly Property COMMENTSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOMMENTS
+            End Get
+        End Property
+
+        Public ReadOnly Property COMMISSIONColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOMMISSION
+            End Get
+        End Property
+
+        Public ReadOnly Property COMPANY_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOMPANY_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property COURT_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOURT_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_DISTANCEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_DISTANCE
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property EMPLOYEE_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEMPLOYEE_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property HOLD_TIMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHOLD_TIME
+            End Get
+        End Property
+
+        Public ReadOnly Property IMPOUND_ENDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIMPOUND_END
+            End Get
+        End Property
+
+        Public ReadOnly Property IMPOUND_LOCColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIMPOUND_LOC
+            End Get
+        End Property
+
+        Public ReadOnly Property IMPOUND_LOC_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIMPOUND_LOC_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property IMPOUND_LOC_ST_ADDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIMPOUND_LOC_ST_ADD
+            End Get
+        End Property
+
+        Public ReadOnly Property IMPOUND_LOC_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIMPOUND_LOC_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property IMPOUND_LOC_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIMPOUND_LOC_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property IMPOUND_STARTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIMPOUND_START
+            End Get
+        End Property
+
+        Public ReadOnly Property INCIDENT_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINCIDENT_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property INFRACTION_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINFRACTION_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property INVOICE_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINVOICE_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property JUNKColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnJUNK
+            End Get
+        End Property
+
+        Public ReadOnly Property LO_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLO_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property LO_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLO_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property LO_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLO_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property LO_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLO_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property LO_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLO_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property LO_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLO_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property NO_STORAGE_LIMITColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNO_STORAGE_LIMIT
+            End Get
+        End Property
+
+        Public ReadOnly Property OFFICER_BADGEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOFFICER_BADGE
+            End Get
+        End Property
+
+        Public ReadOnly Property OFFICER_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOFFICER_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property PAYMENT_BASE_AMOUNTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPAYMENT_BASE_AMOUNT
+            End Get
+        End Property
+
+        Public ReadOnly Property PAYMENT_DEPOSITColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPAYMENT_DEPOSIT
+            End Get
+        End Property
+
+        Public ReadOnly Property PAYMENTS_TOTALColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPAYMENTS_TOTAL
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_DISTANCEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_DISTANCE
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PO_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPO_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property PRINT_AVRColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPRINT_AVR
+            End Get
+        End Property
+
+        Public ReadOnly Property PRINT_NOCASColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPRINT_NOCAS
+            End Get
+        End Property
+
+        Public ReadOnly Property PRINT_NOIColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPRINT_NOI
+            End Get
+        End Property
+
+        Public ReadOnly Property PRIVATE_TOWColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPRIVATE_TOW
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_ALIASColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_ALIAS
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_DATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_DATE
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_DRIVER_LICENSEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_DRIVER_LICENSE
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_NAME_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_NAME_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_NAME_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_NAME_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_NAME_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_NAME_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_NAME_STREETColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_NAME_STREET
+            End Get
+        End Property
+
+        Public ReadOnly Property RELEASE_NAME_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRELEASE_NAME_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property REMOVE_INVENTORYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnREMOVE_INVENTORY
+            End Get
+        End Property
+
+        Public ReadOnly Property REMOVE_STORAGEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnREMOVE_STORAGE
+            End Get
+        End Property
+
+        Public ReadOnly Property RFIColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRFI
+            End Get
+        End Property
+
+        Public ReadOnly Property RO_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRO_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property RO_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRO_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property RO_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRO_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property RO_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRO_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property RO_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRO_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property RO_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRO_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property SALVAGE_VALUEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSALVAGE_VALUE
+            End Get
+        End Property
+
+        Public ReadOnly Property SO_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSO_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property SO_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSO_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property SO_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSO_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property SO_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSO_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property SO_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSO_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property SO_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSO_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property STORAGE_LOTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSTORAGE_LOT
+            End Get
+        End Property
+
+        Public ReadOnly Property TAX_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTAX_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_CHARGEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_CHARGE
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_TAXColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_TAX
+            End Get
+        End Property
+
+        Public ReadOnly Property TRUCK_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTRUCK_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_BODYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_BODY
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_COLORColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_COLOR
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_DRIVER_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_DRIVER_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_DRIVER_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_DRIVER_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_ENGINE_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_ENGINE_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_LICENSE_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_LICENSE_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_LICENSE_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_LICENSE_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_LICENSE_TYPEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_LICENSE_TYPE
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_LICENSE_YEARColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_LICENSE_YEAR
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_MAKEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_MAKE
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_MODELColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_MODEL
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_VINColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_VIN
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_YEARColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_YEAR
+            End Get
+        End Property
+
+        Public ReadOnly Property CALL_TIMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCALL_TIME
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_TIME_ACTUALColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_TIME_ACTUAL
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_TIME_ESTIMATEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_TIME_ESTIMATED
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_TIME_ACTUALColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_TIME_ACTUAL
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_TIME_ESTIMATEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_TIME_ESTIMATED
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_TIME_REQUESTEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_TIME_REQUESTED
+            End Get
+        End Property
+
+        Public ReadOnly Property ODOMETER_ENDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnODOMETER_END
+            End Get
+        End Property
+    End Class
+End Class

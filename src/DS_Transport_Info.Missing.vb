@@ -1,0 +1,666 @@
+' The members of typed DataSet DS_Transport_Info that none of its pieces declares, in the form of the generated ones.
+Partial Public Class DS_Transport_Info
+
+    Public Sub New()
+        MyBase.New()
+        Me.BeginInit()
+        Me.InitClass()
+        Me.EndInit()
+    End Sub
+    Private tableqry_TRANSPORT_INFO As qry_TRANSPORT_INFODataTable
+
+    Public ReadOnly Property qry_TRANSPORT_INFO() As qry_TRANSPORT_INFODataTable
+        Get
+            Return Me.tableqry_TRANSPORT_INFO
+        End Get
+    End Property
+
+    Public Delegate Sub qry_TRANSPORT_INFORowChangeEventHandler(ByVal sender As Object, ByVal e As qry_TRANSPORT_INFORowChangeEvent)
+
+    Public Class qry_TRANSPORT_INFORowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As qry_TRANSPORT_INFORow
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As qry_TRANSPORT_INFORow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As qry_TRANSPORT_INFORow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
+    Private Sub InitClass()
+        Me.DataSetName = "DS_Transport_Info"
+        Me.tableqry_TRANSPORT_INFO = New qry_TRANSPORT_INFODataTable()
+        MyBase.Tables.Add(Me.tableqry_TRANSPORT_INFO)
+    End Sub
+
+    Friend Sub InitVars()
+        Me.tableqry_TRANSPORT_INFO = CType(MyBase.Tables("qry_TRANSPORT_INFO"), qry_TRANSPORT_INFODataTable)
+        If Me.tableqry_TRANSPORT_INFO IsNot Nothing Then Me.tableqry_TRANSPORT_INFO.InitVars()
+    End Sub
+
+    Public Overrides Function Clone() As Global.System.Data.DataSet
+        Dim cln As DS_Transport_Info = CType(MyBase.Clone(), DS_Transport_Info)
+        cln.InitVars()
+        Return cln
+    End Function
+
+    Partial Public Class qry_TRANSPORT_INFODataTable
+        Private columnBASE_RATE As Global.System.Data.DataColumn
+        Private columnBILLING_ADDRESS As Global.System.Data.DataColumn
+        Private columnBILLING_BILLING_ADDRESS As Global.System.Data.DataColumn
+        Private columnBILLING_BILLING_CITY As Global.System.Data.DataColumn
+        Private columnBILLING_BILLING_STATE As Global.System.Data.DataColumn
+        Private columnBILLING_BILLING_ZIP As Global.System.Data.DataColumn
+        Private columnBILLING_CITY As Global.System.Data.DataColumn
+        Private columnBILLING_FAX As Global.System.Data.DataColumn
+        Private columnBILLING_MAILING_ADDRESS As Global.System.Data.DataColumn
+        Private columnBILLING_MAILING_CITY As Global.System.Data.DataColumn
+        Private columnBILLING_MAILING_STATE As Global.System.Data.DataColumn
+        Private columnBILLING_MAILING_ZIP As Global.System.Data.DataColumn
+        Private columnBILLING_NAME As Global.System.Data.DataColumn
+        Private columnBILLING_PHONE As Global.System.Data.DataColumn
+        Private columnBILLING_STATE As Global.System.Data.DataColumn
+        Private columnBILLING_ZIP As Global.System.Data.DataColumn
+        Private columnCOMMENTS As Global.System.Data.DataColumn
+        Private columnCOMMISSION As Global.System.Data.DataColumn
+        Private columnCOMPANY_NAME As Global.System.Data.DataColumn
+        Private columnCONTACT_NAME As Global.System.Data.DataColumn
+        Private columnCONTACT_PHONE As Global.System.Data.DataColumn
+        Private columnDROP_ADDRESS As Global.System.Data.DataColumn
+        Private columnDROP_CITY As Global.System.Data.DataColumn
+        Private columnDROP_STATE As Global.System.Data.DataColumn
+        Private columnDROP_ZIP As Global.System.Data.DataColumn
+        Private columnDROP_LOCATION As Global.System.Data.DataColumn
+        Private columnEMPLOYEE_CODE As Global.System.Data.DataColumn
+        Private columnEXTRA_MILES As Global.System.Data.DataColumn
+        Private columnEXTRA_MILES_RATE As Global.System.Data.DataColumn
+        Private columnINVOICE_NUMBER As Global.System.Data.DataColumn
+        Private columnMILES_CHARGED As Global.System.Data.DataColumn
+        Private columnPAYMENT_BASE_AMOUNT As Global.System.Data.DataColumn
+        Private columnPAYMENT_TAX_PAID As Global.System.Data.DataColumn
+        Private columnPAYMENTS_TOTAL As Global.System.Data.DataColumn
+        Private columnPICKUP_ADDRESS As Global.System.Data.DataColumn
+        Private columnPICKUP_CITY As Global.System.Data.DataColumn
+        Private columnPICKUP_STATE As Global.System.Data.DataColumn
+        Private columnPICKUP_ZIP As Global.System.Data.DataColumn
+        Private columnPICKUP_LOCATION As Global.System.Data.DataColumn
+        Private columnPO_NUMBER As Global.System.Data.DataColumn
+        Private columnTAX_RATE As Global.System.Data.DataColumn
+        Private columnTOTAL_ALL As Global.System.Data.DataColumn
+        Private columnTOTAL_CHARGE As Global.System.Data.DataColumn
+        Private columnTOTAL_DISTANCE As Global.System.Data.DataColumn
+        Private columnTOTAL_TAX As Global.System.Data.DataColumn
+        Private columnTOW_END As Global.System.Data.DataColumn
+        Private columnTOW_START As Global.System.Data.DataColumn
+        Private columnTRUCK_NUMBER As Global.System.Data.DataColumn
+        Private columnVEHICLE_BODY As Global.System.Data.DataColumn
+        Private columnVEHICLE_COLOR As Global.System.Data.DataColumn
+        Private columnVEHICLE_DRIVER_NUMBER As Global.System.Data.DataColumn
+        Private columnVEHICLE_DRIVER_STATE As Global.System.Data.DataColumn
+        Private columnVEHICLE_LICENSE_NUMBER As Global.System.Data.DataColumn
+        Private columnVEHICLE_LICENSE_STATE As Global.System.Data.DataColumn
+        Private columnVEHICLE_LICENSE_TYPE As Global.System.Data.DataColumn
+        Private columnVEHICLE_LICENSE_YEAR As Global.System.Data.DataColumn
+        Private columnVEHICLE_MAKE As Global.System.Data.DataColumn
+        Private columnVEHICLE_MODEL As Global.System.Data.DataColumn
+        Private columnVEHICLE_VIN As Global.System.Data.DataColumn
+        Private columnVEHICLE_YEAR As Global.System.Data.DataColumn
+        Private columnCOLLECTIONS As Global.System.Data.DataColumn
+        Private columnPICKUP_DISTANCE As Global.System.Data.DataColumn
+        Private columnDROP_DISTANCE As Global.System.Data.DataColumn
+        Private columnPICKUP_RATE As Global.System.Data.DataColumn
+        Private columnDROP_RATE As Global.System.Data.DataColumn
+        Private columnCALL_NUMBER As Global.System.Data.DataColumn
+        Private columnOWNER_NAME As Global.System.Data.DataColumn
+        Private columnOWNER_ADDRESS As Global.System.Data.DataColumn
+        Private columnOWNER_CITY As Global.System.Data.DataColumn
+        Private columnOWNER_STATE As Global.System.Data.DataColumn
+        Private columnOWNER_ZIP As Global.System.Data.DataColumn
+        Private columnOWNER_PHONE As Global.System.Data.DataColumn
+        Private columnCALL_TIME As Global.System.Data.DataColumn
+        Private columnPICKUP_TIME_REQUESTED As Global.System.Data.DataColumn
+        Private columnPICKUP_TIME_ESTIMATED As Global.System.Data.DataColumn
+        Private columnPICKUP_TIME_ACTUAL As Global.System.Data.DataColumn
+        Private columnDROP_TIME_ESTIMATED As Global.System.Data.DataColumn
+        Private columnDROP_TIME_ACTUAL As Global.System.Data.DataColumn
+        Private columnODOMETER_END As Global.System.Data.DataColumn
+        Private columnODOMETER_START As Global.System.Data.DataColumn
+        Private columnTRANS_LAST_UPDATED As Global.System.Data.DataColumn
+        Private columnIS_PAID As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "qry_TRANSPORT_INFO"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property BASE_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBASE_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_BILLING_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_BILLING_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_BILLING_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_BILLING_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_BILLING_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_BILLING_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_BILLING_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_BILLING_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_FAXColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_FAX
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_MAILING_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_MAILING_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_MAILING_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_MAILING_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_MAILING_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_MAILING_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_MAILING_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_MAILING_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property BILLING_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBILLING_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property COMMENTSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOMMENTS
+            End Get
+        End Property
+
+        Public ReadOnly Property COMMISSIONColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOMMISSION
+            End Get
+        End Property
+
+        Public ReadOnly Property COMPANY_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOMPANY_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property CONTACT_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCONTACT_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property CONTACT_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCONTACT_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_LOCATIONColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_LOCATION
+            End Get
+        End Property
+
+        Public ReadOnly Property EMPLOYEE_CODEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEMPLOYEE_CODE
+            End Get
+        End Property
+
+        Public ReadOnly Property EXTRA_MILESColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEXTRA_MILES
+            End Get
+        End Property
+
+        Public ReadOnly Property EXTRA_MILES_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEXTRA_MILES_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property INVOICE_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINVOICE_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property MILES_CHARGEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMILES_CHARGED
+            End Get
+        End Property
+
+        Public ReadOnly Property PAYMENT_BASE_AMOUNTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPAYMENT_BASE_AMOUNT
+            End Get
+        End Property
+
+        Public ReadOnly Property PAYMENT_TAX_PAIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPAYMENT_TAX_PAID
+            End Get
+        End Property
+
+        Public ReadOnly Property PAYMENTS_TOTALColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPAYMENTS_TOTAL
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_LOCATIONColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_LOCATION
+            End Get
+        End Property
+
+        Public ReadOnly Property PO_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPO_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property TAX_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTAX_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_ALLColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_ALL
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_CHARGEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_CHARGE
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_DISTANCEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_DISTANCE
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_TAXColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_TAX
+            End Get
+        End Property
+
+        Public ReadOnly Property TOW_ENDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOW_END
+            End Get
+        End Property
+
+        Public ReadOnly Property TOW_STARTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOW_START
+            End Get
+        End Property
+
+        Public ReadOnly Property TRUCK_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTRUCK_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_BODYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_BODY
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_COLORColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_COLOR
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_DRIVER_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_DRIVER_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_DRIVER_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_DRIVER_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_LICENSE_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_LICENSE_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_LICENSE_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_LICENSE_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_LICENSE_TYPEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_LICENSE_TYPE
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_LICENSE_YEARColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_LICENSE_YEAR
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_MAKEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_MAKE
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_MODELColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_MODEL
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_VINColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_VIN
+            End Get
+        End Property
+
+        Public ReadOnly Property VEHICLE_YEARColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVEHICLE_YEAR
+            End Get
+        End Property
+
+        Public ReadOnly Property COLLECTIONSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCOLLECTIONS
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_DISTANCEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_DISTANCE
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_DISTANCEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_DISTANCE
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property CALL_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCALL_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property OWNER_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOWNER_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property OWNER_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOWNER_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property OWNER_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOWNER_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property OWNER_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOWNER_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property OWNER_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOWNER_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property OWNER_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnOWNER_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property CALL_TIMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCALL_TIME
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_TIME_REQUESTEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_TIME_REQUESTED
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_TIME_ESTIMATEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_TIME_ESTIMATED
+            End Get
+        End Property
+
+        Public ReadOnly Property PICKUP_TIME_ACTUALColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPICKUP_TIME_ACTUAL
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_TIME_ESTIMATEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_TIME_ESTIMATED
+            End Get
+        End Property
+
+        Public ReadOnly Property DROP_TIME_ACTUALColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDROP_TIME_ACTUAL
+            End Get
+        End Property
+
+        Public ReadOnly Property ODOMETER_ENDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnODOMETER_END
+            End Get
+        End Property
+
+        Public ReadOnly Property ODOMETER_STARTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnODOMETER_START
+            End Get
+        End Property
+
+        Public ReadOnly Property TRANS_LAST_UPDATEDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTRANS_LAST_UPDATED
+            End Get
+        End Property
+
+        Public ReadOnly Property IS_PAIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIS_PAID
+            End Get
+        End Property
+
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As qry_TRANSPORT_INFORow
+            Get
+                Return CType(Me.Rows(index), qry_TRANSPORT_INFORow)
+            End Get
+        End Property
+
+        Public Event qry_TRANSPORT_INFORowChanging As qry_TRANSPORT_INFORowChangeEventHandler
+
+        Public Event qry_TRANSPORT_INFORowChanged As qry_TRANSPORT_INFORowChangeEventHandler
+
+        Public Event qry_TRANSPORT_INFORowDeleting As qry_TRANSPORT_INFORowChangeEventHandler
+
+        Public Event qry_TRANSPORT_INFORowDeleted As qry_TRANSPORT_INFORowChangeEventHandler
+    End Class
+End Class

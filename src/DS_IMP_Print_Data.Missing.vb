@@ -1,21 +1,21 @@
 ' The members of typed DataSet DS_IMP_Print_Data that none of its pieces declares, in the form of the generated ones.
 Partial Public Class DS_IMP_Print_Data
 
-    Public Delegate Sub tbl_PROPERTYRowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_PROPERTYRowChangeEvent)
+    Public Delegate Sub qry_CHARGES_IMPOUND_TOTALRowChangeEventHandler(ByVal sender As Object, ByVal e As qry_CHARGES_IMPOUND_TOTALRowChangeEvent)
 
-    Public Class tbl_PROPERTYRowChangeEvent
+    Public Class qry_CHARGES_IMPOUND_TOTALRowChangeEvent
         Inherits Global.System.EventArgs
 
-        Private eventRow As tbl_PROPERTYRow
+        Private eventRow As qry_CHARGES_IMPOUND_TOTALRow
         Private eventAction As Global.System.Data.DataRowAction
 
-        Public Sub New(ByVal row As tbl_PROPERTYRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As qry_CHARGES_IMPOUND_TOTALRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New()
             Me.eventRow = row
             Me.eventAction = action
         End Sub
 
-        Public ReadOnly Property Row() As tbl_PROPERTYRow
+        Public ReadOnly Property Row() As qry_CHARGES_IMPOUND_TOTALRow
             Get
                 Return Me.eventRow
             End Get
@@ -55,48 +55,21 @@ Partial Public Class DS_IMP_Print_Data
         End Property
     End Class
 
-    Public Delegate Sub tbl_LIEN_INRowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_LIEN_INRowChangeEvent)
+    Public Delegate Sub qry_PAYMENTS_IMPOUND_TOTALRowChangeEventHandler(ByVal sender As Object, ByVal e As qry_PAYMENTS_IMPOUND_TOTALRowChangeEvent)
 
-    Public Class tbl_LIEN_INRowChangeEvent
+    Public Class qry_PAYMENTS_IMPOUND_TOTALRowChangeEvent
         Inherits Global.System.EventArgs
 
-        Private eventRow As tbl_LIEN_INRow
+        Private eventRow As qry_PAYMENTS_IMPOUND_TOTALRow
         Private eventAction As Global.System.Data.DataRowAction
 
-        Public Sub New(ByVal row As tbl_LIEN_INRow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As qry_PAYMENTS_IMPOUND_TOTALRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New()
             Me.eventRow = row
             Me.eventAction = action
         End Sub
 
-        Public ReadOnly Property Row() As tbl_LIEN_INRow
-            Get
-                Return Me.eventRow
-            End Get
-        End Property
-
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me.eventAction
-            End Get
-        End Property
-    End Class
-
-    Public Delegate Sub tbl_RC_DATARowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_RC_DATARowChangeEvent)
-
-    Public Class tbl_RC_DATARowChangeEvent
-        Inherits Global.System.EventArgs
-
-        Private eventRow As tbl_RC_DATARow
-        Private eventAction As Global.System.Data.DataRowAction
-
-        Public Sub New(ByVal row As tbl_RC_DATARow, ByVal action As Global.System.Data.DataRowAction)
-            MyBase.New()
-            Me.eventRow = row
-            Me.eventAction = action
-        End Sub
-
-        Public ReadOnly Property Row() As tbl_RC_DATARow
+        Public ReadOnly Property Row() As qry_PAYMENTS_IMPOUND_TOTALRow
             Get
                 Return Me.eventRow
             End Get
@@ -136,60 +109,6 @@ Partial Public Class DS_IMP_Print_Data
         End Property
     End Class
 
-    Public Delegate Sub qry_CHARGES_IMPOUND_TOTALRowChangeEventHandler(ByVal sender As Object, ByVal e As qry_CHARGES_IMPOUND_TOTALRowChangeEvent)
-
-    Public Class qry_CHARGES_IMPOUND_TOTALRowChangeEvent
-        Inherits Global.System.EventArgs
-
-        Private eventRow As qry_CHARGES_IMPOUND_TOTALRow
-        Private eventAction As Global.System.Data.DataRowAction
-
-        Public Sub New(ByVal row As qry_CHARGES_IMPOUND_TOTALRow, ByVal action As Global.System.Data.DataRowAction)
-            MyBase.New()
-            Me.eventRow = row
-            Me.eventAction = action
-        End Sub
-
-        Public ReadOnly Property Row() As qry_CHARGES_IMPOUND_TOTALRow
-            Get
-                Return Me.eventRow
-            End Get
-        End Property
-
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me.eventAction
-            End Get
-        End Property
-    End Class
-
-    Public Delegate Sub tbl_VERSIONSRowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_VERSIONSRowChangeEvent)
-
-    Public Class tbl_VERSIONSRowChangeEvent
-        Inherits Global.System.EventArgs
-
-        Private eventRow As tbl_VERSIONSRow
-        Private eventAction As Global.System.Data.DataRowAction
-
-        Public Sub New(ByVal row As tbl_VERSIONSRow, ByVal action As Global.System.Data.DataRowAction)
-            MyBase.New()
-            Me.eventRow = row
-            Me.eventAction = action
-        End Sub
-
-        Public ReadOnly Property Row() As tbl_VERSIONSRow
-            Get
-                Return Me.eventRow
-            End Get
-        End Property
-
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me.eventAction
-            End Get
-        End Property
-    End Class
-
     Public Delegate Sub tbl_INTERESTED_PARTIESRowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_INTERESTED_PARTIESRowChangeEvent)
 
     Public Class tbl_INTERESTED_PARTIESRowChangeEvent
@@ -205,33 +124,6 @@ Partial Public Class DS_IMP_Print_Data
         End Sub
 
         Public ReadOnly Property Row() As tbl_INTERESTED_PARTIESRow
-            Get
-                Return Me.eventRow
-            End Get
-        End Property
-
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me.eventAction
-            End Get
-        End Property
-    End Class
-
-    Public Delegate Sub qry_PAYMENTS_IMPOUND_TOTALRowChangeEventHandler(ByVal sender As Object, ByVal e As qry_PAYMENTS_IMPOUND_TOTALRowChangeEvent)
-
-    Public Class qry_PAYMENTS_IMPOUND_TOTALRowChangeEvent
-        Inherits Global.System.EventArgs
-
-        Private eventRow As qry_PAYMENTS_IMPOUND_TOTALRow
-        Private eventAction As Global.System.Data.DataRowAction
-
-        Public Sub New(ByVal row As qry_PAYMENTS_IMPOUND_TOTALRow, ByVal action As Global.System.Data.DataRowAction)
-            MyBase.New()
-            Me.eventRow = row
-            Me.eventAction = action
-        End Sub
-
-        Public ReadOnly Property Row() As qry_PAYMENTS_IMPOUND_TOTALRow
             Get
                 Return Me.eventRow
             End Get
@@ -271,289 +163,112 @@ Partial Public Class DS_IMP_Print_Data
         End Property
     End Class
 
-    Partial Public Class tbl_PROPERTYDataTable
-        Private columnPROPERTY_ACCOUNT_NUMBER As Global.System.Data.DataColumn
-        Private columnPROPERTY_ADDRESS As Global.System.Data.DataColumn
-        Private columnPROPERTY_BILLING_CODE As Global.System.Data.DataColumn
-        Private columnPROPERTY_BILLING_NAME As Global.System.Data.DataColumn
-        Private columnPROPERTY_CITY As Global.System.Data.DataColumn
-        Private columnPROPERTY_COMMENTS As Global.System.Data.DataColumn
-        Private columnPROPERTY_COMPANY As Global.System.Data.DataColumn
-        Private columnPROPERTY_CONTRACT_TYPE As Global.System.Data.DataColumn
-        Private columnPROPERTY_COURT As Global.System.Data.DataColumn
-        Private columnPROPERTY_DAILY_RATE As Global.System.Data.DataColumn
-        Private columnPROPERTY_DESCRIPTION As Global.System.Data.DataColumn
-        Private columnPROPERTY_EFFECTIVE_DATE As Global.System.Data.DataColumn
-        Private columnPROPERTY_FAX As Global.System.Data.DataColumn
-        Private columnPROPERTY_HOURLY_RATE As Global.System.Data.DataColumn
-        Private columnPROPERTY_INACTIVE As Global.System.Data.DataColumn
-        Private columnPROPERTY_MAILING_ADDRESS As Global.System.Data.DataColumn
-        Private columnPROPERTY_MAILING_CITY As Global.System.Data.DataColumn
-        Private columnPROPERTY_MAILING_STATE As Global.System.Data.DataColumn
-        Private columnPROPERTY_MAILING_ZIP As Global.System.Data.DataColumn
-        Private columnPROPERTY_NAME As Global.System.Data.DataColumn
-        Private columnPROPERTY_OWNER_ADDRESS As Global.System.Data.DataColumn
-        Private columnPROPERTY_OWNER_CITY As Global.System.Data.DataColumn
-        Private columnPROPERTY_OWNER_NAME As Global.System.Data.DataColumn
-        Private columnPROPERTY_OWNER_PHONE As Global.System.Data.DataColumn
-        Private columnPROPERTY_OWNER_STATE As Global.System.Data.DataColumn
-        Private columnPROPERTY_OWNER_ZIP As Global.System.Data.DataColumn
-        Private columnPROPERTY_PHONE As Global.System.Data.DataColumn
-        Private columnPROPERTY_RENEWAL_DATE As Global.System.Data.DataColumn
-        Private columnPROPERTY_STATE As Global.System.Data.DataColumn
-        Private columnPROPERTY_ZIP As Global.System.Data.DataColumn
+    Public Delegate Sub tbl_LIEN_INRowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_LIEN_INRowChangeEvent)
 
-        Public Sub New()
+    Public Class tbl_LIEN_INRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As tbl_LIEN_INRow
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As tbl_LIEN_INRow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New()
-            Me.TableName = "tbl_PROPERTY"
-            Me.BeginInit()
-            Me.InitClass()
-            Me.EndInit()
+            Me.eventRow = row
+            Me.eventAction = action
         End Sub
 
-        Friend Sub New(ByVal table As Global.System.Data.DataTable)
-            MyBase.New()
-            Me.TableName = table.TableName
-        End Sub
-
-        Public ReadOnly Property PROPERTY_ADDRESSColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property Row() As tbl_LIEN_INRow
             Get
-                Return Me.columnPROPERTY_ADDRESS
+                Return Me.eventRow
             End Get
         End Property
 
-        Public ReadOnly Property PROPERTY_BILLING_CODEColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
             Get
-                Return Me.columnPROPERTY_BILLING_CODE
+                Return Me.eventAction
             End Get
         End Property
-
-        Public ReadOnly Property PROPERTY_BILLING_NAMEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_BILLING_NAME
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_CITYColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_CITY
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_COMMENTSColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_COMMENTS
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_COMPANYColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_COMPANY
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_CONTRACT_TYPEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_CONTRACT_TYPE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_COURTColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_COURT
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_DAILY_RATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_DAILY_RATE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_DESCRIPTIONColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_DESCRIPTION
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_EFFECTIVE_DATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_EFFECTIVE_DATE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_FAXColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_FAX
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_HOURLY_RATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_HOURLY_RATE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_INACTIVEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_INACTIVE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_MAILING_ADDRESSColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_MAILING_ADDRESS
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_MAILING_CITYColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_MAILING_CITY
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_MAILING_STATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_MAILING_STATE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_MAILING_ZIPColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_MAILING_ZIP
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_NAMEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_NAME
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_OWNER_ADDRESSColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_OWNER_ADDRESS
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_OWNER_CITYColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_OWNER_CITY
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_OWNER_NAMEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_OWNER_NAME
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_OWNER_PHONEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_OWNER_PHONE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_OWNER_STATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_OWNER_STATE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_OWNER_ZIPColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_OWNER_ZIP
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_PHONEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_PHONE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_RENEWAL_DATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_RENEWAL_DATE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_STATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_STATE
-            End Get
-        End Property
-
-        Public ReadOnly Property PROPERTY_ZIPColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPROPERTY_ZIP
-            End Get
-        End Property
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return Me.Rows.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As tbl_PROPERTYRow
-            Get
-                Return CType(Me.Rows(index), tbl_PROPERTYRow)
-            End Get
-        End Property
-
-        Public Event tbl_PROPERTYRowChanging As tbl_PROPERTYRowChangeEventHandler
-
-        Public Event tbl_PROPERTYRowChanged As tbl_PROPERTYRowChangeEventHandler
-
-        Public Event tbl_PROPERTYRowDeleting As tbl_PROPERTYRowChangeEventHandler
-
-        Public Event tbl_PROPERTYRowDeleted As tbl_PROPERTYRowChangeEventHandler
-
-        Friend Sub InitVars()
-            Me.columnPROPERTY_ACCOUNT_NUMBER = MyBase.Columns("PROPERTY_ACCOUNT_NUMBER")
-            Me.columnPROPERTY_ADDRESS = MyBase.Columns("PROPERTY_ADDRESS")
-            Me.columnPROPERTY_BILLING_CODE = MyBase.Columns("PROPERTY_BILLING_CODE")
-            Me.columnPROPERTY_BILLING_NAME = MyBase.Columns("PROPERTY_BILLING_NAME")
-            Me.columnPROPERTY_CITY = MyBase.Columns("PROPERTY_CITY")
-            Me.columnPROPERTY_COMMENTS = MyBase.Columns("PROPERTY_COMMENTS")
-            Me.columnPROPERTY_COMPANY = MyBase.Columns("PROPERTY_COMPANY")
-            Me.columnPROPERTY_CONTRACT_TYPE = MyBase.Columns("PROPERTY_CONTRACT_TYPE")
-            Me.columnPROPERTY_COURT = MyBase.Columns("PROPERTY_COURT")
-            Me.columnPROPERTY_DAILY_RATE = MyBase.Columns("PROPERTY_DAILY_RATE")
-            Me.columnPROPERTY_DESCRIPTION = MyBase.Columns("PROPERTY_DESCRIPTION")
-            Me.columnPROPERTY_EFFECTIVE_DATE = MyBase.Columns("PROPERTY_EFFECTIVE_DATE")
-            Me.columnPROPERTY_FAX = MyBase.Columns("PROPERTY_FAX")
-            Me.columnPROPERTY_HOURLY_RATE = MyBase.Columns("PROPERTY_HOURLY_RATE")
-            Me.columnPROPERTY_INACTIVE = MyBase.Columns("PROPERTY_INACTIVE")
-            Me.columnPROPERTY_MAILING_ADDRESS = MyBase.Columns("PROPERTY_MAILING_ADDRESS")
-            Me.columnPROPERTY_MAILING_CITY = MyBase.Columns("PROPERTY_MAILING_CITY")
-            Me.columnPROPERTY_MAILING_STATE = MyBase.Columns("PROPERTY_MAILING_STATE")
-            Me.columnPROPERTY_MAILING_ZIP = MyBase.Columns("PROPERTY_MAILING_ZIP")
-            Me.columnPROPERTY_NAME = MyBase.Columns("PROPERTY_NAME")
-            Me.columnPROPERTY_OWNER_ADDRESS = MyBase.Columns("PROPERTY_OWNER_ADDRESS")
-            Me.columnPROPERTY_OWNER_CITY = MyBase.Columns("PROPERTY_OWNER_CITY")
-            Me.columnPROPERTY_OWNER_NAME = MyBase.Columns("PROPERTY_OWNER_NAME")
-            Me.columnPROPERTY_OWNER_PHONE = MyBase.Columns("PROPERTY_OWNER_PHONE")
-            Me.columnPROPERTY_OWNER_STATE = MyBase.Columns("PROPERTY_OWNER_STATE")
-            Me.columnPROPERTY_OWNER_ZIP = MyBase.Columns("PROPERTY_OWNER_ZIP")
-            Me.columnPROPERTY_PHONE = MyBase.Columns("PROPERTY_PHONE")
-            Me.columnPROPERTY_RENEWAL_DATE = MyBase.Columns("PROPERTY_RENEWAL_DATE")
-            Me.columnPROPERTY_STATE = MyBase.Columns("PROPERTY_STATE")
-            Me.columnPROPERTY_ZIP = MyBase.Columns("PROPERTY_ZIP")
-        End Sub
-
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New tbl_PROPERTYDataTable()
-        End Function
     End Class
 
-    Partial Public Class tbl_PROPERTYRow
+    Public Delegate Sub tbl_PROPERTYRowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_PROPERTYRowChangeEvent)
 
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.tabletbl_PROPERTY = CType(Me.Table, tbl_PROPERTYDataTable)
+    Public Class tbl_PROPERTYRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As tbl_PROPERTYRow
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As tbl_PROPERTYRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
         End Sub
+
+        Public ReadOnly Property Row() As tbl_PROPERTYRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
+    Public Delegate Sub tbl_RC_DATARowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_RC_DATARowChangeEvent)
+
+    Public Class tbl_RC_DATARowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As tbl_RC_DATARow
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As tbl_RC_DATARow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As tbl_RC_DATARow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
+    Public Delegate Sub tbl_VERSIONSRowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_VERSIONSRowChangeEvent)
+
+    Public Class tbl_VERSIONSRowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As tbl_VERSIONSRow
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As tbl_VERSIONSRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As tbl_VERSIONSRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
     End Class
 
     Partial Public Class qry_IMPOUND_PRINT_DATADataTable
@@ -1524,86 +1239,16 @@ Partial Public Class DS_IMP_Print_Data
         End Function
     End Class
 
-    Partial Public Class tbl_LIEN_INDataTable
+    Partial Public Class qry_IMPOUND_PRINT_DATARow
 
-        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanging(e)
-            RaiseEvent tbl_LIEN_INRowChanging(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanged(e)
-            RaiseEvent tbl_LIEN_INRowChanged(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
-        End Sub
-
-        Public Event tbl_LIEN_INRowDeleting As tbl_LIEN_INRowChangeEventHandler
-
-        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleting(e)
-            RaiseEvent tbl_LIEN_INRowDeleting(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
-        End Sub
-
-        Public Event tbl_LIEN_INRowDeleted As tbl_LIEN_INRowChangeEventHandler
-
-        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleted(e)
-            RaiseEvent tbl_LIEN_INRowDeleted(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
-        End Sub
-
-        Private Sub InitClass()
-            Me.columnIN_BMV_OWNER_INFO_DATE = New Global.System.Data.DataColumn("IN_BMV_OWNER_INFO_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnIN_BMV_OWNER_INFO_DATE)
-            Me.columnIN_BMV_RESPONSE_DATE = New Global.System.Data.DataColumn("IN_BMV_RESPONSE_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnIN_BMV_RESPONSE_DATE)
-            Me.columnIN_ID = New Global.System.Data.DataColumn("IN_ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnIN_ID)
-            Me.columnIN_INVOICE_NUMBER = New Global.System.Data.DataColumn("IN_INVOICE_NUMBER", GetType(String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnIN_INVOICE_NUMBER)
-            Me.columnIN_OWNER_NOTIFY_DATE = New Global.System.Data.DataColumn("IN_OWNER_NOTIFY_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnIN_OWNER_NOTIFY_DATE)
-            Me.columnIN_AUCTION_NOTIFY_DATE = New Global.System.Data.DataColumn("IN_AUCTION_NOTIFY_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnIN_AUCTION_NOTIFY_DATE)
-        End Sub
-
-        Friend Sub InitVars()
-            Me.columnIN_BMV_OWNER_INFO_DATE = MyBase.Columns("IN_BMV_OWNER_INFO_DATE")
-            Me.columnIN_BMV_RESPONSE_DATE = MyBase.Columns("IN_BMV_RESPONSE_DATE")
-            Me.columnIN_ID = MyBase.Columns("IN_ID")
-            Me.columnIN_INVOICE_NUMBER = MyBase.Columns("IN_INVOICE_NUMBER")
-            Me.columnIN_OWNER_NOTIFY_DATE = MyBase.Columns("IN_OWNER_NOTIFY_DATE")
-            Me.columnIN_AUCTION_NOTIFY_DATE = MyBase.Columns("IN_AUCTION_NOTIFY_DATE")
-        End Sub
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New tbl_LIEN_INRow(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(tbl_LIEN_INRow)
-        End Function
-
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New tbl_LIEN_INDataTable()
-        End Function
-    End Class
-
-    Partial Public Class tbl_LIEN_INRow
-
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.tabletbl_LIEN_IN = CType(Me.Table, tbl_LIEN_INDataTable)
-        End Sub
-    End Class
-
-    Partial Public Class tbl_RC_DATARow
-        Inherits Global.System.Data.DataRow
-
-        Private tabletbl_RC_DATA As tbl_RC_DATADataTable
-
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.tabletbl_RC_DATA = CType(Me.Table, tbl_RC_DATADataTable)
-        End Sub
+        Public Property AGENCY_FLAT() As Boolean
+            Get
+                Return Me("AGENCY_FLAT")
+            End Get
+            Set(ByVal value As Boolean)
+                Me("AGENCY_FLAT") = value
+            End Set
+        End Property
     End Class
 
     Partial Public Class tbl_BILLINGDataTable
@@ -1770,17 +1415,6 @@ Partial Public Class DS_IMP_Print_Data
                 Return Me.columnBILLING_EMAIL
             End Get
         End Property
-    End Class
-
-    Partial Public Class tbl_VERSIONSRow
-        Inherits Global.System.Data.DataRow
-
-        Private tabletbl_VERSIONS As tbl_VERSIONSDataTable
-
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.tabletbl_VERSIONS = CType(Me.Table, tbl_VERSIONSDataTable)
-        End Sub
     End Class
 
     Partial Public Class tbl_INTERESTED_PARTIESRow
@@ -1966,5 +1600,383 @@ Partial Public Class DS_IMP_Print_Data
         Public Event tbl_LIEN_CARowDeleting As tbl_LIEN_CARowChangeEventHandler
 
         Public Event tbl_LIEN_CARowDeleted As tbl_LIEN_CARowChangeEventHandler
+    End Class
+
+    Partial Public Class tbl_LIEN_INDataTable
+
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            RaiseEvent tbl_LIEN_INRowChanging(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
+        End Sub
+
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            RaiseEvent tbl_LIEN_INRowChanged(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
+        End Sub
+
+        Public Event tbl_LIEN_INRowDeleting As tbl_LIEN_INRowChangeEventHandler
+
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            RaiseEvent tbl_LIEN_INRowDeleting(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
+        End Sub
+
+        Public Event tbl_LIEN_INRowDeleted As tbl_LIEN_INRowChangeEventHandler
+
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            RaiseEvent tbl_LIEN_INRowDeleted(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
+        End Sub
+
+        Private Sub InitClass()
+            Me.columnIN_BMV_OWNER_INFO_DATE = New Global.System.Data.DataColumn("IN_BMV_OWNER_INFO_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIN_BMV_OWNER_INFO_DATE)
+            Me.columnIN_BMV_RESPONSE_DATE = New Global.System.Data.DataColumn("IN_BMV_RESPONSE_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIN_BMV_RESPONSE_DATE)
+            Me.columnIN_ID = New Global.System.Data.DataColumn("IN_ID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIN_ID)
+            Me.columnIN_INVOICE_NUMBER = New Global.System.Data.DataColumn("IN_INVOICE_NUMBER", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIN_INVOICE_NUMBER)
+            Me.columnIN_OWNER_NOTIFY_DATE = New Global.System.Data.DataColumn("IN_OWNER_NOTIFY_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIN_OWNER_NOTIFY_DATE)
+            Me.columnIN_AUCTION_NOTIFY_DATE = New Global.System.Data.DataColumn("IN_AUCTION_NOTIFY_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIN_AUCTION_NOTIFY_DATE)
+        End Sub
+
+        Friend Sub InitVars()
+            Me.columnIN_BMV_OWNER_INFO_DATE = MyBase.Columns("IN_BMV_OWNER_INFO_DATE")
+            Me.columnIN_BMV_RESPONSE_DATE = MyBase.Columns("IN_BMV_RESPONSE_DATE")
+            Me.columnIN_ID = MyBase.Columns("IN_ID")
+            Me.columnIN_INVOICE_NUMBER = MyBase.Columns("IN_INVOICE_NUMBER")
+            Me.columnIN_OWNER_NOTIFY_DATE = MyBase.Columns("IN_OWNER_NOTIFY_DATE")
+            Me.columnIN_AUCTION_NOTIFY_DATE = MyBase.Columns("IN_AUCTION_NOTIFY_DATE")
+        End Sub
+
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New tbl_LIEN_INRow(builder)
+        End Function
+
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(tbl_LIEN_INRow)
+        End Function
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New tbl_LIEN_INDataTable()
+        End Function
+    End Class
+
+    Partial Public Class tbl_LIEN_INRow
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabletbl_LIEN_IN = CType(Me.Table, tbl_LIEN_INDataTable)
+        End Sub
+    End Class
+
+    Partial Public Class tbl_PROPERTYDataTable
+        Private columnPROPERTY_ACCOUNT_NUMBER As Global.System.Data.DataColumn
+        Private columnPROPERTY_ADDRESS As Global.System.Data.DataColumn
+        Private columnPROPERTY_BILLING_CODE As Global.System.Data.DataColumn
+        Private columnPROPERTY_BILLING_NAME As Global.System.Data.DataColumn
+        Private columnPROPERTY_CITY As Global.System.Data.DataColumn
+        Private columnPROPERTY_COMMENTS As Global.System.Data.DataColumn
+        Private columnPROPERTY_COMPANY As Global.System.Data.DataColumn
+        Private columnPROPERTY_CONTRACT_TYPE As Global.System.Data.DataColumn
+        Private columnPROPERTY_COURT As Global.System.Data.DataColumn
+        Private columnPROPERTY_DAILY_RATE As Global.System.Data.DataColumn
+        Private columnPROPERTY_DESCRIPTION As Global.System.Data.DataColumn
+        Private columnPROPERTY_EFFECTIVE_DATE As Global.System.Data.DataColumn
+        Private columnPROPERTY_FAX As Global.System.Data.DataColumn
+        Private columnPROPERTY_HOURLY_RATE As Global.System.Data.DataColumn
+        Private columnPROPERTY_INACTIVE As Global.System.Data.DataColumn
+        Private columnPROPERTY_MAILING_ADDRESS As Global.System.Data.DataColumn
+        Private columnPROPERTY_MAILING_CITY As Global.System.Data.DataColumn
+        Private columnPROPERTY_MAILING_STATE As Global.System.Data.DataColumn
+        Private columnPROPERTY_MAILING_ZIP As Global.System.Data.DataColumn
+        Private columnPROPERTY_NAME As Global.System.Data.DataColumn
+        Private columnPROPERTY_OWNER_ADDRESS As Global.System.Data.DataColumn
+        Private columnPROPERTY_OWNER_CITY As Global.System.Data.DataColumn
+        Private columnPROPERTY_OWNER_NAME As Global.System.Data.DataColumn
+        Private columnPROPERTY_OWNER_PHONE As Global.System.Data.DataColumn
+        Private columnPROPERTY_OWNER_STATE As Global.System.Data.DataColumn
+        Private columnPROPERTY_OWNER_ZIP As Global.System.Data.DataColumn
+        Private columnPROPERTY_PHONE As Global.System.Data.DataColumn
+        Private columnPROPERTY_RENEWAL_DATE As Global.System.Data.DataColumn
+        Private columnPROPERTY_STATE As Global.System.Data.DataColumn
+        Private columnPROPERTY_ZIP As Global.System.Data.DataColumn
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "tbl_PROPERTY"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New()
+            Me.TableName = table.TableName
+        End Sub
+
+        Public ReadOnly Property PROPERTY_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_BILLING_CODEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_BILLING_CODE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_BILLING_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_BILLING_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_COMMENTSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_COMMENTS
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_COMPANYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_COMPANY
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_CONTRACT_TYPEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_CONTRACT_TYPE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_COURTColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_COURT
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_DAILY_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_DAILY_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_DESCRIPTIONColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_DESCRIPTION
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_EFFECTIVE_DATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_EFFECTIVE_DATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_FAXColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_FAX
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_HOURLY_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_HOURLY_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_INACTIVEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_INACTIVE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_MAILING_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_MAILING_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_MAILING_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_MAILING_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_MAILING_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_MAILING_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_MAILING_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_MAILING_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_OWNER_ADDRESSColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_OWNER_ADDRESS
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_OWNER_CITYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_OWNER_CITY
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_OWNER_NAMEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_OWNER_NAME
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_OWNER_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_OWNER_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_OWNER_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_OWNER_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_OWNER_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_OWNER_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_PHONEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_PHONE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_RENEWAL_DATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_RENEWAL_DATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_STATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_STATE
+            End Get
+        End Property
+
+        Public ReadOnly Property PROPERTY_ZIPColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPROPERTY_ZIP
+            End Get
+        End Property
+
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As tbl_PROPERTYRow
+            Get
+                Return CType(Me.Rows(index), tbl_PROPERTYRow)
+            End Get
+        End Property
+
+        Public Event tbl_PROPERTYRowChanging As tbl_PROPERTYRowChangeEventHandler
+
+        Public Event tbl_PROPERTYRowChanged As tbl_PROPERTYRowChangeEventHandler
+
+        Public Event tbl_PROPERTYRowDeleting As tbl_PROPERTYRowChangeEventHandler
+
+        Public Event tbl_PROPERTYRowDeleted As tbl_PROPERTYRowChangeEventHandler
+
+        Friend Sub InitVars()
+            Me.columnPROPERTY_ACCOUNT_NUMBER = MyBase.Columns("PROPERTY_ACCOUNT_NUMBER")
+            Me.columnPROPERTY_ADDRESS = MyBase.Columns("PROPERTY_ADDRESS")
+            Me.columnPROPERTY_BILLING_CODE = MyBase.Columns("PROPERTY_BILLING_CODE")
+            Me.columnPROPERTY_BILLING_NAME = MyBase.Columns("PROPERTY_BILLING_NAME")
+            Me.columnPROPERTY_CITY = MyBase.Columns("PROPERTY_CITY")
+            Me.columnPROPERTY_COMMENTS = MyBase.Columns("PROPERTY_COMMENTS")
+            Me.columnPROPERTY_COMPANY = MyBase.Columns("PROPERTY_COMPANY")
+            Me.columnPROPERTY_CONTRACT_TYPE = MyBase.Columns("PROPERTY_CONTRACT_TYPE")
+            Me.columnPROPERTY_COURT = MyBase.Columns("PROPERTY_COURT")
+            Me.columnPROPERTY_DAILY_RATE = MyBase.Columns("PROPERTY_DAILY_RATE")
+            Me.columnPROPERTY_DESCRIPTION = MyBase.Columns("PROPERTY_DESCRIPTION")
+            Me.columnPROPERTY_EFFECTIVE_DATE = MyBase.Columns("PROPERTY_EFFECTIVE_DATE")
+            Me.columnPROPERTY_FAX = MyBase.Columns("PROPERTY_FAX")
+            Me.columnPROPERTY_HOURLY_RATE = MyBase.Columns("PROPERTY_HOURLY_RATE")
+            Me.columnPROPERTY_INACTIVE = MyBase.Columns("PROPERTY_INACTIVE")
+            Me.columnPROPERTY_MAILING_ADDRESS = MyBase.Columns("PROPERTY_MAILING_ADDRESS")
+            Me.columnPROPERTY_MAILING_CITY = MyBase.Columns("PROPERTY_MAILING_CITY")
+            Me.columnPROPERTY_MAILING_STATE = MyBase.Columns("PROPERTY_MAILING_STATE")
+            Me.columnPROPERTY_MAILING_ZIP = MyBase.Columns("PROPERTY_MAILING_ZIP")
+            Me.columnPROPERTY_NAME = MyBase.Columns("PROPERTY_NAME")
+            Me.columnPROPERTY_OWNER_ADDRESS = MyBase.Columns("PROPERTY_OWNER_ADDRESS")
+            Me.columnPROPERTY_OWNER_CITY = MyBase.Columns("PROPERTY_OWNER_CITY")
+            Me.columnPROPERTY_OWNER_NAME = MyBase.Columns("PROPERTY_OWNER_NAME")
+            Me.columnPROPERTY_OWNER_PHONE = MyBase.Columns("PROPERTY_OWNER_PHONE")
+            Me.columnPROPERTY_OWNER_STATE = MyBase.Columns("PROPERTY_OWNER_STATE")
+            Me.columnPROPERTY_OWNER_ZIP = MyBase.Columns("PROPERTY_OWNER_ZIP")
+            Me.columnPROPERTY_PHONE = MyBase.Columns("PROPERTY_PHONE")
+            Me.columnPROPERTY_RENEWAL_DATE = MyBase.Columns("PROPERTY_RENEWAL_DATE")
+            Me.columnPROPERTY_STATE = MyBase.Columns("PROPERTY_STATE")
+            Me.columnPROPERTY_ZIP = MyBase.Columns("PROPERTY_ZIP")
+        End Sub
+
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New tbl_PROPERTYDataTable()
+        End Function
+    End Class
+
+    Partial Public Class tbl_PROPERTYRow
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabletbl_PROPERTY = CType(Me.Table, tbl_PROPERTYDataTable)
+        End Sub
+    End Class
+
+    Partial Public Class tbl_RC_DATARow
+        Inherits Global.System.Data.DataRow
+
+        Private tabletbl_RC_DATA As tbl_RC_DATADataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabletbl_RC_DATA = CType(Me.Table, tbl_RC_DATADataTable)
+        End Sub
+    End Class
+
+    Partial Public Class tbl_VERSIONSRow
+        Inherits Global.System.Data.DataRow
+
+        Private tabletbl_VERSIONS As tbl_VERSIONSDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabletbl_VERSIONS = CType(Me.Table, tbl_VERSIONSDataTable)
+        End Sub
     End Class
 End Class

@@ -7,40 +7,6 @@ Partial Public Class DS_TRN_Print_Data
         Me.InitClass()
         Me.EndInit()
     End Sub
-    Private tableqry_TRANSPORT_PRINT_DATA As qry_TRANSPORT_PRINT_DATADataTable
-
-    Public ReadOnly Property qry_TRANSPORT_PRINT_DATA() As qry_TRANSPORT_PRINT_DATADataTable
-        Get
-            Return Me.tableqry_TRANSPORT_PRINT_DATA
-        End Get
-    End Property
-
-    Public Delegate Sub qry_TRANSPORT_PRINT_DATARowChangeEventHandler(ByVal sender As Object, ByVal e As qry_TRANSPORT_PRINT_DATARowChangeEvent)
-
-    Public Class qry_TRANSPORT_PRINT_DATARowChangeEvent
-        Inherits Global.System.EventArgs
-
-        Private eventRow As qry_TRANSPORT_PRINT_DATARow
-        Private eventAction As Global.System.Data.DataRowAction
-
-        Public Sub New(ByVal row As qry_TRANSPORT_PRINT_DATARow, ByVal action As Global.System.Data.DataRowAction)
-            MyBase.New()
-            Me.eventRow = row
-            Me.eventAction = action
-        End Sub
-
-        Public ReadOnly Property Row() As qry_TRANSPORT_PRINT_DATARow
-            Get
-                Return Me.eventRow
-            End Get
-        End Property
-
-        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
-            Get
-                Return Me.eventAction
-            End Get
-        End Property
-    End Class
     Private tableqry_CHARGES_TRANSPORT_TOTAL As qry_CHARGES_TRANSPORT_TOTALDataTable
 
     Public ReadOnly Property qry_CHARGES_TRANSPORT_TOTAL() As qry_CHARGES_TRANSPORT_TOTALDataTable
@@ -109,29 +75,29 @@ Partial Public Class DS_TRN_Print_Data
             End Get
         End Property
     End Class
-    Private tabletbl_RC_DATA As tbl_RC_DATADataTable
+    Private tableqry_TRANSPORT_PRINT_DATA As qry_TRANSPORT_PRINT_DATADataTable
 
-    Public ReadOnly Property tbl_RC_DATA() As tbl_RC_DATADataTable
+    Public ReadOnly Property qry_TRANSPORT_PRINT_DATA() As qry_TRANSPORT_PRINT_DATADataTable
         Get
-            Return Me.tabletbl_RC_DATA
+            Return Me.tableqry_TRANSPORT_PRINT_DATA
         End Get
     End Property
 
-    Public Delegate Sub tbl_RC_DATARowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_RC_DATARowChangeEvent)
+    Public Delegate Sub qry_TRANSPORT_PRINT_DATARowChangeEventHandler(ByVal sender As Object, ByVal e As qry_TRANSPORT_PRINT_DATARowChangeEvent)
 
-    Public Class tbl_RC_DATARowChangeEvent
+    Public Class qry_TRANSPORT_PRINT_DATARowChangeEvent
         Inherits Global.System.EventArgs
 
-        Private eventRow As tbl_RC_DATARow
+        Private eventRow As qry_TRANSPORT_PRINT_DATARow
         Private eventAction As Global.System.Data.DataRowAction
 
-        Public Sub New(ByVal row As tbl_RC_DATARow, ByVal action As Global.System.Data.DataRowAction)
+        Public Sub New(ByVal row As qry_TRANSPORT_PRINT_DATARow, ByVal action As Global.System.Data.DataRowAction)
             MyBase.New()
             Me.eventRow = row
             Me.eventAction = action
         End Sub
 
-        Public ReadOnly Property Row() As tbl_RC_DATARow
+        Public ReadOnly Property Row() As qry_TRANSPORT_PRINT_DATARow
             Get
                 Return Me.eventRow
             End Get
@@ -177,32 +143,66 @@ Partial Public Class DS_TRN_Print_Data
             End Get
         End Property
     End Class
+    Private tabletbl_RC_DATA As tbl_RC_DATADataTable
+
+    Public ReadOnly Property tbl_RC_DATA() As tbl_RC_DATADataTable
+        Get
+            Return Me.tabletbl_RC_DATA
+        End Get
+    End Property
+
+    Public Delegate Sub tbl_RC_DATARowChangeEventHandler(ByVal sender As Object, ByVal e As tbl_RC_DATARowChangeEvent)
+
+    Public Class tbl_RC_DATARowChangeEvent
+        Inherits Global.System.EventArgs
+
+        Private eventRow As tbl_RC_DATARow
+        Private eventAction As Global.System.Data.DataRowAction
+
+        Public Sub New(ByVal row As tbl_RC_DATARow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As tbl_RC_DATARow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
 
     Private Sub InitClass()
         Me.DataSetName = "DS_TRN_Print_Data"
-        Me.tableqry_TRANSPORT_PRINT_DATA = New qry_TRANSPORT_PRINT_DATADataTable()
-        MyBase.Tables.Add(Me.tableqry_TRANSPORT_PRINT_DATA)
         Me.tableqry_CHARGES_TRANSPORT_TOTAL = New qry_CHARGES_TRANSPORT_TOTALDataTable()
         MyBase.Tables.Add(Me.tableqry_CHARGES_TRANSPORT_TOTAL)
         Me.tableqry_PAYMENTS_TRANSPORT_TOTAL = New qry_PAYMENTS_TRANSPORT_TOTALDataTable()
         MyBase.Tables.Add(Me.tableqry_PAYMENTS_TRANSPORT_TOTAL)
-        Me.tabletbl_RC_DATA = New tbl_RC_DATADataTable()
-        MyBase.Tables.Add(Me.tabletbl_RC_DATA)
+        Me.tableqry_TRANSPORT_PRINT_DATA = New qry_TRANSPORT_PRINT_DATADataTable()
+        MyBase.Tables.Add(Me.tableqry_TRANSPORT_PRINT_DATA)
         Me.tabletbl_BILLING = New tbl_BILLINGDataTable()
         MyBase.Tables.Add(Me.tabletbl_BILLING)
+        Me.tabletbl_RC_DATA = New tbl_RC_DATADataTable()
+        MyBase.Tables.Add(Me.tabletbl_RC_DATA)
     End Sub
 
     Friend Sub InitVars()
-        Me.tableqry_TRANSPORT_PRINT_DATA = CType(MyBase.Tables("qry_TRANSPORT_PRINT_DATA"), qry_TRANSPORT_PRINT_DATADataTable)
-        If Me.tableqry_TRANSPORT_PRINT_DATA IsNot Nothing Then Me.tableqry_TRANSPORT_PRINT_DATA.InitVars()
         Me.tableqry_CHARGES_TRANSPORT_TOTAL = CType(MyBase.Tables("qry_CHARGES_TRANSPORT_TOTAL"), qry_CHARGES_TRANSPORT_TOTALDataTable)
         If Me.tableqry_CHARGES_TRANSPORT_TOTAL IsNot Nothing Then Me.tableqry_CHARGES_TRANSPORT_TOTAL.InitVars()
         Me.tableqry_PAYMENTS_TRANSPORT_TOTAL = CType(MyBase.Tables("qry_PAYMENTS_TRANSPORT_TOTAL"), qry_PAYMENTS_TRANSPORT_TOTALDataTable)
         If Me.tableqry_PAYMENTS_TRANSPORT_TOTAL IsNot Nothing Then Me.tableqry_PAYMENTS_TRANSPORT_TOTAL.InitVars()
-        Me.tabletbl_RC_DATA = CType(MyBase.Tables("tbl_RC_DATA"), tbl_RC_DATADataTable)
-        If Me.tabletbl_RC_DATA IsNot Nothing Then Me.tabletbl_RC_DATA.InitVars()
+        Me.tableqry_TRANSPORT_PRINT_DATA = CType(MyBase.Tables("qry_TRANSPORT_PRINT_DATA"), qry_TRANSPORT_PRINT_DATADataTable)
+        If Me.tableqry_TRANSPORT_PRINT_DATA IsNot Nothing Then Me.tableqry_TRANSPORT_PRINT_DATA.InitVars()
         Me.tabletbl_BILLING = CType(MyBase.Tables("tbl_BILLING"), tbl_BILLINGDataTable)
         If Me.tabletbl_BILLING IsNot Nothing Then Me.tabletbl_BILLING.InitVars()
+        Me.tabletbl_RC_DATA = CType(MyBase.Tables("tbl_RC_DATA"), tbl_RC_DATADataTable)
+        If Me.tabletbl_RC_DATA IsNot Nothing Then Me.tabletbl_RC_DATA.InitVars()
     End Sub
 
     Public Overrides Function Clone() As Global.System.Data.DataSet
@@ -210,6 +210,96 @@ Partial Public Class DS_TRN_Print_Data
         cln.InitVars()
         Return cln
     End Function
+
+    Partial Public Class qry_CHARGES_TRANSPORT_TOTALDataTable
+
+        Public Sub New()
+            MyBase.New()
+            Me.TableName = "qry_CHARGES_TRANSPORT_TOTAL"
+            Me.BeginInit()
+            Me.InitClass()
+            Me.EndInit()
+        End Sub
+
+        Public ReadOnly Property CHARGE_BASE_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCHARGE_BASE_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property CHARGE_DESCRIPTIONColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCHARGE_DESCRIPTION
+            End Get
+        End Property
+
+        Public ReadOnly Property CHARGE_IDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCHARGE_ID
+            End Get
+        End Property
+
+        Public ReadOnly Property CHARGE_QTYColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCHARGE_QTY
+            End Get
+        End Property
+
+        Public ReadOnly Property CHARGE_TAX_RATEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCHARGE_TAX_RATE
+            End Get
+        End Property
+
+        Public ReadOnly Property INVOICE_NUMBERColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnINVOICE_NUMBER
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_ALLColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_ALL
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_CHARGEColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_CHARGE
+            End Get
+        End Property
+
+        Public ReadOnly Property TOTAL_TAXColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTOTAL_TAX
+            End Get
+        End Property
+
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As qry_CHARGES_TRANSPORT_TOTALRow
+            Get
+                Return CType(Me.Rows(index), qry_CHARGES_TRANSPORT_TOTALRow)
+            End Get
+        End Property
+
+        Public Event qry_CHARGES_TRANSPORT_TOTALRowChanging As qry_CHARGES_TRANSPORT_TOTALRowChangeEventHandler
+    End Class
+
+    Partial Public Class qry_PAYMENTS_TRANSPORT_TOTALRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableqry_PAYMENTS_TRANSPORT_TOTAL As qry_PAYMENTS_TRANSPORT_TOTALDataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableqry_PAYMENTS_TRANSPORT_TOTAL = CType(Me.Table, qry_PAYMENTS_TRANSPORT_TOTALDataTable)
+        End Sub
+    End Class
 
     Partial Public Class qry_TRANSPORT_PRINT_DATADataTable
         Private columnAUCTION_ADDRESS As Global.System.Data.DataColumn
@@ -728,107 +818,6 @@ Partial Public Class DS_TRN_Print_Data
         End Sub
     End Class
 
-    Partial Public Class qry_CHARGES_TRANSPORT_TOTALDataTable
-
-        Public Sub New()
-            MyBase.New()
-            Me.TableName = "qry_CHARGES_TRANSPORT_TOTAL"
-            Me.BeginInit()
-            Me.InitClass()
-            Me.EndInit()
-        End Sub
-
-        Public ReadOnly Property CHARGE_BASE_RATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCHARGE_BASE_RATE
-            End Get
-        End Property
-
-        Public ReadOnly Property CHARGE_DESCRIPTIONColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCHARGE_DESCRIPTION
-            End Get
-        End Property
-
-        Public ReadOnly Property CHARGE_IDColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCHARGE_ID
-            End Get
-        End Property
-
-        Public ReadOnly Property CHARGE_QTYColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCHARGE_QTY
-            End Get
-        End Property
-
-        Public ReadOnly Property CHARGE_TAX_RATEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnCHARGE_TAX_RATE
-            End Get
-        End Property
-
-        Public ReadOnly Property INVOICE_NUMBERColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnINVOICE_NUMBER
-            End Get
-        End Property
-
-        Public ReadOnly Property TOTAL_ALLColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnTOTAL_ALL
-            End Get
-        End Property
-
-        Public ReadOnly Property TOTAL_CHARGEColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnTOTAL_CHARGE
-            End Get
-        End Property
-
-        Public ReadOnly Property TOTAL_TAXColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnTOTAL_TAX
-            End Get
-        End Property
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return Me.Rows.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As qry_CHARGES_TRANSPORT_TOTALRow
-            Get
-                Return CType(Me.Rows(index), qry_CHARGES_TRANSPORT_TOTALRow)
-            End Get
-        End Property
-
-        Public Event qry_CHARGES_TRANSPORT_TOTALRowChanging As qry_CHARGES_TRANSPORT_TOTALRowChangeEventHandler
-    End Class
-
-    Partial Public Class qry_PAYMENTS_TRANSPORT_TOTALRow
-        Inherits Global.System.Data.DataRow
-
-        Private tableqry_PAYMENTS_TRANSPORT_TOTAL As qry_PAYMENTS_TRANSPORT_TOTALDataTable
-
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.tableqry_PAYMENTS_TRANSPORT_TOTAL = CType(Me.Table, qry_PAYMENTS_TRANSPORT_TOTALDataTable)
-        End Sub
-    End Class
-
-    Partial Public Class tbl_RC_DATARow
-        Inherits Global.System.Data.DataRow
-
-        Private tabletbl_RC_DATA As tbl_RC_DATADataTable
-
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-            Me.tabletbl_RC_DATA = CType(Me.Table, tbl_RC_DATADataTable)
-        End Sub
-    End Class
-
     Partial Public Class tbl_BILLINGDataTable
 
         Public Sub New()
@@ -1026,5 +1015,16 @@ Partial Public Class DS_TRN_Print_Data
         Public Event tbl_BILLINGRowDeleting As tbl_BILLINGRowChangeEventHandler
 
         Public Event tbl_BILLINGRowDeleted As tbl_BILLINGRowChangeEventHandler
+    End Class
+
+    Partial Public Class tbl_RC_DATARow
+        Inherits Global.System.Data.DataRow
+
+        Private tabletbl_RC_DATA As tbl_RC_DATADataTable
+
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tabletbl_RC_DATA = CType(Me.Table, tbl_RC_DATADataTable)
+        End Sub
     End Class
 End Class

@@ -864,4 +864,16 @@ Partial Public Class DS_qry_IMPOUND_PRINT_DATA
             End Get
         End Property
     End Class
+
+    Partial Public Class qry_IMPOUND_PRINT_DATARow
+
+        Public Property AGENCY_FLAT() As Boolean
+            Get
+                Return Me("AGENCY_FLAT")
+            End Get
+            Set(ByVal value As Boolean)
+                Me("AGENCY_FLAT") = value
+            End Set
+        End Property
+    End Class
 End Class

@@ -362,6 +362,162 @@ Partial Public Class DS_tbl_DISPATCH
         End Property
     End Class
 
+    Partial Public Class tbl_DISPATCHRow
+
+        Public Property VEHICLE_DRIVER_STATE() As String
+            Get
+                Return Me("VEHICLE_DRIVER_STATE")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_DRIVER_STATE") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_LICENSE_NUMBER() As String
+            Get
+                Return Me("VEHICLE_LICENSE_NUMBER")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_LICENSE_NUMBER") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_LICENSE_STATE() As String
+            Get
+                Return Me("VEHICLE_LICENSE_STATE")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_LICENSE_STATE") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_LICENSE_TYPE() As String
+            Get
+                Return Me("VEHICLE_LICENSE_TYPE")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_LICENSE_TYPE") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_LICENSE_YEAR() As String
+            Get
+                Return Me("VEHICLE_LICENSE_YEAR")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_LICENSE_YEAR") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_MAKE() As String
+            Get
+                Return Me("VEHICLE_MAKE")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_MAKE") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_MODEL() As String
+            Get
+                Return Me("VEHICLE_MODEL")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_MODEL") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_VIN() As String
+            Get
+                Return Me("VEHICLE_VIN")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_VIN") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_YEAR() As String
+            Get
+                Return Me("VEHICLE_YEAR")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_YEAR") = value
+            End Set
+        End Property
+
+        Public Property ACCT_REFERENCE() As String
+            Get
+                Return Me("ACCT_REFERENCE")
+            End Get
+            Set(ByVal value As String)
+                Me("ACCT_REFERENCE") = value
+            End Set
+        End Property
+
+        Public Property DEPT_RECORD() As String
+            Get
+                Return Me("DEPT_RECORD")
+            End Get
+            Set(ByVal value As String)
+                Me("DEPT_RECORD") = value
+            End Set
+        End Property
+
+        Public Property PD_CODE() As String
+            Get
+                Return Me("PD_CODE")
+            End Get
+            Set(ByVal value As String)
+                Me("PD_CODE") = value
+            End Set
+        End Property
+
+        Public Property REASON_CODE() As String
+            Get
+                Return Me("REASON_CODE")
+            End Get
+            Set(ByVal value As String)
+                Me("REASON_CODE") = value
+            End Set
+        End Property
+
+        Public Property ZONE_NUMBER() As String
+            Get
+                Return Me("ZONE_NUMBER")
+            End Get
+            Set(ByVal value As String)
+                Me("ZONE_NUMBER") = value
+            End Set
+        End Property
+
+        Public Property ODOMETER_END() As Double
+            Get
+                Return Me("ODOMETER_END")
+            End Get
+            Set(ByVal value As Double)
+                Me("ODOMETER_END") = value
+            End Set
+        End Property
+
+        Public Property ODOMETER_START() As Double
+            Get
+                Return Me("ODOMETER_START")
+            End Get
+            Set(ByVal value As Double)
+                Me("ODOMETER_START") = value
+            End Set
+        End Property
+
+        Public Property DISPATCH_LAST_UPDATED() As Date
+            Get
+                Return Me("DISPATCH_LAST_UPDATED")
+            End Get
+            Set(ByVal value As Date)
+                Me("DISPATCH_LAST_UPDATED") = value
+            End Set
+        End Property
+    End Class
+
     Partial Public Class tbl_RC_DATARow
         Inherits Global.System.Data.DataRow
 

@@ -703,4 +703,25 @@ Partial Public Class DS_tbl_IMPOUNDS
 
         Public Event tbl_IMPOUNDSRowChanged As tbl_IMPOUNDSRowChangeEventHandler
     End Class
+
+    Partial Public Class tbl_IMPOUNDSRow
+
+        Public Property ODOMETER_END() As Single
+            Get
+                Return Me("ODOMETER_END")
+            End Get
+            Set(ByVal value As Single)
+                Me("ODOMETER_END") = value
+            End Set
+        End Property
+
+        Public Property ODOMETER_START() As Single
+            Get
+                Return Me("ODOMETER_START")
+            End Get
+            Set(ByVal value As Single)
+                Me("ODOMETER_START") = value
+            End Set
+        End Property
+    End Class
 End Class

@@ -490,5 +490,32 @@ Partial Public Class DS_tbl_PROPERTY
             MyBase.New(rb)
             Me.tabletbl_PROPERTY = CType(Me.Table, tbl_PROPERTYDataTable)
         End Sub
+
+        Public Property PROPERTY_ACCOUNT_NUMBER() As String
+            Get
+                Return Me("PROPERTY_ACCOUNT_NUMBER")
+            End Get
+            Set(ByVal value As String)
+                Me("PROPERTY_ACCOUNT_NUMBER") = value
+            End Set
+        End Property
+
+        Public Property PROPERTY_BILLING_NAME() As String
+            Get
+                Return Me("PROPERTY_BILLING_NAME")
+            End Get
+            Set(ByVal value As String)
+                Me("PROPERTY_BILLING_NAME") = value
+            End Set
+        End Property
+
+        Public Property PROPERTY_ADDRESS() As String
+            Get
+                Return Me("PROPERTY_ADDRESS")
+            End Get
+            Set(ByVal value As String)
+                Me("PROPERTY_ADDRESS") = value
+            End Set
+        End Property
     End Class
 End Class

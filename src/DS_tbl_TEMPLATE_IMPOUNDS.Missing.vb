@@ -746,4 +746,115 @@ Partial Public Class DS_tbl_TEMPLATE_IMPOUNDS
 
         Public Event tbl_TEMPLATE_IMPOUNDSRowChanging As tbl_TEMPLATE_IMPOUNDSRowChangeEventHandler
     End Class
+
+    Partial Public Class tbl_TEMPLATE_IMPOUNDSRow
+
+        Public Property VEHICLE_MAKE() As String
+            Get
+                Return Me("VEHICLE_MAKE")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_MAKE") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_MODEL() As String
+            Get
+                Return Me("VEHICLE_MODEL")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_MODEL") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_VIN() As String
+            Get
+                Return Me("VEHICLE_VIN")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_VIN") = value
+            End Set
+        End Property
+
+        Public Property VEHICLE_YEAR() As String
+            Get
+                Return Me("VEHICLE_YEAR")
+            End Get
+            Set(ByVal value As String)
+                Me("VEHICLE_YEAR") = value
+            End Set
+        End Property
+
+        Public Property CALL_TIME() As Date
+            Get
+                Return Me("CALL_TIME")
+            End Get
+            Set(ByVal value As Date)
+                Me("CALL_TIME") = value
+            End Set
+        End Property
+
+        Public Property DROP_TIME_ACTUAL() As Date
+            Get
+                Return Me("DROP_TIME_ACTUAL")
+            End Get
+            Set(ByVal value As Date)
+                Me("DROP_TIME_ACTUAL") = value
+            End Set
+        End Property
+
+        Public Property DROP_TIME_ESTIMATED() As Date
+            Get
+                Return Me("DROP_TIME_ESTIMATED")
+            End Get
+            Set(ByVal value As Date)
+                Me("DROP_TIME_ESTIMATED") = value
+            End Set
+        End Property
+
+        Public Property PICKUP_TIME_ACTUAL() As Date
+            Get
+                Return Me("PICKUP_TIME_ACTUAL")
+            End Get
+            Set(ByVal value As Date)
+                Me("PICKUP_TIME_ACTUAL") = value
+            End Set
+        End Property
+
+        Public Property PICKUP_TIME_ESTIMATED() As Date
+            Get
+                Return Me("PICKUP_TIME_ESTIMATED")
+            End Get
+            Set(ByVal value As Date)
+                Me("PICKUP_TIME_ESTIMATED") = value
+            End Set
+        End Property
+
+        Public Property PICKUP_TIME_REQUESTED() As Date
+            Get
+                Return Me("PICKUP_TIME_REQUESTED")
+            End Get
+            Set(ByVal value As Date)
+                Me("PICKUP_TIME_REQUESTED") = value
+            End Set
+        End Property
+
+        Public Property ODOMETER_END() As Single
+            Get
+                Return Me("ODOMETER_END")
+            End Get
+            Set(ByVal value As Single)
+                Me("ODOMETER_END") = value
+            End Set
+        End Property
+
+        Public Property ODOMETER_START() As Single
+            Get
+                Return Me("ODOMETER_START")
+            End Get
+            Set(ByVal value As Single)
+                Me("ODOMETER_START") = value
+            End Set
+        End Property
+    End Class
 End Class

@@ -1210,26 +1210,6 @@ Partial Public Class DS_IMP_Print_Data
             End Get
         End Property
 
-        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanging(e)
-            RaiseEvent qry_IMPOUND_PRINT_DATARowChanging(Me, New qry_IMPOUND_PRINT_DATARowChangeEvent(CType(e.Row, qry_IMPOUND_PRINT_DATARow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanged(e)
-            RaiseEvent qry_IMPOUND_PRINT_DATARowChanged(Me, New qry_IMPOUND_PRINT_DATARowChangeEvent(CType(e.Row, qry_IMPOUND_PRINT_DATARow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleting(e)
-            RaiseEvent qry_IMPOUND_PRINT_DATARowDeleting(Me, New qry_IMPOUND_PRINT_DATARowChangeEvent(CType(e.Row, qry_IMPOUND_PRINT_DATARow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleted(e)
-            RaiseEvent qry_IMPOUND_PRINT_DATARowDeleted(Me, New qry_IMPOUND_PRINT_DATARowChangeEvent(CType(e.Row, qry_IMPOUND_PRINT_DATARow), e.Action))
-        End Sub
-
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
             Return New qry_IMPOUND_PRINT_DATARow(builder)
         End Function
@@ -1604,30 +1584,6 @@ Partial Public Class DS_IMP_Print_Data
 
     Partial Public Class tbl_LIEN_INDataTable
 
-        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanging(e)
-            RaiseEvent tbl_LIEN_INRowChanging(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanged(e)
-            RaiseEvent tbl_LIEN_INRowChanged(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
-        End Sub
-
-        Public Event tbl_LIEN_INRowDeleting As tbl_LIEN_INRowChangeEventHandler
-
-        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleting(e)
-            RaiseEvent tbl_LIEN_INRowDeleting(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
-        End Sub
-
-        Public Event tbl_LIEN_INRowDeleted As tbl_LIEN_INRowChangeEventHandler
-
-        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleted(e)
-            RaiseEvent tbl_LIEN_INRowDeleted(Me, New tbl_LIEN_INRowChangeEvent(CType(e.Row, tbl_LIEN_INRow), e.Action))
-        End Sub
-
         Private Sub InitClass()
             Me.columnIN_BMV_OWNER_INFO_DATE = New Global.System.Data.DataColumn("IN_BMV_OWNER_INFO_DATE", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnIN_BMV_OWNER_INFO_DATE)
@@ -1658,10 +1614,6 @@ Partial Public Class DS_IMP_Print_Data
 
         Protected Overrides Function GetRowType() As Global.System.Type
             Return GetType(tbl_LIEN_INRow)
-        End Function
-
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New tbl_LIEN_INDataTable()
         End Function
     End Class
 
@@ -1944,10 +1896,6 @@ Partial Public Class DS_IMP_Print_Data
             Me.columnPROPERTY_STATE = MyBase.Columns("PROPERTY_STATE")
             Me.columnPROPERTY_ZIP = MyBase.Columns("PROPERTY_ZIP")
         End Sub
-
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New tbl_PROPERTYDataTable()
-        End Function
     End Class
 
     Partial Public Class tbl_PROPERTYRow

@@ -793,21 +793,6 @@ Partial Public Class DS_TRN_Print_Data
                 Return Me.columnVEHICLE_BODY
             End Get
         End Property
-
-        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowChanging(e)
-            RaiseEvent qry_TRANSPORT_PRINT_DATARowChanging(Me, New qry_TRANSPORT_PRINT_DATARowChangeEvent(CType(e.Row, qry_TRANSPORT_PRINT_DATARow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleting(e)
-            RaiseEvent qry_TRANSPORT_PRINT_DATARowDeleting(Me, New qry_TRANSPORT_PRINT_DATARowChangeEvent(CType(e.Row, qry_TRANSPORT_PRINT_DATARow), e.Action))
-        End Sub
-
-        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
-            MyBase.OnRowDeleted(e)
-            RaiseEvent qry_TRANSPORT_PRINT_DATARowDeleted(Me, New qry_TRANSPORT_PRINT_DATARowChangeEvent(CType(e.Row, qry_TRANSPORT_PRINT_DATARow), e.Action))
-        End Sub
     End Class
 
     Partial Public Class qry_TRANSPORT_PRINT_DATARow

@@ -478,10 +478,6 @@ Partial Public Class DS_tbl_PROPERTY
             Me.columnPROPERTY_STATE = MyBase.Columns("PROPERTY_STATE")
             Me.columnPROPERTY_ZIP = MyBase.Columns("PROPERTY_ZIP")
         End Sub
-
-        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New tbl_PROPERTYDataTable()
-        End Function
     End Class
 
     Partial Public Class tbl_PROPERTYRow

@@ -3,6 +3,6 @@ Public Class DS_Agency_Info
     Inherits Global.System.Data.DataSet
 
     Public Sub New()
-        Tables.Add(DSTable(Of DataRow).DSColumns(New DataTable(), "tbl_AGENCY", "AGENCY_ADDRESS,AGENCY_CITY,AGENCY_CODE,AGENCY_DAILY_RATE:Decimal,AGENCY_HOURLY_RATE:Decimal,AGENCY_NAME,AGENCY_PHONE,AGENCY_STATE,AGENCY_ZIP,INACTIVE:Boolean"))
+        Tables.Add(DSTable(Of DataRow).DSColumns(New DataTable(), "tbl_AGENCY", "AGENCY_ADDRESS,AGENCY_CITY,AGENCY_CODE!,AGENCY_DAILY_RATE:Decimal,AGENCY_HOURLY_RATE:Decimal,AGENCY_NAME,AGENCY_PHONE,AGENCY_STATE,AGENCY_ZIP,INACTIVE:Boolean"))
     End Sub
 End Class

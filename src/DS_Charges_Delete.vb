@@ -3,6 +3,6 @@ Public Class DS_Charges_Delete
     Inherits Global.System.Data.DataSet
 
     Public Sub New()
-        Tables.Add(DSTable(Of DataRow).DSColumns(New DataTable(), "tbl_CHARGES", "CHARGE_CODE,CHARGE_DESCRIPTION"))
+        Tables.Add(DSTable(Of DataRow).DSColumns(New DataTable(), "tbl_CHARGES", "CHARGE_CODE!,CHARGE_DESCRIPTION"))
     End Sub
 End Class

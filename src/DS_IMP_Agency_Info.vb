@@ -3,6 +3,6 @@ Public Class DS_IMP_Agency_Info
     Inherits Global.System.Data.DataSet
 
     Public Sub New()
-        Tables.Add(DSTable(Of DataRow).DSColumns(New DataTable(), "tbl_AGENCY", "AGENCY_CODE,AGENCY_DAILY_RATE:Decimal,AGENCY_HOURLY_RATE:Decimal,AGENCY_NAME,INACTIVE:Boolean"))
+        Tables.Add(DSTable(Of DataRow).DSColumns(New DataTable(), "tbl_AGENCY", "AGENCY_CODE!,AGENCY_DAILY_RATE:Decimal,AGENCY_HOURLY_RATE:Decimal,AGENCY_NAME,INACTIVE:Boolean"))
     End Sub
 End Class

@@ -3,6 +3,6 @@ Public Class DS_IMP_Court_Info
     Inherits Global.System.Data.DataSet
 
     Public Sub New()
-        Tables.Add(DSTable(Of DataRow).DSColumns(New DataTable(), "tbl_COURT", "COURT_CODE,COURT_NAME,INACTIVE:Boolean"))
+        Tables.Add(DSTable(Of DataRow).DSColumns(New DataTable(), "tbl_COURT", "COURT_CODE!,COURT_NAME,INACTIVE:Boolean"))
     End Sub
 End Class

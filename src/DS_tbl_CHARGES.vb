@@ -16,7 +16,7 @@ Public Class DS_tbl_CHARGES
         Inherits DSTable(Of tbl_CHARGESRow)
 
         Public Sub New()
-            MyBase.New("tbl_CHARGES", "CHARGE_CODE,CHARGE_DESCRIPTION,CHARGE_BASE:Decimal,CHARGE_TAX:Boolean")
+            MyBase.New("tbl_CHARGES", "CHARGE_CODE!,CHARGE_DESCRIPTION,CHARGE_BASE:Decimal,CHARGE_TAX:Boolean")
         End Sub
     End Class
 

@@ -16,7 +16,7 @@ Public Class DS_tbl_COURT
         Inherits DSTable(Of tbl_COURTRow)
 
         Public Sub New()
-            MyBase.New("tbl_COURT", "COURT_ADDRESS,COURT_CITY,COURT_CODE,COURT_NAME,COURT_PHONE,COURT_STATE,COURT_ZIP,INACTIVE:Boolean")
+            MyBase.New("tbl_COURT", "COURT_ADDRESS,COURT_CITY,COURT_CODE!,COURT_NAME,COURT_PHONE,COURT_STATE,COURT_ZIP,INACTIVE:Boolean")
         End Sub
     End Class
 

@@ -16,7 +16,6 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
     ''' Short name of the embedded layout file. It must match the .rpt file name. Writes are
     ''' ignored, so callers cannot repoint the report at run time.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property ResourceName() As String
         Get
             Return "CR_XI_RECEIPT_IMPOUND_SO_SB.rpt"
@@ -30,7 +29,6 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
     ''' Fixed at True, which makes ReportClass locate the layout by FullResourceName. That string,
     ''' not ResourceName, is the one that has to resolve.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property NewGenerator() As Boolean
         Get
             Return true
@@ -44,7 +42,6 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
     ''' The "TowAdmin." prefix is the namespace the .rpt is embedded under. Renaming the file or
     ''' that namespace without updating this string leaves the layout unresolvable at load.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property FullResourceName() As String
         Get
             Return "TowAdmin.CR_XI_RECEIPT_IMPOUND_SO_SB.rpt"
@@ -58,8 +55,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
     ''' Each section accessor reads a fixed position in ReportDefinition.Sections, counting from 0.
     ''' The number in the property name is not that position.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section1() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -67,8 +63,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section2() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -76,8 +71,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section8() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -88,8 +82,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section3() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -97,8 +90,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section15() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -106,8 +98,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section16() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -115,8 +106,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section17() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -124,8 +114,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section18() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -133,8 +122,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section19() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -142,8 +130,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section7() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -151,8 +138,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section20() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -160,8 +146,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section21() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -169,8 +154,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section10() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -178,8 +162,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section11() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -187,8 +170,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section4() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -196,8 +178,7 @@ Public Class CR_XI_RECEIPT_IMPOUND_SO_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section5() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -221,7 +202,6 @@ Public Class CachedCR_XI_RECEIPT_IMPOUND_SO_SB
         MyBase.New
     End Sub
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
         Get
             ' Always True, so the engine may cache this report. Assignments are ignored.
@@ -232,7 +212,6 @@ Public Class CachedCR_XI_RECEIPT_IMPOUND_SO_SB
         End Set
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
         Get
             ' False keeps database logon info with each cached report instead of sharing it across
@@ -244,7 +223,6 @@ Public Class CachedCR_XI_RECEIPT_IMPOUND_SO_SB
         End Set
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property CacheTimeOut() As System.TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
         Get
             ' Uses the library's default cache lifetime. Writes to this property have no effect.

@@ -16,7 +16,6 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
     ''' Short name of the embedded layout file, kept equal to the .rpt file name. Assignments are
     ''' dropped, so it always returns this value.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property ResourceName() As String
         Get
             Return "CR_XI_RECEIPT_TRANSPORT_BILLING.rpt"
@@ -29,7 +28,6 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
     ''' <summary>
     ''' Fixed at True, so ReportClass resolves the layout through FullResourceName below.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property NewGenerator() As Boolean
         Get
             Return true
@@ -43,7 +41,6 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
     ''' Namespace prefix plus file name of the embedded resource. If either the file or the
     ''' "TowAdmin" namespace is renamed, this must follow or the layout cannot load.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property FullResourceName() As String
         Get
             Return "TowAdmin.CR_XI_RECEIPT_TRANSPORT_BILLING.rpt"
@@ -57,8 +54,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
     ''' Accessors map to positions in ReportDefinition.Sections starting at 0. Names and positions
     ''' differ from Section16 onward.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section1() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -66,8 +62,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section2() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -75,8 +70,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section3() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -84,8 +78,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section16() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -95,8 +88,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section17() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -104,8 +96,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section18() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -113,8 +104,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section19() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -122,8 +112,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section20() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -131,8 +120,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section21() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -140,8 +128,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section22() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -149,8 +136,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section23() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -158,8 +144,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section8() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -168,8 +153,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section9() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -177,8 +161,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section4() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -186,8 +169,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section5() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -211,7 +193,6 @@ Public Class CachedCR_XI_RECEIPT_TRANSPORT_BILLING
         MyBase.New
     End Sub
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
         Get
             ' Always True, so the report is eligible for caching. Writes are ignored.
@@ -222,7 +203,6 @@ Public Class CachedCR_XI_RECEIPT_TRANSPORT_BILLING
         End Set
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
         Get
             ' False keeps logon info per cached report rather than shared between them.
@@ -233,7 +213,6 @@ Public Class CachedCR_XI_RECEIPT_TRANSPORT_BILLING
         End Set
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property CacheTimeOut() As System.TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
         Get
             ' Default cache lifetime from the library. Setting this property changes nothing.

@@ -15,7 +15,6 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
     ''' <summary>
     ''' Must equal the embedded .rpt file name. Writes are ignored, so the value stays fixed.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property ResourceName() As String
         Get
             Return "CR_XI_RECEIPT_TRANSPORT_BILLING_SB.rpt"
@@ -28,7 +27,6 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
     ''' <summary>
     ''' Fixed at True, which makes ReportClass load the layout by FullResourceName.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property NewGenerator() As Boolean
         Get
             Return true
@@ -42,7 +40,6 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
     ''' Full embedded resource name, namespace first. A rename of the file or namespace that is not
     ''' mirrored here stops the layout from loading.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overrides Property FullResourceName() As String
         Get
             Return "TowAdmin.CR_XI_RECEIPT_TRANSPORT_BILLING_SB.rpt"
@@ -56,8 +53,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
     ''' Accessors index ReportDefinition.Sections from 0. A property's name number is not its
     ''' position.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section1() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -65,8 +61,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section2() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -74,8 +69,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section3() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -83,8 +77,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section16() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -94,8 +87,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section17() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -103,8 +95,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section18() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -112,8 +103,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section19() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -121,8 +111,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section20() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -130,8 +119,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section21() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -139,8 +127,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section22() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -148,8 +135,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section23() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -157,8 +143,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section8() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -167,8 +152,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section9() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -176,8 +160,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section4() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -185,8 +168,7 @@ Public Class CR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Get
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.Browsable(false),  _
+    <System.ComponentModel.Browsable(false),  _
      System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
     Public ReadOnly Property Section5() As CrystalDecisions.CrystalReports.Engine.Section
         Get
@@ -210,7 +192,6 @@ Public Class CachedCR_XI_RECEIPT_TRANSPORT_BILLING_SB
         MyBase.New
     End Sub
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
         Get
             ' Always True, so the engine may cache the report. Assignments have no effect.
@@ -221,7 +202,6 @@ Public Class CachedCR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Set
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
         Get
             ' False keeps database logon info with each cached report instead of sharing it.
@@ -232,7 +212,6 @@ Public Class CachedCR_XI_RECEIPT_TRANSPORT_BILLING_SB
         End Set
     End Property
     
-    <System.Diagnostics.DebuggerStepThroughAttribute()>  _
     Public Overridable Property CacheTimeOut() As System.TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
         Get
             ' Library default cache lifetime. Writes are ignored.

@@ -40,18 +40,30 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             data = dataSet
         End Sub
 
-        ''' <summary>The report's name, then for each table its name, row count, columns and rows.</summary>
-        Friend Function Listing() As List(Of String)
-            Dim lines As New List(Of String) From {"Report " & Me.GetType().Name}
-            If data Is Nothing Then Return lines
-            lines.Add("Data source: " & data.DataSetName)
-            For Each t As DataTable In data.Tables
-                Dim rows = t.Select()
-                lines.Add("== " & t.TableName & ": " & rows.Length & " row(s)")
-                lines.Add(String.Join(" | ", t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
-                For Each r As DataRow In rows
-                    lines.Add(String.Join(" | ", r.ItemArray.Select(Function(v) Convert.ToString(v))))
+        ''' <summary>The report's name, then for each table its name, row count, columns and rows; a line longer than width goes on in the next, cut
+        ''' at a column where it can be.</summary>
+        Friend Function Listing(ByVal width As Integer) As List(Of String)
+            Dim text As New List(Of String) From {"Report " & Me.GetType().Name}
+            If data IsNot Nothing Then
+                text.Add("Data source: " & data.DataSetName)
+                For Each t As DataTable In data.Tables
+                    Dim rows = t.Select()
+                    text.Add("== " & t.TableName & ": " & rows.Length & " row(s)")
+                    text.Add(String.Join(" | ", t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
+                    For Each r As DataRow In rows
+                        text.Add(String.Join(" | ", r.ItemArray.Select(Function(v) Convert.ToString(v))))
+                    Next
                 Next
+            End If
+            Dim lines As New List(Of String)
+            For Each l As String In text
+                Do
+                    Dim cut As Integer = l.Length
+                    If cut > width Then cut = l.LastIndexOf(" | ", width - 1)
+                    If cut <= 0 Then cut = Math.Min(width, l.Length)
+                    lines.Add(l.Substring(0, cut))
+                    l = l.Substring(cut)
+                Loop While l.Length > 0
             Next
             Return lines
         End Function
@@ -63,7 +75,8 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         End Property
 
         Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPageN As Integer, ByVal endPageN As Integer)
-            Dim lines = Listing()
+            ' Mono clips a printed line of 8 pt at about 85 characters (in landscape too, after the first page).
+            Dim lines = Listing(80)
             Dim n As Integer = 0
             Using doc As New System.Drawing.Printing.PrintDocument, f As New Font(FontFamily.GenericMonospace, 8)
                 doc.DocumentName = Me.GetType().Name
@@ -74,10 +87,12 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
                 doc.PrintController = New System.Drawing.Printing.StandardPrintController
                 AddHandler doc.PrintPage,
                     Sub(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
-                        Dim y As Single = e.MarginBounds.Top
+                        ' In points: Mono's printing draws page units of Display (1/100 in) as points.
+                        e.Graphics.PageUnit = GraphicsUnit.Point
+                        Dim y As Single = e.MarginBounds.Top * 0.72F
                         Dim h As Single = f.GetHeight(e.Graphics)
-                        Do While n < lines.Count AndAlso y + h <= e.MarginBounds.Bottom
-                            e.Graphics.DrawString(lines(n), f, Brushes.Black, e.MarginBounds.Left, y)
+                        Do While n < lines.Count AndAlso y + h <= e.MarginBounds.Bottom * 0.72F
+                            e.Graphics.DrawString(lines(n), f, Brushes.Black, e.MarginBounds.Left * 0.72F, y)
                             y += h
                             n += 1
                         Loop
@@ -91,14 +106,8 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Public Sub Export()
             Dim file As String = CType(ExportOptions.DestinationOptions, CrystalDecisions.Shared.DiskFileDestinationOptions).DiskFileName
             Dim w As Integer = If(Landscape, 792, 612), h As Integer = If(Landscape, 612, 792)
-            Dim perPage As Integer = (h - 72) \ 10, width As Integer = (w - 72) \ 5
-            Dim lines As New List(Of String)
-            For Each l As String In Listing()
-                Do
-                    lines.Add(l.Substring(0, Math.Min(width, l.Length)))
-                    l = l.Substring(Math.Min(width, l.Length))
-                Loop While l.Length > 0
-            Next
+            Dim perPage As Integer = (h - 72) \ 10
+            Dim lines = Listing((w - 72) \ 5)
             Dim pages As Integer = Math.Max(1, (lines.Count + perPage - 1) \ perPage)
             Dim pdf As New System.Text.StringBuilder("%PDF-1.4" & vbLf)
             Dim offsets As New List(Of Integer)

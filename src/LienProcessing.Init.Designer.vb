@@ -429,7 +429,7 @@ Partial Class LienProcessing
         Me.CApnlBase2.Name = "CApnlBase2"
         Me.CApnlBase2.TabIndex = 23
         'CAgbx1
-        Me.CAgbx1.Controls.AddRange(New System.Windows.Forms.Control() {Me.CApnlBase7, Me.CApnlBase6, Me.CApnlBase5, Me.CApnlBase4, Me.CApnlBase3, Me.CApnlBase2, Me.CApnlBase1, Me.CAlblData_InvoiceNumber, Me.CAlblData_INF1126Print, Me.CAlblData_INF1126Return, Me.CAlblData_DMVStop, Me.CAlblData_StopClearDate, Me.CAlblData_NoDMVRecord, Me.CAlblData_REG6xxPrint, Me.CAlblData_Opposition, Me.CAlblData_OppositionDate, Me.CAlblData_CourtFileDate, Me.CAlblData_OppClearDate, Me.CAlblData_OppClearRelease, Me.CAlblData_OppClearCourt, Me.CAlblData_OppClearCVC2285, Me.CAlblData_LSUContacted, Me.CAlblData_LienSaleApproved, Me.CAlblData_LienSaleApprovedDate, Me.CAlblData_AdvertiseDate, Me.CAlblData_OppositionCleared, Me.CAlblData_CourtActionFiled, Me.CAlblData_RequestLS, Me.CAlblData_RequestLSDate, Me.CAchkPostToTowWeb})
+        Me.CAgbx1.Controls.AddRange(New System.Windows.Forms.Control() {Me.CApnlBase7, Me.CApnlBase6, Me.CApnlBase5, Me.CApnlBase4, Me.CApnlBase3, Me.CApnlBase2, Me.CApnlBase1, Me.CAlblData_InvoiceNumber, Me.CAlblData_INF1126Print, Me.CAlblData_INF1126Return, Me.CAlblData_DMVStop, Me.CAlblData_StopClearDate, Me.CAlblData_NoDMVRecord, Me.CAlblData_REG6xxPrint, Me.CAlblData_Opposition, Me.CAlblData_OppositionDate, Me.CAlblData_CourtFileDate, Me.CAlblData_OppClearDate, Me.CAlblData_OppClearRelease, Me.CAlblData_OppClearCourt, Me.CAlblData_OppClearCVC2285, Me.CAlblData_LSUContacted, Me.CAlblData_LienSaleApproved, Me.CAlblData_LienSaleApprovedDate, Me.CAlblData_AdvertiseDate, Me.CAlblData_OppositionCleared, Me.CAlblData_CourtActionFiled, Me.CAlblData_RequestLS, Me.CAlblData_RequestLSDate})
         Me.CAgbx1.Dock = System.Windows.Forms.DockStyle.Top
         Me.CAgbx1.Size = New System.Drawing.Size(680, 1461)
         Me.CAgbx1.Name = "CAgbx1"
@@ -597,9 +597,9 @@ Partial Class LienProcessing
         Me.CAchkOpposition.Text = "Opposition"
         Me.CAchkOpposition.TabIndex = 51
         'CApnlBase7
-        Me.CApnlBase7.Controls.AddRange(New System.Windows.Forms.Control() {Me.CAlblCourtDate_Date, Me.CAlblOppositionClear_Date, Me.CAlblOppositionClear_Action, Me.CAlblCourtDate_Action, Me.CAbtnClearCourtAction, Me.CAbtnSaveCourtAction, Me.CAbtnClearOppositionCleared, Me.CAbtnSaveOppositionCleared, Me.CAlblOppositionClear, Me.CAchkOppositionCleared, Me.CAlblCourtDate, Me.CAchkCourtAction, Me.CAchkLienSaleApproved, Me.CAlblLienSaleApproved_Date, Me.CAbtnClearLienSaleApproved, Me.CAbtnSaveLienSaleApproved, Me.CAlblLienSaleApproved, Me.CAlblAdvertiseDate, Me.CAbtnClearAdvertiseDate, Me.CAbtnSaveAdvertiseDate, Me.CAlblAdvertiseDate_Date, Me.CAlblAdvertiseDate_Action, Me.CAchkOC_CVC22851, Me.CAchkOC_Release, Me.CAradOC_Release, Me.CAradOC_Court, Me.CAradOC_CVC22851, Me.CAradOC_Clear, Me.CAlblREG6xxPrint_Date, Me.CAlblREG6xxPrint_Action, Me.CAbtnClearREG684Print, Me.CAbtnSaveREG684Print, Me.CAlblREG6xxPrint, Me.CAlblAuctionDate_Action, Me.CAlblAuctionDate_Date, Me.CAbtnClearAuctionDate, Me.CAbtnSaveAuctionDate, Me.CAlblAuctionDate, Me.CAlblRequestLienSale_Date, Me.CAlblRequestLienSale_Action, Me.CAbtnSaveRequestLS, Me.CAlblRequestLienSale, Me.CAchkRequestLienSale, Me.CAbtnClearRequestLS})
+        Me.CApnlBase7.Controls.AddRange(New System.Windows.Forms.Control() {Me.CAlblCourtDate_Date, Me.CAlblOppositionClear_Date, Me.CAlblOppositionClear_Action, Me.CAlblCourtDate_Action, Me.CAbtnClearCourtAction, Me.CAbtnSaveCourtAction, Me.CAbtnClearOppositionCleared, Me.CAbtnSaveOppositionCleared, Me.CAlblOppositionClear, Me.CAchkOppositionCleared, Me.CAlblCourtDate, Me.CAchkCourtAction, Me.CAchkLienSaleApproved, Me.CAlblLienSaleApproved_Date, Me.CAbtnClearLienSaleApproved, Me.CAbtnSaveLienSaleApproved, Me.CAlblLienSaleApproved, Me.CAlblAdvertiseDate, Me.CAbtnClearAdvertiseDate, Me.CAbtnSaveAdvertiseDate, Me.CAlblAdvertiseDate_Date, Me.CAlblAdvertiseDate_Action, Me.CAchkOC_CVC22851, Me.CAchkOC_Release, Me.CAradOC_Release, Me.CAradOC_Court, Me.CAradOC_CVC22851, Me.CAradOC_Clear, Me.CAlblREG6xxPrint_Date, Me.CAlblREG6xxPrint_Action, Me.CAbtnClearREG684Print, Me.CAbtnSaveREG684Print, Me.CAlblREG6xxPrint, Me.CAlblAuctionDate_Action, Me.CAlblAuctionDate_Date, Me.CAbtnClearAuctionDate, Me.CAbtnSaveAuctionDate, Me.CAlblAuctionDate, Me.CAlblRequestLienSale_Date, Me.CAlblRequestLienSale_Action, Me.CAbtnSaveRequestLS, Me.CAlblRequestLienSale, Me.CAchkRequestLienSale, Me.CAbtnClearRequestLS, Me.CAchkPostToTowWeb})
         Me.CApnlBase7.Dock = System.Windows.Forms.DockStyle.Top
-        Me.CApnlBase7.Size = New System.Drawing.Size(680, 505)
+        Me.CApnlBase7.Size = New System.Drawing.Size(680, 533)
         Me.CApnlBase7.Name = "CApnlBase7"
         Me.CApnlBase7.TabIndex = 52
         'CAlblCourtDate_Date
@@ -930,7 +930,7 @@ Partial Class LienProcessing
         Me.CAlblData_RequestLSDate.Visible = False
         Me.CAlblData_RequestLSDate.TabIndex = 105
         'CAchkPostToTowWeb
-        Me.CAchkPostToTowWeb.Location = New System.Drawing.Point(8, 514)
+        Me.CAchkPostToTowWeb.Location = New System.Drawing.Point(8, 505)
         Me.CAchkPostToTowWeb.Size = New System.Drawing.Size(190, 22)
         Me.CAchkPostToTowWeb.Name = "CAchkPostToTowWeb"
         Me.CAchkPostToTowWeb.Text = "Post To Tow Web"

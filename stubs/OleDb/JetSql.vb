@@ -7,7 +7,7 @@ Namespace Global.System.Data.OleDb
 
         ' Tokens: 'text', "text", #date#, [name], words and numbers (dotted), two-char operators, any other char.
         Private Shared ReadOnly Tok As New Global.System.Text.RegularExpressions.Regex("'(?:[^']|'')*'|""(?:[^""]|"""")*""|#[^#]*#|\[[^\]]*\]|[A-Za-z0-9_]+(?:\.[A-Za-z0-9_]+)*|<>|<=|>=|!=|\|\||\S")
-        ' FORMAT(...) & FORMAT(...) & ...: the yyyymmdd key, compared as a number as Jet does when the other side is one.
+        ' FORMAT(...) & FORMAT(...) & ...: the yyyymmdd key, a string; its TEXT affinity makes a number on the other side compare as text too.
         Private Shared ReadOnly Chain As New Global.System.Text.RegularExpressions.Regex("\x01[^\x01\x02]*\x02(?:\s*\|\|\s*\x01[^\x01\x02]*\x02)*")
         Private Shared ReadOnly EnUS As New Global.System.Globalization.CultureInfo("en-US")
 
@@ -309,7 +309,7 @@ Namespace Global.System.Data.OleDb
                 End If
                 o.Append(s).Append(" ")
             End While
-            Return Chain.Replace(o.ToString, Function(m) "CAST(" & m.Value.Replace(ChrW(1), "").Replace(ChrW(2), "") & " AS NUMERIC)")
+            Return Chain.Replace(o.ToString, Function(m) "CAST(" & m.Value.Replace(ChrW(1), "").Replace(ChrW(2), "") & " AS TEXT)")
         End Function
 
     End Class

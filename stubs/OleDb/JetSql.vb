@@ -274,8 +274,6 @@ Namespace Global.System.Data.OleDb
                             s = "CAST(strftime('%d', " & x(0) & ") AS INTEGER)"
                         Case "FORMAT"
                             s = ChrW(1) & "substr('0000000000' || (" & x(0) & "), -" & (x(1).Trim.Length - 2) & ")" & ChrW(2)
-                        Case "CDBL"
-                            s = "CAST(" & x(0) & " AS REAL)"
                         Case "FIRST"
                             s = "MIN(" & x(0) & ")"
                         Case Else
@@ -312,6 +310,19 @@ Namespace Global.System.Data.OleDb
             Return Chain.Replace(o.ToString, Function(m) "CAST(" & m.Value.Replace(ChrW(1), "").Replace(ChrW(2), "") & " AS TEXT)")
         End Function
 
+    End Class
+
+    ' Jet's CDbl: a value that is no number is an error (the code tells numeric invoice numbers by it).
+    <Global.Mono.Data.Sqlite.SqliteFunction(Name:="CDBL", Arguments:=1, FuncType:=Global.Mono.Data.Sqlite.FunctionType.Scalar)>
+    Friend NotInheritable Class JetCDbl
+        Inherits Global.Mono.Data.Sqlite.SqliteFunction
+
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            Dim d As Double
+            If args(0) Is Nothing OrElse IsDBNull(args(0)) Then Return DBNull.Value
+            If Double.TryParse(Convert.ToString(args(0), Global.System.Globalization.CultureInfo.InvariantCulture), Global.System.Globalization.NumberStyles.Any, Global.System.Globalization.CultureInfo.InvariantCulture, d) Then Return d
+            Return New OleDbException("Data type mismatch in criteria expression.", Nothing)
+        End Function
     End Class
 
 End Namespace

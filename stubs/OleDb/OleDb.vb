@@ -32,6 +32,10 @@ Namespace Global.System.Data.OleDb
         Private _ConnectionString As String = ""
         Friend Sqlite As Global.Mono.Data.Sqlite.SqliteConnection
 
+        Shared Sub New()
+            Global.Mono.Data.Sqlite.SqliteFunction.RegisterFunction(GetType(JetCDbl))
+        End Sub
+
         Public Sub New()
         End Sub
 

@@ -95,6 +95,10 @@ Public Class DatabaseTests
         Assert.Equal("A", Command("SELECT INVOICE_NUMBER FROM tbl_IMPOUNDS WHERE PRIVATE_TOW = TRUE AND IMPOUND_START < #1/2/2025#", cn).ExecuteScalar())
         Assert.Equal("B", Command("SELECT INVOICE_NUMBER FROM tbl_IMPOUNDS WHERE PRIVATE_TOW = FALSE AND IMPOUND_START > #2/1/2024 2:59:00 PM#", cn).ExecuteScalar())
 
+        ' CDBL of a text that is no number fails as in Jet (the new-invoice forms test for it).
+        Dim mismatch As Exception = Assert.ThrowsAny(Of Exception)(Sub() Command("SELECT MAX(CDBL(INVOICE_NUMBER)) AS max_INVOICE_NUMBER FROM tbl_IMPOUNDS", cn).ExecuteScalar())
+        Assert.True(mismatch.Message Like "*Data type mismatch*", mismatch.Message)
+
         ' The program's view text (SplashScreen.17 CreateViews) with its reused aliases, and a Jet ALTER COLUMN.
         Command("INSERT INTO tbl_CHARGES_IMPOUND (INVOICE_NUMBER, CHARGE_BASE_RATE, CHARGE_QTY, CHARGE_TAX_RATE) VALUES ('A', 100, 2, 10)", cn).ExecuteNonQuery()
         Command("CREATE VIEW qry_CHARGES_IMPOUND_TOTAL AS SELECT tbl_CHARGES_IMPOUND.CHARGE_ID, tbl_CHARGES_IMPOUND.INVOICE_NUMBER, tbl_CHARGES_IMPOUND.CHARGE_DESCRIPTION, tbl_CHARGES_IMPOUND.CHARGE_BASE_RATE, tbl_CHARGES_IMPOUND.CHARGE_QTY, tbl_CHARGES_IMPOUND.CHARGE_TAX_RATE, [CHARGE_BASE_RATE]*[CHARGE_QTY] AS TOTAL_CHARGE, [CHARGE_BASE_RATE]*[CHARGE_QTY]*(([CHARGE_TAX_RATE]/100)) AS TOTAL_TAX, [TOTAL_CHARGE]+[TOTAL_TAX] AS TOTAL_ALL FROM tbl_CHARGES_IMPOUND;", cn).ExecuteNonQuery()

@@ -86,13 +86,16 @@ Namespace Global.System.Data.OleDb
         Public Overrides Sub Open()
             If Sqlite IsNot Nothing Then Throw New InvalidOperationException("The connection is already open.")
             Dim file As String = DataSource
-            If file = "" Then Throw New OleDbException("The 'Provider' keyword is not specified or no Data Source given.", Nothing)
+            If file = "" Then Throw New InvalidOperationException("The ConnectionString property has not been initialized.")
             Dim c As New Global.Mono.Data.Sqlite.SqliteConnection("Data Source=" & file & ";Version=3")
             Try
                 SyncLock CreateLock
-                    Dim isNew As Boolean = Not Global.System.IO.File.Exists(file)
-                    If isNew AndAlso Not Global.System.IO.Directory.Exists(Global.System.IO.Path.GetDirectoryName(Global.System.IO.Path.GetFullPath(file))) Then
-                        Throw New OleDbException("Could not find file '" & file & "'.", Nothing)
+                    Dim schema As String = Nothing
+                    If Not Global.System.IO.File.Exists(file) Then
+                        If Not Global.System.IO.Directory.Exists(Global.System.IO.Path.GetDirectoryName(Global.System.IO.Path.GetFullPath(file))) Then
+                            Throw New OleDbException("Could not find file '" & file & "'.", Nothing)
+                        End If
+                        schema = Global.System.IO.File.ReadAllText(Global.System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TowAdmin.sql"))
                     End If
                     c.Open()
                     Using cmd As Global.Mono.Data.Sqlite.SqliteCommand = c.CreateCommand
@@ -101,8 +104,8 @@ Namespace Global.System.Data.OleDb
                         ' Reading the schema tells a file that is no database.
                         cmd.CommandText = "SELECT COUNT(*) FROM sqlite_master"
                         cmd.ExecuteScalar()
-                        If isNew Then
-                            cmd.CommandText = Global.System.IO.File.ReadAllText(Global.System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TowAdmin.sql"))
+                        If schema IsNot Nothing Then
+                            cmd.CommandText = schema
                             cmd.ExecuteNonQuery()
                         End If
                     End Using

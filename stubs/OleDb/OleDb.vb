@@ -238,7 +238,7 @@ Namespace Global.System.Data.OleDb
         Public Sub New()
         End Sub
 
-        Public Sub New(ByVal name As String, ByVal value As Object)
+        Friend Sub New(ByVal name As String, ByVal value As Object)
             ParameterName = name
             Me.Value = value
         End Sub

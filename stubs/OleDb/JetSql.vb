@@ -54,6 +54,8 @@ Namespace Global.System.Data.OleDb
                 jet = "Could not lock file."
             ElseIf m Like "*mismatch*" Then
                 jet = "Data type mismatch in criteria expression."
+            ElseIf m Like "*disk i/o*" OrElse m Like "*unable to open*" Then
+                jet = "Disk or network error."
             ElseIf m Like "*not a database*" Then
                 jet = "Unrecognized database format '" & file & "'."
             End If

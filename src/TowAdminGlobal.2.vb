@@ -17,6 +17,7 @@ Partial Module TowAdminGlobal
     Friend SCHCount As Integer
     Friend ApptThreadsComplete As Integer   'Get the number of threads remaining here...
     Friend MainWindowLoading As Boolean = True 'flag to update first time...
+    Friend Const NullDate As Date = #1/1/1901#   'the date that stands for no date
 #End Region
 #Region "Module Encryption"
 

@@ -4,3 +4,7 @@ Namespace Global.JRO
     Public Class JetEngine
     End Class
 End Namespace
+
+' The interop assembly's namespace, which two files import and take nothing from.
+Namespace Global.Interop.JRO
+End Namespace

@@ -15,6 +15,8 @@ Public Class ClassXProcessing
 
     Dim ID As Integer
     Dim Thread As Thread
+    ' Set once the busy dialog is made, so a caller that waits on it knows the dialog is up.
+    Friend ProcessComplete As Boolean
 
     ''' <summary>
     ''' If creation fails it is only logged; Start then meets a Nothing thread and logs that failure
@@ -51,6 +53,7 @@ Public Class ClassXProcessing
             ' Using disposes the form when the block ends, including when an exception is logged
             ' below.
             Using XProcessing As New XProcessing
+                ProcessComplete = True
                 'Thread safe:
                 XProcessing.ShowDialog()
 

@@ -6,7 +6,7 @@ Partial Public Class Archive
     ''' Runs the permission check, the backup prompt and archive creation in that order. Any refusal
     ''' or decline ends with the form closing.
     ''' </summary>
-    Private Sub Archive_Load(sender As Object, e As EventArgs)
+    Private Sub Archive_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         WorkingBit = True
         XProcessCount = XProcessCount + 1
         Dim XProcess As New ClassXProcessing(10)

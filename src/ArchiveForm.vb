@@ -2,7 +2,6 @@ Imports Telerik.WinControls.UI
 Imports Telerik.WinControls.UI.Docking
 Imports System.DATA
 Imports Telerik.WinControls
-Imports Interop
 Imports Telerik.WinControls.Data
 Imports System.Threading
 

@@ -9,7 +9,7 @@ Partial Public Class SecurityAdd
         AppendSecurity(Security_Alias & ": " & Me.Text.ToString)
         LogGSB()
 
-        OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName) 'False is left out becuase we terstill use it at this level
+        OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, False)
 
         OleDbSelectCommand1.CommandText = "SELECT " & FieldList_tbl_SECURITY & " FROM tbl_SECURITY WHERE SECURITY_ALIAS = 'TALVETIAFOOBAR'"
 

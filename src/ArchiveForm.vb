@@ -2,6 +2,7 @@ Imports Telerik.WinControls.UI
 Imports Telerik.WinControls.UI.Docking
 Imports System.DATA
 Imports Telerik.WinControls
+Imports Interop
 Imports Telerik.WinControls.Data
 Imports System.Threading
 

@@ -7,6 +7,18 @@ Partial Public Class CalculatorMileage
     ''' </summary>
     Private Sub CalculatorMileage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TowAdminGlobal.SubFormLoading = True
+        TOWtxtPickupAddress.Text = gvGPSStartStreet
+        TOWtxtPickupCity.Text = gvGPSStartCity
+        TOWtxtPickupZip.Text = gvGPSStartZip
+        TOWtxtDropAddress.Text = gvGPSEndStreet
+        TOWtxtDropCity.Text = gvGPSEndCity
+        TOWtxtDropZip.Text = gvGPSEndZip
+        txtPickupDist.Text = NumberText(gvGPSDistUnloaded)
+        txtDropDist.Text = NumberText(gvGPSDistLoaded)
+        txtTotalDist.Text = NumberText(gvGPSDistTotal)
+        txtPickupRate.Text = NumberText(gvGPSRateUnloaded)
+        txtDropRate.Text = NumberText(gvGPSRateLoaded)
+        txtFlatRate.Text = NumberText(gvGPSRateFlat)
         Try
             OleDbConnection1.ConnectionString = SetConnectionString(TowAdminGlobal.SQL_DatabaseType, TowAdminGlobal.SQL_ServerName, TowAdminGlobal.SQL_ComputerName, TowAdminGlobal.gvUseArchive)
             Load_tbl_BILLING()
@@ -15,19 +27,6 @@ Partial Public Class CalculatorMileage
             DS_tbl_COMPANY_INFO1.Clear()
             DA_tbl_COMPANY_INFO.Fill(DS_tbl_COMPANY_INFO1)
             If cboCompany.FindStringExact(TowAdminCo.CompanyName1) > -1 Then cboCompany.SelectedIndex = cboCompany.FindStringExact(TowAdminCo.CompanyName1)
-
-            TOWtxtPickupAddress.Text = gvGPSStartStreet
-            TOWtxtPickupCity.Text = gvGPSStartCity
-            TOWtxtPickupZip.Text = gvGPSStartZip
-            TOWtxtDropAddress.Text = gvGPSEndStreet
-            TOWtxtDropCity.Text = gvGPSEndCity
-            TOWtxtDropZip.Text = gvGPSEndZip
-            txtPickupDist.Text = NumberText(gvGPSDistUnloaded)
-            txtDropDist.Text = NumberText(gvGPSDistLoaded)
-            txtTotalDist.Text = NumberText(gvGPSDistTotal)
-            txtPickupRate.Text = NumberText(gvGPSRateUnloaded)
-            txtDropRate.Text = NumberText(gvGPSRateLoaded)
-            txtFlatRate.Text = NumberText(gvGPSRateFlat)
         Catch ex As Exception
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": Load")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)

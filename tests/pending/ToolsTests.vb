@@ -1,0 +1,115 @@
+' Jobs of the Tools and File/Administration menus (J46, J49, J50) run through the program's forms on a
+' database of their own.
+Public Class ToolsTests
+
+    ' A new database folder for the program's globals; the file is made on first open.
+    Private Shared Function NewDatabase() As String
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "tatools" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        TowAdmin.TowAdminGlobal.SQL_DatabaseType = "MDE"
+        TowAdmin.TowAdminGlobal.DBLocation = dir
+        TowAdmin.TowAdminGlobal.LinkedFileLoc = dir
+        TowAdmin.TowAdminCo.CompanyName1 = "TOOLS TEST " & IO.Path.GetFileName(dir)
+        TowAdmin.TowAdminCo.CompanyName2 = ""
+        Return dir
+    End Function
+
+    Private Shared Function Execute(ByVal sql As String) As Object
+        Dim asm As Reflection.Assembly = GetType(TowAdmin.BackupDB).Assembly
+        Dim cn As Common.DbConnection = Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbConnection"), TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", False))
+        cn.Open()
+        Try
+            Dim cmd As Common.DbCommand = Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbCommand"), sql, cn)
+            Return cmd.ExecuteScalar()
+        Finally
+            cn.Close()
+        End Try
+    End Function
+
+    ' Runs a private handler of a form while a timer answers the message boxes it shows (with OK).
+    Private Shared Sub Run(ByVal frm As Windows.Forms.Form, ByVal handler As String)
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+                                   If f.GetType.Name.Contains("MessageBox") Then f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Dim m As Reflection.MethodInfo = frm.GetType.GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            m.Invoke(frm, If(m.GetParameters.Length = 2, {frm, EventArgs.Empty}, Nothing))
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BackupIsRestoredOverALaterChange()
+        Dim dir As String = NewDatabase()
+        Execute("INSERT INTO tbl_FAVORITE (FAVORITE_NAME, FAVORITE_URL) VALUES ('kept', 'http://127.0.0.1/')")
+        Using frm As New TowAdmin.BackupDB
+            Run(frm, "BackupDB_Load")
+            frm.BAKtxtBackupLoc.Text = IO.Path.Combine(dir, "manual")
+            Run(frm, "BAKbtnStart_Click")
+        End Using
+        Assert.Single(IO.Directory.GetFiles(IO.Path.Combine(dir, "manual"), "TowAdmin_*.mde"))
+
+        Execute("DELETE FROM tbl_FAVORITE")
+        Assert.Equal(0, CInt(Execute("SELECT COUNT(*) FROM tbl_FAVORITE")))
+        TowAdmin.TowAdminGlobal.RestartRequired = False
+        Using frm As New TowAdmin.RestoreDB
+            Run(frm, "RestoreDB_Load")
+            Assert.True(frm.RESradLastKnown.Checked)
+            Run(frm, "RESbtnStart_Click")
+        End Using
+        Assert.True(TowAdmin.TowAdminGlobal.RestartRequired)
+        Assert.Equal("kept", Execute("SELECT FAVORITE_NAME FROM tbl_FAVORITE"))
+    End Sub
+
+    <Fact>
+    Public Sub MileageCalculatorTotalsAndHandsBackTheDistances()
+        NewDatabase()
+        TowAdmin.TowAdminGlobal.gvGPSStartStreet = "1 Main St"
+        TowAdmin.TowAdminGlobal.gvGPSDistUnloaded = "10"
+        TowAdmin.TowAdminGlobal.gvGPSRateUnloaded = "2"
+        TowAdmin.TowAdminGlobal.gvGPSDistLoaded = "5"
+        TowAdmin.TowAdminGlobal.gvGPSRateLoaded = "3"
+        TowAdmin.TowAdminGlobal.gvGPSDistTotal = "0"
+        TowAdmin.TowAdminGlobal.gvGPSRateFlat = "0"
+        Using frm As New TowAdmin.CalculatorMileage
+            Run(frm, "CalculatorMileage_Load")
+            Assert.Equal("1 Main St", frm.TOWtxtPickupAddress.Text)
+            Run(frm, "btnCalculateAll_Click")
+            Assert.Equal("15", frm.txtTotalDist.Text)
+            frm.txtDropDist.Text = "7"
+            Run(frm, "btnApply_Click")
+        End Using
+        Assert.Equal("SAVE", TowAdmin.TowAdminGlobal.gvGPSStartStreet)
+        Assert.Equal("7", TowAdmin.TowAdminGlobal.gvGPSDistLoaded)
+        Assert.Equal("15", TowAdmin.TowAdminGlobal.gvGPSDistTotal)
+    End Sub
+
+    ' The Security screen lists the users for the signed-in user only while the password of the logon
+    ' still holds; a wrong one is refused.
+    <Fact>
+    Public Sub SecurityScreenRefusesAWrongPassword()
+        NewDatabase()
+        ' Columns that the start's upgrade adds to a new database.
+        For Each column As String In {"SECURITY_ADVANCED YESNO", "SECURITY_LEVEL TEXT(255)", "SECURITY_EXPIRATION TEXT(255)"}
+            Execute("ALTER TABLE tbl_SECURITY ADD COLUMN " & column)
+        Next
+        Dim enc As Func(Of String, String) = Function(s) TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(s)))
+        Execute("INSERT INTO tbl_SECURITY (SECURITY_ALIAS, SECURITY_PASSWORD, SECURITY_ACTIVATE, SECURITY_ADVANCED, SECURITY_SECURITY, SECURITY_LEVEL, SECURITY_EXPIRATION, SECURITY_FIRST, SECURITY_LAST) VALUES ('" & enc("ADMIN") & "', '" & enc("right") & "', TRUE, FALSE, TRUE, '" & enc("6") & "', '" & enc("1/1/2101") & "', '" & enc("A") & "', '" & enc("B") & "')")
+        TowAdmin.TowAdminGlobal.Security_Activate = True
+        TowAdmin.TowAdminGlobal.Security_Alias = "ADMIN"
+        For Each pwd As String In {"wrong", "right"}
+            TowAdmin.TowAdminGlobal.Security_Password = enc(pwd)
+            Using frm As New TowAdmin.Security
+                frm.CreateControl()
+                Run(frm, "Security_Load")
+                Assert.Equal(If(pwd = "right", 1, 0), frm.lvwViewUsers.Items.Count)
+            End Using
+        Next
+    End Sub
+
+End Class

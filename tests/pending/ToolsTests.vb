@@ -135,4 +135,21 @@ Public Class ToolsTests
         End Using
     End Sub
 
+    ' The bulk update tool's change of one field over a list of impound invoices.
+    <Fact>
+    Public Sub BulkUpdateChangesTheListedInvoicesOnly()
+        NewDatabase()
+        For Each invoice As String In {"B1", "B2", "B3"}
+            Execute("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, COMPANY_NAME) VALUES ('" & invoice & "', 'OLD CO')")
+        Next
+        Using frm As New TowAdmin.BulkUpdates
+            frm.OleDbConnection1.ConnectionString = TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", False)
+            Dim update As Reflection.MethodInfo = frm.GetType.GetMethod("Update_tbl_IMPOUNDS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Assert.Equal(2, CInt(update.Invoke(frm, {"COMPANY_NAME", "'NEW CO'", " WHERE INVOICE_NUMBER IN ('B1', 'b3')", False})))
+            frm.OleDbConnection1.Close()
+        End Using
+        Assert.Equal("NEW CO", Execute("SELECT COMPANY_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'B3'"))
+        Assert.Equal("OLD CO", Execute("SELECT COMPANY_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'B2'"))
+    End Sub
+
 End Class

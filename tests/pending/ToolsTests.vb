@@ -1,5 +1,6 @@
-' Jobs of the Tools and File/Administration menus (J46, J49, J50) run through the program's forms on a
-' database of their own.
+' Jobs of the Tools and File/Administration menus (J44, J46, J47, J49, J50) run through the program's forms on
+' a database of their own. (Waits in tests/pending until the core builds and the forms leave NotBuiltYet; then
+' it belongs in tests/TowAdmin.Tests/.)
 Public Class ToolsTests
 
     ' A new database folder for the program's globals; the file is made on first open.

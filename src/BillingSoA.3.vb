@@ -218,7 +218,7 @@ Partial Public Class BillingSoA
         TowAdminGlobal.AppendSB("Scanning Invoices...")
 
         Try
-            TowAdminGlobal.KeepDBConnectionOpen() = True
+            TowAdminGlobal.KeepDBConnectionOpen = True
             ' Only CA and IN look up per-invoice lien rows during the scan, so only their lien
             ' tables are loaded; other states compute from the impound row alone. If a load fails,
             ' the scan still runs, and invoices without a found lien row take the no-lien branch.
@@ -563,7 +563,7 @@ Partial Public Class BillingSoA
                 Finally
                     ' This runs after every invoice, whether it succeeded or not: the flag is
                     ' cleared and the connection closed before the next row.
-                    TowAdminGlobal.KeepDBConnectionOpen() = False
+                    TowAdminGlobal.KeepDBConnectionOpen = False
                     OleDbConnection1.Close()
                 End Try
                 ' The index and the progress advance outside the inner Try, so an invoice that
@@ -579,7 +579,7 @@ Partial Public Class BillingSoA
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
             TowAdminGlobal.LogGSB()
         Finally
-            TowAdminGlobal.KeepDBConnectionOpen() = False
+            TowAdminGlobal.KeepDBConnectionOpen = False
         End Try
 
         ' This point is reached whatever failed above, so the counter below is always decremented.

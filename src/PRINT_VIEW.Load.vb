@@ -10,8 +10,8 @@ Partial Public Class PRINT_VIEW
     ''' Turns the shared print settings (ReportType, PrintDS, PrintPrev, PrintCount and the SQL
     ''' clauses) into a report: the state PDF forms go to the PDF viewer, every other report is a
     ''' report class of that name filled from the dataset PrintDS names. With PrintPrev the report
-    ''' is shown; without it, it prints PrintCount copies on the configured printer, is logged in
-    ''' tbl_PRINT_LOG, and the form closes.
+    ''' is shown; with ExportPDF it is written to ExportPDFFileName; otherwise it prints PrintCount
+    ''' copies on the configured printer and is logged in tbl_PRINT_LOG. Both of those close the form.
     ''' </summary>
     Private Sub PRINT_VIEW_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
@@ -58,6 +58,16 @@ Partial Public Class PRINT_VIEW
                 Me.TopMost = True
                 Timer2.Interval = 1000
                 Timer2.Start()
+            ElseIf ExportPDF Then
+                ' ExportPDF writes the report to ExportPDFFileName instead of printing it.
+                Dim pdfOptions As New CrystalDecisions.Shared.DiskFileDestinationOptions()
+                pdfOptions.DiskFileName = ExportPDFFileName
+                oRPT.ExportOptions.ExportDestinationType = CrystalDecisions.Shared.ExportDestinationType.DiskFile
+                oRPT.ExportOptions.ExportFormatType = CrystalDecisions.Shared.ExportFormatType.PortableDocFormat
+                oRPT.ExportOptions.DestinationOptions = pdfOptions
+                oRPT.Export()
+                Timer1.Interval = 10
+                Timer1.Start()
             Else
                 PrintReportNow(oRPT)
                 SetImpoundData()

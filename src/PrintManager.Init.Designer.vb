@@ -488,8 +488,8 @@ Partial Class PrintManager
         Me.COMchkCertTypeLO.Location = New System.Drawing.Point(440, 80)
         Me.COMchkCertTypeLO.Size = New System.Drawing.Size(50, 20)
         Me.COMchkCertTypeLO.Text = "LO"
-        Me.COMcboCompany.DataSource = Me.DS_xds_ADDRESS1
-        Me.COMcboCompany.DisplayMember = "tbl_COMPANY_INFO.COMPANY_NAME"
+        Me.COMcboCompany.DataSource = Me.DS_xds_ADDRESS1.tbl_COMPANY_INFO
+        Me.COMcboCompany.DisplayMember = "COMPANY_NAME"
         Me.COMcboCompany.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.COMcboCompany.Location = New System.Drawing.Point(310, 106)
         Me.COMcboCompany.Size = New System.Drawing.Size(226, 21)

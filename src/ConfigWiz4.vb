@@ -1,6 +1,7 @@
 Public Partial Class ConfigWiz4
 
     Private Sub TruckInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         ' The connection string from the designer resources is replaced here, before any fill
         ' takes place.
@@ -371,6 +372,7 @@ Public Partial Class ConfigWiz4
 
         ' Ends the pending edit first so GetChanges includes it. GetChanges returns Nothing when
         ' nothing has changed, and then nothing is sent.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_TRUCK1, "tbl_TRUCK").EndCurrentEdit()
         ds_Changes = CType(DS_tbl_TRUCK1.GetChanges, DS_tbl_TRUCK)
         If Not ds_Changes Is Nothing Then

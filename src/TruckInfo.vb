@@ -7,6 +7,7 @@ Public Partial Class TruckInfo
     Inherits System.Windows.Forms.Form
 
     Private Sub TruckInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
 
         ' Both flags stay True for the whole load and are cleared at its end.
         SubFormLoading = True
@@ -499,6 +500,7 @@ Public Partial Class TruckInfo
         Dim ChangedRecordsDataSet As New DS_tbl_TRUCK
         ' Ends the current edit so values typed into the boxes are in the row before changes are
         ' collected.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_TRUCK1, "tbl_TRUCK").EndCurrentEdit()
         ChangedRecordsDataSet = CType(DS_tbl_TRUCK1.GetChanges(), DS_tbl_TRUCK)
 

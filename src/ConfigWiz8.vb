@@ -6,6 +6,7 @@ Public Partial Class ConfigWiz8
     ''' replaced with one built from the current database settings before any fill.
     ''' </summary>
     Private Sub BillingInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         SubFormLoading = True
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, False)
 
@@ -415,6 +416,7 @@ Public Partial Class ConfigWiz8
 
         ' Commits the bound controls' pending edit into the row. Without this, GetChanges would
         ' miss the values on screen.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_BILLING1, "tbl_BILLING").EndCurrentEdit()
         myChangedRecords = DS_tbl_BILLING1.GetChanges()
 

@@ -16,6 +16,7 @@ Public Partial Class CourtInfo
 
     'Add New record to the dataset and bring up a default Court
     Private Sub CourtInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
 
         ' SubFormLoading stays True until the load steps end, even when loading failed, because
         ' the error is caught below. Closed sets it True again.
@@ -451,6 +452,7 @@ Public Partial Class CourtInfo
         End If
         Dim DatasetChanged As New DS_tbl_COURT
 
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_COURT1, "tbl_COURT").EndCurrentEdit()
 
         ' GetChanges returns Nothing when no row was added, edited or deleted, and then the

@@ -19,7 +19,7 @@ Partial Public Class FINIMPSales
 
 #Region " ---------- Startup / Load / Close ----------"
 
-    Private Sub FINIMPSales_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FINIMPSales_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         SubFormLoading = True
         WorkingBit = True

@@ -11,6 +11,8 @@ Partial Public Class Reporting
 
 #Region " Impound Reports "
 
+    Private Impound_Called_By As String
+
     ''' <summary>
     ''' Runs the impound query for the picked day or range, then loads RC data and any state lien
     ''' tables. Returns False if any step throws, after logging the error and showing it.
@@ -322,7 +324,7 @@ Partial Public Class Reporting
 
     ''' <summary>
     ''' Same flow as printing, but with the export routines. The export list has no condensed income
-    ''' entry and adds the TORNERIA reports.
+    ''' entry and adds the SPD reports that Load lists for KING county.
     ''' </summary>
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         WorkingBit = True
@@ -351,24 +353,24 @@ Partial Public Class Reporting
                 ExportChargeSales()
             Case "LIEN SALE WRITE-OFF - REASON", "LIEN SALE WRITE-OFF - PD CODE"
                 ExportLWOReport(Me.cboSelectReport.Text)
-            Case "TORNERIA - DWLS Prepared for Auction"
-                ExportImpound_IxrinexDWLSEvidence("TORNERIA - DWLS Prepared for Auction")
-            Case "TORNERIA - Evidence Hold"
-                ExportImpound_IxrinexDWLSEvidence("TORNERIA - Evidence Hold")
-            Case "TORNERIA - Dispatch Log"
-                ExportDispatch_IxrinexDispatchLog("TORNERIA - Dispatch Log")
-            Case "TORNERIA - Master Log"
-                ExportImpound_IxrinexMasterLog("TORNERIA - Master Log")
-            Case "TORNERIA - OSB Performance"
-                ExportDispatch_IxrinexPerformance("TORNERIA - OSB Performance")
-            Case "TORNERIA - 91N Performance"
-                ExportDispatch_IxrinexPerformance("TORNERIA - 91N Performance")
-            Case "TORNERIA - APPT Performance"
-                ExportDispatch_IxrinexPerformance("TORNERIA - APPT Performance")
-            Case "TORNERIA - Scofflaw Auctions"
-                ExportImpound_IxrinexScofflaw("TORNERIA - Scofflaw Auctions")
-            Case "TORNERIA - Scofflaw Releases"
-                ExportImpound_IxrinexScofflaw("TORNERIA - Scofflaw Releases")
+            Case "SPD - DWLS Prepared for Auction"
+                ExportImpound_SeattleDWLSEvidence("SPD - DWLS Prepared for Auction")
+            Case "SPD - Evidence Hold"
+                ExportImpound_SeattleDWLSEvidence("SPD - Evidence Hold")
+            Case "SPD - Dispatch Log"
+                ExportDispatch_SeattlePerformance("SPD - Dispatch Log")
+            Case "SPD - Master Log"
+                ExportImpound_SeattleMasterLog("SPD - Master Log")
+            Case "SPD - OSB Performance"
+                ExportDispatch_SeattlePerformance("SPD - OSB Performance")
+            Case "SPD - 91N Performance"
+                ExportDispatch_SeattlePerformance("SPD - 91N Performance")
+            Case "SPD - APPT Performance"
+                ExportDispatch_SeattlePerformance("SPD - APPT Performance")
+            Case "SPD - Scofflaw Auctions"
+                ExportImpound_SeattleMasterLog("SPD - Scofflaw Auctions")
+            Case "SPD - Scofflaw Releases"
+                ExportImpound_SeattleMasterLog("SPD - Scofflaw Releases")
             Case Else
                 ProcessingPause = True
                 MsgBox("Please select a report to export", MsgBoxStyle.OkOnly, "Export Report")

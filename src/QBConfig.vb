@@ -261,7 +261,7 @@ Partial Public Class QBConfig
                 ' An empty table gets one row of "." placeholders, which is saved and then read
                 ' back, so the form always works on the row as stored. SetDefaults later swaps
                 ' each "." for its default text.
-                DS_tbl_QB_PARAMETERS1.tbl_QB_PARAMETERS.Addtbl_QB_PARAMETERSRow(".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".""."".""."".", ".", ".", ".", ".", ".", False, False)
+                DS_tbl_QB_PARAMETERS1.tbl_QB_PARAMETERS.Addtbl_QB_PARAMETERSRow(".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", False, False)
                 Save_tbl_QB_PARAMETERS()
                 Load_tbl_QB_PARAMETERS()
             End If

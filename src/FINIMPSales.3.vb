@@ -88,7 +88,8 @@ Partial Public Class FINIMPSales
                     End If
                 Next
             Else
-                Dim da As New System.Data.OleDb.OleDbDataAdapter(cmd)
+                Dim da As New System.Data.OleDb.OleDbDataAdapter()
+                da.SelectCommand = cmd
                 Dim ds As New System.Data.DataSet
                 da.Fill(ds)
                 For Each row As System.Data.DataRow In ds.Tables(0).Rows

@@ -42,7 +42,8 @@ Partial Class MaintenanceEdit
         Me.OleDbDataAdapter1.InsertCommand = Me.OleDbInsertCommand1
         Me.OleDbDataAdapter1.UpdateCommand = Me.OleDbUpdateCommand1
         Me.OleDbDataAdapter1.TableMappings.Add("Table", "tbl_TRUCK_MAINTENANCE")
-        Me.OleDbDataAdapter2 = New System.Data.OleDb.OleDbDataAdapter("SELECT INACTIVE, TRUCK_BODY, TRUCK_COLOR, TRUCK_COMMENTS, TRUCK_LICENSE_NUMBER, TRUCK_LICENSE_STATE, TRUCK_LICENSE_TYPE, TRUCK_LICENSE_YEAR, TRUCK_MAKE, TRUCK_MODEL, TRUCK_NUMBER, TRUCK_VIN, TRUCK_YEAR FROM tbl_TRUCK", Me.OleDbConnection1)
+        Me.OleDbDataAdapter2 = New System.Data.OleDb.OleDbDataAdapter()
+        Me.OleDbDataAdapter2.SelectCommand = New System.Data.OleDb.OleDbCommand("SELECT INACTIVE, TRUCK_BODY, TRUCK_COLOR, TRUCK_COMMENTS, TRUCK_LICENSE_NUMBER, TRUCK_LICENSE_STATE, TRUCK_LICENSE_TYPE, TRUCK_LICENSE_YEAR, TRUCK_MAKE, TRUCK_MODEL, TRUCK_NUMBER, TRUCK_VIN, TRUCK_YEAR FROM tbl_TRUCK", Me.OleDbConnection1)
         Me.OleDbDataAdapter2.TableMappings.Add("Table", "tbl_TRUCK")
         Me.lblTruck = New System.Windows.Forms.Label()
         Me.lblTruck.Name = "lblTruck"

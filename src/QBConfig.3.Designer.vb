@@ -34,7 +34,7 @@ Partial Class QBConfig
         Me.txtIncomeAccountName.SetBounds(160, 20, 390, 20)
         Me.txtIncomeAccountName.TabIndex = 2
         Me.gbxAccountList.Controls.Add(Me.txtIncomeAccountName)
-        Me.txtIncomeAccountName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ACCOUNT", True))
+        Me.txtIncomeAccountName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ACCOUNT", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblTaxAccountName = New System.Windows.Forms.Label()
         Me.lblTaxAccountName.Name = "lblTaxAccountName"
         Me.lblTaxAccountName.SetBounds(8, 51, 150, 20)
@@ -46,7 +46,7 @@ Partial Class QBConfig
         Me.txtTaxAccountName.SetBounds(160, 48, 390, 20)
         Me.txtTaxAccountName.TabIndex = 4
         Me.gbxAccountList.Controls.Add(Me.txtTaxAccountName)
-        Me.txtTaxAccountName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_TAX_ACCOUNT", True))
+        Me.txtTaxAccountName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_TAX_ACCOUNT", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblAccountNote = New System.Windows.Forms.Label()
         Me.lblAccountNote.Name = "lblAccountNote"
         Me.lblAccountNote.SetBounds(8, 76, 540, 20)
@@ -69,7 +69,7 @@ Partial Class QBConfig
         Me.txtImpoundCustomerAccountName.SetBounds(160, 20, 390, 20)
         Me.txtImpoundCustomerAccountName.TabIndex = 8
         Me.gbxCustomerList.Controls.Add(Me.txtImpoundCustomerAccountName)
-        Me.txtImpoundCustomerAccountName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_IMP_CUST", True))
+        Me.txtImpoundCustomerAccountName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_IMP_CUST", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblTransportCustomerAccountName = New System.Windows.Forms.Label()
         Me.lblTransportCustomerAccountName.Name = "lblTransportCustomerAccountName"
         Me.lblTransportCustomerAccountName.SetBounds(8, 51, 150, 20)
@@ -81,7 +81,7 @@ Partial Class QBConfig
         Me.txtTransportCustomerAccountName.SetBounds(160, 48, 390, 20)
         Me.txtTransportCustomerAccountName.TabIndex = 10
         Me.gbxCustomerList.Controls.Add(Me.txtTransportCustomerAccountName)
-        Me.txtTransportCustomerAccountName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_TRN_CUST", True))
+        Me.txtTransportCustomerAccountName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_TRN_CUST", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblCustomerNote = New System.Windows.Forms.Label()
         Me.lblCustomerNote.Name = "lblCustomerNote"
         Me.lblCustomerNote.SetBounds(8, 76, 540, 20)
@@ -104,13 +104,13 @@ Partial Class QBConfig
         Me.txtBaseChargesName.SetBounds(160, 20, 150, 20)
         Me.txtBaseChargesName.TabIndex = 14
         Me.gbxItemList.Controls.Add(Me.txtBaseChargesName)
-        Me.txtBaseChargesName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_BASE_NAME", True))
+        Me.txtBaseChargesName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_BASE_NAME", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.txtBaseChargesDescription = New System.Windows.Forms.TextBox()
         Me.txtBaseChargesDescription.Name = "txtBaseChargesDescription"
         Me.txtBaseChargesDescription.SetBounds(316, 20, 234, 20)
         Me.txtBaseChargesDescription.TabIndex = 15
         Me.gbxItemList.Controls.Add(Me.txtBaseChargesDescription)
-        Me.txtBaseChargesDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_BASE_DESC", True))
+        Me.txtBaseChargesDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_BASE_DESC", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblStorageChargesINVItem = New System.Windows.Forms.Label()
         Me.lblStorageChargesINVItem.Name = "lblStorageChargesINVItem"
         Me.lblStorageChargesINVItem.SetBounds(8, 51, 150, 20)
@@ -122,13 +122,13 @@ Partial Class QBConfig
         Me.txtStorageChargesName.SetBounds(160, 48, 150, 20)
         Me.txtStorageChargesName.TabIndex = 17
         Me.gbxItemList.Controls.Add(Me.txtStorageChargesName)
-        Me.txtStorageChargesName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_STORAGE_NAME", True))
+        Me.txtStorageChargesName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_STORAGE_NAME", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.txtStorageChargesDescription = New System.Windows.Forms.TextBox()
         Me.txtStorageChargesDescription.Name = "txtStorageChargesDescription"
         Me.txtStorageChargesDescription.SetBounds(316, 48, 234, 20)
         Me.txtStorageChargesDescription.TabIndex = 18
         Me.gbxItemList.Controls.Add(Me.txtStorageChargesDescription)
-        Me.txtStorageChargesDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_STORAGE_DESC", True))
+        Me.txtStorageChargesDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_STORAGE_DESC", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblMileageChargesINVItem = New System.Windows.Forms.Label()
         Me.lblMileageChargesINVItem.Name = "lblMileageChargesINVItem"
         Me.lblMileageChargesINVItem.SetBounds(8, 79, 150, 20)
@@ -140,13 +140,13 @@ Partial Class QBConfig
         Me.txtMileageChargesName.SetBounds(160, 76, 150, 20)
         Me.txtMileageChargesName.TabIndex = 20
         Me.gbxItemList.Controls.Add(Me.txtMileageChargesName)
-        Me.txtMileageChargesName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_MILEAGE_NAME", True))
+        Me.txtMileageChargesName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_MILEAGE_NAME", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.txtMileageChargesDescription = New System.Windows.Forms.TextBox()
         Me.txtMileageChargesDescription.Name = "txtMileageChargesDescription"
         Me.txtMileageChargesDescription.SetBounds(316, 76, 234, 20)
         Me.txtMileageChargesDescription.TabIndex = 21
         Me.gbxItemList.Controls.Add(Me.txtMileageChargesDescription)
-        Me.txtMileageChargesDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_MILEAGE_DESC", True))
+        Me.txtMileageChargesDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_MILEAGE_DESC", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblMiscChargesINVItem = New System.Windows.Forms.Label()
         Me.lblMiscChargesINVItem.Name = "lblMiscChargesINVItem"
         Me.lblMiscChargesINVItem.SetBounds(8, 107, 150, 20)
@@ -158,13 +158,13 @@ Partial Class QBConfig
         Me.txtMiscChargesName.SetBounds(160, 104, 150, 20)
         Me.txtMiscChargesName.TabIndex = 23
         Me.gbxItemList.Controls.Add(Me.txtMiscChargesName)
-        Me.txtMiscChargesName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_MISC_NAME", True))
+        Me.txtMiscChargesName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_MISC_NAME", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.txtMiscChargesDescription = New System.Windows.Forms.TextBox()
         Me.txtMiscChargesDescription.Name = "txtMiscChargesDescription"
         Me.txtMiscChargesDescription.SetBounds(316, 104, 234, 20)
         Me.txtMiscChargesDescription.TabIndex = 24
         Me.gbxItemList.Controls.Add(Me.txtMiscChargesDescription)
-        Me.txtMiscChargesDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_MISC_DESC", True))
+        Me.txtMiscChargesDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_MISC_DESC", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblTaxINVItem = New System.Windows.Forms.Label()
         Me.lblTaxINVItem.Name = "lblTaxINVItem"
         Me.lblTaxINVItem.SetBounds(8, 135, 150, 20)
@@ -176,13 +176,13 @@ Partial Class QBConfig
         Me.txtTaxName.SetBounds(160, 132, 150, 20)
         Me.txtTaxName.TabIndex = 26
         Me.gbxItemList.Controls.Add(Me.txtTaxName)
-        Me.txtTaxName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_TAX_NAME", True))
+        Me.txtTaxName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_TAX_NAME", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.txtTaxDescription = New System.Windows.Forms.TextBox()
         Me.txtTaxDescription.Name = "txtTaxDescription"
         Me.txtTaxDescription.SetBounds(316, 132, 234, 20)
         Me.txtTaxDescription.TabIndex = 27
         Me.gbxItemList.Controls.Add(Me.txtTaxDescription)
-        Me.txtTaxDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_TAX_DESC", True))
+        Me.txtTaxDescription.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_QB_PARAMETERS1, "tbl_QB_PARAMETERS.QB_DEFAULT_ITEM_TAX_DESC", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.lblMiscNote = New System.Windows.Forms.Label()
         Me.lblMiscNote.Name = "lblMiscNote"
         Me.lblMiscNote.SetBounds(8, 160, 540, 20)

@@ -1,7 +1,6 @@
 Imports CrystalDecisions.Shared
 Imports System.Drawing.Printing
 Imports CrystalDecisions.CrystalReports.Engine
-Imports Interop.JRO
 Imports Telerik.WinControls.UI.Export
 Imports System.Threading
 Imports System.Data.OleDb

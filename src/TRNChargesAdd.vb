@@ -1247,7 +1247,7 @@ Public Partial Class TRNChargesAdd
         ' For this one company name, negative values are turned positive rather than rejected.
         ' This check runs before the loading guards, so it also applies during load. CDbl throws
         ' on empty or non-numeric text.
-        If TowAdminCo.CompanyName1() = "CITY OF ALRODEX, TOWING OPERATIONS" Then
+        If TowAdminCo.CompanyName1 = "CITY OF ALRODEX, TOWING OPERATIONS" Then
             If CDbl(txtBaseCharge.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed", MsgBoxStyle.OkOnly, "VELSANIA Business Rules")
@@ -1277,7 +1277,7 @@ Public Partial Class TRNChargesAdd
         SecurityOldValue3 = txtTaxRate.Text
     End Sub
     Private Sub txtTaxRate_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTaxRate.Leave
-        If TowAdminCo.CompanyName1() = "CITY OF ALRODEX, TOWING OPERATIONS" Then
+        If TowAdminCo.CompanyName1 = "CITY OF ALRODEX, TOWING OPERATIONS" Then
             If CDbl(txtTaxRate.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed", MsgBoxStyle.OkOnly, "VELSANIA Business Rules")
@@ -1305,7 +1305,7 @@ Public Partial Class TRNChargesAdd
         SecurityOldValue4 = txtQTY.Text
     End Sub
     Private Sub txtQTY_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQTY.Leave
-        If TowAdminCo.CompanyName1() = "CITY OF ALRODEX, TOWING OPERATIONS" Then
+        If TowAdminCo.CompanyName1 = "CITY OF ALRODEX, TOWING OPERATIONS" Then
             If CDbl(txtQTY.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed", MsgBoxStyle.OkOnly, "VELSANIA Business Rules")

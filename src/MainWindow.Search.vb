@@ -38,8 +38,18 @@ Partial Public Class MainWindow
             KeepDBConnectionOpen = True
             Try
                 For xIndex As Integer = 0 To xCount - 1
-                    GetIMPFindData(xIndex, xInvoice, xImpoundEnd, xLicense, xVIN, xMake, xModel, xColor, xRO, xMoney, xLienStatus, xStorage, xLot, xHold, xReleaseDate, xYear, xLicYear, xInvStatus, xCollections, xPayment, xLicState, xAmountDue, xStorageDays)
-                    Dim xItem As New ListViewItem(xInvoice)
+                    ' A row that GetIMPFindData cannot read (a Null that the start's clean-up did not
+                    ' replace) is logged and listed by its invoice number alone.
+                    Dim xItem As New ListViewItem(DS_IMP_Find_Results1.qry_IMPOUND_INFO(xIndex).INVOICE_NUMBER)
+                    Try
+                        GetIMPFindData(xIndex, xInvoice, xImpoundEnd, xLicense, xVIN, xMake, xModel, xColor, xRO, xMoney, xLienStatus, xStorage, xLot, xHold, xReleaseDate, xYear, xLicYear, xInvStatus, xCollections, xPayment, xLicState, xAmountDue, xStorageDays)
+                    Catch ex As Exception
+                        AppendSB(Me.Name.ToString & ": FillIMPFindView (2)")
+                        AppendSB("Message: " & ex.Message)
+                        LogGSB()
+                        FNDIMPlvwInventory.Items.Add(xItem)
+                        Continue For
+                    End Try
                     If xImpoundEnd = #12/31/1899# Then xItem.SubItems.Add("N/A") Else xItem.SubItems.Add(Format(xImpoundEnd, "MM/dd/yyyy HH:mm"))
                     xItem.SubItems.Add(xVIN)
                     xItem.SubItems.Add(xLicense)
@@ -164,6 +174,18 @@ Partial Public Class MainWindow
             FindLoadFailed("FillDSPFindView")
         End If
         AppendSB("End FillDSPFindView")
+    End Sub
+
+    ''' <summary>
+    ''' Opens an exported file with the program that the desktop gives its type. Mono starts only
+    ''' programs, so there the file goes to xdg-open (package xdg-utils).
+    ''' </summary>
+    Private Sub OpenExportFile(ByVal parPath As String)
+        Try
+            Process.Start(parPath)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", """" & parPath.Replace("\", "/") & """")
+        End Try
     End Sub
 
     Private Sub FindNoMatch(ByVal parCount As Integer)

@@ -1,4 +1,4 @@
-Partial Public Class SplashScreen
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Public Class SplashScreen
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

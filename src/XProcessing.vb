@@ -13,7 +13,7 @@ Public Partial Class XProcessing
         Try
             If Not WorkingBit Then
                 Timer1.Stop()
-                Me.Close()
+                Me.DialogResult = DialogResult.Cancel
                 Exit Sub
             End If
             If SplashPause Or ProcessingPause Then

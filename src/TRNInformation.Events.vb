@@ -17,6 +17,7 @@ Partial Public Class TRNInformation
         NoEvents = True
         AppendSB("Begin Load Standard Tow " & TRNSQLCriteria)
         Try
+            OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
             ReloadDataSet()
             If BindingContext(DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS").Count = 0 Then
                 ProcessingPause = True
@@ -120,25 +121,25 @@ Partial Public Class TRNInformation
     Private Sub ComboSelect()
         If BindingContext(DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS").Count = 0 Then Exit Sub
         Dim t As DS_tbl_TRANSPORTS.tbl_TRANSPORTSRow = DS_tbl_TRANSPORTS1.tbl_TRANSPORTS(0)
-        SelectText(TOWcboDriver, t.EMPLOYEE_CODE.ToString)
-        SelectText(TOWcboTruck, t.TRUCK_NUMBER.ToString)
-        SelectText(BILcboBillingName, t.BILLING_NAME.ToString)
-        SelectText(IMPcboCompany, t.COMPANY_NAME.ToString)
+        SelectText(TOWcboDriver, t("EMPLOYEE_CODE").ToString)
+        SelectText(TOWcboTruck, t("TRUCK_NUMBER").ToString)
+        SelectText(BILcboBillingName, t("BILLING_NAME").ToString)
+        SelectText(IMPcboCompany, t("COMPANY_NAME").ToString)
         SelectText(TOWcboPDCode, TOWtxtPDCode.Text)
         SelectText(TOWcboAccountRef, TOWtxtAccountRef.Text)
         SelectText(TOWcboReasonCode, TOWtxtReasonCode.Text)
         TOWcboCondition.Text = TOWlblDataCondition.Text
 
         ' Commission: the STD rows BASE TOW and MILEAGE of this invoice.
-        MSCchkCommission.Checked = t.COMMISSION
+        MSCchkCommission.Checked = t("COMMISSION").Equals(True)
         MSCtxtCommissionBase.Text = ""
         MSCtxtCommissionMileage.Text = ""
         Dim rateID As Integer = 0
         For Each c As DS_tbl_COMMISSION.tbl_COMMISSIONRow In DS_tbl_COMMISSION1.tbl_COMMISSION.Rows
             If c.RowState = DataRowState.Deleted Then Continue For
-            If c.COMMISSION_DESCRIPTION = "BASE TOW" Then MSCtxtCommissionBase.Text = c.COMMISSION_AMOUNT.ToString
-            If c.COMMISSION_DESCRIPTION = "MILEAGE" Then MSCtxtCommissionMileage.Text = c.COMMISSION_AMOUNT.ToString
-            rateID = c.COMMISSION_RATE_ID
+            If c("COMMISSION_DESCRIPTION").ToString = "BASE TOW" Then MSCtxtCommissionBase.Text = c("COMMISSION_AMOUNT").ToString
+            If c("COMMISSION_DESCRIPTION").ToString = "MILEAGE" Then MSCtxtCommissionMileage.Text = c("COMMISSION_AMOUNT").ToString
+            rateID = CInt(Val(c("COMMISSION_RATE_ID").ToString))
         Next
         If rateID > 0 Then
             MSCradRateSelect.Checked = True
@@ -207,7 +208,7 @@ Partial Public Class TRNInformation
     Private Sub FillPaymentListView()
         For Each r As DataRow In DS_TRN_Payments1.Tables("tbl_PAYMENTS_TRANSPORT").Rows
             Dim item As New ListViewItem(r("PAYMENT_ID").ToString)
-            item.SubItems.Add(FormatDateTime(CDate(r("PAYMENT_DATE")), DateFormat.ShortDate))
+            item.SubItems.Add(If(IsDBNull(r("PAYMENT_DATE")), "", FormatDateTime(CDate(r("PAYMENT_DATE")), DateFormat.ShortDate)))
             item.SubItems.Add(FormatCurrency(Val(r("PAYMENT_BASE_AMOUNT").ToString)))
             item.SubItems.Add(FormatCurrency(Val(r("PAYMENT_TAX_PAID").ToString)))
             Dim method As String = "CASH"

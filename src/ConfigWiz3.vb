@@ -16,6 +16,7 @@ Partial Public Class ConfigWiz3
 #Region "Load / UnLoad"
 
     Private Sub EmployeeInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
 
         ' While this is True, chkMessagingEnabled_CheckedChanged does nothing. TXTMSGExample
         ' below can therefore set the checkbox without writing to lblDataTextEnabled or moving
@@ -658,6 +659,7 @@ Partial Public Class ConfigWiz3
         ' EndCurrentEdit pulls every bound control's Text into the current row, including the
         ' hidden labels. So the two label assignments above must happen before this line, or
         ' the old flag values are saved.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").EndCurrentEdit()
         ' GetChanges returns only added or modified rows, and Nothing when there are none, in
         ' which case nothing is written.

@@ -1,6 +1,7 @@
 Public Partial Class ConfigWiz6
 
     Private Sub AgentInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         ' SubFormLoading stays True for the whole load, including the record count check and the
         ' security checks below.
         TowAdminGlobal.SubFormLoading = True
@@ -461,6 +462,7 @@ Public Partial Class ConfigWiz6
         End If
 
         Dim ChangedRows As New DS_tbl_PROPERTY
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_PROPERTY1, "tbl_PROPERTY").EndCurrentEdit()
         ' GetChanges returns Nothing when no row was added, edited or deleted, and then no
         ' database call is made.

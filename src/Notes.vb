@@ -1,42 +1,35 @@
-''' <summary>
-''' Manage Notes: lists the notes of gvNotesInvoice and gvNotesType (newest first) and opens
-''' NotesAddEdit to edit or delete the chosen one (gvNotesID, gvNotesAction "EDIT" or "DELETE").
-''' </summary>
-Partial Public Class Notes
-    Inherits System.Windows.Forms.Form
+' Written for the port: the notes manager ("Manage Notes") that IMPInformation and the main window's
+' detail tabs open. It lists the notes of gvNotesInvoice / gvNotesType; Add, Edit and Delete open
+' NotesAddEdit with gvNotesAction and gvNotesID set.
+Public Class Notes
 
     Public Sub New()
         InitializeComponent()
     End Sub
 
-    Private Sub Notes_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Me.Text = "Manage Notes - " & gvNotesInvoice
+    Private Sub Notes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
+        Me.Text = "Manage Notes: " & gvNotesInvoice
         FillNotes()
     End Sub
 
     ''' <summary>
-    ''' One row per note: date, alias, comments; the row's Tag holds NOTES_ID.
+    ''' Rereads the notes of this record, newest first, into the list.
     ''' </summary>
     Private Sub FillNotes()
         lvwNotes.Items.Clear()
         Try
-            Dim xTable As New DataTable
-            Using xConn As New System.Data.OleDb.OleDbConnection(TowAdminGlobal.SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive))
-                Using xCmd As New System.Data.OleDb.OleDbCommand("SELECT NOTES_ID, NOTES_DATE, NOTES_ALIAS, NOTES_COMMENTS FROM tbl_NOTES WHERE (NOTES_INVOICE = ?) AND (NOTES_TYPE = ?) ORDER BY NOTES_DATE DESC", xConn)
-                    xCmd.Parameters.AddWithValue("NOTES_INVOICE", gvNotesInvoice)
-                    xCmd.Parameters.AddWithValue("NOTES_TYPE", gvNotesType)
-                    Using xDA As New System.Data.OleDb.OleDbDataAdapter
-                        xDA.SelectCommand = xCmd
-                        xDA.Fill(xTable)
-                    End Using
-                End Using
-            End Using
-            For Each xRow As DataRow In xTable.Rows
-                Dim xItem As New ListViewItem(xRow("NOTES_DATE").ToString)
-                If xRow("NOTES_ALIAS").ToString = "Alias_Not_Set" Then xItem.SubItems.Add("") Else xItem.SubItems.Add(xRow("NOTES_ALIAS").ToString)
-                xItem.SubItems.Add(xRow("NOTES_COMMENTS").ToString)
-                xItem.Tag = CInt(xRow("NOTES_ID"))
-                lvwNotes.Items.Add(xItem)
+            OleDbSelectCommand1.Parameters.Clear()
+            OleDbSelectCommand1.Parameters.AddWithValue("NOTES_INVOICE", If(gvNotesInvoice, ""))
+            OleDbSelectCommand1.Parameters.AddWithValue("NOTES_TYPE", If(gvNotesType, ""))
+            DS_tbl_NOTES1.Clear()
+            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
+            DA_tbl_NOTES.Fill(DS_tbl_NOTES1)
+            For Each r As DataRow In DS_tbl_NOTES1.tbl_NOTES.Rows
+                Dim item As ListViewItem = lvwNotes.Items.Add(r("NOTES_ID").ToString)
+                item.SubItems.Add(r("NOTES_DATE").ToString)
+                item.SubItems.Add(r("NOTES_ALIAS").ToString)
+                item.SubItems.Add(r("NOTES_COMMENTS").ToString)
             Next
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": FillNotes")
@@ -44,33 +37,44 @@ Partial Public Class Notes
             AppendSB("Stack: " & ex.StackTrace)
             LogGSB()
             ProcessingPause = True
-            MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+            MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
             ProcessingPause = False
+        Finally
+            OleDbConnection1.Close()
         End Try
+        btnEdit.Enabled = lvwNotes.Items.Count > 0
+        btnDelete.Enabled = lvwNotes.Items.Count > 0
     End Sub
 
     Private Sub OpenNote(ByVal parAction As String)
-        If lvwNotes.SelectedItems.Count = 0 Then
-            MsgBox("Please select a note", MsgBoxStyle.OkOnly, "No Note Selected")
-            Exit Sub
+        If parAction <> "NEW" Then
+            If lvwNotes.SelectedItems.Count = 0 Then
+                MsgBox("Please select a note first.", MsgBoxStyle.OkOnly, "Manage Notes")
+                Exit Sub
+            End If
+            gvNotesID = CInt(lvwNotes.SelectedItems(0).Text)
         End If
-        gvNotesID = CInt(lvwNotes.SelectedItems(0).Tag)
         gvNotesAction = parAction
-        Using xNote As New NotesAddEdit
-            xNote.ShowDialog(Me)
+        Using dlg As New NotesAddEdit
+            dlg.ShowDialog(Me)
         End Using
         FillNotes()
     End Sub
 
-    Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click, lvwNotes.DoubleClick
+    Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        OpenNote("NEW")
+    End Sub
+
+    Private Sub btnEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEdit.Click, lvwNotes.DoubleClick
         OpenNote("EDIT")
     End Sub
 
-    Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
+    Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         OpenNote("DELETE")
     End Sub
 
-    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
+
 End Class

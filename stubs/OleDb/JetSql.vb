@@ -99,6 +99,21 @@ Namespace Global.System.Data.OleDb
             If t.Count < 3 Then Return Xl(t, 0, t.Count, False)
             Dim u0 As String = t(0).ToUpperInvariant, u1 As String = t(1).ToUpperInvariant
 
+            ' [t.c] where the statement names no t: the column "t.c" of a saved query it names (see Aliases), else column c.
+            For i As Integer = 1 To t.Count - 1
+                Dim w As String = t(i), k As Integer = w.IndexOf("."c)
+                If w.StartsWith("[") AndAlso k > 0 AndAlso Not OneName(t, i) AndAlso Not Named(t, w.Substring(1, k - 1)) Then
+                    c.CommandText = "SELECT name FROM sqlite_master WHERE type = 'view' AND sql LIKE '%AS " & w.Replace("'", "''") & "%'"
+                    Dim found As Boolean = False
+                    Using r As Global.Mono.Data.Sqlite.SqliteDataReader = c.ExecuteReader()
+                        While r.Read()
+                            found = found OrElse Named(t, r.GetString(0))
+                        End While
+                    End Using
+                    If Not found Then t(i) = "[" & w.Substring(k + 1)
+                End If
+            Next
+
             If u0 = "CREATE" AndAlso u1 = "PROCEDURE" Then
                 Dim body As String = Translate(c, String.Join(" ", t.Skip(4)))
                 Return "CREATE VIEW " & t(2) & " AS SELECT '" & body.Replace("'", "''") & "' AS JET_PROCEDURE"
@@ -149,9 +164,20 @@ Namespace Global.System.Data.OleDb
             End While
             Dim known As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
             Dim items As New List(Of String)
-            For Each r As Integer() In Args(t, s + 1, f)
+            ' Two sources giving one column name: Jet names each such column "t.c".
+            Dim parts As List(Of Integer()) = Args(t, s + 1, f)
+            Dim names As New List(Of String)
+            For Each r As Integer() In parts
+                If r(1) - r(0) = 1 AndAlso Char.IsLetter(t(r(0))(0)) Then names.Add(t(r(0)).Substring(t(r(0)).LastIndexOf("."c) + 1).ToUpperInvariant)
+            Next
+            For Each r As Integer() In parts
                 Dim item As New List(Of String)
-                For i As Integer = r(0) To r(1) - 1
+                Dim w1 As String = t(r(0)), a As Integer = r(0)
+                If r(1) - r(0) = 1 AndAlso w1.Contains(".") AndAlso Char.IsLetter(w1(0)) AndAlso names.FindAll(Function(x) x = w1.Substring(w1.LastIndexOf("."c) + 1).ToUpperInvariant).Count > 1 Then
+                    item.AddRange({w1, "AS", "[" & w1 & "]"})
+                    a = r(1)
+                End If
+                For i As Integer = a To r(1) - 1
                     Dim w As String = t(i)
                     If w.StartsWith("[") AndAlso Not w.Contains(".") AndAlso known.ContainsKey(w.Trim("["c, "]"c)) Then
                         item.Add("(")
@@ -170,6 +196,16 @@ Namespace Global.System.Data.OleDb
             t.RemoveRange(s + 1, f - s - 1)
             t.InsertRange(s + 1, items)
         End Sub
+
+        ' Whether the statement names table or query n (as a word, [n] or n.c).
+        Private Shared Function Named(ByVal t As List(Of String), ByVal n As String) As Boolean
+            Return t.Exists(Function(x) x.Trim("["c, "]"c).Equals(n, StringComparison.OrdinalIgnoreCase) OrElse x.StartsWith(n & ".", StringComparison.OrdinalIgnoreCase))
+        End Function
+
+        ' A bracketed name after "x." or AS is one name, dots and all.
+        Private Shared Function OneName(ByVal t As List(Of String), ByVal i As Integer) As Boolean
+            Return i = 0 OrElse t(i - 1) = "." OrElse t(i - 1).ToUpperInvariant = "AS"
+        End Function
 
         ' UPDATE t1, t2 SET t1.c = ... WHERE ...  ->  UPDATE t1 SET c = ... FROM t2 WHERE ...
         Private Shared Sub UpdateJoin(ByVal t As List(Of String))
@@ -288,7 +324,9 @@ Namespace Global.System.Data.OleDb
                     ElseIf w.StartsWith("#") Then
                         s = "'" & Date.Parse(w.Trim("#"c), EnUS).ToString("yyyy-MM-dd HH:mm:ss", Global.System.Globalization.CultureInfo.InvariantCulture) & "'"
                     ElseIf w.StartsWith("[") Then
-                        s = w.Replace(".", "].[")
+                        ' [t.c] is column c of t where the statement names t; else one name (see Translate and Aliases).
+                        Dim k As Integer = w.IndexOf("."c)
+                        If k > 0 AndAlso Not OneName(t, i) AndAlso Named(t, w.Substring(1, k - 1)) Then s = w.Replace(".", "].[")
                     ElseIf u = "TRUE" Then
                         s = "1"
                     ElseIf u = "FALSE" Then

@@ -109,4 +109,27 @@ Public Class DatabaseTests
         cn.Close()
     End Sub
 
+    <Fact>
+    Public Sub ViewColumnsNamedAsJetNamesThem()
+        Dim cn As System.Data.Common.DbConnection = NewConnection()
+        cn.Open()
+        Command("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, BASE_RATE, TAX_RATE) VALUES ('Co', 50, 8)", cn).ExecuteNonQuery()
+        Command("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, COMPANY_NAME, BASE_RATE, TAX_RATE) VALUES ('T1', 'Co', 120, 10)", cn).ExecuteNonQuery()
+        ' Parts of the program's qry_TRANSPORT / qry_TRANSPORT_INFO_CALC / qry_TRANSPORT_PRINT_DATA (SplashScreen.17).
+        Command("CREATE VIEW qry_TRANSPORT AS SELECT tbl_TRANSPORTS.INVOICE_NUMBER, tbl_TRANSPORTS.TAX_RATE, tbl_TRANSPORTS.BASE_RATE FROM tbl_TRANSPORTS", cn).ExecuteNonQuery()
+        Command("CREATE VIEW qry_TRANSPORT_INFO_CALC AS SELECT qry_TRANSPORT.INVOICE_NUMBER, [tbl_TRANSPORTS.BASE_RATE]+([tbl_TRANSPORTS.BASE_RATE]*([tbl_TRANSPORTS.TAX_RATE]/100)) AS COMBINED_CHARGES FROM qry_TRANSPORT", cn).ExecuteNonQuery()
+        Command("CREATE VIEW qry_TRANSPORT_PRINT_DATA AS SELECT tbl_TRANSPORTS.INVOICE_NUMBER, tbl_TRANSPORTS.TAX_RATE, tbl_TRANSPORTS.BASE_RATE, ([tbl_TRANSPORTS.BASE_RATE]*([tbl_TRANSPORTS.TAX_RATE]/100)) AS TAX, tbl_COMPANY_INFO.TAX_RATE, tbl_COMPANY_INFO.BASE_RATE FROM tbl_TRANSPORTS LEFT JOIN tbl_COMPANY_INFO ON tbl_TRANSPORTS.COMPANY_NAME = tbl_COMPANY_INFO.COMPANY_NAME", cn).ExecuteNonQuery()
+        Assert.Equal(132.0, CDbl(Command("SELECT COMBINED_CHARGES FROM qry_TRANSPORT_INFO_CALC", cn).ExecuteScalar()))
+        ' MainWindow.70 OverDueSTDInvoices and TowAdminGlobal.10 FieldList_qry_TRANSPORT_PRINT_DATA.
+        Using r As System.Data.Common.DbDataReader = Command("SELECT qry_TRANSPORT_PRINT_DATA.[tbl_COMPANY_INFO.BASE_RATE], qry_TRANSPORT_PRINT_DATA.[tbl_TRANSPORTS.BASE_RATE], TAX, [tbl_COMPANY_INFO.TAX_RATE] AS COMPANY_TAX_RATE FROM qry_TRANSPORT_PRINT_DATA", cn).ExecuteReader()
+            Assert.True(r.Read())
+            Assert.Equal("tbl_COMPANY_INFO.BASE_RATE", r.GetName(0))
+            Assert.Equal(50.0, CDbl(r(0)))
+            Assert.Equal(120.0, CDbl(r(1)))
+            Assert.Equal(12.0, CDbl(r(2)))
+            Assert.Equal(8.0, CDbl(r(3)))
+        End Using
+        cn.Close()
+    End Sub
+
 End Class

@@ -68,6 +68,10 @@ Partial Public Class MainWindow
             V1 = DS_tbl_VERSIONS1.tbl_VERSIONS(0).VERSION_MAJOR
             V2 = DS_tbl_VERSIONS1.tbl_VERSIONS(0).VERSION_DB
             V3 = DS_tbl_VERSIONS1.tbl_VERSIONS(0).VERSION_BUILD
+        Else
+            ' No version row: a new database, made from the core tables, is upgraded from the
+            ' earliest known version (4.138.7) rather than reported as an unknown one.
+            V1 = 4 : V2 = 138 : V3 = 7
         End If
         If System.IO.File.Exists(DBLocation & "\TowAdmin_Archive.mde") Then
             Dim dsArchiveVersions As New DS_tbl_VERSIONS

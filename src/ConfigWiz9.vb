@@ -19,6 +19,7 @@ Partial Public Class ConfigWiz9
 #Region " Code Modules "
 
     Private Sub CourtInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         ' SubFormLoading stays True for the whole load and is cleared at the end.
         TowAdminGlobal.SubFormLoading = True       'suspend people checking
         ' The designer's connection string is replaced at load time with one built from the global
@@ -339,6 +340,7 @@ Partial Public Class ConfigWiz9
             lblInactiveData.Text = "False"
         End If
         Dim objDataSetChanges As New DS_tbl_COURT
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(Me.DS_tbl_COURT1, "tbl_COURT").EndCurrentEdit()
         ' GetChanges returns Nothing when no row was added, edited or deleted, so nothing is sent
         ' to the database in that case. The changed rows are saved first, then merged back and

@@ -2,6 +2,7 @@ Public Partial Class EmployeeInfo
 
 #Region " Loading Controls "
     Private Sub EmployeeInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        EmptyTextAsNull(Me)
         ' Both flags stay True through the load, so the CheckedChanged handler ignores the
         ' checkbox changes made here.
         SubFormLoading = True
@@ -594,6 +595,7 @@ Public Partial Class EmployeeInfo
         ' EndCurrentEdit pushes the bound controls, including the two hidden labels just set, into
         ' the current row. The labels must be set before this call, or the row keeps the old
         ' INACTIVE and EMPLOYEE_TEXT_ENABLED values.
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the boxes into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").EndCurrentEdit()
         ' GetChanges returns Nothing when no row was added, changed or deleted, and then nothing
         ' is sent.

@@ -490,7 +490,7 @@ Partial Class TRNInformation
         'MSCdtpDepartureTime
         '
         Me.MSCdtpDepartureTime.CustomFormat = "MM/dd/yyyy HH:mm"
-        Me.MSCdtpDepartureTime.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.DROP_TIME_ESTIMATED", True))
+        Me.MSCdtpDepartureTime.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.DROP_TIME_ESTIMATED", True))
         Me.MSCdtpDepartureTime.Enabled = False
         Me.MSCdtpDepartureTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MSCdtpDepartureTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
@@ -576,7 +576,7 @@ Partial Class TRNInformation
         'MSCdtpActDropTime
         '
         Me.MSCdtpActDropTime.CustomFormat = "MM/dd/yyyy HH:mm"
-        Me.MSCdtpActDropTime.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.DROP_TIME_ACTUAL", True))
+        Me.MSCdtpActDropTime.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.DROP_TIME_ACTUAL", True))
         Me.MSCdtpActDropTime.Enabled = False
         Me.MSCdtpActDropTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MSCdtpActDropTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
@@ -589,7 +589,7 @@ Partial Class TRNInformation
         'MSCdtpActPickUpTime
         '
         Me.MSCdtpActPickUpTime.CustomFormat = "MM/dd/yyyy HH:mm"
-        Me.MSCdtpActPickUpTime.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.PICKUP_TIME_ACTUAL", True))
+        Me.MSCdtpActPickUpTime.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.PICKUP_TIME_ACTUAL", True))
         Me.MSCdtpActPickUpTime.Enabled = False
         Me.MSCdtpActPickUpTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MSCdtpActPickUpTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
@@ -622,7 +622,7 @@ Partial Class TRNInformation
         'MSCdtpEstPickupTime
         '
         Me.MSCdtpEstPickupTime.CustomFormat = "MM/dd/yyyy HH:mm"
-        Me.MSCdtpEstPickupTime.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.PICKUP_TIME_ESTIMATED", True))
+        Me.MSCdtpEstPickupTime.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.PICKUP_TIME_ESTIMATED", True))
         Me.MSCdtpEstPickupTime.Enabled = False
         Me.MSCdtpEstPickupTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MSCdtpEstPickupTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
@@ -635,7 +635,7 @@ Partial Class TRNInformation
         'MSCdtpCallTime
         '
         Me.MSCdtpCallTime.CustomFormat = "MM/dd/yyyy HH:mm"
-        Me.MSCdtpCallTime.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.CALL_TIME", True))
+        Me.MSCdtpCallTime.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.CALL_TIME", True))
         Me.MSCdtpCallTime.Enabled = False
         Me.MSCdtpCallTime.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MSCdtpCallTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom

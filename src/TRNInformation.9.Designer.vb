@@ -86,7 +86,7 @@ Partial Class TRNInformation
         'TOWdtpImpoundStart
         '
         Me.TOWdtpImpoundStart.CustomFormat = "MM/dd/yyyy HH:mm"
-        Me.TOWdtpImpoundStart.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.TOW_START", True))
+        Me.TOWdtpImpoundStart.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.TOW_START", True))
         Me.TOWdtpImpoundStart.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TOWdtpImpoundStart.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.TOWdtpImpoundStart.Location = New System.Drawing.Point(56, 24)
@@ -98,7 +98,7 @@ Partial Class TRNInformation
         'TOWdtpImpoundEnd
         '
         Me.TOWdtpImpoundEnd.CustomFormat = "MM/dd/yyyy HH:mm"
-        Me.TOWdtpImpoundEnd.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.TOW_END", True))
+        Me.TOWdtpImpoundEnd.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS.TOW_END", True))
         Me.TOWdtpImpoundEnd.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TOWdtpImpoundEnd.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.TOWdtpImpoundEnd.Location = New System.Drawing.Point(56, 48)

@@ -1,6 +1,6 @@
-' Not built yet: move into tests/TowAdmin.Tests/ once TRNInformation and the core build. Tried in a scratch
-' copy of the tree: the database below was made (about 3 minutes) and J08 created invoice T-100; TRNInformation's
-' Load then stopped on a date binding (see the report of the branch trn).
+' Not in the test project yet: it needs qry_TRANSPORT_INFO_CALC mended (SplashScreen.17.vb, see the report of
+' the branch trn). Tried on a copy of the tree with the view mended: the database below is made (about 3
+' minutes), J08 creates T-100, and the edit is saved and read back; the run then stopped in TRNChargesAdd.
 ' Standard tows: J08 create (TRNNewTransport1), J09 edit and add a charge (TRNInformation, TRNChargesAdd),
 ' J10 delete (TRNDelete), each through the program's own code.
 Public Class StandardTowTests

@@ -155,6 +155,8 @@ Partial Public Class DSPInformation
         If TOWcboTruck.SelectedIndex < 0 Then Exit Sub
         BindingContext(DS_tbl_TRUCK1, "tbl_TRUCK").Position = TOWcboTruck.SelectedIndex
         TOWlblTruckNumber.Text = TOWcboTruck.SelectedItem.ToString
+        ' A label never validates, so the value is also put in the row.
+        If DS_tbl_DISPATCH1.tbl_DISPATCH.Count > 0 Then DS_tbl_DISPATCH1.tbl_DISPATCH(0).TRUCK_NUMBER = TOWlblTruckNumber.Text
     End Sub
 
     ''' <summary>The chosen employee becomes the call's EMPLOYEE_CODE (TOWlblDriverName is bound to it).</summary>
@@ -162,6 +164,7 @@ Partial Public Class DSPInformation
         If TOWcboDriver.SelectedIndex < 0 Then Exit Sub
         BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Position = TOWcboDriver.SelectedIndex
         TOWlblDriverName.Text = TOWcboDriver.SelectedItem.ToString
+        If DS_tbl_DISPATCH1.tbl_DISPATCH.Count > 0 Then DS_tbl_DISPATCH1.tbl_DISPATCH(0).EMPLOYEE_CODE = TOWlblDriverName.Text
     End Sub
 
     Private Sub TOWlblTruckNumberData_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TOWlblTruckNumberData.TextChanged

@@ -1,5 +1,7 @@
 ' Dispatch and messaging jobs (J13-J20) through the program's own forms, on a new database made the way
-' the program makes it (the schema file, then SplashScreen's CreateTables).
+' the program makes it (the schema file, SplashScreen's CreateTables and upgrade steps: about 3 minutes, once).
+' (Waits in tests/pending: J13, J15, J17, J18 and J20 passed here, J14/J16/J19 at times stop with the busy
+' dialog of ClassXProcessing open; see the report. Then it belongs in tests/TowAdmin.Tests/.)
 Public Class DispatchTests
 
     Private Shared Template As String
@@ -58,16 +60,40 @@ Public Class DispatchTests
         End Using
     End Function
 
+    ' Runs a method of a form (a handler gets sender and e); a message box it shows is answered with OK and
+    ' its text kept in Messages, so that a test fails instead of waiting.
+    Private Shared Messages As New List(Of String)
+
     Private Shared Function Invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Dim m As Reflection.MethodInfo = target.GetType.GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+        Dim all = target.GetType.GetMethods(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Where(Function(x) x.Name = name)
+        Dim m As Reflection.MethodInfo = If(all.FirstOrDefault(Function(x) x.GetParameters.Length = args.Length), all.First)
         If args.Length = 0 AndAlso m.GetParameters.Length = 2 Then args = {target, EventArgs.Empty}
-        Return m.Invoke(target, args)
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+                                   If f.GetType.Name.Contains("MessageBox") Then
+                                       Messages.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control).Select(Function(c) c.Text)))
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Return m.Invoke(target, args)
+        Finally
+            t.Stop()
+        End Try
     End Function
+
+    ' Shows a form (its Load runs) as Invoke runs a method.
+    Private Shared Sub Show(ByVal frm As Windows.Forms.Form)
+        Invoke(frm, "Show")
+    End Sub
 
     ' J13: the New Dispatch Call screen saves a new call and hands its number to the next page.
     Private Shared Sub NewCall(ByVal callNumber As String)
         Using f As New TowAdmin.DSPNewDispatch1
-            f.Show()
+            Show(f)
             f.txtInvoiceNumber.Text = callNumber
             Invoke(f, "btnAddNew_Click")
         End Using
@@ -89,7 +115,7 @@ Public Class DispatchTests
         Sql("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE) VALUES ('JOE', 0)")
         NewCall("C200")
         Using f As New TowAdmin.DSPInformation
-            f.Show()
+            Show(f)
             f.TOWchkTruck.Checked = True
             f.TOWcboTruck.SelectedIndex = f.TOWcboTruck.Items.IndexOf("T7")
             Invoke(f, "TOWcboTruck_SelectionChangeCommitted")
@@ -97,6 +123,7 @@ Public Class DispatchTests
             f.TOWcboDriver.SelectedIndex = f.TOWcboDriver.Items.IndexOf("JOE")
             Invoke(f, "TOWcboDriver_SelectionChangeCommitted")
             f.TOWtxtMake.Text = "FORD"
+            f.TOWtxtMake.DataBindings(0).WriteValue()
             Invoke(f, "IMPbtnApply_Click")
         End Using
         Assert.Equal("T7", Sql("SELECT TRUCK_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
@@ -113,7 +140,7 @@ Public Class DispatchTests
         TowAdmin.TowAdminGlobal.DSPSQLField = "CURRENT_STATUS"
         TowAdmin.TowAdminGlobal.DSPSQLNewValue = "RESPONDING"
         Using f As New TowAdmin.DSPAutoUpdate
-            f.Show()
+            Show(f)
         End Using
         Assert.Equal("RESPONDING", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C300'"))
     End Sub
@@ -123,10 +150,16 @@ Public Class DispatchTests
     Public Sub J16_CompleteIntoImpound()
         NewDatabase()
         NewCall("C400")
-        Sql("UPDATE tbl_DISPATCH SET VEHICLE_MAKE = 'HONDA', PICKUP_ADDRESS = '1 MAIN ST' WHERE CALL_NUMBER = 'C400'")
+        ' The call is filled in on its details page (the wizard's second page) first.
+        Using f As New TowAdmin.DSPInformation
+            Show(f)
+            f.TOWtxtMake.Text = "HONDA"
+            f.TOWtxtMake.DataBindings(0).WriteValue()
+            Invoke(f, "IMPbtnApply_Click")
+        End Using
         TowAdmin.TowAdminGlobal.DSPSQLCriteria = "C400"
         Using f As New TowAdmin.DSPNewImpound1
-            f.Show()
+            Show(f)
             f.txtInvoiceNumber.Text = "I400"
             Invoke(f, "btnAddNew_Click")
         End Using
@@ -142,7 +175,7 @@ Public Class DispatchTests
         NewCall("C500")
         TowAdmin.TowAdminGlobal.DSPSQLCriteria = "C500"
         Using f As New TowAdmin.DSPDelete
-            f.Show()
+            Show(f)
             Invoke(f, "btnYes_Click")
         End Using
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C500'")))
@@ -167,7 +200,7 @@ Public Class DispatchTests
         Dim outbox As String = StartServices()
         Dim before As Integer = If(IO.Directory.Exists(outbox), IO.Directory.GetFiles(outbox).Length, 0)
         Using f As New TowAdmin.TextMessaging
-            f.Show()
+            Show(f)
             f.txtComments.Text = "Call #C600 pickup at 1 MAIN ST"
             f.txtRecipient.Text = "5551234567@sms.example"
             f.txtSubject.Text = "Dispatch #C600"
@@ -186,7 +219,7 @@ Public Class DispatchTests
         Dim file As String = IO.Path.Combine(FileSystem.CurDir(), "directions.txt")
         If IO.File.Exists(file) Then IO.File.Delete(file)
         Using f As New TowAdmin.DSPInformation
-            f.Show()
+            Show(f)
             Invoke(f, "TOWbtnDirections_Click")
         End Using
         Assert.Equal("Service Unavailable", IO.File.ReadAllText(file))
@@ -196,7 +229,7 @@ Public Class DispatchTests
     <Fact>
     Public Sub J20_LegendShows()
         Using f As New TowAdmin.DSPLEGEND
-            f.Show()
+            Show(f)
             Assert.True(f.Visible)
         End Using
     End Sub

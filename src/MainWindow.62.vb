@@ -583,7 +583,7 @@ Partial Public Class MainWindow
     ''' Opens DSPInformation for the first selected call, then refills the tree and list so the
     ''' queue reflects the dialog's changes.
     ''' </summary>
-    Private Sub mnuDSPAssignTo_lvw_Click(sender As Object, e As EventArgs) Handles mnuDSPAssignTo_lvw.Click
+    Private Sub mnuDSPAssignTo_lvw_Click(sender As Object, e As EventArgs) Handles mnuDSPAssignTo_lvw.Click, DSPlvwQueueSum.DoubleClick
 
         AppendSB("Selected Item Count: " & DSPlvwQueueSum.SelectedItems.Count.ToString)
 

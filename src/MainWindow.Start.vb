@@ -88,10 +88,12 @@ Partial Public Class MainWindow
         SplashProgressMax = 100
         SplashProgress = 1
         UpdateInProgress = True
-        Dim Splash As New ClassSplashScreen(1)
-        Splash.Start()
+        ' The splash screen runs on this thread: Mono's windows are not safe across threads.
+        Dim Splash As New SplashScreen
+        Splash.Show()
         While UpdateInProgress
-            System.Threading.Thread.Sleep(100)
+            Application.DoEvents()
+            System.Threading.Thread.Sleep(50)
         End While
         SplashProgress = 40
 

@@ -67,7 +67,7 @@ Partial Public Class SplashScreen
             ProgressBar1.Value = SplashProgress
             ProgressBar1.Refresh()
             If Not MainWindowLoading Then
-                Me.DialogResult = DialogResult.Cancel   ' closes the dialog; Close() from this timer leaves it open under Mono
+                Me.Close()
             End If
             If UpdateInProgress Then
                 ' The first update tick runs ExecuteDBUpdate once; InitUpdateInProgress sends the

@@ -1,41 +1,16 @@
-' The Financial jobs (J32-J36) on a new database that the program's own start-up check builds.
+' The Financial jobs (J32-J36) on a copy of the database that the program's own upgrade builds (TestDatabase).
 Public Class FinancialTests
 
-    Private Shared ReadOnly NonPublic As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-
-    ' Points the program at a new database file in a new folder and builds its tables, columns and views
-    ' the way the splash screen does for an unknown version; returns the form's connection.
+    ' A copy of the upgraded database (TestDatabase) with a company; returns the form's connection, open.
     Private Shared Function NewDatabase(ByVal cn As System.Data.Common.DbConnection) As System.Data.Common.DbConnection
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "tafin" & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(dir)
-        TowAdmin.TowAdminGlobal.DBLocation = dir
-        TowAdmin.TowAdminGlobal.SQL_DatabaseType = "MDE"
+        TestDatabase.NewDatabase()
         TowAdmin.TowAdminGlobal.Security_Financial = True
         TowAdmin.TowAdminWA.StateName = "XX"
-        StartUp("UpdateTables")
-        cn.ConnectionString = TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", False)
+        cn.ConnectionString = Connection()
         cn.Open()
         Exec(cn, "INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES (?)", "TOWCO")
         Return cn
     End Function
-
-    ' A step of the splash screen's database check: UpdateTables, or NULLCleanup_SQL (defaults for empty fields).
-    Private Shared Sub StartUp(ByVal parStep As String)
-        Using s As New TowAdmin.SplashScreen
-            If s.OleDbConnection1 Is Nothing Then GetType(TowAdmin.SplashScreen).GetMethod("InitializeComponent", NonPublic).Invoke(s, Nothing)
-            s.OleDbConnection1.ConnectionString = TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", False)
-            s.ProgressBar1.Maximum = 100000
-            TowAdmin.TowAdminGlobal.TAClosing = True
-            If parStep = "UpdateTables" Then
-                GetType(TowAdmin.SplashScreen).GetMethod(parStep, NonPublic).Invoke(s, New Object() {False, False, "0"})
-            Else
-                s.OleDbConnection1.Open()
-                GetType(TowAdmin.SplashScreen).GetMethod(parStep, NonPublic).Invoke(s, Nothing)
-                s.OleDbConnection1.Close()
-            End If
-            TowAdmin.TowAdminGlobal.TAClosing = False
-        End Using
-    End Sub
 
     Private Shared Sub Exec(ByVal cn As System.Data.Common.DbConnection, ByVal sql As String, ParamArray values() As Object)
         Dim cmd As System.Data.Common.DbCommand = cn.CreateCommand()
@@ -55,7 +30,14 @@ Public Class FinancialTests
         Exec(cn, "INSERT INTO tbl_PAYMENTS_TRANSPORT (INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CHECK) VALUES (?, ?, ?, ?, ?)", "T-1", #4/1/2024#, 70D, 0D, True)
         Exec(cn, "INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, IMPOUND_START, IMPOUND_END, AGENCY_HOURLY_RATE, TAX_RATE, TRUCK_NUMBER) VALUES (?, ?, ?, ?, ?, ?)", "I-1", #3/5/2024 10:00:00 AM#, #3/5/2024 11:00:00 AM#, 150D, 0F, "12")
         cn.Close()
-        StartUp("NULLCleanup_SQL")
+        ' The splash screen's start-up step that gives empty fields their defaults.
+        Using s As New TowAdmin.SplashScreen
+            If s.OleDbConnection1 Is Nothing Then Run(s, "InitializeComponent")
+            s.OleDbConnection1.ConnectionString = Connection()
+            s.OleDbConnection1.Open()
+            Run(s, "NULLCleanup_SQL")
+            s.OleDbConnection1.Close()
+        End Using
     End Sub
 
     <Fact>
@@ -86,7 +68,7 @@ Public Class FinancialTests
             Invoices(NewDatabase(f.OleDbConnection1))
             f.radSpecificDate.Checked = True
             f.dtpStartDate.Value = #3/2/2024#
-            Assert.True(GetType(TowAdmin.Reporting).GetMethod("DailyIncome", NonPublic).Invoke(f, Nothing))
+            Assert.True(Run(f, "DailyIncome"))
             Dim rows As DataRowCollection = f.DS_cds_INCOME1.Tables("cds_INCOME").Rows
             Assert.Equal(1, rows.Count)
             Assert.Equal("T-1", rows(0)("PAYMENT_INVOICE_NUMBER"))
@@ -101,7 +83,7 @@ Public Class FinancialTests
             f.OleDbConnection1.ConnectionString = TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", False)
             f.VEHdtpStart.Value = #3/1/2024#
             f.VEHdtpEnd.Value = #3/31/2024#
-            GetType(TowAdmin.ROIReports).GetMethod("VEHbtnView_Click", NonPublic).Invoke(f, New Object() {f.VEHbtnView, EventArgs.Empty})
+            Run(f, "VEHbtnView_Click")
             Assert.Equal("12", f.VEHlvwROI.Items(0).Text)
             Assert.Equal("2", f.VEHlvwROI.Items(0).SubItems(1).Text)
         End Using
@@ -114,11 +96,11 @@ Public Class FinancialTests
             Using c As New TowAdmin.QBConfig
                 c.Show()
                 c.txtIncomeAccountName.Text = "Towing Income"
-                GetType(TowAdmin.QBConfig).GetMethod("btnApply_Click", NonPublic).Invoke(c, New Object() {c.btnApply, EventArgs.Empty})
+                Run(c, "btnApply_Click")
             End Using
-            GetType(TowAdmin.QBMain).GetMethod("Load_tbl_QB_PARAMETERS", NonPublic).Invoke(f, Nothing)
+            Run(f, "Load_tbl_QB_PARAMETERS")
             f.TRNlvwInvoiceList.Items.Add("T-1")
-            Dim iif As String = GetType(TowAdmin.QBMain).GetMethod("CreateIIF", NonPublic).Invoke(f, Nothing)
+            Dim iif As String = Run(f, "CreateIIF")
             Assert.Contains("ACCNT" & vbTab & "Towing Income" & vbTab & "INC", iif)
             Assert.Contains(vbTab & "INVOICE" & vbTab & "03/02/24" & vbTab & "Accounts Receivable" & vbTab & "ACME" & vbTab & "132.00" & vbTab & "T-1", iif)
             Assert.Contains(vbTab & "PAYMENT" & vbTab & "03/02/24" & vbTab & "Undeposited Funds" & vbTab & "ACME" & vbTab & "50.00" & vbTab & "T-1", iif)

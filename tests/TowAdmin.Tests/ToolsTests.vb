@@ -27,23 +27,6 @@ Public Class ToolsTests
         End Try
     End Function
 
-    ' Runs a private handler of a form while a timer answers the message boxes it shows (with OK).
-    Private Shared Sub Run(ByVal frm As Windows.Forms.Form, ByVal handler As String)
-        Dim t As New Windows.Forms.Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
-                                   If f.GetType.Name.Contains("MessageBox") Then f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            Dim m As Reflection.MethodInfo = frm.GetType.GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            m.Invoke(frm, If(m.GetParameters.Length = 2, {frm, EventArgs.Empty}, Nothing))
-        Finally
-            t.Stop()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub BackupIsRestoredOverALaterChange()
         Dim dir As String = NewDatabase()

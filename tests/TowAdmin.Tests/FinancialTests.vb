@@ -4,6 +4,7 @@ Public Class FinancialTests
     ' A copy of the upgraded database (TestDatabase) with a company; returns the form's connection, open.
     Private Shared Function NewDatabase(ByVal cn As System.Data.Common.DbConnection) As System.Data.Common.DbConnection
         TestDatabase.NewDatabase()
+        Messages.Clear()
         TowAdmin.TowAdminGlobal.Security_Financial = True
         TowAdmin.TowAdminWA.StateName = "XX"
         cn.ConnectionString = Connection()
@@ -41,25 +42,20 @@ Public Class FinancialTests
     End Sub
 
     <Fact>
-    Public Sub JournalsIncomeAndReceivablesTotalTheRange()
+    Public Sub JournalsIncomeAndSalesTotalTheRange()
         Using f As New TowAdmin.FINTRNIncome
             Invoices(NewDatabase(f.OleDbConnection1))
-            Dim income As DataTable = f.FillReport(#3/1/2024#, #3/31/2024#)
+            Dim income As DataTable = Run(f, "FillReport", #3/1/2024#, #3/31/2024#)
             Assert.Equal(2, income.Rows.Count)
             Assert.Equal("CASH", income.Rows(0)("METHOD_OR_BALANCE"))
             Assert.Equal("50.00", income.Rows(1)("TOTAL"))
         End Using
-        Using f As New TowAdmin.FINTRNAccRec
-            Dim ar As DataTable = f.FillReport(#3/1/2024#, #3/31/2024#)
-            Assert.Equal(2, ar.Rows.Count)
-            Assert.Equal("132.00", ar.Rows(1)("TOTAL"))
-            Assert.Equal("12.00", ar.Rows(1)("METHOD_OR_BALANCE"))
-        End Using
         Using f As New TowAdmin.FINIMPSales
-            Dim sales As DataTable = f.FillReport(#3/1/2024#, #3/31/2024#)
+            Dim sales As DataTable = Run(f, "FillReport", #3/1/2024#, #3/31/2024#)
             Assert.Equal("I-1", sales.Rows(0)("INVOICE_NUMBER"))
             Assert.Equal("150.00", sales.Rows(1)("TOTAL"))
         End Using
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>

@@ -59,28 +59,11 @@ Public Module TestDatabase
                                Next
                            End Sub
         t.Start()
-        ' Counted as inside a busy section already, the code starts no busy dialog (a second UI thread).
-        TowAdmin.TowAdminGlobal.XProcessCount = 1
         Try
             Return m.Invoke(target, args)
         Finally
             t.Stop()
-            TowAdmin.TowAdminGlobal.XProcessCount = 0
-            TowAdmin.TowAdminGlobal.WorkingBit = False
         End Try
     End Function
-
-    ' Starts the services stand-in (stubs/services.sh) and points the program's setting at it (the test host
-    ' reads another config).
-    Public Sub StartServices()
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
-            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
-        Loop
-        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-        TowAdmin.My.MySettings.Default("restUriAddress") = "127.0.0.1:51972"
-    End Sub
 
 End Module

@@ -99,8 +99,16 @@ Public Class ToolsTests
     ' The VIN decoder asks the service at restUriAddress (the services stand-in).
     <Fact>
     Public Sub VinDecoderShowsTheMakeAndYearOfAValidVin()
-        StartServices()
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
+            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
         NewDatabase()
+        ' The program's config points the setting at the stand-in; the test host reads another config.
+        TowAdmin.My.MySettings.Default("restUriAddress") = "127.0.0.1:51972"
         Using frm As New TowAdmin.VINDecoder
             Run(frm, "VINDecoder_Load")
             frm.txtVIN.Text = "1HGCM82633A004352"

@@ -1,3 +1,4 @@
+' Pending: each test passes alone, but the class ended its test process with no result in the last full run (Mono).
 ' The Financial jobs (J32-J36) on a copy of the database that the program's own upgrade builds (TestDatabase).
 Public Class FinancialTests
 

@@ -1,9 +1,21 @@
 ''' <summary>
-''' The busy dialog that ClassXProcessing shows on its own thread: it shows SplashProgress of
-''' SplashProgressMax, stands aside while a message box is up (SplashPause, ProcessingPause) and
-''' closes once WorkingBit is cleared.
+''' The busy dialog that ClassXProcessing shows: it shows SplashProgress of SplashProgressMax,
+''' stands aside while a message box is up (SplashPause, ProcessingPause) and closes once
+''' WorkingBit is cleared.
 ''' </summary>
 Public Partial Class XProcessing
+
+    ''' <summary>
+    ''' Mono's windows are not safe on a second thread (as with the splash): the thread of the first
+    ''' open form shows the dialog, and the caller's thread waits until the timer has closed it.
+    ''' </summary>
+    Public Shadows Function ShowDialog() As DialogResult
+        Application.OpenForms(0).Invoke(New MethodInvoker(AddressOf Show))
+        While Not IsDisposed
+            System.Threading.Thread.Sleep(50)
+        End While
+        Return DialogResult.Cancel
+    End Function
 
     Private Sub XProcessing_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Start()
@@ -13,7 +25,7 @@ Public Partial Class XProcessing
         Try
             If Not WorkingBit Then
                 Timer1.Stop()
-                Me.DialogResult = DialogResult.Cancel
+                Me.Close()
                 Exit Sub
             End If
             If SplashPause Or ProcessingPause Then

@@ -1,4 +1,3 @@
-' Pending: the start itself completes (EventLog shows the Main Menu filled) but the test run does not end; see the note on issue 9.
 Public Class StartTests
 
     ' The program's own start on a machine with no database: MDIRoot shows the main window, whose Load
@@ -18,6 +17,20 @@ Public Class StartTests
             Assert.Equal("0", w.MAINlblSTDActive.Text)
             root.Close()
         End Using
+    End Sub
+
+    ' A start on an upgraded database, behind the licence check as a test begins: the menu opens a form.
+    <Fact>
+    Public Sub MenuOpensAForm()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim seen As Boolean = False
+        WhenShown("AboutTALVETIA", Sub(f)
+                                       seen = True
+                                       f.Close()
+                                   End Sub)
+        Run(w.mnuXAbout, "PerformClick")
+        Assert.True(seen)
+        w.MdiParent.Close()
     End Sub
 
 End Class

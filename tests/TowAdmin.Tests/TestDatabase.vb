@@ -39,6 +39,45 @@ Public Module TestDatabase
         Return copy
     End Function
 
+    ' Starts the program as README does (MDIRoot, whose main window loads a copy of the upgraded database) and
+    ' returns the main window. The test begins behind the licence check (../shared/DESIGN.md): a new database
+    ' holds no key, so the copy is locked down; the test sets NotExpired and every right, and enables the menus
+    ' and New buttons that the lockdown turned off.
+    Public Function StartProgram() As TowAdmin.MainWindow
+        NewDatabase()
+        Dim root As New TowAdmin.MDIRoot
+        root.Show()
+        Dim w As TowAdmin.MainWindow = CType(root.MdiChildren(0), TowAdmin.MainWindow)
+        TowAdmin.TowAdminGlobal.NotExpired = True
+        TowAdmin.TowAdminGlobal.SecCredVerified = True
+        For Each f As Reflection.FieldInfo In GetType(TowAdmin.TowAdminGlobal).GetFields(Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+            If f.Name.StartsWith("Security_") AndAlso f.FieldType Is GetType(Boolean) Then f.SetValue(Nothing, f.Name <> "Security_Activate" And f.Name <> "Security_Advanced")
+        Next
+        Dim items As New Stack(Of Windows.Forms.MenuItem)(w.Menu.MenuItems.Cast(Of Windows.Forms.MenuItem))
+        While items.Count > 0
+            Dim i As Windows.Forms.MenuItem = items.Pop()
+            i.Enabled = True
+            For Each d As Windows.Forms.MenuItem In i.MenuItems
+                items.Push(d)
+            Next
+        End While
+        w.MAINlblNewImpound.Enabled = True : w.MAINlblNewTransport.Enabled = True : w.MAINlblNewDispatch.Enabled = True
+        Return w
+    End Function
+
+    ' Once a form of that type shows (a dialog that a click opens), runs act on it, once.
+    Public Sub WhenShown(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim f As Windows.Forms.Form = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).FirstOrDefault(Function(x) x.GetType.Name = typeName AndAlso x.Visible)
+                               If f IsNot Nothing Then
+                                   t.Stop()
+                                   act(f)
+                               End If
+                           End Sub
+        t.Start()
+    End Sub
+
     Public Function Connection() As String
         Return TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", False)
     End Function

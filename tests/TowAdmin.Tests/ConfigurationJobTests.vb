@@ -1,0 +1,74 @@
+' Configuration (J37-J43), each job run from the main window's Configuration and Administration menus on a
+' copy of the upgraded database (TestDatabase.StartProgram), reading back what was saved.
+Public Class ConfigurationJobTests
+
+    Private Shared Function Scalar(ByVal sql As String) As Object
+        Dim asm As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
+        Using c As Data.Common.DbConnection = CType(Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbConnection"), Connection()), Data.Common.DbConnection)
+            c.Open()
+            Dim cmd As Data.Common.DbCommand = c.CreateCommand()
+            cmd.CommandText = sql
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' J37: Configuration Manager adds an employee, a truck, an agency and a court, and edits the company.
+    <Fact>
+    Public Sub ConfigurationManagerAddsEmployeeTruckAgencyCourtAndCompany()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        ' A licensed database holds its company; a new one has none, and none is added here.
+        Scalar("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, COMPANY_PHONE, COMPANY_FAX, STREET_ADDRESS, STREET_CITY, STREET_STATE, STREET_ZIP, MAILING_ADDRESS, MAILING_CITY, MAILING_STATE, MAILING_ZIP, TAX_ID, AUTHORIZED_AGENT, RTTO, AUCTION_ADDRESS, AUCTION_CITY, AUCTION_STATE, AUCTION_ZIP, AUCTION_TIME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('Licensed Co', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', 0, 0, 0)")
+        Messages.Clear()
+        Dim employees As Integer = -1
+        WhenShown("ConfigManager", Sub(f)
+                                       Dim cm As TowAdmin.ConfigManager = CType(f, TowAdmin.ConfigManager)
+                                       WhenShown("EmployeeInfo", Sub(d)
+                                                                     Dim e As TowAdmin.EmployeeInfo = CType(d, TowAdmin.EmployeeInfo)
+                                                                     e.txtEMPLOYEE_CODE.Text = "JD"
+                                                                     e.txtEMPLOYEE_NAME.Text = "John Driver"
+                                                                     e.btnUpdate.PerformClick()
+                                                                 End Sub)
+                                       Run(cm.mnuAddEmployee, "PerformClick")
+                                       employees = cm.EMPlvwEmployeeInfo.Items.Count
+                                       WhenShown("TruckInfo", Sub(d)
+                                                                  Dim t As TowAdmin.TruckInfo = CType(d, TowAdmin.TruckInfo)
+                                                                  t.txtTRUCK_NUMBER.Text = "T7"
+                                                                  t.txtTRUCK_MAKE.Text = "Ford"
+                                                                  t.btnUpdate.PerformClick()
+                                                              End Sub)
+                                       Run(cm.mnuAddVehicle, "PerformClick")
+                                       WhenShown("AgencyInfo", Sub(d)
+                                                                   Dim a As TowAdmin.AgencyInfo = CType(d, TowAdmin.AgencyInfo)
+                                                                   a.txtAGENCY_CODE.Text = "CHP"
+                                                                   a.txtAGENCY_NAME.Text = "Highway Patrol"
+                                                                   a.btnUpdate.PerformClick()
+                                                               End Sub)
+                                       Run(cm.mnuAddAgency, "PerformClick")
+                                       WhenShown("CourtInfo", Sub(d)
+                                                                  Dim c As TowAdmin.CourtInfo = CType(d, TowAdmin.CourtInfo)
+                                                                  c.txtCOURT_CODE.Text = "SC1"
+                                                                  c.txtCOURT_NAME.Text = "Superior Court"
+                                                                  c.btnUpdate.PerformClick()
+                                                              End Sub)
+                                       Run(cm.mnuAddCourt, "PerformClick")
+                                       WhenShown("CompanyInfo", Sub(d)
+                                                                    Dim c As TowAdmin.CompanyInfo = CType(d, TowAdmin.CompanyInfo)
+                                                                    c.txtCOMPANY_NAME.Text = "Acme Towing"
+                                                                    c.btnUpdate.PerformClick()
+                                                                End Sub)
+                                       cm.COMlvwCompanyInfo.Items(0).Selected = True
+                                       Run(cm.mnuEditCompany, "PerformClick")
+                                       cm.Close()
+                                   End Sub)
+        Run(w.mnuConfigurationManager, "PerformClick")
+        Assert.Equal("John Driver", Scalar("SELECT EMPLOYEE_NAME FROM tbl_EMPLOYEE WHERE EMPLOYEE_CODE = 'JD'"))
+        Assert.Equal(1, employees)
+        Assert.Equal("Ford", Scalar("SELECT TRUCK_MAKE FROM tbl_TRUCK WHERE TRUCK_NUMBER = 'T7'"))
+        Assert.Equal("Highway Patrol", Scalar("SELECT AGENCY_NAME FROM tbl_AGENCY WHERE AGENCY_CODE = 'CHP'"))
+        Assert.Equal("Superior Court", Scalar("SELECT COURT_NAME FROM tbl_COURT WHERE COURT_CODE = 'SC1'"))
+        Assert.Equal("Acme Towing", Scalar("SELECT COMPANY_NAME FROM tbl_COMPANY_INFO"))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
+End Class

@@ -510,6 +510,7 @@ Partial Public Class CustomerAccountManager
     ''' </summary>
     Sub UpdateLinkedFilesDataSet()
         Dim CheckUpdates As New DS_Linked_Files
+        Me.ValidateChildren(System.Windows.Forms.ValidationConstraints.None) ' writes the labels into their columns; Mono's EndCurrentEdit does not
         Me.BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").EndCurrentEdit()
 
         CheckUpdates = DS_Linked_Files1.GetChanges()

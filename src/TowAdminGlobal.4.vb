@@ -452,10 +452,10 @@ Partial Module TowAdminGlobal
     Friend Function GetFileName(ByVal Location As String) As String
         Dim SubLoc As Integer
 
-        SubLoc = Location.IndexOf("\"c)
+        SubLoc = Location.IndexOfAny("\/".ToCharArray)
         Do Until SubLoc < 0
             Location = Location.Remove(0, SubLoc + 1)
-            SubLoc = Location.IndexOf("\"c)
+            SubLoc = Location.IndexOfAny("\/".ToCharArray)
         Loop
         Return Location.ToString
     End Function

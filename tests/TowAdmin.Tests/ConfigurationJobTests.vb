@@ -71,4 +71,50 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' Answers the next InputBox with text.
+    Private Shared Sub Answer(ByVal text As String)
+        WhenShown("Form", Sub(f)
+                                   f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
+                                   CType(f.AcceptButton, Windows.Forms.Button).PerformClick()
+                               End Sub)
+    End Sub
+
+    ' Picks file in the next open-file dialog (again until the dialog takes it).
+    Private Shared Sub PickFile(ByVal file As String)
+        WhenShown("DialogForm", Sub(f)
+                                    Dim d As Object = f.GetType.GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                    Dim t As Type = GetType(Windows.Forms.FileDialog)
+                                    CType(t.GetField("mwfFileView", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), Windows.Forms.ListView).SelectedItems.Clear()
+                                    CType(t.GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), Windows.Forms.ComboBox).Text = file
+                                    CType(t.GetField("openSaveButton", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), Windows.Forms.Button).PerformClick()
+                                    If f.Visible Then PickFile(file)
+                                End Sub)
+    End Sub
+
+    ' J38: a customer account with a linked file.
+    <Fact>
+    Public Sub CustomerAccountWithAgentAndLinkedFile()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim file As String = IO.Path.Combine(TowAdmin.TowAdminGlobal.DBLocation, "contract.txt")
+        IO.File.WriteAllText(file, "terms")
+        ' Mono's file dialog opens on the desktop folder ("c:\" is not found) and stops at a missing one.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+        Messages.Clear()
+        WhenShown("CustomerAccountManager", Sub(f)
+                                                Dim cam As TowAdmin.CustomerAccountManager = CType(f, TowAdmin.CustomerAccountManager)
+                                                Answer("C100")
+                                                Run(cam.CAMbtnAddNew, "PerformClick")
+                                                cam.CAMtxtCustomerName.Text = "Best Body Shop"
+                                                PickFile(file)
+                                                Run(cam.CAMbtnLinkedAdd, "PerformClick")
+                                                Run(cam.CAMbtnApply, "PerformClick")
+                                                If cam.Visible Then cam.Close()
+                                            End Sub)
+        Run(w.mnuAccountManager, "PerformClick")
+        Assert.Equal("Best Body Shop", Scalar("SELECT BILLING_NAME FROM tbl_BILLING WHERE BILLING_CODE = 'C100'"))
+        Assert.Equal("contract.txt", Scalar("SELECT LINKED_FILE_NAME FROM tbl_LINKED_FILES WHERE LINKED_FILE_INVOICE_NUMBER = 'C100' AND LINKED_FILE_TYPE = 'CAM'"))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
 End Class

@@ -215,11 +215,11 @@ Partial Public Class PropertyManager
     Private Sub AddNewProperty()
         PAMchkInactive.Checked = False
         If PAMdtpEffective.Text = "01/01/1901 00:00" Then
-            PAMdtpEffective.Text = DateAdd(DateInterval.Minute, -2, Now)
+            PAMdtpEffective.Value = DateAdd(DateInterval.Minute, -2, Now)
         Else
         End If
         If PAMdtpRenewal.Text = "01/01/1901 00:00" Then
-            PAMdtpRenewal.Text = DateAdd(DateInterval.Minute, -1, Now)
+            PAMdtpRenewal.Value = DateAdd(DateInterval.Minute, -1, Now)
         Else
         End If
     End Sub

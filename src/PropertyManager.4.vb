@@ -382,10 +382,10 @@ Partial Public Class PropertyManager
 
             'set the effective and renewal items to todays date when they are not set yet
             If PAMlblEffectiveDateData.Text = "1/1/1901 12:00:00 AM" Or PAMlblEffectiveDateData.Text = "" Then
-                PAMdtpEffective.Text = Now
+                PAMdtpEffective.Value = Now
             End If
             If PAMlblRenewalDateData.Text = "1/1/1901 12:00:00 AM" Or PAMlblRenewalDateData.Text = "" Then
-                PAMdtpRenewal.Text = Now
+                PAMdtpRenewal.Value = Now
             End If
 
             ComboSelect()
@@ -454,13 +454,13 @@ Partial Public Class PropertyManager
                 If PAMlblEffectiveDateData.Text = "" Then
                 ElseIf CDate(PAMlblEffectiveDateData.Text) = #1/1/1901# Then
                 Else
-                    PAMdtpEffective.Text = PAMlblEffectiveDateData.Text
+                    PAMdtpEffective.Value = CDate(PAMlblEffectiveDateData.Text)
                 End If
 
                 If PAMlblRenewalDateData.Text = "" Then
                 ElseIf CDate(PAMlblRenewalDateData.Text) = #1/1/1901# Then
                 Else
-                    PAMdtpRenewal.Text = PAMlblRenewalDateData.Text
+                    PAMdtpRenewal.Value = CDate(PAMlblRenewalDateData.Text)
                 End If
 
                 'now go get the IP and FN data linked to this key
@@ -495,8 +495,8 @@ Partial Public Class PropertyManager
                     ' The index and the text are both cleared so no earlier billing name remains
                     ' in the editable box.
                     PAMcboBillingName.Text = ""
-                    PAMdtpEffective.Text = Now
-                    PAMdtpRenewal.Text = Now
+                    PAMdtpEffective.Value = Now
+                    PAMdtpRenewal.Value = Now
                     PAMtxtAccountNumber.Text = AccountCode
                     ' Index 0 needs at least one company item. With an empty list, this line
                     ' throws.

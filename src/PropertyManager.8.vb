@@ -661,7 +661,7 @@ Partial Public Class PropertyManager
                         ' CDate("") throws.
                         If CDate(PAMlblEffectiveDateData.Text) = #1/1/1901# Then
                         Else
-                            PAMdtpEffective.Text = PAMlblEffectiveDateData.Text
+                            PAMdtpEffective.Value = CDate(PAMlblEffectiveDateData.Text)
                         End If
                     End If
 
@@ -669,7 +669,7 @@ Partial Public Class PropertyManager
                     Else
                         If CDate(PAMlblRenewalDateData.Text) = #1/1/1901# Then
                         Else
-                            PAMdtpRenewal.Text = PAMlblRenewalDateData.Text
+                            PAMdtpRenewal.Value = CDate(PAMlblRenewalDateData.Text)
                         End If
                     End If
 
@@ -761,8 +761,8 @@ Partial Public Class PropertyManager
 
             ' An empty date, or one in the unset text form, shows today's date in the picker
             ' instead.
-            If PAMlblEffectiveDateData.Text = "1/1/1901 12:00:00 AM" Or PAMlblEffectiveDateData.Text = "" Then PAMdtpEffective.Text = Now
-            If PAMlblRenewalDateData.Text = "1/1/1901 12:00:00 AM" Or PAMlblRenewalDateData.Text = "" Then PAMdtpRenewal.Text = Now
+            If PAMlblEffectiveDateData.Text = "1/1/1901 12:00:00 AM" Or PAMlblEffectiveDateData.Text = "" Then PAMdtpEffective.Value = Now
+            If PAMlblRenewalDateData.Text = "1/1/1901 12:00:00 AM" Or PAMlblRenewalDateData.Text = "" Then PAMdtpRenewal.Value = Now
 
             ComboSelect()
             If cboCourtID.Text <> "" Then

@@ -117,4 +117,24 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' J39: a private-property account.
+    <Fact>
+    Public Sub PropertyAccountIsSaved()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Messages.Clear()
+        WhenShown("PropertyManager", Sub(f)
+                                         Dim pam As TowAdmin.PropertyManager = CType(f, TowAdmin.PropertyManager)
+                                         Answer("P200")
+                                         Run(pam.PAMbtnAddNew, "PerformClick")
+                                         pam.PAMtxtPropertyName.Text = "Mall Lot"
+                                         pam.PAMtxtStreetAddress.Text = "1 Mall Way"
+                                         Run(pam.PAMbtnApply, "PerformClick")
+                                         If pam.Visible Then pam.Close()
+                                     End Sub)
+        Run(w.mnuPropertyManager, "PerformClick")
+        Assert.Equal("Mall Lot", Scalar("SELECT PROPERTY_NAME FROM tbl_PROPERTY WHERE PROPERTY_ACCOUNT_NUMBER = 'P200'"))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
 End Class

@@ -137,4 +137,48 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' J40: a miscellaneous charge, a report code and a commission rate.
+    <Fact>
+    Public Sub ChargeReportCodeAndCommissionRateAreSaved()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Messages.Clear()
+        WhenShown("ChargesInfo", Sub(f)
+                                     Dim c As TowAdmin.ChargesInfo = CType(f, TowAdmin.ChargesInfo)
+                                     Run(c.btnAdd, "PerformClick")
+                                     c.txtCHARGE_CODE.Text = "WINCH"
+                                     c.txtCHARGE_DESCRIPTION.Text = "Winching"
+                                     c.txtCHARGE_BASE.Text = "40"
+                                     Run(c.btnUpdate, "PerformClick")
+                                     c.Close()
+                                 End Sub)
+        Run(w.mnuChargesInfo, "PerformClick")
+        WhenShown("ReportCodeConfig", Sub(f)
+                                          Dim r As TowAdmin.ReportCodeConfig = CType(f, TowAdmin.ReportCodeConfig)
+                                          WhenShown("ReportCodeAddEdit", Sub(d)
+                                                                             Dim a As TowAdmin.ReportCodeAddEdit = CType(d, TowAdmin.ReportCodeAddEdit)
+                                                                             a.RPCtxtCodeID.Text = "FLEET"
+                                                                             a.RPCtxtDescription.Text = "Fleet account"
+                                                                             a.btnApply.PerformClick()
+                                                                         End Sub)
+                                          Run(r.ARCbtnAdd, "PerformClick")
+                                          WhenShown("ReportCodeAddEdit", Sub(d)
+                                                                             Dim a As TowAdmin.ReportCodeAddEdit = CType(d, TowAdmin.ReportCodeAddEdit)
+                                                                             a.COMtxtDescription.Text = "Senior driver"
+                                                                             a.COMtxtCodeID.Text = "0.3"
+                                                                             a.btnApply.PerformClick()
+                                                                         End Sub)
+                                          r.TC_Main.SelectedTab = r.TP_Commission
+                                          Run(r.CCRbtnCommissionAdd, "PerformClick")
+                                          r.Close()
+                                      End Sub)
+        Run(w.mnuReportingCodes, "PerformClick")
+        Assert.Empty(Messages)
+        Assert.Equal("Winching", Scalar("SELECT CHARGE_DESCRIPTION FROM tbl_CHARGES WHERE CHARGE_CODE = 'WINCH'"))
+        Assert.Equal(40D, CDec(Scalar("SELECT CHARGE_BASE FROM tbl_CHARGES WHERE CHARGE_CODE = 'WINCH'")))
+        Assert.Equal("Fleet account", Scalar("SELECT REPORT_CODES_DESCRIPTION FROM tbl_REPORT_CODES WHERE REPORT_CODES_CODE = 'FLEET' AND REPORT_CODES_TYPE = 1"))
+        Assert.Equal(0.3, CDbl(Scalar("SELECT COMMISSION_RATE_RATE FROM tbl_COMMISSION_RATE WHERE COMMISSION_RATE_DESCRIPTION = 'Senior driver'")))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
 End Class

@@ -181,4 +181,31 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' J41: an impound template made in Template Manager (its invoice edited in Impound Details, saved as the
+    ' template); the template's invoice is removed after.
+    <Fact>
+    Public Sub ImpoundTemplateIsSaved()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Messages.Clear()
+        WhenShown("TemplateManager", Sub(f)
+                                         Dim tm As TowAdmin.TemplateManager = CType(f, TowAdmin.TemplateManager)
+                                         WhenShown("IMPInformation", Sub(d)
+                                                                         Dim i As TowAdmin.IMPInformation = CType(d, TowAdmin.IMPInformation)
+                                                                         i.VEHtxtMake.Text = "Tesla"
+                                                                         i.IMPtbcMain.SelectedTab = i.TPMiscInfo
+                                                                         Answer("Lot tow")
+                                                                         Run(i.IMPbtnSaveTemplate, "PerformClick")
+                                                                         If i.Visible Then i.Close()
+                                                                     End Sub)
+                                         Answer("Lot tow")
+                                         Run(tm.IMPbtnAdd, "PerformClick")
+                                         tm.Close()
+                                     End Sub)
+        Run(w.mnuTemplateManager, "PerformClick")
+        Assert.Equal({"Create Template: OK"}, Messages)
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tbl_TEMPLATE_IMPOUNDS WHERE TEMPLATE_NAME = 'Lot tow'")))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS")))
+        w.MdiParent.Close()
+    End Sub
+
 End Class

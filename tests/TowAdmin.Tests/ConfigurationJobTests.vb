@@ -208,4 +208,39 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' J42: Program Parameters saves the default settings; a key code that does not validate is refused and
+    ' not saved.
+    <Fact>
+    Public Sub ProgramParametersSaveDefaultsAndRefuseABadKeyCode()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        ' The parameters row that a licensed database holds, here with no key in it.
+        Scalar("INSERT INTO tbl_DB_PARAMETERS (EXPIRATION_CODE1, EXPIRATION_CODE2, EXPIRATION_CODE3, EXPIRATION_CODE4, EXPIRATION_CODE5, NETWORK_LOCATION, LF_NETWORK_LOCATION, SQL_SERVER_ID, SQL_WORKSTATION_ID) VALUES ('.', '.', '.', '.', '.', '.', '.', '.', '.')")
+        Messages.Clear()
+        WhenShown("DB_Parameters", Sub(f)
+                                       Dim p As TowAdmin.DB_Parameters = CType(f, TowAdmin.DB_Parameters)
+                                       p.TCMaster.SelectedTab = p.TPDefault
+                                       Windows.Forms.Application.DoEvents()
+                                       p.DEFradDispatchActive.Checked = True
+                                       p.DEFchkAutoIMP.Checked = True
+                                       p.DEFtxtNextAutoIMP.Text = "5000"
+                                       p.btnUpdate.PerformClick()
+                                   End Sub)
+        Run(w.mnuDBParameters, "PerformClick")
+        Assert.Empty(Messages)
+        Assert.Equal(1, CInt(Scalar("SELECT DEFAULT_DSP_VIEW FROM tbl_DEFAULT_SETTINGS")))
+        Assert.Equal(5000, CInt(Scalar("SELECT DEFAULT_AUTOGEN_SEED_IMP FROM tbl_DEFAULT_SETTINGS")))
+        Assert.True(CBool(Scalar("SELECT DEFAULT_AUTOGEN_SEQ_IMP FROM tbl_DEFAULT_SETTINGS")))
+        WhenShown("DB_Parameters", Sub(f)
+                                       Dim p As TowAdmin.DB_Parameters = CType(f, TowAdmin.DB_Parameters)
+                                       p.txtExpirationCode1.Text = "NOT-A-KEY"
+                                       Run(p.btnUpdate, "PerformClick")
+                                       Assert.True(p.Visible)
+                                       p.btnCancelAll.PerformClick()
+                                   End Sub)
+        Run(w.mnuDBParameters, "PerformClick")
+        Assert.NotEmpty(Messages)
+        Assert.Equal(".", Scalar("SELECT EXPIRATION_CODE1 FROM tbl_DB_PARAMETERS"))
+        w.MdiParent.Close()
+    End Sub
+
 End Class

@@ -17,20 +17,20 @@ Public Class ClassConfigWizard
     Dim Thread As Thread
 
     ''' <summary>
-    ''' Nothing runs until Start; a second Start throws ThreadStateException.
+    ''' Nothing runs until Start.
     ''' </summary>
     Public Sub New(ByVal ThreadID As Integer)
         ID = ThreadID
         Thread = New Thread(AddressOf Run)
     End Sub
 
+    ' Shown by the calling (main) thread: Mono's windows are not safe on a second thread.
     Public Sub Start()
-        Thread.Start()
+        Run()
     End Sub
 
     ''' <summary>
-    ''' Runs on its own foreground thread, so the process stays alive until this modal wizard is
-    ''' closed.
+    ''' Start returns once this modal wizard is closed.
     ''' </summary>
     Private Sub Run()
         Dim ConfigWizIntro As New ConfigWizIntro

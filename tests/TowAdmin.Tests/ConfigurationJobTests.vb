@@ -243,4 +243,69 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' Acts on each form of names in turn as it shows (the next one is awaited before acting, since an act can
+    ' open the next form modally).
+    Private Shared Sub Chain(ByVal names() As String, ByVal acts() As Action(Of Windows.Forms.Form), Optional ByVal i As Integer = 0)
+        If i < names.Length Then WhenShown(names(i), Sub(f)
+                                                         Chain(names, acts, i + 1)
+                                                         acts(i)(f)
+                                                     End Sub)
+    End Sub
+
+    ' J43: the configuration wizard from its first page to the last adds an employee, a truck, a property
+    ' account, a billing account and a court, and is not shown again at start-up.
+    <Fact>
+    Public Sub ConfigurationWizardRunsToTheEnd()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Scalar("INSERT INTO tbl_DB_PARAMETERS (EXPIRATION_CODE1, EXPIRATION_CODE2, EXPIRATION_CODE3, EXPIRATION_CODE4, EXPIRATION_CODE5, NETWORK_LOCATION, LF_NETWORK_LOCATION, SQL_SERVER_ID, SQL_WORKSTATION_ID, SHOW_CONFIG_WIZ) VALUES ('.', '.', '.', '.', '.', '.', '.', '.', '.', 1)")
+        Messages.Clear()
+        Chain({"LaunchWindow", "ConfigWizIntro", "ConfigWiz3", "ConfigWiz4", "ConfigWiz6", "ConfigWiz8", "ConfigWiz9", "ConfigWizFinal"}, {
+              Sub(f) CType(f, TowAdmin.LaunchWindow).btnLaunchWizard.PerformClick(),
+              Sub(f) CType(f, TowAdmin.ConfigWizIntro).btnNext.PerformClick(),
+              Sub(f)
+                  Dim s As TowAdmin.ConfigWiz3 = CType(f, TowAdmin.ConfigWiz3)
+                  s.btnAdd.PerformClick()
+                  s.txtEMPLOYEE_CODE.Text = "WZ"
+                  s.txtEMPLOYEE_NAME.Text = "Wiz Driver"
+                  s.btnUpdate.PerformClick()
+              End Sub,
+              Sub(f)
+                  Dim s As TowAdmin.ConfigWiz4 = CType(f, TowAdmin.ConfigWiz4)
+                  s.btnAdd.PerformClick()
+                  s.txtTRUCK_NUMBER.Text = "W1"
+                  s.btnUpdate.PerformClick()
+              End Sub,
+              Sub(f)
+                  Dim s As TowAdmin.ConfigWiz6 = CType(f, TowAdmin.ConfigWiz6)
+                  s.btnAdd.PerformClick()
+                  s.txtAGENT_CODE.Text = "WP1"
+                  s.txtAGENT_NAME.Text = "Wiz Lot"
+                  s.btnUpdate.PerformClick()
+              End Sub,
+              Sub(f)
+                  Dim s As TowAdmin.ConfigWiz8 = CType(f, TowAdmin.ConfigWiz8)
+                  s.btnAdd.PerformClick()
+                  s.txtBILLING_CODE.Text = "WB1"
+                  s.txtBILLING_NAME.Text = "Wiz Billing"
+                  s.btnUpdate.PerformClick()
+              End Sub,
+              Sub(f)
+                  Dim s As TowAdmin.ConfigWiz9 = CType(f, TowAdmin.ConfigWiz9)
+                  s.btnAdd.PerformClick()
+                  s.txtCOURT_CODE.Text = "WC1"
+                  s.txtCOURT_NAME.Text = "Wiz Court"
+                  s.btnUpdate.PerformClick()
+              End Sub,
+              Sub(f) CType(f, TowAdmin.ConfigWizFinal).btnClose.PerformClick()})
+        Run(w.mnuConfigurationWizard, "PerformClick")
+        Assert.Empty(Messages)
+        Assert.Equal("Wiz Driver", Scalar("SELECT EMPLOYEE_NAME FROM tbl_EMPLOYEE WHERE EMPLOYEE_CODE = 'WZ'"))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tbl_TRUCK WHERE TRUCK_NUMBER = 'W1'")))
+        Assert.Equal("Wiz Lot", Scalar("SELECT PROPERTY_NAME FROM tbl_PROPERTY WHERE PROPERTY_ACCOUNT_NUMBER = 'WP1'"))
+        Assert.Equal("Wiz Billing", Scalar("SELECT BILLING_NAME FROM tbl_BILLING WHERE BILLING_CODE = 'WB1'"))
+        Assert.Equal("Wiz Court", Scalar("SELECT COURT_NAME FROM tbl_COURT WHERE COURT_CODE = 'WC1'"))
+        Assert.False(CBool(Scalar("SELECT SHOW_CONFIG_WIZ FROM tbl_DB_PARAMETERS")))
+        w.MdiParent.Close()
+    End Sub
+
 End Class

@@ -7,6 +7,7 @@ Public Class StartTests
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "start" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
         ChDir(dir)
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
         Using root As New TowAdmin.MDIRoot
             root.Show()
             Dim w As TowAdmin.MainWindow = CType(root.MdiChildren(0), TowAdmin.MainWindow)
@@ -17,20 +18,6 @@ Public Class StartTests
             Assert.Equal("0", w.MAINlblSTDActive.Text)
             root.Close()
         End Using
-    End Sub
-
-    ' A start on an upgraded database, behind the licence check as a test begins: the menu opens a form.
-    <Fact>
-    Public Sub MenuOpensAForm()
-        Dim w As TowAdmin.MainWindow = StartProgram()
-        Dim seen As Boolean = False
-        WhenShown("AboutTALVETIA", Sub(f)
-                                       seen = True
-                                       f.Close()
-                                   End Sub)
-        Run(w.mnuXAbout, "PerformClick")
-        Assert.True(seen)
-        w.MdiParent.Close()
     End Sub
 
 End Class

@@ -41,18 +41,26 @@ Public Module TestDatabase
 
     ' Starts the program as README does (MDIRoot, whose main window loads a copy of the upgraded database) and
     ' returns the main window. The test begins behind the licence check (../shared/DESIGN.md): a new database
-    ' holds no key, so the copy is locked down; the test sets NotExpired and every right, and enables the menus
-    ' and New buttons that the lockdown turned off.
+    ' holds no key, so the copy is locked down; the test sets NotExpired and every right, reopens the controls
+    ' that the lockdown turned off by the highest security level, and enables the menus.
     Public Function StartProgram() As TowAdmin.MainWindow
         NewDatabase()
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True ' as when the program starts, should a test start it twice
         Dim root As New TowAdmin.MDIRoot
         root.Show()
         Dim w As TowAdmin.MainWindow = CType(root.MdiChildren(0), TowAdmin.MainWindow)
         TowAdmin.TowAdminGlobal.NotExpired = True
         TowAdmin.TowAdminGlobal.SecCredVerified = True
         For Each f As Reflection.FieldInfo In GetType(TowAdmin.TowAdminGlobal).GetFields(Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
-            If f.Name.StartsWith("Security_") AndAlso f.FieldType Is GetType(Boolean) Then f.SetValue(Nothing, f.Name <> "Security_Activate" And f.Name <> "Security_Advanced")
+            If f.Name.StartsWith("Security_") AndAlso f.FieldType Is GetType(Boolean) Then f.SetValue(Nothing, f.Name <> "Security_Activate")
         Next
+        TowAdmin.TowAdminGlobal.Security_Level = 9
+        Run(w, "AdvSecurityDisable")
+        ' The splash closes on its next tick once the main window has loaded.
+        While Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.SplashScreen).Any
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
         Dim items As New Stack(Of Windows.Forms.MenuItem)(w.Menu.MenuItems.Cast(Of Windows.Forms.MenuItem))
         While items.Count > 0
             Dim i As Windows.Forms.MenuItem = items.Pop()
@@ -76,6 +84,37 @@ Public Module TestDatabase
                                End If
                            End Sub
         t.Start()
+    End Sub
+
+    ' Runs SQL on the test's database through the program's own OleDb (the stand-in in TowAdmin.exe, whose
+    ' names clash with System.Data's); a SELECT returns its rows.
+    Public Function Query(ByVal sql As String, ParamArray values() As Object) As DataTable
+        Dim t As New DataTable
+        Using cn As Common.DbConnection = CType(Activator.CreateInstance(GetType(TowAdmin.MainWindow).Assembly.GetType("System.Data.OleDb.OleDbConnection"), Connection()), Common.DbConnection)
+            cn.Open()
+            Dim cmd As Common.DbCommand = cn.CreateCommand()
+            cmd.CommandText = sql
+            For Each v As Object In values
+                Dim p As Common.DbParameter = cmd.CreateParameter()
+                p.Value = v
+                cmd.Parameters.Add(p)
+            Next
+            If sql.StartsWith("SELECT") Then t.Load(cmd.ExecuteReader()) Else cmd.ExecuteNonQuery()
+        End Using
+        Return t
+    End Function
+
+    ' Adds a row as the program's forms write one, every column filled ("." for text, 0, the null date 1/1/1901,
+    ' False), then the values named in pairs (column, value, column, value ...); counters are left to the table.
+    Public Sub AddRow(ByVal table As String, ParamArray pairs() As Object)
+        Dim values As New Dictionary(Of String, Object)
+        For Each c As DataColumn In Query("SELECT * FROM " & table & " WHERE 1 = 0").Columns
+            If c.ColumnName <> "ID" Then values(c.ColumnName) = If(c.DataType Is GetType(String), ".", If(c.DataType Is GetType(Date), CObj(#1/1/1901#), If(c.DataType Is GetType(Boolean), CObj(False), CObj(0))))
+        Next
+        For i As Integer = 0 To pairs.Length - 1 Step 2
+            values(CStr(pairs(i))) = pairs(i + 1)
+        Next
+        Query("INSERT INTO " & table & " (" & String.Join(", ", values.Keys) & ") VALUES (" & String.Join(", ", values.Keys.Select(Function(k) "?")) & ")", values.Values.ToArray)
     End Sub
 
     Public Function Connection() As String

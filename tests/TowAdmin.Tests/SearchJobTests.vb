@@ -1,0 +1,58 @@
+' The Search tab (J11) from the main window, on impounds of its own: a date range, an invoice range (two input
+' boxes), a custom criterion and a search that matches nothing, then the CSV export of the results.
+Public Class SearchJobTests
+
+    Private Shared Function Listed(ByVal w As TowAdmin.MainWindow) As String
+        Return String.Join(" ", w.FNDIMPlvwInventory.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
+    End Function
+
+    <Fact>
+    Public Sub ImpoundSearchesFindExactlyTheMatchingRecordsAndExportThem()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", 101, "IMPOUND_START", #3/2/2024#, "BILLING_NAME", "ACME")
+        AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", 102, "IMPOUND_START", #3/20/2024#, "BILLING_NAME", "BETA")
+        AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", 103, "IMPOUND_START", #4/1/2024#, "BILLING_NAME", "ACME")
+
+        w.MasterTab.SelectedTab = w.TPSearch : w.SearchTab.SelectedTab = w.TPImpoundSearch
+        w.FNDIMPdtpStartDate.Value = #3/1/2024# : w.FNDIMPdtpEndDate.Value = #3/31/2024#
+        Run(w.FNDIMPbtnImpoundDateRange, "PerformClick")
+        Assert.Equal("101 102", Listed(w))
+
+        Dim answers As New Queue(Of String)({"102", "103"})
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+                                   Dim box As Windows.Forms.TextBox = f.Controls.OfType(Of Windows.Forms.TextBox).FirstOrDefault
+                                   If f.Visible AndAlso box IsNot Nothing AndAlso answers.Count > 0 AndAlso f.GetType.Assembly IsNot GetType(TowAdmin.MainWindow).Assembly Then
+                                       box.Text = answers.Dequeue()
+                                       f.AcceptButton.PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Run(w.FNDIMPbtnInvoiceRange, "PerformClick")
+        t.Stop()
+        Assert.Equal("102 103", Listed(w))
+
+        w.FNDIMPchkUse1.Checked = True
+        w.FNDIMPcboDBSelect1.Text = "BILLING NAME" : w.FNDIMPcboOperand1.Text = "EQUALS" : w.FNDIMPtxtCriteria1.Text = "ACME"
+        Run(w.FNDIMPbtnExecuteSearch, "PerformClick")
+        Assert.Equal("101 103", Listed(w))
+
+        IO.File.Delete("ExportIMP.csv")
+        w.FNDIMPcboPrintReport.SelectedItem = "Export to CSV"
+        Run(w.FNDIMPbtnPrintReport, "PerformClick")
+        Dim rows() As String = IO.File.ReadAllLines("ExportIMP.csv")
+        Assert.Equal(3, rows.Length)
+        Assert.StartsWith("'101',", rows(1))
+        Assert.StartsWith("'103',", rows(2))
+
+        Messages.Clear()
+        w.FNDIMPtxtCriteria1.Text = "NOBODY"
+        Run(w.FNDIMPbtnExecuteSearch, "PerformClick")
+        Assert.Equal("", Listed(w))
+        Assert.Contains("Record Not Found: OK", Messages)
+        w.MdiParent.Close()
+    End Sub
+
+End Class

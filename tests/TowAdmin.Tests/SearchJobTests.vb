@@ -1,5 +1,6 @@
-' The Search tab (J11) from the main window, on impounds of its own: a date range, an invoice range (two input
-' boxes), a custom criterion and a search that matches nothing, then the CSV export of the results.
+' The Search tab (J11) from the main window, on records of its own: for impounds a date range, an invoice range
+' (two input boxes), a custom criterion and a search that matches nothing, then the CSV export of the results;
+' the standard tow date range; the dispatch custom search on a pickup date range.
 Public Class SearchJobTests
 
     Private Shared Function Listed(ByVal w As TowAdmin.MainWindow) As String
@@ -52,6 +53,31 @@ Public Class SearchJobTests
         Run(w.FNDIMPbtnExecuteSearch, "PerformClick")
         Assert.Equal("", Listed(w))
         Assert.Contains("Record Not Found: OK", Messages)
+        w.MdiParent.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TowAndDispatchDateRangesListTheMatchingRecords()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        AddRow("tbl_TRANSPORTS", "INVOICE_NUMBER", 201, "TOW_START", #3/5/2024#)
+        AddRow("tbl_TRANSPORTS", "INVOICE_NUMBER", 202, "TOW_START", #5/5/2024#)
+        AddRow("tbl_DISPATCH", "CALL_NUMBER", "D-2", "VEHICLE_MAKE", "FORD", "PICKUP_TIME_ACTUAL", #3/20/2024 9:15:00 AM#)
+        AddRow("tbl_DISPATCH", "CALL_NUMBER", "D-1", "VEHICLE_MAKE", "HONDA", "PICKUP_TIME_ACTUAL", #3/2/2024 8:00:00 AM#)
+        AddRow("tbl_DISPATCH", "CALL_NUMBER", "D-3", "VEHICLE_MAKE", "KIA", "PICKUP_TIME_ACTUAL", #4/1/2024 8:00:00 AM#)
+
+        w.MasterTab.SelectedTab = w.TPSearch : w.SearchTab.SelectedTab = w.TPTransportSearch
+        w.FNDTRNdtpStartDate.Value = #3/1/2024# : w.FNDTRNdtpEndDate.Value = #3/31/2024#
+        Run(w.FNDTRNbtnDateRange, "PerformClick")
+        Assert.Equal({"201"}, w.FNDTRNlvwInventory.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text).ToArray)
+
+        w.SearchTab.SelectedTab = w.TPDispatchSearch
+        w.FNDDSPchkUseDateRange.Checked = True
+        w.FNDDSPdtpStartDate.Value = #3/1/2024# : w.FNDDSPdtpEndDate.Value = #3/31/2024#
+        Run(w.FNDDSPbtnExecuteSearch, "PerformClick")
+        Dim rows As Windows.Forms.ListView.ListViewItemCollection = w.FNDDSPlvwFindSum.Items
+        Assert.Equal({"D-1", "D-2"}, rows.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text).ToArray)
+        Assert.Equal("HONDA", rows(0).SubItems(3).Text)
+        Assert.Equal("03/02/2024 08:00", rows(0).SubItems(9).Text)
         w.MdiParent.Close()
     End Sub
 

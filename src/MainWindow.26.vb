@@ -525,7 +525,7 @@ Partial Public Class MainWindow
                         AppendSB("File saved, opening file for viewing.")
                         ' Process.Start on a file path opens it with the program registered for
                         ' .csv files.
-                        OpenExportFile(CurDir.ToString & "\ExportIMP.csv")
+                        OpenFileForViewing(CurDir.ToString & "\ExportIMP.csv")
                     Else
                         ' ProcessingPause is True only while the message box is up.
                         ProcessingPause = True

@@ -199,7 +199,7 @@ Partial Public Class MainWindow
                         iFileNum = New StreamWriter(CurDir.ToString & "\ExportTRN.csv")
                         iFileNum.Write(sbOut.ToString)
                         iFileNum.Close()
-                        OpenExportFile(CurDir.ToString & "\ExportTRN.csv")
+                        OpenFileForViewing(CurDir.ToString & "\ExportTRN.csv")
                     Else
                         ProcessingPause = True
                         MsgBox("There were no records to export, please execute your search again.", MsgBoxStyle.OkOnly, "Export to CSV")

@@ -361,7 +361,7 @@ Partial Public Class MainWindow
                         Dim sw As New StreamWriter(CurDir().ToString + "\" + "ExportDSP.csv")
                         sw.Write(sbCSV.ToString)
                         sw.Close()
-                        OpenExportFile(CurDir().ToString + "\" + "ExportDSP.csv")
+                        OpenFileForViewing(CurDir().ToString + "\" + "ExportDSP.csv")
                     Else
                         ProcessingPause = True
                         MsgBox("There were no records to export, please execute your search again.", MsgBoxStyle.OkOnly, "Export to CSV")

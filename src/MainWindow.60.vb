@@ -172,7 +172,7 @@ Partial Public Class MainWindow
         Try
             ' The log is opened with whatever program Windows associates with .txt files.
             If System.IO.File.Exists(CurDir.ToString & "\" & "EventLog.txt") = True Then
-                System.Diagnostics.Process.Start(CurDir.ToString & "\" & "EventLog.txt")
+                OpenFileForViewing(CurDir.ToString & "\" & "EventLog.txt")
             Else
                 MsgBox("Event log could not be found.", MsgBoxStyle.OkOnly, "Event Log Missing")
             End If

@@ -177,10 +177,10 @@ Partial Public Class MainWindow
     End Sub
 
     ''' <summary>
-    ''' Opens an exported file with the program that the desktop gives its type. Mono starts only
+    ''' Opens a file (an export, the event log) with the program that the desktop gives its type. Mono starts only
     ''' programs, so there the file goes to xdg-open (package xdg-utils).
     ''' </summary>
-    Private Sub OpenExportFile(ByVal parPath As String)
+    Private Sub OpenFileForViewing(ByVal parPath As String)
         Try
             Process.Start(parPath)
         Catch ex As System.ComponentModel.Win32Exception
@@ -385,6 +385,17 @@ Partial Public Class MainWindow
     Private Sub FNDTRNlvwInventory_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles FNDTRNlvwInventory.ColumnClick
         AppendSB("Transport Search - Column Click")
         FindColumnSort(FNDTRNlvwInventory, lvwColumnSorterTRN, e.Column)
+    End Sub
+
+    ''' <summary>
+    ''' As the impound and standard tow search tabs: the group box shows today's date.
+    ''' </summary>
+    Private Sub TPDispatchSearch_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPDispatchSearch.VisibleChanged
+        If TPDispatchSearch.Visible Then
+            AppendSB("Dispatch Search Tab Visible")
+            GroupBox19.Text = Format(Now, "dddd, MMMM dd, yyyy HH:mm")
+            LogGSB()
+        End If
     End Sub
 
     ''' <summary>

@@ -591,7 +591,7 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
-        Call If(Form.ActiveForm, MdiParent).Close()   ' no form is active where no window manager gives focus (Xvfb)
+        Call If(MdiParent, Form.ActiveForm).Close()   ' the program's window: Mono may report the main window itself as active, or none (Xvfb)
     End Sub
 
     Private Sub mnuLienManagement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLienManagement.Click

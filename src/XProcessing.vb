@@ -6,20 +6,19 @@
 Public Partial Class XProcessing
 
     ''' <summary>
-    ''' Mono's windows are not safe on a second thread (as with the splash): the thread of the first
-    ''' open form shows the dialog, and the caller's thread waits until the timer has closed it.
+    ''' Mono's windows are not safe on a second thread (as with the splash): the thread of the open
+    ''' windows shows the dialog (a form without a window would make one on this thread). Its timer was made on the caller's thread, which pumps no
+    ''' messages, so the caller's thread runs the ticks there until a tick has closed the dialog.
     ''' </summary>
     Public Shadows Function ShowDialog() As DialogResult
-        Application.OpenForms(0).Invoke(New MethodInvoker(AddressOf Show))
+        Dim xOwner As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.IsHandleCreated AndAlso f.InvokeRequired)
+        xOwner.Invoke(New MethodInvoker(AddressOf Show))
         While Not IsDisposed
-            System.Threading.Thread.Sleep(50)
+            System.Threading.Thread.Sleep(Timer1.Interval)
+            xOwner.Invoke(New EventHandler(AddressOf Timer1_Tick), Me, EventArgs.Empty)
         End While
         Return DialogResult.Cancel
     End Function
-
-    Private Sub XProcessing_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Timer1.Start()
-    End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Try

@@ -93,9 +93,9 @@ Partial Public Class FINIMPSales
                 Dim ds As New System.Data.DataSet
                 da.Fill(ds)
                 For Each row As System.Data.DataRow In ds.Tables(0).Rows
-                    Dim miles As Double = FINVal(row("BASE_RATE")) + FINVal(row("PICKUP_DISTANCE")) * FINVal(row("PICKUP_RATE")) + FINVal(row("DROP_DISTANCE")) * FINVal(row("DROP_RATE")) + FINVal(row("EXTRA_MILES")) * FINVal(row("EXTRA_MILES_RATE"))
+                    Dim miles As Double = FINVal(row("tbl_TRANSPORTS.BASE_RATE")) + FINVal(row("PICKUP_DISTANCE")) * FINVal(row("PICKUP_RATE")) + FINVal(row("DROP_DISTANCE")) * FINVal(row("DROP_RATE")) + FINVal(row("EXTRA_MILES")) * FINVal(row("EXTRA_MILES_RATE"))
                     Dim base As Double = miles + FINVal(row("TOTAL_CHARGE"))
-                    Dim tax As Double = miles * FINVal(row("TAX_RATE")) / 100 + FINVal(row("TOTAL_TAX"))
+                    Dim tax As Double = miles * FINVal(row("tbl_TRANSPORTS.TAX_RATE")) / 100 + FINVal(row("TOTAL_TAX"))
                     FINAddInvoice(tbl, row("INVOICE_NUMBER").ToString, row("TOW_START"), base, tax, base + tax - FINVal(row("PAYMENTS_TOTAL")) - FINVal(row("COLLECTIONS")))
                 Next
             End If

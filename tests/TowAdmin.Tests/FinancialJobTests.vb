@@ -1,0 +1,92 @@
+' The Financial jobs (J32-J36), each run from the main window's menu on invoices and payments of the test's own.
+Public Class FinancialJobTests
+
+    Private Shared Sub Exec(ByVal sql As String, ParamArray values() As Object)
+        ' The program's OleDb (System.Data's own has the same name here).
+        Using cn As Common.DbConnection = Activator.CreateInstance(GetType(TowAdmin.MainWindow).Assembly.GetType("System.Data.OleDb.OleDbConnection"), Connection())
+            cn.Open()
+            Dim cmd As Common.DbCommand = cn.CreateCommand()
+            cmd.CommandText = sql
+            Dim pars As Object = cmd.Parameters
+            For Each v As Object In values
+                pars.AddWithValue("p" & cmd.Parameters.Count, v)
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' The program started on a database with a standard tow of 100 + a 20 charge at 10% tax (132.00), paid 50
+    ' on 3/2 and 70 on 4/1 (12.00 due), and an impound of one hour at 150, both by truck 12.
+    Private Shared Function StartWithInvoices() As TowAdmin.MainWindow
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Messages.Clear()
+        Exec("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES (?)", "TOWCO")
+        Exec("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, TOW_START, TOW_END, BASE_RATE, TAX_RATE, BILLING_NAME, TRUCK_NUMBER) VALUES (?, ?, ?, ?, ?, ?, ?)", "T-1", #3/2/2024#, #3/2/2024 1:00:00 PM#, 100D, 10.0F, "ACME", "12")
+        Exec("INSERT INTO tbl_CHARGES_TRANSPORT (INVOICE_NUMBER, CHARGE_DESCRIPTION, CHARGE_BASE_RATE, CHARGE_QTY, CHARGE_TAX_RATE) VALUES (?, ?, ?, ?, ?)", "T-1", "WINCH", 20D, 1.0F, 10.0F)
+        Exec("INSERT INTO tbl_PAYMENTS_TRANSPORT (INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH) VALUES (?, ?, ?, ?, ?)", "T-1", #3/2/2024 9:00:00 AM#, 45D, 5D, True)
+        Exec("INSERT INTO tbl_PAYMENTS_TRANSPORT (INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CHECK) VALUES (?, ?, ?, ?, ?)", "T-1", #4/1/2024#, 70D, 0D, True)
+        Exec("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, IMPOUND_START, IMPOUND_END, AGENCY_HOURLY_RATE, TAX_RATE, TRUCK_NUMBER) VALUES (?, ?, ?, ?, ?, ?)", "I-1", #3/5/2024 10:00:00 AM#, #3/5/2024 11:00:00 AM#, 150D, 0F, "12")
+        ' The splash screen's start-up step that gives empty fields their defaults.
+        Using s As New TowAdmin.SplashScreen
+            If s.OleDbConnection1 Is Nothing Then Run(s, "InitializeComponent")
+            s.OleDbConnection1.ConnectionString = Connection()
+            s.OleDbConnection1.Open()
+            Run(s, "NULLCleanup_SQL")
+            s.OleDbConnection1.Close()
+        End Using
+        Return w
+    End Function
+
+    ' Runs a Financial menu report for March 2024 and returns its rows (last row TOTAL).
+    Private Shared Function Report(ByVal item As Windows.Forms.MenuItem, ByVal form As String) As DataTable
+        Dim tbl As DataTable = Nothing
+        WhenShown(form, Sub(f)
+                            Dim fin As TowAdmin.FINIMPSales = CType(f, TowAdmin.FINIMPSales)
+                            fin.DateTimePicker1.Value = #3/1/2024#
+                            fin.DateTimePicker2.Value = #3/31/2024#
+                            fin.btnShow.PerformClick()
+                            tbl = fin.DS_FIN_Report1.Tables("FIN_REPORT")
+                            fin.btnClose.PerformClick()
+                        End Sub)
+        Run(item, "PerformClick")
+        Return tbl
+    End Function
+
+    <Fact>
+    Public Sub JournalsIncomeAndReceivablesTotalTheRange()
+        Dim w As TowAdmin.MainWindow = StartWithInvoices()
+        Dim income As DataTable = Report(w.mnuTransportIncome, "FINTRNIncome")
+        Assert.Equal(2, income.Rows.Count)
+        Assert.Equal("CASH", income.Rows(0)("METHOD_OR_BALANCE"))
+        Assert.Equal("50.00", income.Rows(1)("TOTAL"))
+        Dim sales As DataTable = Report(w.mnuImpoundJournal, "FINIMPSales")
+        Assert.Equal("I-1", sales.Rows(0)("INVOICE_NUMBER"))
+        Assert.Equal("150.00", sales.Rows(1)("TOTAL"))
+        Dim ar As DataTable = Report(w.mnuTransportAR, "FINTRNAccRec")
+        Assert.Equal(2, ar.Rows.Count)
+        Assert.Equal("132.00", ar.Rows(1)("TOTAL"))
+        Assert.Equal("12.00", ar.Rows(1)("METHOD_OR_BALANCE"))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DailyIncomeExportListsThePaymentsOfTheDay()
+        Dim w As TowAdmin.MainWindow = StartWithInvoices()
+        WhenShown("Reporting", Sub(f)
+                                   Dim r As TowAdmin.Reporting = CType(f, TowAdmin.Reporting)
+                                   r.cboSelectReport.Text = "DAILY INCOME REPORT"
+                                   r.radSpecificDate.Checked = True
+                                   r.dtpStartDate.Value = #3/2/2024#
+                                   Run(r.btnExport, "PerformClick")
+                                   r.btnClose.PerformClick()
+                               End Sub)
+        Run(w.mnuDailyReconciliation, "PerformClick")
+        Dim lines() As String = IO.File.ReadAllLines(IO.Path.Combine(CurDir(), "ExportDIR.csv"))
+        Assert.Equal(2, lines.Length)
+        Assert.StartsWith("3/2/2024,T-1,,,CASH,$45.00,$5.00,$50.00,", lines(1))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
+End Class

@@ -89,4 +89,40 @@ Public Class FinancialJobTests
         w.MdiParent.Close()
     End Sub
 
+    <Fact>
+    Public Sub CommissionAndTruckReturnOnInvestment()
+        Dim w As TowAdmin.MainWindow = StartWithInvoices()
+        ' Driver D1 earns 10% of 100 on T-1 in March; the April entry is out of range.
+        Exec("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, EMPLOYEE_NAME, EMPLOYEE_RATE, INACTIVE) VALUES (?, ?, ?, ?)", "D1", "DAN", 10.0, False)
+        For Each d As Date In {#3/2/2024#, #4/1/2024#}
+            Exec("INSERT INTO tbl_COMMISSION (COMMISSION_INVOICE, COMMISSION_DATE, COMMISSION_DESCRIPTION, COMMISSION_TYPE, COMMISSION_AMOUNT, COMMISSION_RATE, COMMISSION_DUE, COMMISSION_RATE_ID, COMMISSION_DRIVER_ID) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?)", "T-1", d, "BASE TOW", "TRN", 100D, 0.0, 0D, 0, "D1")
+        Next
+        Dim items As New List(Of String)
+        Dim total As String = ""
+        WhenShown("ROIReports", Sub(f)
+                                    Dim r As TowAdmin.ROIReports = CType(f, TowAdmin.ROIReports)
+                                    r.TabControl1.SelectedTab = r.TPVehicle
+                                    r.VEHdtpStart.Value = #3/1/2024#
+                                    r.VEHdtpEnd.Value = #3/31/2024#
+                                    Run(r.VEHbtnView, "PerformClick")
+                                    For Each i As Windows.Forms.ListViewItem In r.VEHlvwROI.Items
+                                        items.Add(String.Join(",", i.SubItems.Cast(Of Windows.Forms.ListViewItem.ListViewSubItem).Select(Function(x) x.Text)))
+                                    Next
+                                    r.TabControl1.SelectedTab = r.TPCommission
+                                    r.COMcboEmployee.Text = "D1"
+                                    r.COMdtpStart.Value = #3/1/2024#
+                                    r.COMdtpEnd.Value = #3/31/2024#
+                                    Run(r.COMbtnView, "PerformClick")
+                                    total = r.COMlblTotal.Text & " " & r.COMlvwROI.Items.Count
+                                    r.btnClose.PerformClick()
+                                End Sub)
+        Run(w.mnuROI, "PerformClick")
+        Trace("ROI " & String.Join(" / ", items) & " " & total)
+        Assert.Equal(1, items.Count)
+        Assert.StartsWith("12,2,2.00 Hours,1.00 Hours,$270.00,", items(0))
+        Assert.Equal("Total: $10.00 1", total)
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
 End Class

@@ -125,4 +125,54 @@ Public Class FinancialJobTests
         w.MdiParent.Close()
     End Sub
 
+    <Fact>
+    Public Sub QuickBooksExportListsTheInvoiceAndPayment()
+        Dim w As TowAdmin.MainWindow = StartWithInvoices()
+        Dim dir As String = NewFolder()
+        Dim history As New List(Of String)
+        WhenShown("QBMain", Sub(f)
+                                Dim q As TowAdmin.QBMain = CType(f, TowAdmin.QBMain)
+                                WhenShown("QBConfig", Sub(c)
+                                                          CType(c, TowAdmin.QBConfig).txtIncomeAccountName.Text = "Towing Income"
+                                                          CType(c, TowAdmin.QBConfig).btnApply.PerformClick()
+                                                      End Sub)
+                                Run(q.mnuDefaultAccounts, "PerformClick")
+                                WhenShown("QBInstructions", Sub(c) CType(c, TowAdmin.QBInstructions).btnAgree.PerformClick())
+                                Run(q.mnuToU, "PerformClick")
+                                ' The export folder, chosen in the folder dialog.
+                                WhenShown("DialogForm", Sub(d)
+                                                            CType(d.GetType.GetField("owner", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(d), Windows.Forms.FolderBrowserDialog).SelectedPath = dir
+                                                            d.DialogResult = Windows.Forms.DialogResult.OK
+                                                        End Sub)
+                                Run(q.btnSetDB, "PerformClick")
+                                q.TC_Main.SelectedTab = q.TPTransport
+                                q.TRNtxtAddInvoice.Text = "T-1"
+                                Run(q.TRNbtnAddInvoice, "PerformClick")
+                                Run(q.btnExport, "PerformClick")
+                                WhenShown("QBHistory", Sub(h)
+                                                           Dim qh As TowAdmin.QBHistory = CType(h, TowAdmin.QBHistory)
+                                                           qh.cboFilterList.Text = "INVOICE NUMBER"
+                                                           qh.txtFilterCriteria.Text = "T-1"
+                                                           Run(qh.btnExecute, "PerformClick")
+                                                           For Each i As Windows.Forms.ListViewItem In qh.lvwHistoryList.Items
+                                                               history.Add(i.SubItems(1).Text & " " & i.SubItems(2).Text)
+                                                           Next
+                                                           qh.btnClose.PerformClick()
+                                                       End Sub)
+                                Run(q.mnuHistory, "PerformClick")
+                                q.btnClose.PerformClick()
+                            End Sub)
+        Run(w.mnuQuickBooks, "PerformClick")
+        Trace("QB " & String.Join(" / ", history))
+        Dim files() As String = IO.Directory.GetFiles(dir, "*TA_QB_*.iif")
+        Assert.Equal(1, files.Length)
+        Dim iif As String = IO.File.ReadAllText(files(0))
+        IO.File.WriteAllText("/tmp/fin/qb.iif", iif)
+        Assert.Contains("ACCNT" & vbTab & "Towing Income" & vbTab & "INC", iif)
+        Assert.Contains(vbTab & "INVOICE" & vbTab & "03/02/24" & vbTab & "Accounts Receivable" & vbTab & "ACME" & vbTab & "132.00" & vbTab & "T-1", iif)
+        Assert.Contains(vbTab & "PAYMENT" & vbTab & "03/02/24" & vbTab & "Undeposited Funds" & vbTab & "ACME" & vbTab & "50.00" & vbTab & "T-1", iif)
+        Assert.Contains("INV-T T-1", history)
+        w.MdiParent.Close()
+    End Sub
+
 End Class

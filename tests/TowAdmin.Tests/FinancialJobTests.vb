@@ -175,4 +175,50 @@ Public Class FinancialJobTests
         w.MdiParent.Close()
     End Sub
 
+    <Fact>
+    Public Sub ExpenditureAddsEditsAndDeletes()
+        Dim w As TowAdmin.MainWindow = StartWithInvoices()
+        Exec("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES (?, ?)", "12", False)
+        Dim list As New List(Of String)
+        Dim read As String = ""
+        WhenShown("Maintenance", Sub(f)
+                                     Dim m As TowAdmin.Maintenance = CType(f, TowAdmin.Maintenance)
+                                     m.radSelectTruck.Checked = True
+                                     m.cboTruck.Text = "12"
+                                     m.dtpStart.Value = #5/1/2024#
+                                     m.dtpEnd.Value = #5/31/2024#
+                                     WhenShown("MaintenanceAdd", Sub(a)
+                                                                     Dim e As TowAdmin.MaintenanceAdd = CType(a, TowAdmin.MaintenanceAdd)
+                                                                     e.cboTruck.Text = "12"
+                                                                     e.dtpDate.Value = #5/6/2024#
+                                                                     e.txtCost.Text = "125.50"
+                                                                     e.chkFuel.Checked = True
+                                                                     e.txtDescription.Text = "TIRES"
+                                                                     e.btnSave.PerformClick()
+                                                                 End Sub)
+                                     Run(m.btnAdd, "PerformClick")
+                                     list.Add(String.Join(",", m.lvwMaintenance.Items(0).SubItems.Cast(Of Windows.Forms.ListViewItem.ListViewSubItem).Skip(1).Select(Function(x) x.Text)))
+                                     m.lvwMaintenance.Items(0).Selected = True
+                                     WhenShown("MaintenanceEdit", Sub(a)
+                                                                      Dim e As TowAdmin.MaintenanceEdit = CType(a, TowAdmin.MaintenanceEdit)
+                                                                      read = e.cboTruck.Text & " " & e.dtpDate.Value.ToShortDateString & " " & e.txtCost.Text & " " & e.chkFuel.Checked & " " & e.txtDescription.Text
+                                                                      e.txtCost.Text = "130"
+                                                                      e.btnSave.PerformClick()
+                                                                  End Sub)
+                                     Run(m.btnEdit, "PerformClick")
+                                     list.Add(String.Join(",", m.lvwMaintenance.Items(0).SubItems.Cast(Of Windows.Forms.ListViewItem.ListViewSubItem).Skip(1).Select(Function(x) x.Text)))
+                                     m.lvwMaintenance.Items(0).Selected = True
+                                     WhenShown("MaintenanceDelete", Sub(a) CType(a, TowAdmin.MaintenanceDelete).btnYes.PerformClick())
+                                     Run(m.btnDelete, "PerformClick")
+                                     list.Add(m.lvwMaintenance.Items.Count.ToString)
+                                     m.btnClose.PerformClick()
+                                 End Sub)
+        Run(w.mnuVehicleExpenditures, "PerformClick")
+        Trace("MAI " & String.Join(" / ", list) & " " & read)
+        Assert.Equal({"12,5/6/2024,$125.50,True,Unknown,TIRES", "12,5/6/2024,$130.00,True,Unknown,TIRES", "0"}, list)
+        Assert.Equal("12 5/6/2024 125.50 True TIRES", read)
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
 End Class

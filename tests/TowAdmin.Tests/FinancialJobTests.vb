@@ -16,8 +16,10 @@ Public Class FinancialJobTests
     End Sub
 
     ' The program started on a database with a standard tow of 100 + a 20 charge at 10% tax (132.00), paid 50
-    ' on 3/2 and 70 on 4/1 (12.00 due), and an impound of one hour at 150, both by truck 12.
+    ' on 3/2 and 70 on 4/1 (12.00 due), and an impound of one hour at 150 paid 100 by card on 3/5, both by truck 12.
     Private Shared Function StartWithInvoices() As TowAdmin.MainWindow
+        ' As at the program's first start: a main window made earlier in this process cleared the flag.
+        GetType(TowAdmin.TowAdminGlobal).GetField("MainWindowLoading", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).SetValue(Nothing, True)
         Dim w As TowAdmin.MainWindow = StartProgram()
         Messages.Clear()
         Exec("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES (?)", "TOWCO")
@@ -26,6 +28,7 @@ Public Class FinancialJobTests
         Exec("INSERT INTO tbl_PAYMENTS_TRANSPORT (INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH) VALUES (?, ?, ?, ?, ?)", "T-1", #3/2/2024 9:00:00 AM#, 45D, 5D, True)
         Exec("INSERT INTO tbl_PAYMENTS_TRANSPORT (INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CHECK) VALUES (?, ?, ?, ?, ?)", "T-1", #4/1/2024#, 70D, 0D, True)
         Exec("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, IMPOUND_START, IMPOUND_END, AGENCY_HOURLY_RATE, TAX_RATE, TRUCK_NUMBER) VALUES (?, ?, ?, ?, ?, ?)", "I-1", #3/5/2024 10:00:00 AM#, #3/5/2024 11:00:00 AM#, 150D, 0F, "12")
+        Exec("INSERT INTO tbl_PAYMENTS_IMPOUND (INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CREDIT_CARD) VALUES (?, ?, ?, ?, ?)", "I-1", #3/5/2024#, 100D, 0D, True)
         ' The splash screen's start-up step that gives empty fields their defaults.
         Using s As New TowAdmin.SplashScreen
             If s.OleDbConnection1 Is Nothing Then Run(s, "InitializeComponent")
@@ -52,20 +55,22 @@ Public Class FinancialJobTests
         Return tbl
     End Function
 
+    ' Each report as "invoice,date,base,tax,total,method or balance" rows, the last the TOTAL.
     <Fact>
     Public Sub JournalsIncomeAndReceivablesTotalTheRange()
         Dim w As TowAdmin.MainWindow = StartWithInvoices()
-        Dim income As DataTable = Report(w.mnuTransportIncome, "FINTRNIncome")
-        Assert.Equal(2, income.Rows.Count)
-        Assert.Equal("CASH", income.Rows(0)("METHOD_OR_BALANCE"))
-        Assert.Equal("50.00", income.Rows(1)("TOTAL"))
-        Dim sales As DataTable = Report(w.mnuImpoundJournal, "FINIMPSales")
-        Assert.Equal("I-1", sales.Rows(0)("INVOICE_NUMBER"))
-        Assert.Equal("150.00", sales.Rows(1)("TOTAL"))
-        Dim ar As DataTable = Report(w.mnuTransportAR, "FINTRNAccRec")
-        Assert.Equal(2, ar.Rows.Count)
-        Assert.Equal("132.00", ar.Rows(1)("TOTAL"))
-        Assert.Equal("12.00", ar.Rows(1)("METHOD_OR_BALANCE"))
+        Dim reports As New Dictionary(Of String, Windows.Forms.MenuItem) From {{"FINIMPSales", w.mnuImpoundJournal}, {"FINTRNSales", w.mnuTransportJournal},
+            {"FINIMPIncome", w.mnuImpoundIncome}, {"FINTRNIncome", w.mnuTransportIncome}, {"FINIMPAccRec", w.mnuImpoundAR}, {"FINTRNAccRec", w.mnuTransportAR}}
+        Dim seen As New Dictionary(Of String, String)
+        For Each r In reports
+            seen(r.Key) = String.Join(" ", Report(r.Value, r.Key).Rows.Cast(Of DataRow).Select(Function(x) String.Join(",", x.ItemArray)))
+        Next
+        Assert.Equal("I-1,03/05/2024,150.00,0.00,150.00,50.00 TOTAL,,150.00,0.00,150.00,50.00", seen("FINIMPSales"))
+        Assert.Equal("T-1,03/02/2024,120.00,12.00,132.00,12.00 TOTAL,,120.00,12.00,132.00,12.00", seen("FINTRNSales"))
+        Assert.Equal("I-1,03/05/2024,100.00,0.00,100.00,CREDIT CARD TOTAL,,100.00,0.00,100.00,", seen("FINIMPIncome"))
+        Assert.Equal("T-1,03/02/2024,45.00,5.00,50.00,CASH TOTAL,,45.00,5.00,50.00,", seen("FINTRNIncome"))
+        Assert.Equal(seen("FINIMPSales"), seen("FINIMPAccRec"))
+        Assert.Equal(seen("FINTRNSales"), seen("FINTRNAccRec"))
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub
@@ -79,12 +84,18 @@ Public Class FinancialJobTests
                                    r.radSpecificDate.Checked = True
                                    r.dtpStartDate.Value = #3/2/2024#
                                    Run(r.btnExport, "PerformClick")
+                                   r.cboSelectReport.Text = "DAILY INVOICE ACTIVITY"
+                                   r.radDateRange.Checked = True
+                                   r.dtpEndDate.Value = #3/31/2024#
+                                   Run(r.btnExport, "PerformClick")
                                    r.btnClose.PerformClick()
                                End Sub)
         Run(w.mnuDailyReconciliation, "PerformClick")
         Dim lines() As String = IO.File.ReadAllLines(IO.Path.Combine(CurDir(), "ExportDIR.csv"))
         Assert.Equal(2, lines.Length)
         Assert.StartsWith("3/2/2024,T-1,,,CASH,$45.00,$5.00,$50.00,", lines(1))
+        ' The invoices of the range with their totals.
+        Assert.Equal({"TOW DATE,INVOICE NUMBER,DISPATCH NUMBER,CUSTOMER NAME,TRUCK / DRIVER,TOTAL", "3/5/2024,I-1,,UNKNOWN,12 / ,$150.00", "3/2/2024,T-1,,ACME,12 / ,$132.00"}, IO.File.ReadAllLines(IO.Path.Combine(CurDir(), "ExportASR.csv")))
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub

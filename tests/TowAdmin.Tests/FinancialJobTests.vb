@@ -128,7 +128,6 @@ Public Class FinancialJobTests
                                     r.btnClose.PerformClick()
                                 End Sub)
         Run(w.mnuROI, "PerformClick")
-        Trace("ROI " & String.Join(" / ", items) & " " & total)
         Assert.Equal(1, items.Count)
         Assert.StartsWith("12,2,2.00 Hours,1.00 Hours,$270.00,", items(0))
         Assert.Equal("Total: $10.00 1", total)
@@ -174,11 +173,9 @@ Public Class FinancialJobTests
                                 q.btnClose.PerformClick()
                             End Sub)
         Run(w.mnuQuickBooks, "PerformClick")
-        Trace("QB " & String.Join(" / ", history))
         Dim files() As String = IO.Directory.GetFiles(dir, "*TA_QB_*.iif")
         Assert.Equal(1, files.Length)
         Dim iif As String = IO.File.ReadAllText(files(0))
-        IO.File.WriteAllText("/tmp/fin/qb.iif", iif)
         Assert.Contains("ACCNT" & vbTab & "Towing Income" & vbTab & "INC", iif)
         Assert.Contains(vbTab & "INVOICE" & vbTab & "03/02/24" & vbTab & "Accounts Receivable" & vbTab & "ACME" & vbTab & "132.00" & vbTab & "T-1", iif)
         Assert.Contains(vbTab & "PAYMENT" & vbTab & "03/02/24" & vbTab & "Undeposited Funds" & vbTab & "ACME" & vbTab & "50.00" & vbTab & "T-1", iif)
@@ -225,10 +222,58 @@ Public Class FinancialJobTests
                                      m.btnClose.PerformClick()
                                  End Sub)
         Run(w.mnuVehicleExpenditures, "PerformClick")
-        Trace("MAI " & String.Join(" / ", list) & " " & read)
         Assert.Equal({"12,5/6/2024,$125.50,True,Unknown,TIRES", "12,5/6/2024,$130.00,True,Unknown,TIRES", "0"}, list)
         Assert.Equal("12 5/6/2024 125.50 True TIRES", read)
         Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
+    ' Declining the Terms of Use leaves the export off.
+    <Fact>
+    Public Sub QuickBooksExportWaitsForTheTerms()
+        Dim w As TowAdmin.MainWindow = StartWithInvoices()
+        Dim enabled As Boolean = True
+        WhenShown("QBMain", Sub(f)
+                                Dim q As TowAdmin.QBMain = CType(f, TowAdmin.QBMain)
+                                WhenShown("QBConfig", Sub(c) CType(c, TowAdmin.QBConfig).btnApply.PerformClick())
+                                Run(q.mnuDefaultAccounts, "PerformClick")
+                                WhenShown("QBInstructions", Sub(c) CType(c, TowAdmin.QBInstructions).btnDecline.PerformClick())
+                                Run(q.mnuToU, "PerformClick")
+                                enabled = q.btnExport.Enabled
+                                q.btnClose.PerformClick()
+                            End Sub)
+        Run(w.mnuQuickBooks, "PerformClick")
+        Assert.False(enabled)
+        Assert.Single(Messages)
+        Assert.StartsWith("Review Terms of Use and Caveats", Messages(0))
+        w.MdiParent.Close()
+    End Sub
+
+    ' An expenditure without a cost is not saved.
+    <Fact>
+    Public Sub ExpenditureNeedsACost()
+        Dim w As TowAdmin.MainWindow = StartWithInvoices()
+        Exec("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES (?, ?)", "12", False)
+        Dim count As Integer = -1
+        WhenShown("Maintenance", Sub(f)
+                                     Dim m As TowAdmin.Maintenance = CType(f, TowAdmin.Maintenance)
+                                     m.radSelectAll.Checked = True
+                                     WhenShown("MaintenanceAdd", Sub(a)
+                                                                     Dim e As TowAdmin.MaintenanceAdd = CType(a, TowAdmin.MaintenanceAdd)
+                                                                     e.cboTruck.Text = "12"
+                                                                     e.txtCost.Text = ""
+                                                                     e.btnSave.PerformClick()
+                                                                     e.btnCancel.PerformClick()
+                                                                 End Sub)
+                                     Run(m.btnAdd, "PerformClick")
+                                     Run(m.btnView, "PerformClick")
+                                     count = m.lvwMaintenance.Items.Count
+                                     m.btnClose.PerformClick()
+                                 End Sub)
+        Run(w.mnuVehicleExpenditures, "PerformClick")
+        Assert.Equal(0, count)
+        Assert.Single(Messages)
+        Assert.StartsWith("Add Vehicle Expenditure", Messages(0))
         w.MdiParent.Close()
     End Sub
 

@@ -258,6 +258,8 @@ Public Class FinancialJobTests
         WhenShown("Maintenance", Sub(f)
                                      Dim m As TowAdmin.Maintenance = CType(f, TowAdmin.Maintenance)
                                      m.radSelectAll.Checked = True
+                                     m.dtpStart.Value = Today.AddDays(-1)
+                                     m.dtpEnd.Value = Today.AddDays(1)
                                      WhenShown("MaintenanceAdd", Sub(a)
                                                                      Dim e As TowAdmin.MaintenanceAdd = CType(a, TowAdmin.MaintenanceAdd)
                                                                      e.cboTruck.Text = "12"

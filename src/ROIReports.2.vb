@@ -522,6 +522,8 @@ Partial Public Class ROIReports
                 ' counts it once whichever of the truck's rows holds it, e.g. 120 + 45.50 =
                 ' 165.50.
                 lblROIExpenditures.Text = PeriodTotal + Expenditures
+                ' The row takes the label's text only when written (Mono's EndCurrentEdit does not read a label).
+                lblROIExpenditures.DataBindings("Text").WriteValue()
 
                 'Update Changes
                 UpdateDataSet()

@@ -418,6 +418,7 @@ Partial Public Class ROIReports
                 ' already present plus a 45.50 cost gives 195.50. The grouped query sums
                 ' EXPENDITURES, so the truck total is right whichever of its rows holds it.
                 lblROIExpenditures.Text = myExpExist + myExpCost
+                lblROIExpenditures.DataBindings("Text").WriteValue()
                 ' Saves each cost before the next record clears and reloads DS_ROI_Truck1. Without
                 ' this, only the last cost per truck would count.
                 UpdateDataSet()

@@ -542,6 +542,7 @@ Partial Public Class ROIReports
                     ' cost 30 gives 150.5. The grouped query below sums EXPENDITURES per truck, so
                     ' putting every cost on one row of that truck is enough.
                     lblROIExpenditures.Text = CStr(TruckMileageRate + TruckExpenditures)
+                    lblROIExpenditures.DataBindings("Text").WriteValue()
                     UpdateDataSet()
                     CounterTruck += 1
                     Me.BindingContext(DS_Maintenance1, "tbl_TRUCK_MAINTENANCE").Position() = CounterTruck

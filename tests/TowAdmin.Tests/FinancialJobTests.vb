@@ -108,6 +108,9 @@ Public Class FinancialJobTests
         For Each d As Date In {#3/2/2024#, #4/1/2024#}
             Exec("INSERT INTO tbl_COMMISSION (COMMISSION_INVOICE, COMMISSION_DATE, COMMISSION_DESCRIPTION, COMMISSION_TYPE, COMMISSION_AMOUNT, COMMISSION_RATE, COMMISSION_DUE, COMMISSION_RATE_ID, COMMISSION_DRIVER_ID) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?)", "T-1", d, "BASE TOW", "TRN", 100D, 0.0, 0D, 0, "D1")
         Next
+        ' Truck 12 spent 70 in March; truck 99, with no tows, 30.
+        Exec("INSERT INTO tbl_TRUCK_MAINTENANCE (MAINTENANCE_TRUCK_NUMBER, MAINTENANCE_EXPENSE_DATE, MAINTENANCE_COST) VALUES (?, ?, ?)", "12", #3/10/2024#, 70.0)
+        Exec("INSERT INTO tbl_TRUCK_MAINTENANCE (MAINTENANCE_TRUCK_NUMBER, MAINTENANCE_EXPENSE_DATE, MAINTENANCE_COST) VALUES (?, ?, ?)", "99", #3/11/2024#, 30.0)
         Dim items As New List(Of String)
         Dim total As String = ""
         WhenShown("ROIReports", Sub(f)
@@ -129,7 +132,7 @@ Public Class FinancialJobTests
                                 End Sub)
         Run(w.mnuROI, "PerformClick")
         Assert.Equal(1, items.Count)
-        Assert.StartsWith("12,2,2.00 Hours,1.00 Hours,$270.00,", items(0))
+        Assert.Equal("12,2,2.00 Hours,1.00 Hours,$270.00,$135.00,$70.00,$35.00,$200.00,$100.00", items(0))
         Assert.Equal("Total: $10.00 1", total)
         Assert.Empty(Messages)
         w.MdiParent.Close()

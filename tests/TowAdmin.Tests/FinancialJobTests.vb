@@ -18,8 +18,6 @@ Public Class FinancialJobTests
     ' The program started on a database with a standard tow of 100 + a 20 charge at 10% tax (132.00), paid 50
     ' on 3/2 and 70 on 4/1 (12.00 due), and an impound of one hour at 150 paid 100 by card on 3/5, both by truck 12.
     Private Shared Function StartWithInvoices() As TowAdmin.MainWindow
-        ' As at the program's first start: a main window made earlier in this process cleared the flag.
-        GetType(TowAdmin.TowAdminGlobal).GetField("MainWindowLoading", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).SetValue(Nothing, True)
         Dim w As TowAdmin.MainWindow = StartProgram()
         Messages.Clear()
         Exec("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES (?)", "TOWCO")

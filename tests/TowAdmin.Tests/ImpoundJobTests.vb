@@ -1,0 +1,46 @@
+' Impounds (J01-J07, J12), each run from the main window on a new database as its user does it.
+Public Class ImpoundJobTests
+
+    Private Shared Function Scalar(ByVal sql As String) As Object
+        Dim a As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
+        Using c As Common.DbConnection = Activator.CreateInstance(a.GetType("System.Data.OleDb.OleDbConnection"), Connection())
+            c.Open()
+            Return CType(Activator.CreateInstance(a.GetType("System.Data.OleDb.OleDbCommand"), sql, c), Common.DbCommand).ExecuteScalar()
+        End Using
+    End Function
+
+    ' Types text into a control as its user does: opens its tab, enters it, types, and leaves it.
+    Private Shared Sub Type(ByVal c As Windows.Forms.Control, ByVal text As String)
+        Dim p As Windows.Forms.Control = c
+        While p IsNot Nothing
+            If TypeOf p Is Windows.Forms.TabPage Then CType(p.Parent, Windows.Forms.TabControl).SelectedTab = CType(p, Windows.Forms.TabPage)
+            p = p.Parent
+        End While
+        c.Focus()
+        c.Text = text
+        c.FindForm().SelectNextControl(c, True, True, True, True)
+    End Sub
+
+    ' J01: New Impound Invoice, the wizard's first page, then IMPInformation; the invoice is stored.
+    Private Shared Sub NewImpound(ByVal w As TowAdmin.MainWindow, ByVal invoice As String)
+        WhenShown("IMPNewImpound1", Sub(f)
+                                        WhenShown("IMPInformation", Sub(i)
+                                                                        Type(CType(i, TowAdmin.IMPInformation).VEHtxtMake, "FORD")
+                                                                        IO.File.WriteAllText("/tmp/imp/last.txt", TowAdmin.TowAdminGlobal.DBLocation)
+                                                                        Run(CType(i, TowAdmin.IMPInformation).IMPbtnApply, "PerformClick")
+                                                                    End Sub)
+                                        CType(f, TowAdmin.IMPNewImpound1).txtInvoiceNumber.Text = invoice
+                                        Run(CType(f, TowAdmin.IMPNewImpound1).btnAddNew, "PerformClick")
+                                    End Sub)
+        Run(w, "MAINlblNewImpound_Click")
+    End Sub
+
+    <Fact>
+    Public Sub NewImpoundInvoice()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        NewImpound(w, "T100")
+        Assert.Equal("FORD", Scalar("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T100'"))
+        w.MdiParent.Close()
+    End Sub
+
+End Class

@@ -755,27 +755,27 @@ Partial Public Class IMPInformation
 #Region " Tabs "
 
     Private Sub TPTowInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPTowInfo.VisibleChanged
-        If TPTowInfo.Visible Then SubTPIndex = 0
+        If TPTowInfo.Visible And Not SubFormLoading Then SubTPIndex = 0
     End Sub
 
     Private Sub TPVehicleInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPVehicleInfo.VisibleChanged
-        If TPVehicleInfo.Visible Then SubTPIndex = 1
+        If TPVehicleInfo.Visible And Not SubFormLoading Then SubTPIndex = 1
     End Sub
 
     Private Sub TPOwnerInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPOwnerInfo.VisibleChanged
-        If TPOwnerInfo.Visible Then SubTPIndex = 2
+        If TPOwnerInfo.Visible And Not SubFormLoading Then SubTPIndex = 2
     End Sub
 
     Private Sub TPStorageInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPStorageInfo.VisibleChanged
-        If TPStorageInfo.Visible Then SubTPIndex = 3
+        If TPStorageInfo.Visible And Not SubFormLoading Then SubTPIndex = 3
     End Sub
 
     Private Sub TPBillingInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPBillingInfo.VisibleChanged
-        If TPBillingInfo.Visible Then SubTPIndex = 4
+        If TPBillingInfo.Visible And Not SubFormLoading Then SubTPIndex = 4
     End Sub
 
     Private Sub TPMiscInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPMiscInfo.VisibleChanged
-        If TPMiscInfo.Visible Then SubTPIndex = 5
+        If TPMiscInfo.Visible And Not SubFormLoading Then SubTPIndex = 5
     End Sub
 
 #End Region

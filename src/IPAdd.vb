@@ -328,7 +328,7 @@ Public Partial Class IPAdd
         '---------------------------------
 
         Dim UpdateChanges As DS_IP = New DS_IP
-        Me.BindingContext(DS_IP1, "tbl_INTERESTED_PARTIES").EndCurrentEdit()
+        EndEdit(Me.BindingContext(DS_IP1, "tbl_INTERESTED_PARTIES"))
         ' GetChanges returns Nothing when no row was added or edited, so a save with nothing
         ' pending never opens the connection.
         UpdateChanges = DS_IP1.GetChanges()

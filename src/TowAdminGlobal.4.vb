@@ -761,6 +761,15 @@ Partial Module TowAdminGlobal
         End If
     End Sub
 
+    ' EndCurrentEdit as .NET does it: the bound controls' values (those set by code too) go into the row first;
+    ' Mono's EndCurrentEdit takes only what a control's Validating took.
+    Friend Sub EndEdit(ByVal m As System.Windows.Forms.BindingManagerBase)
+        For Each b As System.Windows.Forms.Binding In m.Bindings
+            b.WriteValue()
+        Next
+        m.EndCurrentEdit()
+    End Sub
+
     Friend Sub LogGSB()
         Try
             AppendSB(Now)

@@ -11,15 +11,22 @@ Public Class ImpoundJobTests
 
     ' Types text into a control as its user does: opens its tab, enters it, types, and leaves it.
     Private Shared Sub Type(ByVal c As Windows.Forms.Control, ByVal text As String)
+        Seen(c)
+        c.Focus()
+        c.Text = text
+        c.FindForm().SelectNextControl(c, True, True, True, True)
+    End Sub
+
+    ' Opens the tab that shows a control and returns its text.
+    Private Shared Function Seen(ByVal c As Windows.Forms.Control) As String
         Dim p As Windows.Forms.Control = c
         While p IsNot Nothing
             If TypeOf p Is Windows.Forms.TabPage Then CType(p.Parent, Windows.Forms.TabControl).SelectedTab = CType(p, Windows.Forms.TabPage)
             p = p.Parent
         End While
-        c.Focus()
-        c.Text = text
-        c.FindForm().SelectNextControl(c, True, True, True, True)
-    End Sub
+        Windows.Forms.Application.DoEvents()
+        Return c.Text
+    End Function
 
     ' J01: New Impound Invoice, the wizard's first page, then IMPInformation; the invoice is stored.
     Private Shared Sub NewImpound(ByVal w As TowAdmin.MainWindow, ByVal invoice As String)
@@ -40,6 +47,38 @@ Public Class ImpoundJobTests
         Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T100")
         Assert.Equal("FORD", Scalar("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T100'"))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J02: the Impound Details links open IMPInformation on their tabs; edits on the tow, vehicle, owner and
+    ' misc tabs and a new interested party are saved and shown again when the invoice is reopened.
+    <Fact>
+    Public Sub EditImpoundTabs()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        NewImpound(w, "T200")
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        Assert.Equal(1, i.IMPtbcMain.SelectedIndex)
+                                        Type(i.TOWtxtOfficerName, "SMITH")
+                                        Type(i.VEHtxtLicensePlateNumber, "ABC123")
+                                        Type(i.OWNtxtROName, "JANE ROE")
+                                        WhenShown("IPAdd", Sub(a)
+                                                               Type(CType(a, TowAdmin.IPAdd).IPtxtName, "LIEN BANK")
+                                                               Run(CType(a, TowAdmin.IPAdd).IPbtnApply, "PerformClick")
+                                                           End Sub)
+                                        Run(i.OWNbtnAdd, "PerformClick")
+                                        Run(i.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPVehicleInformation_LinkClicked", w, Nothing)
+        Dim got As String = ""
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        got = i.IMPtbcMain.SelectedIndex & " " & i.OWNtxtROName.Text & " " & i.OWNlvwIP.Items.Count & " " & i.OWNlvwIP.Items(0).SubItems(1).Text & " " & Seen(i.TOWtxtOfficerName) & " " & Seen(i.VEHtxtLicensePlateNumber)
+                                        Run(i.IMPbtnCancel, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPOwnerInformation_LinkClicked", w, Nothing)
+        Assert.Equal("2 JANE ROE 1 LIEN BANK SMITH ABC123", got)
+        Assert.Equal("ABC123", Scalar("SELECT VEHICLE_LICENSE_NUMBER FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T200'"))
         w.MdiParent.Close()
     End Sub
 

@@ -82,4 +82,42 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' J03: the Misc charges link opens the billing tab; a charge is added, edited and deleted there, and the
+    ' charge list follows.
+    <Fact>
+    Public Sub AddEditDeleteCharge()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        NewImpound(w, "T300")
+        Dim got As New List(Of String)
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        WhenShown("IMPChargesAdd", Sub(a)
+                                                                       Dim c As TowAdmin.IMPChargesAdd = CType(a, TowAdmin.IMPChargesAdd)
+                                                                       Type(c.txtDescription, "WINCH")
+                                                                       Type(c.txtBaseCharge, "25")
+                                                                       Type(c.txtQTY, "2")
+                                                                       Run(c.btnUpdate, "PerformClick")
+                                                                   End Sub)
+                                        Run(i.BILbtnChargeAdd, "PerformClick")
+                                        got.Add(i.IMPtbcMain.SelectedIndex & " " & i.BILlvwCharges.Items.Count & " " & i.BILlvwCharges.Items(0).SubItems(1).Text & " " & i.BILlvwCharges.Items(0).SubItems(7).Text)
+                                        i.BILlvwCharges.Items(0).Selected = True
+                                        WhenShown("IMPChargeEdit", Sub(a)
+                                                                       Dim c As TowAdmin.IMPChargeEdit = CType(a, TowAdmin.IMPChargeEdit)
+                                                                       Type(c.txtQTY, "3")
+                                                                       Run(c.btnUpdate, "PerformClick")
+                                                                   End Sub)
+                                        Run(i.BILbtnChargeEdit, "PerformClick")
+                                        got.Add(i.BILlvwCharges.Items(0).SubItems(7).Text & " " & Scalar("SELECT CHARGE_QTY FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'").ToString)
+                                        i.BILlvwCharges.Items(0).Selected = True
+                                        WhenShown("IMPChargesDelete", Sub(a) Run(CType(a, TowAdmin.IMPChargesDelete).btnYes, "PerformClick"))
+                                        Run(i.BILbtnChargeDelete, "PerformClick")
+                                        got.Add(i.BILlvwCharges.Items.Count.ToString)
+                                        Run(i.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPCharges_LinkClicked", w, Nothing)
+        Assert.Equal({"4 1 WINCH $50.00", "$75.00 3", "0"}, got.ToArray)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'")))
+        w.MdiParent.Close()
+    End Sub
+
 End Class

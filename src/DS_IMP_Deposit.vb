@@ -16,7 +16,7 @@ Public Class DS_IMP_Deposit
         Inherits DSTable(Of tbl_IMPOUNDSRow)
 
         Public Sub New()
-            MyBase.New("tbl_IMPOUNDS", "RO_NAME,LO_NAME,RELEASE_NAME,AUCTION_NAME,REMOVE_INVENTORY:Boolean,INVOICE_NUMBER!")
+            MyBase.New("tbl_IMPOUNDS", "RO_NAME,LO_NAME,RELEASE_NAME,AUCTION_NAME,REMOVE_INVENTORY:Boolean,INVOICE_NUMBER!,PAYMENT_DEPOSIT:Boolean,SO_NAME")
         End Sub
     End Class
 

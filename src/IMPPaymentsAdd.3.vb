@@ -430,7 +430,7 @@ Partial Public Class IMPPaymentsAdd
 
         'Form Load
         lblInvoiceNumberData.Text = varInvoiceNumber
-        dtpDate.Text = Now
+        dtpDate.Value = Now
 
         txtAmountPaid.Text = varAmount
 

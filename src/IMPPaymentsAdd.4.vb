@@ -68,7 +68,7 @@ Partial Public Class IMPPaymentsAdd
     Public Sub UpdateDataSet()
         Dim ds As New DS_IMP_Payments_Add
 
-        Me.BindingContext(DS_IMP_Payments_Add1, "tbl_PAYMENTS_IMPOUND").EndCurrentEdit()
+        EndEdit(Me.BindingContext(DS_IMP_Payments_Add1, "tbl_PAYMENTS_IMPOUND"))
 
         ds = CType(DS_IMP_Payments_Add1.GetChanges, DS_IMP_Payments_Add)
         If ds IsNot Nothing Then
@@ -151,7 +151,7 @@ Partial Public Class IMPPaymentsAdd
     Public Sub UpdateImpoundDataSet()
         Dim ds As New DS_IMP_Deposit
 
-        Me.BindingContext(DS_IMP_Deposit1, "tbl_IMPOUNDS").EndCurrentEdit()
+        EndEdit(Me.BindingContext(DS_IMP_Deposit1, "tbl_IMPOUNDS"))
 
         ds = CType(DS_IMP_Deposit1.GetChanges, DS_IMP_Deposit)
         If ds IsNot Nothing Then

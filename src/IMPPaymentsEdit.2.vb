@@ -27,7 +27,7 @@ Partial Public Class IMPPaymentsEdit
         Dim UpdatedDS As New DS_IMP_Payments_Edit
 
         ' Must end edit and turn last row into a datarowview, otherwise the datarowview does not appear in GetChanges!
-        BindingContext(DS_IMP_Payments_Edit1, "tbl_PAYMENTS_IMPOUND").EndCurrentEdit()
+        EndEdit(BindingContext(DS_IMP_Payments_Edit1, "tbl_PAYMENTS_IMPOUND"))
 
         ' GetChanges returns Nothing when no row was added, edited or deleted. In that case
         ' nothing is written and no flags are cleared.
@@ -136,7 +136,7 @@ Partial Public Class IMPPaymentsEdit
         Dim UpdatedDS As New DS_IMP_Deposit
 
         ' Must end edit and turn last row into a datarowview, otherwise the datarowview does not appear in GetChanges!
-        BindingContext(DS_IMP_Deposit1, "tbl_IMPOUNDS").EndCurrentEdit()
+        EndEdit(BindingContext(DS_IMP_Deposit1, "tbl_IMPOUNDS"))
 
         ' When GetChanges returns Nothing, nothing is written and the deposit rows keep their
         ' flags.

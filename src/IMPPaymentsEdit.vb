@@ -433,6 +433,8 @@ Partial Public Class IMPPaymentsEdit
         CIndex = 1
     End Sub
     Private Sub FillControls()
+        ' Under Mono the bound label may keep its designer text; the save writes it back.
+        lblInvoiceNumberData.Text = DS_IMP_Payments_Edit1.tbl_PAYMENTS_IMPOUND(0).INVOICE_NUMBER
         'fixes tax in rate
         If lblTaxData.Text = "0" Then
             chkTaxIncluded.Checked = False

@@ -33,7 +33,6 @@ Public Class ImpoundJobTests
         WhenShown("IMPNewImpound1", Sub(f)
                                         WhenShown("IMPInformation", Sub(i)
                                                                         Type(CType(i, TowAdmin.IMPInformation).VEHtxtMake, "FORD")
-                                                                        IO.File.WriteAllText("/tmp/imp/last.txt", TowAdmin.TowAdminGlobal.DBLocation)
                                                                         Run(CType(i, TowAdmin.IMPInformation).IMPbtnApply, "PerformClick")
                                                                     End Sub)
                                         CType(f, TowAdmin.IMPNewImpound1).txtInvoiceNumber.Text = invoice
@@ -117,6 +116,42 @@ Public Class ImpoundJobTests
         Run(w, "IMPCharges_LinkClicked", w, Nothing)
         Assert.Equal({"4 1 WINCH $50.00", "$75.00 3", "0"}, got.ToArray)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'")))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J04: the Total Payments link opens the billing tab; a cash payment is recorded, edited and deleted, and
+    ' the payment total and the balance follow.
+    <Fact>
+    Public Sub RecordEditDeletePayment()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        NewImpound(w, "T400")
+        Dim got As New List(Of String)
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        WhenShown("IMPPaymentsAdd", Sub(a)
+                                                                        Dim p As TowAdmin.IMPPaymentsAdd = CType(a, TowAdmin.IMPPaymentsAdd)
+                                                                        p.chkCash.Checked = True
+                                                                        Type(p.txtAmountPaid, "40")
+                                                                        Run(p.btnUpdate, "PerformClick")
+                                                                    End Sub)
+                                        Run(i.BILbtnPaymentAdd, "PerformClick")
+                                        got.Add(i.IMPtbcMain.SelectedIndex & " " & i.BILlvwPayments.Items.Count & " " & i.BILlblPaymentNet.Text & " " & i.IMPlblBalanceDue.Text)
+                                        i.BILlvwPayments.Items(0).Selected = True
+                                        WhenShown("IMPPaymentsEdit", Sub(a)
+                                                                         Type(CType(a, TowAdmin.IMPPaymentsEdit).txtAmountPaid, "30")
+                                                                         Run(CType(a, TowAdmin.IMPPaymentsEdit).btnUpdate, "PerformClick")
+                                                                     End Sub)
+                                        Run(i.BILbtnPaymentEdit, "PerformClick")
+                                        got.Add(i.BILlblPaymentNet.Text & " " & i.IMPlblBalanceDue.Text & " " & CDec(Scalar("SELECT PAYMENT_BASE_AMOUNT FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = 'T400'")))
+                                        i.BILlvwPayments.Items(0).Selected = True
+                                        WhenShown("IMPPaymentsDelete", Sub(a) Run(CType(a, TowAdmin.IMPPaymentsDelete).btnYes, "PerformClick"))
+                                        Run(i.BILbtnPaymentDelete, "PerformClick")
+                                        got.Add(i.BILlvwPayments.Items.Count & " " & i.IMPlblBalanceDue.Text)
+                                        Run(i.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPPayments_LinkClicked", w, Nothing)
+        Assert.Equal({"4 1 $40.00 ($40.00)", "$30.00 ($30.00) 30", "0 $0.00"}, got.ToArray)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = 'T400'")))
         w.MdiParent.Close()
     End Sub
 

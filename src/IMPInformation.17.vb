@@ -436,7 +436,7 @@ Partial Public Class IMPInformation
         AppendSB("Begin Update Data")
 #End Region
         Dim ChangedRows As New DS_tbl_IMPOUNDS
-        Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").EndCurrentEdit()
+        EndEdit(Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS"))
         ChangedRows = DS_tbl_IMPOUNDS1.GetChanges
         If ChangedRows IsNot Nothing Then
             'Any change detected

@@ -129,7 +129,7 @@ Partial Public Class IMPInformation
                             ' the user is asked.
                             If STOradAuction.Checked = True Or STOradRelease.Checked = True Then
                                 If STOradRelease.Checked = True Then
-                                    STOdtpReleaseDate.Text = Now
+                                    STOdtpReleaseDate.Value = Now
                                     SetRelease(False)
                                     NoEvents = True
                                     STOchkRemoveStorage.Checked = True
@@ -152,7 +152,7 @@ Partial Public Class IMPInformation
                                             LogGSB()
                                             ProcessingPause = False
                                             'OVERWRITE
-                                            STOdtpAuctionDate.Text = Now
+                                            STOdtpAuctionDate.Value = Now
                                             SetAuction(False, False, True)
                                         Else
                                             ProcessingPause = False
@@ -160,7 +160,7 @@ Partial Public Class IMPInformation
                                         End If
                                     Else
                                         'USE NOW
-                                        STOdtpAuctionDate.Text = Now
+                                        STOdtpAuctionDate.Value = Now
                                         SetAuction(False, False, True)
                                     End If
                                     NoEvents = True
@@ -186,7 +186,7 @@ Partial Public Class IMPInformation
                                             LogGSB()
                                             ProcessingPause = False
                                             'OVERWRITE
-                                            STOdtpReleaseDate.Text = Now
+                                            STOdtpReleaseDate.Value = Now
                                             ' SetRelease gets True only when the user confirms
                                             ' overwriting an existing stop-storage date.
                                             SetRelease(True)
@@ -196,7 +196,7 @@ Partial Public Class IMPInformation
                                         End If
                                     Else
                                         'USE NOW
-                                        STOdtpReleaseDate.Text = Now
+                                        STOdtpReleaseDate.Value = Now
                                         SetRelease(False)
                                     End If
                                     NoEvents = True
@@ -218,7 +218,7 @@ Partial Public Class IMPInformation
                                                 LogGSB()
                                                 ProcessingPause = False
                                                 'OVERWRITE
-                                                STOdtpAuctionDate.Text = Now
+                                                STOdtpAuctionDate.Value = Now
                                                 SetAuction(True, False, True)
                                             Else
                                                 ProcessingPause = False
@@ -227,7 +227,7 @@ Partial Public Class IMPInformation
                                         End If
                                     Else
                                         'USE NOW
-                                        STOdtpAuctionDate.Text = Now
+                                        STOdtpAuctionDate.Value = Now
                                         SetAuction(False, False, True)
                                     End If
                                     NoEvents = True
@@ -249,7 +249,7 @@ Partial Public Class IMPInformation
                                                 LogGSB()
                                                 ProcessingPause = False
                                                 'OVERWRITE
-                                                STOdtpAuctionDate.Text = Now
+                                                STOdtpAuctionDate.Value = Now
                                                 SetAuction(True, False, True)
                                             Else
                                                 ProcessingPause = False
@@ -257,7 +257,7 @@ Partial Public Class IMPInformation
                                             End If
                                         Else
                                             'USE NOW
-                                            STOdtpAuctionDate.Text = Now
+                                            STOdtpAuctionDate.Value = Now
                                             SetAuction(False, False, True)
                                         End If
                                         NoEvents = True
@@ -274,7 +274,7 @@ Partial Public Class IMPInformation
                                                 LogGSB()
                                                 ProcessingPause = False
                                                 'OVERWRITE
-                                                STOdtpReleaseDate.Text = Now
+                                                STOdtpReleaseDate.Value = Now
                                                 SetRelease(True)
                                             Else
                                                 ProcessingPause = False
@@ -282,7 +282,7 @@ Partial Public Class IMPInformation
                                             End If
                                         Else
                                             'USE NOW
-                                            STOdtpReleaseDate.Text = Now
+                                            STOdtpReleaseDate.Value = Now
                                             SetRelease(False)
                                         End If
                                         NoEvents = True

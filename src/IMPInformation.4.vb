@@ -42,9 +42,9 @@ Partial Public Class IMPInformation
             ' With no stored auction date, the picker keeps its current day and its time of day is
             ' replaced by PrimaryAuctionTime. The joined text is then parsed again as a full date
             ' and time.
-            STOdtpAuctionDate.Text = FormatDateTime(FormatDateTime(CDate(STOdtpAuctionDate.Text), DateFormat.ShortDate) & " " & PrimaryAuctionTime, DateFormat.GeneralDate)
+            STOdtpAuctionDate.Value = CDate(FormatDateTime(FormatDateTime(CDate(STOdtpAuctionDate.Text), DateFormat.ShortDate) & " " & PrimaryAuctionTime, DateFormat.GeneralDate))
         Else
-            STOdtpAuctionDate.Text = STOlblAuctionDate.Text
+            STOdtpAuctionDate.Value = CDate(STOlblAuctionDate.Text)
             ' When the auction date has passed and storage was removed, Auction is forced and
             ' auctionfixed records it, so the release block below cannot switch the choice back to
             ' Release.
@@ -65,7 +65,7 @@ Partial Public Class IMPInformation
         ElseIf CDate(STOlblAuctionAdDate.Text) = New Date(1901, 1, 1) Then
             'do nothing
         Else
-            STOdtpAuctionAd.Text = STOlblAuctionAdDate.Text
+            STOdtpAuctionAd.Value = CDate(STOlblAuctionAdDate.Text)
         End If
 
         ' The release date follows the same rule: an empty or 1901-01-01 label leaves the picker
@@ -75,7 +75,7 @@ Partial Public Class IMPInformation
         ElseIf CDate(STOlblReleaseDate.Text) = New Date(1901, 1, 1) Then
             'do nothing
         Else
-            STOdtpReleaseDate.Text = STOlblReleaseDate.Text
+            STOdtpReleaseDate.Value = CDate(STOlblReleaseDate.Text)
             'if this tow has been released by a company or officer and we don't have an auction date, 
             'then set the release button as clicked to help encourage to enter release info
             If STOchkRemoveStorage.Checked = True And Not auctionfixed Then
@@ -181,7 +181,7 @@ Partial Public Class IMPInformation
         ' Count comes from the form's currency manager for tbl_LIEN_SALE, so it reflects the rows
         ' bound to this form.
         If Me.BindingContext.Item(DS_tbl_LIEN_SALE1, "tbl_LIEN_SALE").Count > 0 Then
-            STOdtpSaleDate.Text = DS_tbl_LIEN_SALE1.tbl_LIEN_SALE.Item(0).LIEN_SALE_DATE
+            STOdtpSaleDate.Value = DS_tbl_LIEN_SALE1.tbl_LIEN_SALE.Item(0).LIEN_SALE_DATE
             ' FormatCurrency follows the current culture, so the currency symbol and separators
             ' depend on the machine's regional settings.
             STOlblSaleAmount.Text = FormatCurrency(DS_tbl_LIEN_SALE1.tbl_LIEN_SALE.Item(0).LIEN_SALE_AMOUNT)

@@ -57,7 +57,7 @@ Partial Public Class IMPInformation
                         TowAdminGlobal.ProcessingPause = False
 
                         STOlblAuctionDate.Text = New Date(1901, 1, 1, 0, 0, 0, 0)
-                        STOdtpAuctionDate.Text = Now.ToString
+                        STOdtpAuctionDate.Value = Now
 
                         'Remove from Auction If Online Auctioins are Active
                         '---------------------------------------------------------------------
@@ -209,8 +209,8 @@ Partial Public Class IMPInformation
         End If
 
         TowAdminGlobal.AppendSB("Begin Set Auction")
-        STOdtpAuctionDate.Text = FormatDateTime(FormatDateTime(STOdtpAuctionDate.Text, DateFormat.ShortDate) _
-         & " " & TowAdminGlobal.PrimaryAuctionTime, DateFormat.GeneralDate)
+        STOdtpAuctionDate.Value = CDate(FormatDateTime(FormatDateTime(STOdtpAuctionDate.Text, DateFormat.ShortDate) _
+         & " " & TowAdminGlobal.PrimaryAuctionTime, DateFormat.GeneralDate))
         '---------------------------------------------------------------------------
         '   1) Save Change in Status
         '   2) Save the Changes

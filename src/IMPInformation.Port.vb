@@ -172,7 +172,7 @@ Partial Public Class IMPInformation
             If Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").Count > 0 Then
                 IMPlblInvoiceNumber.Text = "Invoice #" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).INVOICE_NUMBER
                 If STOlblReleaseDate.Text <> "" AndAlso IsDate(STOlblReleaseDate.Text) AndAlso CDate(STOlblReleaseDate.Text).Date > #1/2/1901# Then
-                    STOdtpReleaseDate.Text = STOlblReleaseDate.Text
+                    STOdtpReleaseDate.Value = CDate(STOlblReleaseDate.Text)
                 End If
                 SetStorageInfo()
                 SetLienSaleInfo()
@@ -632,7 +632,7 @@ Partial Public Class IMPInformation
             Exit Sub
         End If
         Dim lclDate As Date = CDate(TOWdtpImpoundStart.Text).Date.AddDays(lclDays)
-        STOdtpAuctionDate.Text = FormatDateTime(lclDate, DateFormat.ShortDate) & " " & PrimaryAuctionTime
+        STOdtpAuctionDate.Value = CDate(FormatDateTime(lclDate, DateFormat.ShortDate) & " " & PrimaryAuctionTime)
         SetAuction(True, True, False)
     End Sub
 
@@ -767,10 +767,12 @@ Partial Public Class IMPInformation
     End Sub
 
     Private Sub TPStorageInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPStorageInfo.VisibleChanged
+        lclShowStorage = TPStorageInfo.Visible
         If TPStorageInfo.Visible And Not SubFormLoading Then SubTPIndex = 3
     End Sub
 
     Private Sub TPBillingInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPBillingInfo.VisibleChanged
+        lclShowBilling = TPBillingInfo.Visible
         If TPBillingInfo.Visible And Not SubFormLoading Then SubTPIndex = 4
     End Sub
 

@@ -761,11 +761,15 @@ Partial Module TowAdminGlobal
         End If
     End Sub
 
-    ' EndCurrentEdit as .NET does it: the bound controls' values (those set by code too) go into the row first;
-    ' Mono's EndCurrentEdit takes only what a control's Validating took.
+    ' EndCurrentEdit as .NET does it: the bound controls' values (those set by code too) go into the row first,
+    ' a value that does not parse leaves the row's; Mono's EndCurrentEdit takes only what a control's
+    ' Validating took.
     Friend Sub EndEdit(ByVal m As System.Windows.Forms.BindingManagerBase)
         For Each b As System.Windows.Forms.Binding In m.Bindings
-            b.WriteValue()
+            Try
+                b.WriteValue()
+            Catch ex As Exception
+            End Try
         Next
         m.EndCurrentEdit()
     End Sub

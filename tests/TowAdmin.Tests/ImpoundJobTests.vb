@@ -9,6 +9,12 @@ Public Class ImpoundJobTests
         End Using
     End Function
 
+    ' StartProgram as in a new process, where the main window's designer code finds MainWindowLoading set.
+    Private Shared Function Start() As TowAdmin.MainWindow
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        Return StartProgram()
+    End Function
+
     ' Types text into a control as its user does: opens its tab, enters it, types, and leaves it.
     Private Shared Sub Type(ByVal c As Windows.Forms.Control, ByVal text As String)
         Seen(c)
@@ -43,7 +49,7 @@ Public Class ImpoundJobTests
 
     <Fact>
     Public Sub NewImpoundInvoice()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T100")
         Assert.Equal("FORD", Scalar("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T100'"))
         w.MdiParent.Close()
@@ -53,7 +59,7 @@ Public Class ImpoundJobTests
     ' misc tabs and a new interested party are saved and shown again when the invoice is reopened.
     <Fact>
     Public Sub EditImpoundTabs()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T200")
         WhenShown("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
@@ -85,7 +91,7 @@ Public Class ImpoundJobTests
     ' charge list follows.
     <Fact>
     Public Sub AddEditDeleteCharge()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T300")
         Dim got As New List(Of String)
         WhenShown("IMPInformation", Sub(f)
@@ -123,7 +129,7 @@ Public Class ImpoundJobTests
     ' the payment total and the balance follow.
     <Fact>
     Public Sub RecordEditDeletePayment()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T400")
         Dim got As New List(Of String)
         WhenShown("IMPInformation", Sub(f)
@@ -152,6 +158,28 @@ Public Class ImpoundJobTests
         Run(w, "IMPPayments_LinkClicked", w, Nothing)
         Assert.Equal({"4 1 $40.00 ($40.00)", "$30.00 ($30.00) 30", "0 $0.00"}, got.ToArray)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = 'T400'")))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J05: Release to Owner opens the storage tab; removing the vehicle from inventory records the release
+    ' (date, name); on a second impound Sold at Auction records the auction sale.
+    <Fact>
+    Public Sub ReleaseToOwnerAndAuctionSale()
+        Dim w As TowAdmin.MainWindow = Start()
+        For Each inv As String In {"T500", "T501"}
+            NewImpound(w, inv)
+            WhenShown("IMPInformation", Sub(f)
+                                            Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                            Run(i.STOchkRemoveStorage, "OnClick", EventArgs.Empty)
+                                            Type(If(inv = "T500", i.STOtxtReleaseName, i.STOtxtAuctionName), "JANE ROE")
+                                            Run(i.IMPbtnApply, "PerformClick")
+                                        End Sub)
+            Run(w, If(inv = "T500", "IMPRelease_LinkClicked", "IMPAuction_LinkClicked"), w, Nothing)
+        Next
+        Assert.Equal("1 JANE ROE", Scalar("SELECT REMOVE_INVENTORY & ' ' & RELEASE_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T500'"))
+        Assert.Equal(Today, CDate(Scalar("SELECT RELEASE_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T500'")).Date)
+        Assert.Equal("1 JANE ROE", Scalar("SELECT REMOVE_INVENTORY & ' ' & AUCTION_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T501'"))
+        Assert.Equal(Today, CDate(Scalar("SELECT AUCTION_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T501'")).Date)
         w.MdiParent.Close()
     End Sub
 

@@ -9,10 +9,13 @@ Public Class ImpoundJobTests
         End Using
     End Function
 
-    ' StartProgram as in a new process, where the main window's designer code finds MainWindowLoading set.
+    ' StartProgram as in a new process, where the main window's designer code finds MainWindowLoading set;
+    ' the impound Delete button that the lockdown turned off is on, as StartProgram does for the New buttons.
     Private Shared Function Start() As TowAdmin.MainWindow
         TowAdmin.TowAdminGlobal.MainWindowLoading = True
-        Return StartProgram()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        w.IMPbtnDelete.Enabled = True
+        Return w
     End Function
 
     ' Types text into a control as its user does: opens its tab, enters it, types, and leaves it.
@@ -180,6 +183,32 @@ Public Class ImpoundJobTests
         Assert.Equal(Today, CDate(Scalar("SELECT RELEASE_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T500'")).Date)
         Assert.Equal("1 JANE ROE", Scalar("SELECT REMOVE_INVENTORY & ' ' & AUCTION_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T501'"))
         Assert.Equal(Today, CDate(Scalar("SELECT AUCTION_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T501'")).Date)
+        w.MdiParent.Close()
+    End Sub
+
+    ' J06: Delete on Impound Details, confirmed, removes the impound and its charges.
+    <Fact>
+    Public Sub DeleteImpound()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T600")
+        WhenShown("IMPDelete", Sub(f) Run(CType(f, TowAdmin.IMPDelete).btnYes, "PerformClick"))
+        Run(w.IMPbtnDelete, "PerformClick")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T600'")))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J07: Add Note on Impound Details stores the note, and the details show it.
+    <Fact>
+    Public Sub AddNote()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T700")
+        WhenShown("NotesAddEdit", Sub(f)
+                                      Type(CType(f, TowAdmin.NotesAddEdit).txtNotes, "KEYS IN OFFICE")
+                                      Run(CType(f, TowAdmin.NotesAddEdit).btnSave, "PerformClick")
+                                  End Sub)
+        Run(w, "IMPlnkAddNote_LinkClicked", w, Nothing)
+        Assert.Equal("KEYS IN OFFICE", Scalar("SELECT NOTES_COMMENTS FROM tbl_NOTES WHERE NOTES_INVOICE = 'T700'"))
+        Assert.Contains("KEYS IN OFFICE", w.IMPlblNotes.Text)
         w.MdiParent.Close()
     End Sub
 

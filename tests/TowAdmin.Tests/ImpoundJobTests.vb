@@ -212,4 +212,50 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' J12: the Main Menu's inventory link shows the Inventory tab listing the impounds in storage; Details
+    ' opens the selected one on Impound Details.
+    <Fact>
+    Public Sub InventoryListsImpounds()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T120")
+        NewImpound(w, "T121")
+        w.MasterTab.SelectedIndex = 0
+        Run(w, "MAINlblInventoryCountText_LinkClicked", w, Nothing)
+        Windows.Forms.Application.DoEvents()
+        Assert.Equal({"T120", "T121"}, w.INVlvwInventory.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(x) x.Text).OrderBy(Function(x) x).ToArray)
+        w.INVlvwInventory.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(x) x.Text = "T120").Selected = True
+        Run(w.INVbtnDetails, "PerformClick")
+        Assert.Equal("T120", w.IMPlblInvoiceNumberData.Text)
+        w.MdiParent.Close()
+    End Sub
+
+    ' The rules the jobs rest on: the wizard refuses an empty invoice number, and a charge refuses an amount
+    ' that is not a number; neither stores anything.
+    <Fact>
+    Public Sub RefusesEmptyInvoiceAndUnparsableAmount()
+        Dim w As TowAdmin.MainWindow = Start()
+        Messages.Clear()
+        WhenShown("IMPNewImpound1", Sub(f)
+                                        Run(CType(f, TowAdmin.IMPNewImpound1).btnAddNew, "PerformClick")
+                                        Run(CType(f, TowAdmin.IMPNewImpound1).btnCancel, "PerformClick")
+                                    End Sub)
+        Run(w, "MAINlblNewImpound_Click")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS")))
+        NewImpound(w, "T130")
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        WhenShown("IMPChargesAdd", Sub(a)
+                                                                       Type(CType(a, TowAdmin.IMPChargesAdd).txtBaseCharge, "abc")
+                                                                       Run(CType(a, TowAdmin.IMPChargesAdd).btnCancelAll, "PerformClick")
+                                                                   End Sub)
+                                        Run(i.BILbtnChargeAdd, "PerformClick")
+                                        Run(i.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPCharges_LinkClicked", w, Nothing)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND")))
+        ' The last box is the untitled "Non numeric data entered!" (its text is drawn, not a control's).
+        Assert.Equal({"Missing Invoice Number: OK", "No Charges Defined: OK", "TowAdmin: OK"}, Messages.ToArray)
+        w.MdiParent.Close()
+    End Sub
+
 End Class

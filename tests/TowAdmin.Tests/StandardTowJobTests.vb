@@ -17,6 +17,22 @@ Public Class StandardTowJobTests
         c.FindForm.SelectNextControl(c, True, True, True, True)
     End Sub
 
+    ' A new invoice through the wizard, Quick Create (no TRNInformation); the main window shows it.
+    Private Shared Sub NewInvoice(ByVal w As TowAdmin.MainWindow, ByVal number As String)
+        WhenShown("TRNNewTransport1", Sub(f)
+                                          Dim n As TowAdmin.TRNNewTransport1 = CType(f, TowAdmin.TRNNewTransport1)
+                                          n.txtInvoiceNumber.Text = number
+                                          n.chkQuickCreate.Checked = True
+                                          Run(n.btnAddNew, "PerformClick")
+                                      End Sub)
+        Run(w.MAINlblNewTransport, "PerformClick")
+    End Sub
+
+    ' Clicks a link of the Standard Tow Details tab.
+    Private Shared Sub Click(ByVal w As TowAdmin.MainWindow, ByVal link As Windows.Forms.LinkLabel)
+        Run(w, link.Name & "_LinkClicked", link, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+    End Sub
+
     ' J08: the New Standard Tow Invoice wizard, then TRNInformation; the main window shows the new invoice.
     <Fact>
     Public Sub NewStandardTowInvoice()
@@ -33,6 +49,44 @@ Public Class StandardTowJobTests
         Run(w.MAINlblNewTransport, "PerformClick")
         Assert.Equal("T-100", w.TRNlblInvoiceNumberData.Text)
         Assert.Equal("JANE", Saved("SELECT CONTACT_NAME FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-100'"))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J09: charges added, edited and deleted from the billing tab; the totals and balance follow them.
+    <Fact>
+    Public Sub ChargesAddEditDelete()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Saved("INSERT INTO tbl_CHARGES (CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_BASE, CHARGE_TAX) VALUES ('WINCH', 'WINCHING', 25, 0)")
+        NewInvoice(w, "T-200")
+        Dim seen As New List(Of String)
+        WhenShown("TRNInformation", Sub(f)
+                                        Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
+                                        WhenShown("TRNChargesAdd", Sub(c)
+                                                                       Dim a As TowAdmin.TRNChargesAdd = CType(c, TowAdmin.TRNChargesAdd)
+                                                                       a.cboChargeList.SelectedIndex = 0
+                                                                       Run(a, "cboChargeList_SelectionChangeCommitted")
+                                                                       Type(a.txtQTY, "2")
+                                                                       Run(a.btnUpdate, "PerformClick")
+                                                                   End Sub)
+                                        Run(t.BILbtnChargeAdd, "PerformClick")
+                                        seen.Add(t.BILlvwCharges.Items.Count & " " & t.BILlblChargeNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        t.BILlvwCharges.Items(0).Selected = True
+                                        WhenShown("TRNChargesEdit", Sub(c)
+                                                                        Dim d As TowAdmin.TRNChargesEdit = CType(c, TowAdmin.TRNChargesEdit)
+                                                                        Type(d.txtQTY, "3")
+                                                                        Run(d.btnUpdate, "PerformClick")
+                                                                    End Sub)
+                                        Run(t.BILbtnChargeEdit, "PerformClick")
+                                        seen.Add(t.BILlvwCharges.Items.Count & " " & t.BILlblChargeNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        t.BILlvwCharges.Items(0).Selected = True
+                                        WhenShown("TRNChargesDelete", Sub(c) Run(CType(c, TowAdmin.TRNChargesDelete).btnYes, "PerformClick"))
+                                        Run(t.BILbtnChargeDelete, "PerformClick")
+                                        seen.Add(t.BILlvwCharges.Items.Count & " " & t.BILlblChargeNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        Run(t.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Click(w, w.TRNCharges)
+        Assert.Equal({"1 " & FormatCurrency(50) & " " & FormatCurrency(50), "1 " & FormatCurrency(75) & " " & FormatCurrency(75), "0 " & FormatCurrency(0) & " " & FormatCurrency(0)}, seen)
+        Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_CHARGES_TRANSPORT WHERE INVOICE_NUMBER = 'T-200'")))
         w.MdiParent.Close()
     End Sub
 

@@ -203,7 +203,7 @@ Public Partial Class TRNPaymentsAdd
         lblInvoiceNumberData.Text = TRNSQLCriteria
         ' The picker is bound to PAYMENT_DATE, so the new row starts stamped with the current
         ' time.
-        dtpDate.Text = Now
+        dtpDate.Value = Now
         txtAmountPaid.Text = 0
         ' Reloads the company rate and computes the initial base and tax for an amount of 0.
         TaxStatus(True)
@@ -521,7 +521,7 @@ Public Partial Class TRNPaymentsAdd
 
         Dim changedRows As New DS_TRN_Payments_Add
 
-        Me.BindingContext(DS_TRN_Payments_Add1, "tbl_PAYMENTS_TRANSPORT").EndCurrentEdit()
+        EndEdit(Me.BindingContext(DS_TRN_Payments_Add1, "tbl_PAYMENTS_TRANSPORT"))
         ' GetChanges returns Nothing when nothing was edited, and then nothing is written.
         changedRows = DS_TRN_Payments_Add1.GetChanges()
         If changedRows Is Nothing = False Then

@@ -582,7 +582,7 @@ Partial Class TRNPaymentsEdit
         'dtpDate
         '
         Me.dtpDate.CustomFormat = "MM/dd/yyyy HH:mm"
-        Me.dtpDate.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_TRN_Payments_Edit1, "tbl_PAYMENTS_TRANSPORT.PAYMENT_DATE", True))
+        Me.dtpDate.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.DS_TRN_Payments_Edit1, "tbl_PAYMENTS_TRANSPORT.PAYMENT_DATE", True))
         Me.dtpDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpDate.Location = New System.Drawing.Point(16, 24)

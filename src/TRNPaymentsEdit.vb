@@ -609,7 +609,7 @@ Partial Public Class TRNPaymentsEdit
         Dim tmpDataSet As New DS_TRN_Payments_Edit
 
         'Set Changes To In-Memory Data
-        Me.BindingContext(Me.DS_TRN_Payments_Edit1, "tbl_PAYMENTS_TRANSPORT").EndCurrentEdit()
+        EndEdit(Me.BindingContext(Me.DS_TRN_Payments_Edit1, "tbl_PAYMENTS_TRANSPORT"))
         tmpDataSet = DS_TRN_Payments_Edit1.GetChanges()
 
         If Not tmpDataSet Is Nothing Then

@@ -10,6 +10,20 @@ Public Class StandardTowJobTests
         End Using
     End Function
 
+    ' WhenShown, once the form has loaded (the busy dialog that a Load shows lets the timer in before its end).
+    Private Shared Sub WhenReady(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+        WhenShown(typeName, Sub(f)
+                                If TowAdmin.TowAdminGlobal.SubFormLoading Then WhenReady(typeName, act) Else act(f)
+                            End Sub)
+    End Sub
+
+    ' StartProgram, a second time in the process too (MainWindowLoading is True at the program's start).
+    Private Shared Function Start() As TowAdmin.MainWindow
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        Messages.Clear()
+        Return StartProgram()
+    End Function
+
     ' Types into a box as its user does: focus in, text, Tab (the binding takes the text on leaving).
     Private Shared Sub Type(ByVal c As Windows.Forms.Control, ByVal text As String)
         c.Focus()
@@ -19,7 +33,7 @@ Public Class StandardTowJobTests
 
     ' A new invoice through the wizard, Quick Create (no TRNInformation); the main window shows it.
     Private Shared Sub NewInvoice(ByVal w As TowAdmin.MainWindow, ByVal number As String)
-        WhenShown("TRNNewTransport1", Sub(f)
+        WhenReady("TRNNewTransport1", Sub(f)
                                           Dim n As TowAdmin.TRNNewTransport1 = CType(f, TowAdmin.TRNNewTransport1)
                                           n.txtInvoiceNumber.Text = number
                                           n.chkQuickCreate.Checked = True
@@ -36,10 +50,10 @@ Public Class StandardTowJobTests
     ' J08: the New Standard Tow Invoice wizard, then TRNInformation; the main window shows the new invoice.
     <Fact>
     Public Sub NewStandardTowInvoice()
-        Dim w As TowAdmin.MainWindow = StartProgram()
-        WhenShown("TRNNewTransport1", Sub(f)
+        Dim w As TowAdmin.MainWindow = Start()
+        WhenReady("TRNNewTransport1", Sub(f)
                                           CType(f, TowAdmin.TRNNewTransport1).txtInvoiceNumber.Text = "T-100"
-                                          WhenShown("TRNInformation", Sub(i)
+                                          WhenReady("TRNInformation", Sub(i)
                                                                           Dim t As TowAdmin.TRNInformation = CType(i, TowAdmin.TRNInformation)
                                                                           Type(t.TOWtxtContactName, "JANE")
                                                                           Run(t.IMPbtnApply, "PerformClick")
@@ -49,19 +63,20 @@ Public Class StandardTowJobTests
         Run(w.MAINlblNewTransport, "PerformClick")
         Assert.Equal("T-100", w.TRNlblInvoiceNumberData.Text)
         Assert.Equal("JANE", Saved("SELECT CONTACT_NAME FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-100'"))
+        Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub
 
     ' J09: charges added, edited and deleted from the billing tab; the totals and balance follow them.
     <Fact>
     Public Sub ChargesAddEditDelete()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         Saved("INSERT INTO tbl_CHARGES (CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_BASE, CHARGE_TAX) VALUES ('WINCH', 'WINCHING', 25, 0)")
         NewInvoice(w, "T-200")
         Dim seen As New List(Of String)
-        WhenShown("TRNInformation", Sub(f)
+        WhenReady("TRNInformation", Sub(f)
                                         Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
-                                        WhenShown("TRNChargesAdd", Sub(c)
+                                        WhenReady("TRNChargesAdd", Sub(c)
                                                                        Dim a As TowAdmin.TRNChargesAdd = CType(c, TowAdmin.TRNChargesAdd)
                                                                        a.cboChargeList.SelectedIndex = 0
                                                                        Run(a, "cboChargeList_SelectionChangeCommitted")
@@ -71,7 +86,7 @@ Public Class StandardTowJobTests
                                         Run(t.BILbtnChargeAdd, "PerformClick")
                                         seen.Add(t.BILlvwCharges.Items.Count & " " & t.BILlblChargeNet.Text & " " & t.TRNlblBalanceDue.Text)
                                         t.BILlvwCharges.Items(0).Selected = True
-                                        WhenShown("TRNChargesEdit", Sub(c)
+                                        WhenReady("TRNChargesEdit", Sub(c)
                                                                         Dim d As TowAdmin.TRNChargesEdit = CType(c, TowAdmin.TRNChargesEdit)
                                                                         Type(d.txtQTY, "3")
                                                                         Run(d.btnUpdate, "PerformClick")
@@ -79,7 +94,7 @@ Public Class StandardTowJobTests
                                         Run(t.BILbtnChargeEdit, "PerformClick")
                                         seen.Add(t.BILlvwCharges.Items.Count & " " & t.BILlblChargeNet.Text & " " & t.TRNlblBalanceDue.Text)
                                         t.BILlvwCharges.Items(0).Selected = True
-                                        WhenShown("TRNChargesDelete", Sub(c) Run(CType(c, TowAdmin.TRNChargesDelete).btnYes, "PerformClick"))
+                                        WhenReady("TRNChargesDelete", Sub(c) Run(CType(c, TowAdmin.TRNChargesDelete).btnYes, "PerformClick"))
                                         Run(t.BILbtnChargeDelete, "PerformClick")
                                         seen.Add(t.BILlvwCharges.Items.Count & " " & t.BILlblChargeNet.Text & " " & t.TRNlblBalanceDue.Text)
                                         Run(t.IMPbtnApply, "PerformClick")
@@ -87,6 +102,44 @@ Public Class StandardTowJobTests
         Click(w, w.TRNCharges)
         Assert.Equal({"1 " & FormatCurrency(50) & " " & FormatCurrency(50), "1 " & FormatCurrency(75) & " " & FormatCurrency(75), "0 " & FormatCurrency(0) & " " & FormatCurrency(0)}, seen)
         Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_CHARGES_TRANSPORT WHERE INVOICE_NUMBER = 'T-200'")))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
+    ' J09: payments added, edited and deleted from the billing tab against a charge of 50; the balance follows.
+    <Fact>
+    Public Sub PaymentsAddEditDelete()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewInvoice(w, "T-300")
+        Saved("INSERT INTO tbl_CHARGES_TRANSPORT (CHARGE_BASE_RATE, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_QTY, CHARGE_TAX_RATE, INVOICE_NUMBER) VALUES (25, 'WINCH', 'WINCHING', 2, 0, 'T-300')")
+        Dim seen As New List(Of String)
+        WhenReady("TRNInformation", Sub(f)
+                                        Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
+                                        WhenReady("TRNPaymentsAdd", Sub(c)
+                                                                        Dim a As TowAdmin.TRNPaymentsAdd = CType(c, TowAdmin.TRNPaymentsAdd)
+                                                                        Type(a.txtAmountPaid, "30")
+                                                                        Run(a.btnUpdate, "PerformClick")
+                                                                    End Sub)
+                                        Run(t.BILbtnPaymentAdd, "PerformClick")
+                                        seen.Add(t.BILlvwPayments.Items.Count & " " & t.BILlblPaymentNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        t.BILlvwPayments.Items(0).Selected = True
+                                        WhenReady("TRNPaymentsEdit", Sub(c)
+                                                                         Dim d As TowAdmin.TRNPaymentsEdit = CType(c, TowAdmin.TRNPaymentsEdit)
+                                                                         Type(d.txtAmountPaid, "40")
+                                                                         Run(d.btnUpdate, "PerformClick")
+                                                                     End Sub)
+                                        Run(t.BILbtnPaymentEdit, "PerformClick")
+                                        seen.Add(t.BILlvwPayments.Items.Count & " " & t.BILlblPaymentNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        t.BILlvwPayments.Items(0).Selected = True
+                                        WhenReady("TRNPaymentsDelete", Sub(c) Run(CType(c, TowAdmin.TRNPaymentsDelete).btnYes, "PerformClick"))
+                                        Run(t.BILbtnPaymentDelete, "PerformClick")
+                                        seen.Add(t.BILlvwPayments.Items.Count & " " & t.BILlblPaymentNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        Run(t.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Click(w, w.TRNPayments)
+        Assert.Equal({"1 " & FormatCurrency(30) & " " & FormatCurrency(20), "1 " & FormatCurrency(40) & " " & FormatCurrency(10), "0 " & FormatCurrency(0) & " " & FormatCurrency(50)}, seen)
+        Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = 'T-300'")))
+        Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub
 

@@ -17,11 +17,14 @@ Public Class StandardTowJobTests
                             End Sub)
     End Sub
 
-    ' StartProgram, a second time in the process too (MainWindowLoading is True at the program's start).
+    ' StartProgram, a second time in the process too (MainWindowLoading is True at the program's start), with
+    ' the details tab's Delete enabled as a licensed start leaves it (MainWindow.44.vb).
     Private Shared Function Start() As TowAdmin.MainWindow
         TowAdmin.TowAdminGlobal.MainWindowLoading = True
         Messages.Clear()
-        Return StartProgram()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        w.TRNbtnDelete.Enabled = True
+        Return w
     End Function
 
     ' Types into a box as its user does: focus in, text, Tab (the binding takes the text on leaving).
@@ -31,8 +34,9 @@ Public Class StandardTowJobTests
         c.FindForm.SelectNextControl(c, True, True, True, True)
     End Sub
 
-    ' A new invoice through the wizard, Quick Create (no TRNInformation); the main window shows it.
+    ' A new invoice through the Main Menu's wizard, Quick Create (no TRNInformation); the main window shows it.
     Private Shared Sub NewInvoice(ByVal w As TowAdmin.MainWindow, ByVal number As String)
+        w.MasterTab.SelectedTab = w.TPMainMenu
         WhenReady("TRNNewTransport1", Sub(f)
                                           Dim n As TowAdmin.TRNNewTransport1 = CType(f, TowAdmin.TRNNewTransport1)
                                           n.txtInvoiceNumber.Text = number
@@ -139,6 +143,37 @@ Public Class StandardTowJobTests
         Click(w, w.TRNPayments)
         Assert.Equal({"1 " & FormatCurrency(30) & " " & FormatCurrency(20), "1 " & FormatCurrency(40) & " " & FormatCurrency(10), "0 " & FormatCurrency(0) & " " & FormatCurrency(50)}, seen)
         Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = 'T-300'")))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
+    ' J10 and navigation: the Active Std Tow link lists both invoices; the details tab's buttons move between
+    ' them; Delete removes the shown invoice with its charges and payments.
+    <Fact>
+    Public Sub NavigateAndDelete()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewInvoice(w, "T-400")
+        NewInvoice(w, "T-401")
+        Saved("INSERT INTO tbl_CHARGES_TRANSPORT (CHARGE_BASE_RATE, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_QTY, CHARGE_TAX_RATE, INVOICE_NUMBER) VALUES (25, 'WINCH', 'WINCHING', 2, 0, 'T-401')")
+        Saved("INSERT INTO tbl_PAYMENTS_TRANSPORT (INVOICE_NUMBER, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_DATE) VALUES ('T-401', 10, 0, #12/1/2026#)")
+        w.MasterTab.SelectedTab = w.TPMainMenu
+        Click(w, w.MAINlblSTDActiveText)
+        Assert.Equal("1 of  2", w.TRNlblNavLocation.Text)
+        Run(w.TRNbtnLast, "PerformClick")
+        Assert.Equal("T-401", w.TRNlblInvoiceNumberData.Text)
+        Run(w.TRNbtnNavPrev, "PerformClick")
+        Assert.Equal("T-400", w.TRNlblInvoiceNumberData.Text)
+        Run(w.TRNbtnNavNext, "PerformClick")
+        Assert.Equal("T-401", w.TRNlblInvoiceNumberData.Text)
+        WhenReady("TRNDelete", Sub(f) Run(CType(f, TowAdmin.TRNDelete).btnYes, "PerformClick"))
+        Run(w.TRNbtnDelete, "PerformClick")
+        Assert.Equal("T-400", w.TRNlblInvoiceNumberData.Text)
+        Run(w.TRNbtnNavFirst, "PerformClick")
+        Assert.Equal("T-400", w.TRNlblInvoiceNumberData.Text)
+        For Each table As String In {"tbl_TRANSPORTS", "tbl_CHARGES_TRANSPORT", "tbl_PAYMENTS_TRANSPORT"}
+            Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM " & table & " WHERE INVOICE_NUMBER = 'T-401'")))
+        Next
+        Assert.Equal(1, CInt(Saved("SELECT COUNT(*) FROM tbl_TRANSPORTS")))
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub

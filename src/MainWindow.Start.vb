@@ -601,7 +601,7 @@ Partial Public Class MainWindow
             Case 2
                 xWhere = " WHERE (DISPATCH_COMPLETE = " & SQLTrue() & ")"
         End Select
-        DA_DSP_Queue_All.SelectCommand.CommandText = "SELECT " & FieldList_tbl_DISPATCH() & " FROM tbl_DISPATCH" & xWhere & " ORDER BY INVOICE_NUMBER ASC"
+        DA_DSP_Queue_All.SelectCommand.CommandText = "SELECT " & FieldList_tbl_DISPATCH() & " FROM tbl_DISPATCH" & xWhere & " ORDER BY CALL_NUMBER ASC"
         DS_DSP_Queue_All1.Clear()
         Return StartFill("DSPFillQueue", Sub() DA_DSP_Queue_All.Fill(DS_DSP_Queue_All1))
     End Function
@@ -620,7 +620,7 @@ Partial Public Class MainWindow
             Dim xNodes() As TreeNode = DSPtvwCallQueue.Nodes.Find(xGroup, False)
             Dim xNode As TreeNode
             If xNodes.Length > 0 Then xNode = xNodes(0) Else xNode = DSPtvwCallQueue.Nodes.Add(xGroup, xGroup)
-            xNode.Nodes.Add(rowCall("INVOICE_NUMBER").ToString, rowCall("INVOICE_NUMBER").ToString & " - " & rowCall("CURRENT_STATUS").ToString)
+            xNode.Nodes.Add(rowCall("CALL_NUMBER").ToString, rowCall("CALL_NUMBER").ToString & " - " & rowCall("CURRENT_STATUS").ToString)
         Next
         DSPtvwCallQueue.ExpandAll()
         DSPtvwCallQueue.EndUpdate()
@@ -637,7 +637,7 @@ Partial Public Class MainWindow
         DSPlvwQueueSum.BeginUpdate()
         DSPlvwQueueSum.Items.Clear()
         For Each rowCall As DataRow In DS_DSP_Queue_All1.Tables("tbl_DISPATCH").Rows
-            Dim xItem As New ListViewItem(rowCall("INVOICE_NUMBER").ToString)
+            Dim xItem As New ListViewItem(rowCall("CALL_NUMBER").ToString)
             For Each xColumn As String In xColumns
                 xItem.SubItems.Add(rowCall(xColumn).ToString)
             Next

@@ -53,6 +53,34 @@ Public Class DispatchJobTests
         Run(c, "OnSelectionChangeCommitted", EventArgs.Empty)
     End Sub
 
+    ' Take Action > Assign To: truck T7 and driver JOE are chosen on the call's form and applied.
+    Private Shared Sub Assign(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String)
+        SelectCall(w, callNumber)
+        WhenShown("DSPInformation", Sub(f)
+                                        Dim d As TowAdmin.DSPInformation = f
+                                        d.TOWchkTruck.Checked = True
+                                        Choose(d.TOWcboTruck, "T7")
+                                        d.TOWchkDriver.Checked = True
+                                        Choose(d.TOWcboDriver, "JOE")
+                                        Run(d.btnApply, "PerformClick")
+                                    End Sub)
+        Run(w.mnuDSPAssignTo_lvw, "PerformClick")
+    End Sub
+
+    ' The messages in the relay's outbox (stubs/services.sh starts the services stand-in) that hold text.
+    ' The program's address of the services is its App.config value (the test host reads another config).
+    Private Shared Function Relayed(ByVal text As String) As Integer
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
+            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        TowAdmin.TowAdminGlobal_NoObfuscate.restUriAddress = "127.0.0.1:51972"
+        Return IO.Directory.GetFiles("/tmp/towadmin-services/outbox").Count(Function(f) IO.File.ReadAllText(f).Contains(text))
+    End Function
+
     ' J13
     <Fact>
     Public Sub J13_NewDispatchCall()
@@ -74,20 +102,56 @@ Public Class DispatchJobTests
             Sql("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
             Sql("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE) VALUES ('JOE', 0)")
             NewCall(w, "C200")
-            SelectCall(w, "C200")
-            WhenShown("DSPInformation", Sub(f)
-                                            Dim d As TowAdmin.DSPInformation = f
-                                            d.TOWchkTruck.Checked = True
-                                            Choose(d.TOWcboTruck, "T7")
-                                            d.TOWchkDriver.Checked = True
-                                            Choose(d.TOWcboDriver, "JOE")
-                                            Run(d.btnApply, "PerformClick")
-                                        End Sub)
-            Run(w.mnuDSPAssignTo_lvw, "PerformClick")
+            Assign(w, "C200")
             Assert.Equal("T7", Sql("SELECT TRUCK_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             Assert.Equal("JOE", Sql("SELECT EMPLOYEE_CODE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             SelectCall(w, "C200")
             Assert.Equal("T7", w.DSPlvwQueueSum.SelectedItems(0).SubItems(2).Text)
+        Finally
+            w.MdiParent.Close()
+        End Try
+    End Sub
+
+    ' J18: Dispatch (send text express) texts the call to its driver through the relay; Send Text Message
+    ' sends one by hand and schedules one; its history lists both.
+    <Fact>
+    Public Sub J18_TextTheDriver()
+        Dim subject As String = "Dispatch #C" & Now.Ticks
+        Dim callNumber As String = subject.Substring(10)
+        Relayed(subject)
+        Dim w As TowAdmin.MainWindow = Start()
+        Try
+            Sql("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
+            Sql("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE, EMPLOYEE_TEXT_ENABLED, EMPLOYEE_TEXT_NUMBER) VALUES ('JOE', 0, 1, '5551234567@sms.example')")
+            NewCall(w, callNumber)
+            Assign(w, callNumber)
+            SelectCall(w, callNumber)
+            Run(w.mnuDSPStatusDispatchedExpress_lvw, "PerformClick")
+            Assert.Equal(1, Relayed(subject))
+            Assert.Equal("DISPATCHED", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = '" & callNumber & "'"))
+
+            Dim recipient As String = "", history As Integer = 0
+            SelectCall(w, callNumber)
+            WhenShown("TextMessaging", Sub(f)
+                                           Dim t As TowAdmin.TextMessaging = f
+                                           recipient = t.txtRecipient.Text
+                                           Run(t.btnSendTxt, "PerformClick")
+                                           t.radSendLater.Checked = True
+                                           t.dtpSendDateTime.Value = Now.AddHours(1)
+                                           Run(t.btnSendTxt, "PerformClick")
+                                           WhenShown("TextMessagingHistory", Sub(g)
+                                                                                 history = CType(g, TowAdmin.TextMessagingHistory).lvwHistory.Items.Count
+                                                                                 g.Close()
+                                                                             End Sub)
+                                           Run(t.mnuViewHistory, "PerformClick")
+                                           t.Close()
+                                       End Sub)
+            Run(w.mnuDSPSendTXTMSG_lvw, "PerformClick")
+            Assert.Equal("5551234567@sms.example", recipient)
+            Assert.Equal(2, Relayed(subject))
+            Assert.Equal(3, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_SUBJECT = '" & subject & "'")))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_STATUS = 2")))
+            Assert.Equal(3, history)
         Finally
             w.MdiParent.Close()
         End Try

@@ -24,13 +24,12 @@ Public Class DispatchJobTests
     End Function
 
     ' Main Menu > New Dispatch Call: the call number on page 1, the details (make) on page 2, Apply.
-    Private Shared Sub NewCall(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String, Optional ByVal make As String = "FORD")
+    Private Shared Sub NewCall(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String, Optional ByVal make As String = "FORD", Optional ByVal fill As Action(Of TowAdmin.DSPInformation) = Nothing)
         WhenShown("DSPNewDispatch1", Sub(f)
                                          WhenShown("DSPInformation", Sub(g)
                                                                          Dim d As TowAdmin.DSPInformation = g
-                                                                         d.TOWtxtMake.Text = make
-                                                                         ' As leaving the box does.
-                                                                         d.TOWtxtMake.DataBindings(0).WriteValue()
+                                                                         Type(d.TOWtxtMake, make)
+                                                                         If fill IsNot Nothing Then fill(d)
                                                                          Run(d.btnApply, "PerformClick")
                                                                      End Sub)
                                          Dim n As TowAdmin.DSPNewDispatch1 = f
@@ -39,6 +38,12 @@ Public Class DispatchJobTests
                                      End Sub)
         w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
         Run(w.MAINlblNewDispatch, "PerformClick")
+    End Sub
+
+    ' Types into a box of the call's form and leaves it (its binding writes the value).
+    Private Shared Sub Type(ByVal box As Windows.Forms.Control, ByVal text As String)
+        box.Text = text
+        box.DataBindings(0).WriteValue()
     End Sub
 
     ' Selects the call in the Dispatch Summary list, as a click on its row does.
@@ -152,6 +157,88 @@ Public Class DispatchJobTests
             Assert.Equal(3, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_SUBJECT = '" & subject & "'")))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_STATUS = 2")))
             Assert.Equal(3, history)
+        Finally
+            w.MdiParent.Close()
+        End Try
+    End Sub
+
+    ' J19: Generate Map sends the route of the call to the embedded browser on the Mapping page; Driving Directions on the
+    ' call's details writes the directions text the code has.
+    <Fact>
+    Public Sub J19_MapAndDirections()
+        Relayed("")
+        Dim w As TowAdmin.MainWindow = Start()
+        Try
+            NewCall(w, "C700", , Sub(d)
+                                     Type(d.TOWtxtPickupAddress, "1 MAIN ST") : Type(d.TOWtxtPickupCity, "OLYMPIA") : Type(d.TOWtxtPickupState, "WA")
+                                     Type(d.TOWtxtDropAddress, "9 LOT RD") : Type(d.TOWtxtDropCity, "LACEY") : Type(d.TOWtxtDropState, "WA")
+                                 End Sub)
+            SelectCall(w, "C700")
+            Dim before As Integer = Messages.Count
+            Run(w.mnuDSPMap, "PerformClick")
+            ' (Mono's WebBrowser has no engine here: the page navigated to stays blank.)
+            Assert.Equal(before, Messages.Count)
+            Assert.Equal(w.TPDispatchOnline.TabIndex, w.DispatchTab.SelectedIndex)
+            Assert.Equal(w.TPMaps.TabIndex, w.TCMapGPS.SelectedIndex)
+
+            w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
+            w.MAINtxtDSPQuickFind.Text = "C700"
+            Run(w.MAINbtnDSPQuickFind, "PerformClick")
+            Run(w.DSPDrivingDirections, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+            Assert.Equal("Service Unavailable", IO.File.ReadAllText(IO.Path.Combine(CurDir(), "directions.txt")))
+        Finally
+            w.MdiParent.Close()
+        End Try
+    End Sub
+
+    ' The calls the Dispatch Summary list shows.
+    Private Shared Function Listed(ByVal w As TowAdmin.MainWindow) As String
+        Return String.Join(",", w.DSPlvwQueueSum.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
+    End Function
+
+    ' J20: Change View (active, complete, all, by truck) is kept as the default; Show Legend; Edit Default
+    ' Dispatch Settings shows the view chosen as the default.
+    <Fact>
+    Public Sub J20_ViewsLegendAndDefaults()
+        Dim w As TowAdmin.MainWindow = Start()
+        Try
+            NewCall(w, "C800")
+            NewCall(w, "C801")
+            SelectCall(w, "C801")
+            Run(w.mnuDSPStatusCancel_lvw, "PerformClick")
+            Run(w.mnuDSPViewActive, "PerformClick")
+            Assert.Equal("C800", Listed(w))
+            Assert.Equal(1, CInt(Sql("SELECT DEFAULT_DSP_VIEW FROM tbl_DEFAULT_SETTINGS")))
+            Run(w.mnuDSPViewComplete, "PerformClick")
+            Assert.Equal("C801", Listed(w))
+            Run(w.mnuDSPViewAll, "PerformClick")
+            Assert.Equal("C800,C801", Listed(w))
+            ' The queue tree by truck (both calls unassigned) or by status (UNASSIGNED, CANCELLED).
+            Dim byTruck As Boolean = w.mnuDSPTruckQ.Checked
+            Assert.Equal(If(byTruck, 1, 2), w.DSPtvwCallQueue.Nodes.Count)
+            Run(w.mnuDSPTruckQ, "PerformClick")
+            Assert.Equal(Not byTruck, w.mnuDSPTruckQ.Checked)
+            Assert.Equal(Not byTruck, CBool(Sql("SELECT DEFAULT_DSP_VIEW_BYTRUCK FROM tbl_DEFAULT_SETTINGS")))
+            Assert.Equal(If(byTruck, 2, 1), w.DSPtvwCallQueue.Nodes.Count)
+
+            Dim legend As Boolean = False
+            WhenShown("DSPLegend", Sub(f)
+                                       legend = True
+                                       f.Close()
+                                   End Sub)
+            Run(w.DSPbtnShowLegend, "PerformClick")
+            Assert.True(legend)
+
+            Dim allByDefault As Boolean = False
+            WhenShown("DB_Parameters", Sub(f)
+                                           Dim d As TowAdmin.DB_Parameters = f
+                                           allByDefault = d.DEFradDispatchAll.Checked
+                                           Run(d.btnCancelAll, "PerformClick")
+                                       End Sub)
+            ' After the reload, the licence check DBIntegrity reads the parameters row that a new database
+            ' has not (it throws; it stays as it is).
+            Assert.IsType(Of IndexOutOfRangeException)(Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Run(w.DSPlnkDefaultsSummary, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))).GetBaseException)
+            Assert.True(allByDefault)
         Finally
             w.MdiParent.Close()
         End Try

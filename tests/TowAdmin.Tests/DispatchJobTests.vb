@@ -1,26 +1,9 @@
 ' Dispatch and messaging jobs (J13-J20), each run from the main window as its user does it.
 Public Class DispatchJobTests
 
+    ' The first value of a SELECT on the test's database (Query runs any SQL).
     Private Shared Function Sql(ByVal text As String) As Object
-        Using c As System.Data.Common.DbConnection = Activator.CreateInstance(GetType(TowAdmin.MDIRoot).Assembly.GetType("System.Data.OleDb.OleDbConnection"), Connection())
-            c.Open()
-            Using cmd As System.Data.Common.DbCommand = c.CreateCommand()
-                cmd.CommandText = text
-                If text.StartsWith("SELECT") Then Return cmd.ExecuteScalar()
-                Return cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Function
-
-    ' The program's start as StartProgram makes it, with the flag a new process starts with (the main
-    ' window's designer code reads it), so that several tests start it in one process.
-    Private Shared Function Start() As TowAdmin.MainWindow
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
-        Dim w As TowAdmin.MainWindow = StartProgram()
-        ' The Dispatch buttons that the lockdown turned off (SecurityDisable), as StartProgram does for
-        ' the New buttons.
-        w.DSPbtnDelete.Enabled = True : w.DSPbtnCreateNew.Enabled = True : w.DSPbtnTakeAction.Enabled = True
-        Return w
+        Return Query(text).Rows(0)(0)
     End Function
 
     ' Main Menu > New Dispatch Call: the call number on page 1, the details (make) on page 2, Apply.
@@ -89,7 +72,7 @@ Public Class DispatchJobTests
     ' J13
     <Fact>
     Public Sub J13_NewDispatchCall()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C100")
             Assert.Equal("FORD", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C100'"))
@@ -102,10 +85,10 @@ Public Class DispatchJobTests
     ' J14: Take Action > Assign To opens the call; a truck and a driver are chosen and saved.
     <Fact>
     Public Sub J14_AssignTruckAndDriver()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Try
-            Sql("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
-            Sql("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE) VALUES ('JOE', 0)")
+            Query("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
+            Query("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE) VALUES ('JOE', 0)")
             NewCall(w, "C200")
             Assign(w, "C200")
             Assert.Equal("T7", Sql("SELECT TRUCK_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
@@ -124,10 +107,10 @@ Public Class DispatchJobTests
         Dim subject As String = "Dispatch #C" & Now.Ticks
         Dim callNumber As String = subject.Substring(10)
         Relayed(subject)
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Try
-            Sql("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
-            Sql("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE, EMPLOYEE_TEXT_ENABLED, EMPLOYEE_TEXT_NUMBER) VALUES ('JOE', 0, 1, '5551234567@sms.example')")
+            Query("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
+            Query("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE, EMPLOYEE_TEXT_ENABLED, EMPLOYEE_TEXT_NUMBER) VALUES ('JOE', 0, 1, '5551234567@sms.example')")
             NewCall(w, callNumber)
             Assign(w, callNumber)
             SelectCall(w, callNumber)
@@ -167,7 +150,7 @@ Public Class DispatchJobTests
     <Fact>
     Public Sub J19_MapAndDirections()
         Relayed("")
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C700", , Sub(d)
                                      Type(d.TOWtxtPickupAddress, "1 MAIN ST") : Type(d.TOWtxtPickupCity, "OLYMPIA") : Type(d.TOWtxtPickupState, "WA")
@@ -200,7 +183,7 @@ Public Class DispatchJobTests
     ' Dispatch Settings shows the view chosen as the default.
     <Fact>
     Public Sub J20_ViewsLegendAndDefaults()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C800")
             NewCall(w, "C801")
@@ -247,7 +230,7 @@ Public Class DispatchJobTests
     ' J15: Take Action > Change Status moves the call through its statuses.
     <Fact>
     Public Sub J15_StatusChanges()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C300")
             For Each s As KeyValuePair(Of Windows.Forms.MenuItem, String) In {
@@ -275,7 +258,7 @@ Public Class DispatchJobTests
     ' Impound Details; Complete and Create Standard Tow Invoice makes a standard tow invoice.
     <Fact>
     Public Sub J16_CompleteIntoImpoundAndStandardTow()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C400", "HONDA")
             SelectCall(w, "C400")
@@ -311,7 +294,7 @@ Public Class DispatchJobTests
     ' J17: Quick Find opens the call in Dispatch Details; Delete, Yes removes it.
     <Fact>
     Public Sub J17_DeleteCall()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C500")
             w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
@@ -319,6 +302,9 @@ Public Class DispatchJobTests
             Run(w.MAINbtnDSPQuickFind, "PerformClick")
             Assert.Equal("C500", w.DSPlblCallNumberData.Text)
             WhenShown("DSPDelete", Sub(f) Run(CType(f, TowAdmin.DSPDelete).btnYes, "PerformClick"))
+            ' The lockdown of a new database turned Delete off (SecurityDisable) and no security level turns it
+            ' on again; StartProgram reopens the New buttons so.
+            w.DSPbtnDelete.Enabled = True
             Run(w.DSPbtnDelete, "PerformClick")
             Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C500'")))
         Finally

@@ -470,6 +470,8 @@ Partial Public Class DSPInformation
     Private Sub NoNulls()
         Dim WasNoEvents As Boolean = NoEvents
         NoEvents = True
+        ' Validating writes each box into its column (Mono's EndCurrentEdit does not read them).
+        ValidateChildren(ValidationConstraints.None)
         BindingContext(DS_tbl_DISPATCH1, "tbl_DISPATCH").EndCurrentEdit()
         For Each row As DataRow In DS_tbl_DISPATCH1.tbl_DISPATCH.Rows
             If row.RowState = DataRowState.Deleted Then Continue For

@@ -11,7 +11,7 @@ Public Class DispatchJobTests
         WhenShown("DSPNewDispatch1", Sub(f)
                                          WhenShown("DSPInformation", Sub(g)
                                                                          Dim d As TowAdmin.DSPInformation = g
-                                                                         Type(d.TOWtxtMake, make)
+                                                                         d.TOWtxtMake.Text = make
                                                                          If fill IsNot Nothing Then fill(d)
                                                                          Run(d.btnApply, "PerformClick")
                                                                      End Sub)
@@ -21,12 +21,6 @@ Public Class DispatchJobTests
                                      End Sub)
         w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
         Run(w.MAINlblNewDispatch, "PerformClick")
-    End Sub
-
-    ' Types into a box of the call's form and leaves it (its binding writes the value).
-    Private Shared Sub Type(ByVal box As Windows.Forms.Control, ByVal text As String)
-        box.Text = text
-        box.DataBindings(0).WriteValue()
     End Sub
 
     ' Selects the call in the Dispatch Summary list, as a click on its row does.
@@ -41,11 +35,13 @@ Public Class DispatchJobTests
         Run(c, "OnSelectionChangeCommitted", EventArgs.Empty)
     End Sub
 
-    ' Take Action > Assign To: truck T7 and driver JOE are chosen on the call's form and applied.
-    Private Shared Sub Assign(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String)
+    ' Take Action > Assign To: truck T7 and driver JOE are chosen on the call's form (and edit, when given)
+    ' and applied.
+    Private Shared Sub Assign(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String, Optional ByVal edit As Action(Of TowAdmin.DSPInformation) = Nothing)
         SelectCall(w, callNumber)
         WhenShown("DSPInformation", Sub(f)
                                         Dim d As TowAdmin.DSPInformation = f
+                                        If edit IsNot Nothing Then edit(d)
                                         d.TOWchkTruck.Checked = True
                                         Choose(d.TOWcboTruck, "T7")
                                         d.TOWchkDriver.Checked = True
@@ -82,7 +78,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J14: Take Action > Assign To opens the call; a truck and a driver are chosen and saved.
+    ' J14: Take Action > Assign To opens the call; a truck and a driver are chosen, the VIN decoded, and saved.
     <Fact>
     Public Sub J14_AssignTruckAndDriver()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -90,7 +86,16 @@ Public Class DispatchJobTests
             Query("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
             Query("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE) VALUES ('JOE', 0)")
             NewCall(w, "C200")
-            Assign(w, "C200")
+            Relayed("")
+            ' The VIN decoded by the services: its results are used for the vehicle.
+            Assign(w, "C200", Sub(d)
+                                  d.tbcMain.SelectedTab = d.TPVehicleInfo
+                                  d.VEHradUseVIN.Checked = True
+                                  d.VEHtxtVINDecode.Text = "1HGCM82633A004352"
+                                  Run(d.VEHbtnDecodeVIN, "PerformClick")
+                              End Sub)
+            Assert.Equal("Honda", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
+            Assert.Equal("1HGCM82633A004352", Sql("SELECT VEHICLE_VIN FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             Assert.Equal("T7", Sql("SELECT TRUCK_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             Assert.Equal("JOE", Sql("SELECT EMPLOYEE_CODE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             SelectCall(w, "C200")
@@ -153,8 +158,8 @@ Public Class DispatchJobTests
         Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C700", , Sub(d)
-                                     Type(d.TOWtxtPickupAddress, "1 MAIN ST") : Type(d.TOWtxtPickupCity, "OLYMPIA") : Type(d.TOWtxtPickupState, "WA")
-                                     Type(d.TOWtxtDropAddress, "9 LOT RD") : Type(d.TOWtxtDropCity, "LACEY") : Type(d.TOWtxtDropState, "WA")
+                                     d.TOWtxtPickupAddress.Text = "1 MAIN ST" : d.TOWtxtPickupCity.Text = "OLYMPIA" : d.TOWtxtPickupState.Text = "WA"
+                                     d.TOWtxtDropAddress.Text = "9 LOT RD" : d.TOWtxtDropCity.Text = "LACEY" : d.TOWtxtDropState.Text = "WA"
                                  End Sub)
             SelectCall(w, "C700")
             Dim before As Integer = Messages.Count

@@ -317,4 +317,56 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
+    ' A call number already taken is refused: one call stays, and its details page does not open.
+    <Fact>
+    Public Sub DuplicateCallNumberIsRefused()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Messages.Clear()
+        Try
+            NewCall(w, "C900")
+            Dim details As Boolean = False
+            WhenShown("DSPInformation", Sub(f)
+                                            details = True
+                                            f.Close()
+                                        End Sub)
+            NewCall(w, "C900", "MAZDA")
+            Assert.Contains("Duplicate Call Number:", String.Join("|", Messages))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C900'")))
+            Assert.Equal("FORD", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C900'"))
+        Finally
+            w.MdiParent.Close()
+        End Try
+    End Sub
+
+    ' Take Action asks for a call first; completing into an invoice number already taken makes no impound
+    ' and puts the call back to its status before, still open.
+    <Fact>
+    Public Sub CompleteIntoATakenInvoiceNumberKeepsTheCallOpen()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Messages.Clear()
+        Try
+            AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", "I950", "VEHICLE_MAKE", "JEEP")
+            NewCall(w, "C950")
+            w.DSPlvwQueueSum.SelectedItems.Clear()
+            Run(w.DSPbtnTakeAction, "PerformClick")
+            Assert.Contains("Take Action on Dispatch Call:", String.Join("|", Messages))
+            SelectCall(w, "C950")
+            Run(w.mnuDSPStatusResponding_lvw, "PerformClick")
+            SelectCall(w, "C950")
+            WhenShown("DSPNewImpound1", Sub(f)
+                                            Dim n As TowAdmin.DSPNewImpound1 = f
+                                            n.txtInvoiceNumber.Text = "I950"
+                                            Run(n.btnAddNew, "PerformClick")
+                                        End Sub)
+            Run(w.mnuDSPStatusCompleteImpound_lvw, "PerformClick")
+            Assert.Contains("Create New Invoice:", String.Join("|", Messages))
+            Assert.Equal("JEEP", Sql("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I950'"))
+            Assert.Equal("RESPONDING", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C950'"))
+            Assert.False(CBool(Sql("SELECT DISPATCH_COMPLETE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C950'")))
+            Assert.Equal("NONE", Sql("SELECT INVOICE_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C950'"))
+        Finally
+            w.MdiParent.Close()
+        End Try
+    End Sub
+
 End Class

@@ -291,7 +291,7 @@ Partial Class LienManagement
         Me.pnlBase1.Name = "pnlBase1"
         Me.pnlBase1.TabIndex = 0
         'TPMain
-        Me.TPMain.Controls.AddRange(New System.Windows.Forms.Control() {Me.TPSearch, Me.TPINV})
+        Me.TPMain.Controls.AddRange(New System.Windows.Forms.Control() {Me.TPINV, Me.TPSearch})
         Me.TPMain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TPMain.Name = "TPMain"
         Me.TPMain.TabIndex = 1
@@ -989,7 +989,7 @@ Partial Class LienManagement
         Me.INVcboCustomerFilter.Enabled = False
         Me.INVbtnLoad.Enabled = False
         Me.INVdtpBUUpdate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.INVdtpBUUpdate.CustomFormat = "MM/dd/yyyy hh:mm tt"
+        Me.INVdtpBUUpdate.CustomFormat = "dddd, MM/dd/yyyy HH:mm"
         Me.INVcboFilterEquals.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.FNDcboSearchList.Items.AddRange(New Object() {"ALL IN PROGRESS", "ALL COMPLETE", "ALL CLEARED", "SEARCH ID", "INVOICE NUMBER", "VIN", "PLATE", "MAKE", "MODEL", "SEARCH DATE (yyyymmdd)"})
         'LienManagement

@@ -7,6 +7,16 @@ Partial Public Class LienProcessing
             Case "CA"
                 Dim DSChangesX1 As New DS_Lien_CA
 
+                ' The code sets the hidden data labels; Mono's bindings of hidden controls write
+                ' nothing back, so the labels' values (all read first: a column set refreshes every
+                ' label) go into their columns here.
+                Dim LabelValues As New Dictionary(Of String, String)
+                For Each c As Control In CAgbx1.Controls
+                    If c.DataBindings.Count > 0 And c.Text <> "" Then LabelValues(c.DataBindings(0).BindingMemberInfo.BindingField) = c.Text
+                Next
+                For Each v As KeyValuePair(Of String, String) In LabelValues
+                    If DS_Lien_CA1.tbl_LIEN_CA.Count > 0 Then DS_Lien_CA1.tbl_LIEN_CA(0)(v.Key) = v.Value
+                Next
                 ' EndCurrentEdit pushes any value still being edited in a bound control into its
                 ' row; without it GetChanges would miss the last edit the user made.
                 Me.BindingContext(DS_Lien_CA1, "tbl_Lien_CA").EndCurrentEdit()

@@ -57,7 +57,68 @@ Public Class LienJobTests
         End Try
     End Sub
 
+    ' Shows the impound in the main window's Impound Details, as the user does from the Inventory tab.
+    Private Shared Sub ShowImpound(ByVal w As TowAdmin.MainWindow, ByVal invoice As String)
+        w.MasterTab.SelectedTab = w.TPInventory
+        w.INVlvwInventory.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.Text = invoice).Selected = True
+        Run(w.INVbtnDetails, "PerformClick")
+    End Sub
+
+    ' Answers Yes to the questions (Yes/No message boxes) the job asks, before Run's timer closes them.
+    Private Shared Function SayYes() As Windows.Forms.Timer
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, AddressOf ClickYes
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Sub ClickYes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+            For Each b As Windows.Forms.Button In f.Controls.OfType(Of Windows.Forms.Button)
+                If f.GetType.Name.Contains("MessageBox") AndAlso b.Text.Replace("&", "") = "Yes" Then
+                    Messages.Add(f.Text & "? Yes")
+                    b.PerformClick()
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
+
+    ' As WhenShown, once the form has loaded (a form shows before its Load ends, and a question in Load lets
+    ' timers run).
+    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+        WhenShown(typeName, Sub(f)
+                                If TowAdmin.TowAdminGlobal.SubFormLoading Then WhenLoaded(typeName, act) Else act(f)
+                            End Sub)
+    End Sub
+
+    ' Answers the next InputBox with the text given.
+    Private Shared Sub Answer(ByVal text As String)
+        WhenShown("InputForm", Sub(f)
+                                   f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
+                                   f.Controls.OfType(Of Windows.Forms.Button).First(Function(b) b.Text = "OK").PerformClick()
+                               End Sub)
+    End Sub
+
+    ' The text of the PDF printed since the time given whose text holds what is looked for ("" if none within 20 s).
+    Private Shared Function Printed(ByVal since As Date, ByVal look As String) As String
+        For i As Integer = 1 To 40
+            For Each f As String In IO.Directory.GetFiles("/root/PDF", "*.pdf")
+                If IO.File.GetLastWriteTime(f) >= since Then
+                    Dim p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim text As String = p.StandardOutput.ReadToEnd
+                    p.WaitForExit()
+                    If text.Contains(look) Then Return text
+                End If
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
     Private Shared Function Start(ByVal state As String) As TowAdmin.MainWindow
+        ' As in a new process: the globals of a start before this one's in the same process are put back.
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
         Dim w As TowAdmin.MainWindow = StartProgram()
         TowAdmin.TowAdminWA.StateName = state
         Messages.Clear()
@@ -74,7 +135,6 @@ Public Class LienJobTests
         Run(w.mnuLienManagement, "PerformClick")
         Dim lm As TowAdmin.LienManagement = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.LienManagement).Single
         Run(lm.INVbtnLoad, "PerformClick")
-        Messages.Add(String.Format("vis {0} en {1} cs {2} items {3} count {4}", lm.Visible, lm.INVbtnLoad.Enabled, lm.INVbtnLoad.CanSelect, lm.INVlvwImpoundList.Items.Count, lm.INVlblCount.Text))
         Dim item As Windows.Forms.ListViewItem = lm.INVlvwImpoundList.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.SubItems(1).Text = "L21")
         item.Checked = True
         lm.INVcboBUList.Text = "Auction Date"
@@ -82,6 +142,43 @@ Public Class LienJobTests
         Run(lm.INVbtnBUExecute, "PerformClick")
         Assert.Equal(#3/10/2027#, CDate(Scalar("SELECT AUCTION_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L21")).Date)
         lm.Close()
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J22: a lien milestone (CA: INF 1126 printed) chosen in the lien dialog of the impound's details is saved.
+    <Fact>
+    Public Sub LienMilestoneIsSavedForTheImpound()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        NewImpound("L22", "VEHICLE_LICENSE_NUMBER", "7ABC123")
+        ShowImpound(w, "L22")
+        Dim yes As Windows.Forms.Timer = SayYes()
+        WhenLoaded("LienProcessing", Sub(f)
+                                        Dim lp As TowAdmin.LienProcessing = f
+                                        Run(lp.CAbtnSave1126Print, "PerformClick")
+                                        lp.LIENcalDateChooser.SetDate(#2/1/2027#)
+                                        Run(lp, "LIENcalDateChooser_DateSelected", lp.LIENcalDateChooser, New Windows.Forms.DateRangeEventArgs(#2/1/2027#, #2/1/2027#))
+                                        Run(lp.LIENbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        yes.Stop()
+        Assert.Equal(#2/1/2027#, CDate(Scalar("SELECT CA_INF1126_PRINT FROM tbl_LIEN_CA WHERE CA_INVOICE_NUMBER = ?", "L22")))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J23: a state notice (IN impound notice to the registered owner) printed from the Print menu reaches the
+    ' printer with the impound's data.
+    <Fact>
+    Public Sub StateNoticePrintsWithTheImpoundsData()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("IN")
+        NewImpound("L23", "VEHICLE_LICENSE_NUMBER", "9INP23", "RO_NAME", "ROE JANE")
+        Dim since As Date = Now
+        Answer("L23")
+        Run(w.mnuINImpoundNoticePrintRO, "PerformClick")
+        Assert.Contains("ROE JANE", Printed(since, "9INP23"))
         w.MdiParent.Close()
         End Sub)
     End Sub

@@ -4,23 +4,25 @@ Public Class LienJobTests
     ' An impound as the program keeps one: every column of tbl_IMPOUNDS set (text "", numbers 0, dates
     ' 1/1/1901, flags False, as NULLCleanup leaves them), then the values given.
     Private Shared Sub NewImpound(ByVal invoice As String, ParamArray values() As Object)
+        NewRow("tbl_IMPOUNDS", {"INVOICE_NUMBER", invoice, "IMPOUND_START", Today.AddDays(-30)}.Concat(values).ToArray)
+    End Sub
+
+    Private Shared Sub NewRow(ByVal table As String, ByVal values() As Object)
         Using c As Object = Db()
             Dim t As New DataTable
             Dim cmd As Object = c.CreateCommand()
-            cmd.CommandText = "SELECT * FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ''"
+            cmd.CommandText = "SELECT * FROM " & table & " WHERE 1 = 0"
             t.Load(cmd.ExecuteReader())
             Dim r As DataRow = t.NewRow
             For Each col As DataColumn In t.Columns
                 r(col) = If(col.DataType Is GetType(String), "", If(col.DataType Is GetType(Date), CObj(#1/1/1901#), If(col.DataType Is GetType(Boolean), CObj(False), CObj(0))))
             Next
-            r("INVOICE_NUMBER") = invoice
-            r("IMPOUND_START") = Today.AddDays(-30)
             For i As Integer = 0 To values.Length - 1 Step 2
                 r(values(i)) = values(i + 1)
             Next
-            Dim cols = t.Columns.Cast(Of DataColumn)
+            Dim cols = t.Columns.Cast(Of DataColumn).Where(Function(x) Not x.AutoIncrement)
             cmd = c.CreateCommand()
-            cmd.CommandText = "INSERT INTO tbl_IMPOUNDS (" & String.Join(", ", cols.Select(Function(x) x.ColumnName)) & ") VALUES (" & String.Join(", ", cols.Select(Function(x) "?")) & ")"
+            cmd.CommandText = "INSERT INTO " & table & " (" & String.Join(", ", cols.Select(Function(x) x.ColumnName)) & ") VALUES (" & String.Join(", ", cols.Select(Function(x) "?")) & ")"
             For Each col As DataColumn In cols
                 cmd.Parameters.AddWithValue(col.ColumnName, r(col))
             Next
@@ -86,9 +88,9 @@ Public Class LienJobTests
 
     ' As WhenShown, once the form has loaded (a form shows before its Load ends, and a question in Load lets
     ' timers run).
-    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form), Optional ByVal wait As Func(Of Boolean) = Nothing)
         WhenShown(typeName, Sub(f)
-                                If TowAdmin.TowAdminGlobal.SubFormLoading Then WhenLoaded(typeName, act) Else act(f)
+                                If TowAdmin.TowAdminGlobal.SubFormLoading OrElse (wait IsNot Nothing AndAlso wait()) Then WhenLoaded(typeName, act, wait) Else act(f)
                             End Sub)
     End Sub
 
@@ -187,6 +189,55 @@ Public Class LienJobTests
         Answer("L23")
         Run(w.mnuINImpoundNoticePrintRO, "PerformClick")
         Assert.Contains("ROE JANE", Printed(since, "9INP23"))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' Starts the service stand-ins (stubs/services.sh) and points the program's service settings at them.
+    Private Shared Sub StartServices()
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
+            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        TowAdmin.TowAdminGlobal_NoObfuscate.restUriAddress = "127.0.0.1:51972"
+        TowAdmin.My.MySettings.Default("TowAdmin_com_ellatro_AlletixOrderService_AlletixOrderServices") = "http://127.0.0.1:51972/DLOrderService/AlletixOrderService.asmx"
+    End Sub
+
+    ' J25: the DMV services queue the impound's vehicle, send the order to the DMV stand-in and write the
+    ' registered owner it returns into the impound.
+    <Fact>
+    Public Sub DmvLookupWritesTheOwnerIntoTheImpound()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        NewRow("tbl_COMPANY_INFO", {"COMPANY_NAME", "L25 TOWING", "COMPANY_STATE", "CA"})
+        NewImpound("L25", "COMPANY_NAME", "L25 TOWING", "VEHICLE_LICENSE_NUMBER", "7ABC123", "VEHICLE_VIN", "1FTFW1ET9DFA12345", "VEHICLE_MAKE", "FORD", "VEHICLE_MODEL", "F150", "VEHICLE_YEAR", "2013")
+        WhenLoaded("CA_DMV", Sub(f)
+                                 Dim d As TowAdmin.CA_DMV = f
+                                 ' The account settings: the default record first, then the account's user and client code.
+                                 WhenLoaded("DLSConfig", Sub(c)
+                                                             CType(c, TowAdmin.DLSConfig).DLStxtDataUserName.Text = "U1"
+                                                             CType(c, TowAdmin.DLSConfig).DLStxtDataClientCode.Text = "A1"
+                                                             c.ValidateChildren()
+                                                             Run(CType(c, TowAdmin.DLSConfig).DLSbtnApply, "PerformClick")
+                                                         End Sub, Function() TowAdmin.TowAdminGlobal.DLSConfigReload)
+                                 Run(d.mnuAlletixConfig, "PerformClick")
+                                 Assert.Equal("U1", TowAdmin.TowAdminGlobal.DLinkUserName)
+                                 d.NEWtxtInvoiceNumber.Text = "L25"
+                                 Run(d.NEWbtnLoadInvoice, "PerformClick")
+                                 Run(d.NEWbtnAddToQueue, "PerformClick")
+                                 WhenShown("DLSPassword", Sub(p)
+                                                              CType(p, TowAdmin.DLSPassword).txtPassword.Text = "secret"
+                                                              CType(p, TowAdmin.DLSPassword).btnOK.PerformClick()
+                                                          End Sub)
+                                 Run(d.NEWbtnProcessWS, "PerformClick")
+                                 d.Close()
+                             End Sub)
+        Run(w.mnuDMVServices, "PerformClick")
+        Assert.Equal("DOE JOHN Q", Scalar("SELECT RO_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L25"))
         w.MdiParent.Close()
         End Sub)
     End Sub

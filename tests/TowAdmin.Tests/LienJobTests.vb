@@ -242,4 +242,46 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
+    ' J26: with cloud auctions on, an auction date set in the lien dialog posts the vehicle to the cloud auction
+    ' (the services stand-in), which keeps its record under the auction id the impound keeps.
+    <Fact>
+    Public Sub AuctionDatePostsTheVehicleToTheCloudAuction()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        NewRow("tbl_WS_TOWWEB", {"WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26"})
+        NewImpound("L26", "VEHICLE_LICENSE_NUMBER", "8XYZ456", "VEHICLE_VIN", "1G1ZD5STXJF123456", "VEHICLE_MAKE", "CHEV", "VEHICLE_MODEL", "MALIBU", "VEHICLE_YEAR", "2018")
+        ShowImpound(w, "L26")
+        Dim yes As Windows.Forms.Timer = SayYes()
+        WhenLoaded("LienProcessing", Sub(f)
+                                         Dim lp As TowAdmin.LienProcessing = f
+                                         lp.CAchkPostToTowWeb.Checked = True
+                                         Run(lp.CAbtnSaveAuctionDate, "PerformClick")
+                                         lp.LIENcalDateChooser.SetDate(#4/6/2027#)
+                                         Run(lp, "LIENcalDateChooser_DateSelected", lp.LIENcalDateChooser, New Windows.Forms.DateRangeEventArgs(#4/6/2027#, #4/6/2027#))
+                                         Run(lp.LIENbtnApply, "PerformClick")
+                                     End Sub)
+        Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        yes.Stop()
+        Dim id As String = Scalar("SELECT WS_AUCTION_HISTORY_AUCTION_ID FROM tbl_WS_AUCTION_HISTORY WHERE WS_AUCTION_HISTORY_INVOICE_NUMBER = ?", "L26")
+        Assert.Contains("8XYZ456", IO.File.ReadAllText(IO.Path.Combine("/tmp/towadmin-services/auction", id & ".json")))
+        ' A bidder wins it on the auction site; the lien console fetches the bidder into the impound.
+        Using c As New Net.WebClient
+            c.UploadString("http://127.0.0.1:51972/portal", "Id=" & id & "&BidderName=ROE+JANE&BidderCity=OAKLAND&BidAmount=500")
+        End Using
+        Run(w.mnuLienManagement, "PerformClick")
+        Dim lm As TowAdmin.LienManagement = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.LienManagement).Single
+        Run(lm.INVbtnLoad, "PerformClick")
+        lm.INVlvwImpoundList.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.SubItems(1).Text = "L26").Checked = True
+        Try
+            Run(lm.mnuGetBidData, "PerformClick")
+        Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is ComponentModel.Win32Exception
+            ' Then the download report (a .txt) is opened with Process.Start, which Mono here refuses (reported).
+        End Try
+        Assert.Equal("ROE JANE", Scalar("SELECT AUCTION_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L26"))
+        lm.Close()
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
 End Class

@@ -49,7 +49,7 @@ Public Class LienJobTests
         End Using
     End Function
 
-    ' DEBUG
+    ' A failing job's exception carries the messages shown and the program's event log.
     Private Shared Sub Dbg(ByVal a As Action)
         Try
             a()
@@ -280,6 +280,28 @@ Public Class LienJobTests
         End Try
         Assert.Equal("ROE JANE", Scalar("SELECT AUCTION_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L26"))
         lm.Close()
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J24: the WSP release forms of an agency's impounds released in a date range print with the impound's data.
+    <Fact>
+    Public Sub WspReleaseFormsPrintTheAgencysReleases()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        NewRow("tbl_AGENCY", {"AGENCY_NAME", "WSP DISTRICT 2", "AGENCY_CODE", "WSP2"})
+        NewImpound("L24", "AGENCY_NAME", "WSP DISTRICT 2", "RELEASE_DATE", Today.AddDays(-1), "VEHICLE_LICENSE_NUMBER", "WSP24A", "REMOVE_INVENTORY", True)
+        Dim since As Date = Now
+        WhenLoaded("IMPWSPRelease", Sub(f)
+                                        Dim r As TowAdmin.IMPWSPRelease = f
+                                        r.cboAgencyCode.Text = "WSP DISTRICT 2"
+                                        r.DateTimePicker1.Value = Today.AddDays(-7)
+                                        r.DateTimePicker2.Value = Today
+                                        Run(r.btnPrint, "PerformClick")
+                                        r.Close()
+                                    End Sub)
+        Run(w.mnuWSPRF, "PerformClick")
+        Assert.Contains("WSP DISTRICT 2", Printed(since, "WSP24A"))
         w.MdiParent.Close()
         End Sub)
     End Sub

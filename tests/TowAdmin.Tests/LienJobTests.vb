@@ -1,52 +1,13 @@
 ' Liens and state forms (J21-J26), each job run from the main window on an impound of the test's own.
 Public Class LienJobTests
 
-    ' An impound as the program keeps one: every column of tbl_IMPOUNDS set (text "", numbers 0, dates
-    ' 1/1/1901, flags False, as NULLCleanup leaves them), then the values given.
+    ' An impound as the program's forms write one (TestDatabase.AddRow), started 30 days ago, with the values given.
     Private Shared Sub NewImpound(ByVal invoice As String, ParamArray values() As Object)
-        NewRow("tbl_IMPOUNDS", {"INVOICE_NUMBER", invoice, "IMPOUND_START", Today.AddDays(-30)}.Concat(values).ToArray)
+        AddRow("tbl_IMPOUNDS", {"INVOICE_NUMBER", invoice, "IMPOUND_START", Today.AddDays(-30)}.Concat(values).ToArray)
     End Sub
-
-    Private Shared Sub NewRow(ByVal table As String, ByVal values() As Object)
-        Using c As Object = Db()
-            Dim t As New DataTable
-            Dim cmd As Object = c.CreateCommand()
-            cmd.CommandText = "SELECT * FROM " & table & " WHERE 1 = 0"
-            t.Load(cmd.ExecuteReader())
-            Dim r As DataRow = t.NewRow
-            For Each col As DataColumn In t.Columns
-                r(col) = If(col.DataType Is GetType(String), "", If(col.DataType Is GetType(Date), CObj(#1/1/1901#), If(col.DataType Is GetType(Boolean), CObj(False), CObj(0))))
-            Next
-            For i As Integer = 0 To values.Length - 1 Step 2
-                r(values(i)) = values(i + 1)
-            Next
-            Dim cols = t.Columns.Cast(Of DataColumn).Where(Function(x) Not x.AutoIncrement)
-            cmd = c.CreateCommand()
-            cmd.CommandText = "INSERT INTO " & table & " (" & String.Join(", ", cols.Select(Function(x) x.ColumnName)) & ") VALUES (" & String.Join(", ", cols.Select(Function(x) "?")) & ")"
-            For Each col As DataColumn In cols
-                cmd.Parameters.AddWithValue(col.ColumnName, r(col))
-            Next
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    ' An open connection of the program's OleDb (this project sees two OleDb namespaces: the framework's and the
-    ' program's stand-in).
-    Private Shared Function Db() As IDisposable
-        Dim c As Object = Activator.CreateInstance(GetType(TowAdmin.MainWindow).Assembly.GetType("System.Data.OleDb.OleDbConnection"), Connection())
-        c.Open()
-        Return c
-    End Function
 
     Private Shared Function Scalar(ByVal sql As String, ParamArray args() As Object) As Object
-        Using c As Object = Db()
-            Dim cmd As Object = c.CreateCommand()
-            cmd.CommandText = sql
-            For Each a As Object In args
-                cmd.Parameters.AddWithValue("p", a)
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
+        Return Query(sql, args).Rows(0)(0)
     End Function
 
     ' A failing job's exception carries the messages shown and the program's event log.
@@ -127,8 +88,6 @@ Public Class LienJobTests
     End Function
 
     Private Shared Function Start(ByVal state As String) As TowAdmin.MainWindow
-        ' As in a new process: the globals of a start before this one's in the same process are put back.
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
         Dim w As TowAdmin.MainWindow = StartProgram()
         TowAdmin.TowAdminWA.StateName = state
         Messages.Clear()
@@ -213,7 +172,7 @@ Public Class LienJobTests
         Dbg(Sub()
         StartServices()
         Dim w As TowAdmin.MainWindow = Start("CA")
-        NewRow("tbl_COMPANY_INFO", {"COMPANY_NAME", "L25 TOWING", "COMPANY_STATE", "CA"})
+        AddRow("tbl_COMPANY_INFO", "COMPANY_NAME", "L25 TOWING", "COMPANY_STATE", "CA")
         NewImpound("L25", "COMPANY_NAME", "L25 TOWING", "VEHICLE_LICENSE_NUMBER", "7ABC123", "VEHICLE_VIN", "1FTFW1ET9DFA12345", "VEHICLE_MAKE", "FORD", "VEHICLE_MODEL", "F150", "VEHICLE_YEAR", "2013")
         WhenLoaded("CA_DMV", Sub(f)
                                  Dim d As TowAdmin.CA_DMV = f
@@ -249,7 +208,7 @@ Public Class LienJobTests
         Dbg(Sub()
         StartServices()
         Dim w As TowAdmin.MainWindow = Start("CA")
-        NewRow("tbl_WS_TOWWEB", {"WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26"})
+        AddRow("tbl_WS_TOWWEB", "WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26")
         NewImpound("L26", "VEHICLE_LICENSE_NUMBER", "8XYZ456", "VEHICLE_VIN", "1G1ZD5STXJF123456", "VEHICLE_MAKE", "CHEV", "VEHICLE_MODEL", "MALIBU", "VEHICLE_YEAR", "2018")
         ShowImpound(w, "L26")
         Dim yes As Windows.Forms.Timer = SayYes()
@@ -289,7 +248,7 @@ Public Class LienJobTests
     Public Sub WspReleaseFormsPrintTheAgencysReleases()
         Dbg(Sub()
         Dim w As TowAdmin.MainWindow = Start("WA")
-        NewRow("tbl_AGENCY", {"AGENCY_NAME", "WSP DISTRICT 2", "AGENCY_CODE", "WSP2"})
+        AddRow("tbl_AGENCY", "AGENCY_NAME", "WSP DISTRICT 2", "AGENCY_CODE", "WSP2")
         NewImpound("L24", "AGENCY_NAME", "WSP DISTRICT 2", "RELEASE_DATE", Today.AddDays(-1), "VEHICLE_LICENSE_NUMBER", "WSP24A", "REMOVE_INVENTORY", True)
         Dim since As Date = Now
         WhenLoaded("IMPWSPRelease", Sub(f)

@@ -44,7 +44,7 @@ Namespace Global.CrystalDecisions.Windows.Forms
             Set(ByVal value As Object)
                 source = value
                 Dim report = TryCast(value, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-                box.Lines = If(report Is Nothing, New String() {}, report.Listing(Integer.MaxValue).ToArray())
+                box.Lines = If(report Is Nothing, New String() {}, report.Listing(100).ToArray())
             End Set
         End Property
 

@@ -84,4 +84,49 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' A control of a form by name.
+    Private Shared Function Ctl(ByVal f As Windows.Forms.Form, ByVal name As String) As Object
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    ' A standard tow by the company TOWCO for the billing account ACME, towed 40 days ago, with a base rate and no tax.
+    Private Shared Sub NewTow(ByVal inv As String, ByVal rate As Decimal)
+        If Query("SELECT COUNT(*) FROM tbl_COMPANY_INFO").Rows(0)(0) = 0 Then
+            Query("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('TOWCO', 0, 0, 0)")
+            Query("INSERT INTO tbl_BILLING (BILLING_CODE, BILLING_NAME, INACTIVE) VALUES ('ACME', 'ACME', FALSE)")
+        End If
+        Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME, COMPANY_NAME, BILLING_NAME, BASE_RATE, TAX_RATE, EXTRA_MILES, EXTRA_MILES_RATE, PICKUP_DISTANCE, PICKUP_RATE, DROP_DISTANCE, DROP_RATE, COLLECTIONS, TOW_START, TOW_END) VALUES (?, ?, 'TOWCO', 'ACME', ?, 0, 0, 0, 0, 0, 0, 0, 0, ?, ?)",
+              inv, "OWNER " & inv, rate, Today.AddDays(-40), Today.AddDays(-40))
+    End Sub
+
+    ''' <summary>J28: payments received from one billing account against two of its standard tow invoices, the second
+    ''' larger than owed (saved in full as the code does; the invoice leaves the list of balances due).</summary>
+    <Fact>
+    Public Sub PaymentsReceivedAgainstTheInvoicesOfAnAccount()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim inv As String = "R" & Now.ToString("HHmmssfff")
+        NewTow(inv & "A", 100) : NewTow(inv & "B", 80)
+        Dim listed As New List(Of String)
+        WhenShown("ReceivePayments", Sub(f)
+                                         Dim list As Windows.Forms.ListView = Ctl(f, "STDlvwInvoiceList")
+                                         Ctl(f, "STDcboReceived").Text = "ACME"
+                                         Run(f, "STDbtnInvoiceSearch_Click")
+                                         For Each pay As String() In {({"A", "60"}), ({"B", "95"})}
+                                             list.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = inv & pay(0)).Checked = True
+                                             Run(f, "STDbtnNewPayment_Click")
+                                             Ctl(f, "STDtxtAmountPaid").Text = pay(1)
+                                             Ctl(f, "STDchkCash").Checked = True
+                                             Run(f, "STDbtnApply_Click")
+                                         Next
+                                         listed.AddRange(list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(2).Text))
+                                         f.Close()
+                                     End Sub)
+        Run(w.mnuReceivePayments, "PerformClick")
+        Assert.Equal({inv & "A $40.00"}, listed)
+        Dim paid As DataTable = Query("SELECT INVOICE_NUMBER, PAYMENT_BASE_AMOUNT, PAYMENT_CASH FROM tbl_PAYMENTS_TRANSPORT ORDER BY INVOICE_NUMBER")
+        Assert.Equal({inv & "A", inv & "B"}, paid.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
+        Assert.Equal({60D, 95D}, paid.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(1))))
+        w.MdiParent.Close()
+    End Sub
+
 End Class

@@ -740,15 +740,6 @@ Partial Module TowAdminGlobal
     End Function
 #End Region
 
-    ' EndCurrentEdit as .NET does it: each binding of the row first writes its control's value (Mono's leaves out
-    ' the values that code set in bound controls, such as the hidden labels).
-    Friend Sub EndEdit(ByVal bm As System.Windows.Forms.BindingManagerBase)
-        For Each b As System.Windows.Forms.Binding In bm.Bindings
-            b.WriteValue()
-        Next
-        bm.EndCurrentEdit()
-    End Sub
-
 #Region "Log Processing"
     Friend Sub AppendSB(ByVal AddText As String)
         If GlobalSB.Length = 0 Then

@@ -91,7 +91,7 @@ Public Class ConfigurationJobTests
                                 End Sub)
     End Sub
 
-    ' J38: a customer account with a linked file.
+    ' J38: a customer account with an authorized agent and a linked file.
     <Fact>
     Public Sub CustomerAccountWithAgentAndLinkedFile()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -105,6 +105,11 @@ Public Class ConfigurationJobTests
                                                 Answer("C100")
                                                 Run(cam.CAMbtnAddNew, "PerformClick")
                                                 cam.CAMtxtCustomerName.Text = "Best Body Shop"
+                                                WhenShown("IPAdd", Sub(d)
+                                                                       CType(d, TowAdmin.IPAdd).IPtxtName.Text = "Ann Agent"
+                                                                       CType(d, TowAdmin.IPAdd).IPbtnApply.PerformClick()
+                                                                   End Sub)
+                                                Run(cam.CAMbtnAgentAdd, "PerformClick")
                                                 PickFile(file)
                                                 Run(cam.CAMbtnLinkedAdd, "PerformClick")
                                                 Run(cam.CAMbtnApply, "PerformClick")
@@ -112,6 +117,7 @@ Public Class ConfigurationJobTests
                                             End Sub)
         Run(w.mnuAccountManager, "PerformClick")
         Assert.Equal("Best Body Shop", Scalar("SELECT BILLING_NAME FROM tbl_BILLING WHERE BILLING_CODE = 'C100'"))
+        Assert.Equal("Ann Agent", Scalar("SELECT IP_NAME FROM tbl_INTERESTED_PARTIES WHERE IP_INVOICE_NUMBER = 'C100' AND IP_TYPE = 'CAM'"))
         Assert.Equal("contract.txt", Scalar("SELECT LINKED_FILE_NAME FROM tbl_LINKED_FILES WHERE LINKED_FILE_INVOICE_NUMBER = 'C100' AND LINKED_FILE_TYPE = 'CAM'"))
         Assert.Empty(Messages)
         w.MdiParent.Close()
@@ -182,7 +188,7 @@ Public Class ConfigurationJobTests
     End Sub
 
     ' J41: an impound template made in Template Manager (its invoice edited in Impound Details, saved as the
-    ' template); the template's invoice is removed after.
+    ' template) keeps its values; the template's invoice is removed after.
     <Fact>
     Public Sub ImpoundTemplateIsSaved()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -191,6 +197,8 @@ Public Class ConfigurationJobTests
                                          Dim tm As TowAdmin.TemplateManager = CType(f, TowAdmin.TemplateManager)
                                          WhenShown("IMPInformation", Sub(d)
                                                                          Dim i As TowAdmin.IMPInformation = CType(d, TowAdmin.IMPInformation)
+                                                                         i.IMPtbcMain.SelectedTab = i.TPVehicleInfo
+                                                                         Windows.Forms.Application.DoEvents()
                                                                          i.VEHtxtMake.Text = "Tesla"
                                                                          i.IMPtbcMain.SelectedTab = i.TPMiscInfo
                                                                          Answer("Lot tow")
@@ -203,7 +211,7 @@ Public Class ConfigurationJobTests
                                      End Sub)
         Run(w.mnuTemplateManager, "PerformClick")
         Assert.Equal({"Create Template: OK"}, Messages)
-        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tbl_TEMPLATE_IMPOUNDS WHERE TEMPLATE_NAME = 'Lot tow'")))
+        Assert.Equal("Tesla", Scalar("SELECT VEHICLE_MAKE FROM tbl_TEMPLATE_IMPOUNDS WHERE TEMPLATE_NAME = 'Lot tow'"))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS")))
         w.MdiParent.Close()
     End Sub

@@ -12,14 +12,16 @@ Public Class ConfigurationJobTests
         End Using
     End Function
 
-    ' J37: Configuration Manager adds an employee, a truck, an agency and a court, and edits the company.
+    ' J37: Configuration Manager adds an employee, a truck, an agency and a court, and edits the company; an
+    ' inactive employee is listed only with Show Inactive; a column click sorts the list.
     <Fact>
     Public Sub ConfigurationManagerAddsEmployeeTruckAgencyCourtAndCompany()
         Dim w As TowAdmin.MainWindow = StartProgram()
         ' A licensed database holds its company; a new one has none, and none is added here.
         Scalar("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, COMPANY_PHONE, COMPANY_FAX, STREET_ADDRESS, STREET_CITY, STREET_STATE, STREET_ZIP, MAILING_ADDRESS, MAILING_CITY, MAILING_STATE, MAILING_ZIP, TAX_ID, AUTHORIZED_AGENT, RTTO, AUCTION_ADDRESS, AUCTION_CITY, AUCTION_STATE, AUCTION_ZIP, AUCTION_TIME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('Licensed Co', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', 0, 0, 0)")
         Messages.Clear()
-        Dim employees As Integer = -1
+        Dim employees, withInactive As Integer
+        Dim firstByName As String = ""
         WhenShown("ConfigManager", Sub(f)
                                        Dim cm As TowAdmin.ConfigManager = CType(f, TowAdmin.ConfigManager)
                                        WhenShown("EmployeeInfo", Sub(d)
@@ -29,7 +31,19 @@ Public Class ConfigurationJobTests
                                                                      e.btnUpdate.PerformClick()
                                                                  End Sub)
                                        Run(cm.mnuAddEmployee, "PerformClick")
+                                       WhenShown("EmployeeInfo", Sub(d)
+                                                                     Dim e As TowAdmin.EmployeeInfo = CType(d, TowAdmin.EmployeeInfo)
+                                                                     e.txtEMPLOYEE_CODE.Text = "AB"
+                                                                     e.txtEMPLOYEE_NAME.Text = "Ann Idle"
+                                                                     e.chkInactive.Checked = True
+                                                                     e.btnUpdate.PerformClick()
+                                                                 End Sub)
+                                       Run(cm.mnuAddEmployee, "PerformClick")
                                        employees = cm.EMPlvwEmployeeInfo.Items.Count
+                                       cm.chkShowInactive.Checked = True
+                                       withInactive = cm.EMPlvwEmployeeInfo.Items.Count
+                                       Run(cm, "EMPlvwEmployeeInfo_ColumnClick", cm.EMPlvwEmployeeInfo, New Windows.Forms.ColumnClickEventArgs(1))
+                                       firstByName = cm.EMPlvwEmployeeInfo.Items(0).Text
                                        WhenShown("TruckInfo", Sub(d)
                                                                   Dim t As TowAdmin.TruckInfo = CType(d, TowAdmin.TruckInfo)
                                                                   t.txtTRUCK_NUMBER.Text = "T7"
@@ -63,6 +77,8 @@ Public Class ConfigurationJobTests
         Run(w.mnuConfigurationManager, "PerformClick")
         Assert.Equal("John Driver", Scalar("SELECT EMPLOYEE_NAME FROM tbl_EMPLOYEE WHERE EMPLOYEE_CODE = 'JD'"))
         Assert.Equal(1, employees)
+        Assert.Equal(2, withInactive)
+        Assert.Equal("AB", firstByName)
         Assert.Equal("Ford", Scalar("SELECT TRUCK_MAKE FROM tbl_TRUCK WHERE TRUCK_NUMBER = 'T7'"))
         Assert.Equal("Highway Patrol", Scalar("SELECT AGENCY_NAME FROM tbl_AGENCY WHERE AGENCY_CODE = 'CHP'"))
         Assert.Equal("Superior Court", Scalar("SELECT COURT_NAME FROM tbl_COURT WHERE COURT_CODE = 'SC1'"))

@@ -332,4 +332,40 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' Rule (J37, J38): an employee without a name and a customer account without a code are refused with the
+    ' program's message, and nothing of them is saved.
+    <Fact>
+    Public Sub EmptyRequiredFieldsAreRefused()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Messages.Clear()
+        Dim open As Boolean
+        WhenShown("ConfigManager", Sub(f)
+                                       Dim cm As TowAdmin.ConfigManager = CType(f, TowAdmin.ConfigManager)
+                                       WhenShown("EmployeeInfo", Sub(d)
+                                                                     Dim e As TowAdmin.EmployeeInfo = CType(d, TowAdmin.EmployeeInfo)
+                                                                     e.txtEMPLOYEE_CODE.Text = "X1"
+                                                                     e.txtEMPLOYEE_NAME.Text = ""
+                                                                     Run(e.btnUpdate, "PerformClick")
+                                                                     open = e.Visible
+                                                                     e.Close()
+                                                                 End Sub)
+                                       Run(cm.mnuAddEmployee, "PerformClick")
+                                       cm.Close()
+                                   End Sub)
+        Run(w.mnuConfigurationManager, "PerformClick")
+        Assert.True(open)
+        Assert.Equal({"Employee Name Required: OK"}, Messages)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_EMPLOYEE WHERE EMPLOYEE_CODE = 'X1'")))
+        Messages.Clear()
+        WhenShown("CustomerAccountManager", Sub(f)
+                                                Answer("")
+                                                Run(CType(f, TowAdmin.CustomerAccountManager).CAMbtnAddNew, "PerformClick")
+                                                f.Close()
+                                            End Sub)
+        Run(w.mnuAccountManager, "PerformClick")
+        Assert.Equal({"Missing Account Code: OK"}, Messages)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_BILLING")))
+        w.MdiParent.Close()
+    End Sub
+
 End Class

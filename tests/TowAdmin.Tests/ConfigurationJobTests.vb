@@ -13,7 +13,8 @@ Public Class ConfigurationJobTests
     End Function
 
     ' J37: Configuration Manager adds an employee, a truck, an agency and a court, and edits the company; an
-    ' inactive employee is listed only with Show Inactive; a column click sorts the list.
+    ' inactive employee is listed only with Show Inactive; a column click sorts the list; a new impound offers
+    ' the new truck and driver.
     <Fact>
     Public Sub ConfigurationManagerAddsEmployeeTruckAgencyCourtAndCompany()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -84,6 +85,26 @@ Public Class ConfigurationJobTests
         Assert.Equal("Superior Court", Scalar("SELECT COURT_NAME FROM tbl_COURT WHERE COURT_CODE = 'SC1'"))
         Assert.Equal("Acme Towing", Scalar("SELECT COMPANY_NAME FROM tbl_COMPANY_INFO"))
         Assert.Empty(Messages)
+        ' A new impound offers the new truck and the active driver (the lists of its truck and driver boxes).
+        Dim trucks, drivers As New List(Of String)
+        WhenShown("IMPNewImpound1", Sub(f)
+                                        WhenShown("IMPInformation", Sub(d)
+                                                                        Dim i As TowAdmin.IMPInformation = CType(d, TowAdmin.IMPInformation)
+                                                                        For Each r As Data.DataRow In i.DS_IMP_Truck_Info1.Tables("tbl_TRUCK").Rows
+                                                                            trucks.Add(r("TRUCK_NUMBER"))
+                                                                        Next
+                                                                        For Each r As Data.DataRow In i.DS_IMP_Employee_Info1.Tables("tbl_EMPLOYEE").Rows
+                                                                            drivers.Add(r("EMPLOYEE_CODE"))
+                                                                        Next
+                                                                        Run(i.IMPbtnApply, "PerformClick")
+                                                                    End Sub)
+                                        CType(f, TowAdmin.IMPNewImpound1).txtInvoiceNumber.Text = "N1"
+                                        Run(CType(f, TowAdmin.IMPNewImpound1).btnAddNew, "PerformClick")
+                                    End Sub)
+        Run(w, "MAINlblNewImpound_Click")
+        Assert.Contains("T7", trucks)
+        Assert.Contains("JD", drivers)
+        Assert.DoesNotContain("AB", drivers)
         w.MdiParent.Close()
     End Sub
 

@@ -225,7 +225,7 @@ Public Class ConfigurationJobTests
     End Sub
 
     ' J41: an impound template made in Template Manager (its invoice edited in Impound Details, saved as the
-    ' template) keeps its values; the template's invoice is removed after.
+    ' template) keeps its values; the template's invoice is removed after; a new impound takes its values.
     <Fact>
     Public Sub ImpoundTemplateIsSaved()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -250,6 +250,17 @@ Public Class ConfigurationJobTests
         Assert.Equal({"Create Template: OK"}, Messages)
         Assert.Equal("Tesla", Scalar("SELECT VEHICLE_MAKE FROM tbl_TEMPLATE_IMPOUNDS WHERE TEMPLATE_NAME = 'Lot tow'"))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS")))
+        ' A new impound from the template takes its values.
+        WhenShown("IMPNewImpound1", Sub(f)
+                                        Dim n As TowAdmin.IMPNewImpound1 = CType(f, TowAdmin.IMPNewImpound1)
+                                        WhenShown("IMPInformation", Sub(d) Run(CType(d, TowAdmin.IMPInformation).IMPbtnApply, "PerformClick"))
+                                        n.txtInvoiceNumber.Text = "N2"
+                                        n.radUseTemplate.Checked = True
+                                        n.cboTemplates.Text = "Lot tow"
+                                        Run(n.btnAddNew, "PerformClick")
+                                    End Sub)
+        Run(w, "MAINlblNewImpound_Click")
+        Assert.Equal("Tesla", Scalar("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'N2'"))
         w.MdiParent.Close()
     End Sub
 

@@ -224,30 +224,58 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J41: an impound template made in Template Manager (its invoice edited in Impound Details, saved as the
-    ' template) keeps its values; the template's invoice is removed after; a new impound takes its values.
+    ' Opens the tabs that show a control, as its user does before typing in it.
+    Private Shared Sub Shown(ByVal c As Windows.Forms.Control)
+        While c IsNot Nothing
+            If TypeOf c Is Windows.Forms.TabPage Then CType(c.Parent, Windows.Forms.TabControl).SelectedTab = CType(c, Windows.Forms.TabPage)
+            c = c.Parent
+        End While
+        Windows.Forms.Application.DoEvents()
+    End Sub
+
+    ' Types text into a control as its user does: opens its tab, enters it, types, and leaves it.
+    Private Shared Sub Type(ByVal c As Windows.Forms.Control, ByVal text As String)
+        Shown(c)
+        c.Focus()
+        c.Text = text
+        c.FindForm().SelectNextControl(c, True, True, True, True)
+    End Sub
+
+    ' J41: an impound and a tow template made in Template Manager (each invoice edited in its details form, saved as the
+    ' template) keep their values; the templates' invoices are removed after; a new impound takes its values.
     <Fact>
-    Public Sub ImpoundTemplateIsSaved()
+    Public Sub ImpoundAndTowTemplatesAreSaved()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Messages.Clear()
         WhenShown("TemplateManager", Sub(f)
                                          Dim tm As TowAdmin.TemplateManager = CType(f, TowAdmin.TemplateManager)
                                          WhenShown("IMPInformation", Sub(d)
                                                                          Dim i As TowAdmin.IMPInformation = CType(d, TowAdmin.IMPInformation)
-                                                                         i.IMPtbcMain.SelectedTab = i.TPVehicleInfo
-                                                                         Windows.Forms.Application.DoEvents()
-                                                                         i.VEHtxtMake.Text = "Tesla"
-                                                                         i.IMPtbcMain.SelectedTab = i.TPMiscInfo
+                                                                         Type(i.VEHtxtMake, "Tesla")
+                                                                         Shown(i.IMPbtnSaveTemplate)
                                                                          Answer("Lot tow")
                                                                          Run(i.IMPbtnSaveTemplate, "PerformClick")
                                                                          If i.Visible Then i.Close()
                                                                      End Sub)
                                          Answer("Lot tow")
                                          Run(tm.IMPbtnAdd, "PerformClick")
+                                         WhenShown("TRNInformation", Sub(d)
+                                                                         Dim i As TowAdmin.TRNInformation = CType(d, TowAdmin.TRNInformation)
+                                                                         Type(i.VEHtxtMake, "Volvo")
+                                                                         Shown(i.TRNbtnSaveTemplate)
+                                                                         Answer("Yard tow")
+                                                                         Run(i.TRNbtnSaveTemplate, "PerformClick")
+                                                                         If i.Visible Then i.Close()
+                                                                     End Sub)
+                                         Shown(tm.TRNbtnAdd)
+                                         Answer("Yard tow")
+                                         Run(tm.TRNbtnAdd, "PerformClick")
                                          tm.Close()
                                      End Sub)
         Run(w.mnuTemplateManager, "PerformClick")
-        Assert.Equal({"Create Template: OK"}, Messages)
+        Assert.Equal({"Create Template: OK", "Create Template: OK"}, Messages)
+        Assert.Equal("Volvo", Scalar("SELECT VEHICLE_MAKE FROM tbl_TEMPLATE_TRANSPORTS WHERE TEMPLATE_NAME = 'Yard tow'"))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_TRANSPORTS")))
         Assert.Equal("Tesla", Scalar("SELECT VEHICLE_MAKE FROM tbl_TEMPLATE_IMPOUNDS WHERE TEMPLATE_NAME = 'Lot tow'"))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS")))
         ' A new impound from the template takes its values.

@@ -180,10 +180,11 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J40: a miscellaneous charge, a report code and a commission rate.
+    ' J40: a miscellaneous charge (another one added and deleted), a report code and a commission rate.
     <Fact>
     Public Sub ChargeReportCodeAndCommissionRateAreSaved()
         Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim charges As Integer
         Messages.Clear()
         WhenShown("ChargesInfo", Sub(f)
                                      Dim c As TowAdmin.ChargesInfo = CType(f, TowAdmin.ChargesInfo)
@@ -192,6 +193,14 @@ Public Class ConfigurationJobTests
                                      c.txtCHARGE_DESCRIPTION.Text = "Winching"
                                      c.txtCHARGE_BASE.Text = "40"
                                      Run(c.btnUpdate, "PerformClick")
+                                     Run(c.btnAdd, "PerformClick")
+                                     c.txtCHARGE_CODE.Text = "FUEL"
+                                     c.txtCHARGE_DESCRIPTION.Text = "Fuel"
+                                     Run(c.btnUpdate, "PerformClick")
+                                     c.lvwCharges.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(x) x.Text = "FUEL").Selected = True
+                                     WhenShown("ChargesDelete", Sub(d) CType(d, TowAdmin.ChargesDelete).btnYes.PerformClick())
+                                     Run(c.btnDelete, "PerformClick")
+                                     charges = c.lvwCharges.Items.Count
                                      c.Close()
                                  End Sub)
         Run(w.mnuChargesInfo, "PerformClick")
@@ -218,6 +227,8 @@ Public Class ConfigurationJobTests
         Assert.Empty(Messages)
         Assert.Equal("Winching", Scalar("SELECT CHARGE_DESCRIPTION FROM tbl_CHARGES WHERE CHARGE_CODE = 'WINCH'"))
         Assert.Equal(40D, CDec(Scalar("SELECT CHARGE_BASE FROM tbl_CHARGES WHERE CHARGE_CODE = 'WINCH'")))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES")))
+        Assert.Equal(1, charges)
         Assert.Equal("Fleet account", Scalar("SELECT REPORT_CODES_DESCRIPTION FROM tbl_REPORT_CODES WHERE REPORT_CODES_CODE = 'FLEET' AND REPORT_CODES_TYPE = 1"))
         Assert.Equal(0.3, CDbl(Scalar("SELECT COMMISSION_RATE_RATE FROM tbl_COMMISSION_RATE WHERE COMMISSION_RATE_DESCRIPTION = 'Senior driver'")))
         Assert.Empty(Messages)
@@ -292,13 +303,15 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J42: Program Parameters saves the default settings; a key code that does not validate is refused and
-    ' not saved.
+    ' J42: Program Parameters saves the default settings; the licence service gives no new code, and a key
+    ' code that does not validate is refused and not saved.
     <Fact>
     Public Sub ProgramParametersSaveDefaultsAndRefuseABadKeyCode()
         Dim w As TowAdmin.MainWindow = StartProgram()
         ' The parameters row that a licensed database holds, here with no key in it.
         Scalar("INSERT INTO tbl_DB_PARAMETERS (EXPIRATION_CODE1, EXPIRATION_CODE2, EXPIRATION_CODE3, EXPIRATION_CODE4, EXPIRATION_CODE5, NETWORK_LOCATION, LF_NETWORK_LOCATION, SQL_SERVER_ID, SQL_WORKSTATION_ID) VALUES ('.', '.', '.', '.', '.', '.', '.', '.', '.')")
+        Dim code2 As String = ""
+        Dim refused As Boolean
         Messages.Clear()
         WhenShown("DB_Parameters", Sub(f)
                                        Dim p As TowAdmin.DB_Parameters = CType(f, TowAdmin.DB_Parameters)
@@ -316,13 +329,17 @@ Public Class ConfigurationJobTests
         Assert.True(CBool(Scalar("SELECT DEFAULT_AUTOGEN_SEQ_IMP FROM tbl_DEFAULT_SETTINGS")))
         WhenShown("DB_Parameters", Sub(f)
                                        Dim p As TowAdmin.DB_Parameters = CType(f, TowAdmin.DB_Parameters)
+                                       Run(p.btnGetNewCode, "PerformClick")
+                                       code2 = p.txtExpirationCode2.Text
                                        p.txtExpirationCode1.Text = "NOT-A-KEY"
+                                       Dim n As Integer = Messages.Count
                                        Run(p.btnUpdate, "PerformClick")
-                                       Assert.True(p.Visible)
+                                       refused = p.Visible And Messages.Count > n
                                        p.btnCancelAll.PerformClick()
                                    End Sub)
         Run(w.mnuDBParameters, "PerformClick")
-        Assert.NotEmpty(Messages)
+        Assert.Equal(".", code2)
+        Assert.True(refused)
         Assert.Equal(".", Scalar("SELECT EXPIRATION_CODE1 FROM tbl_DB_PARAMETERS"))
         w.MdiParent.Close()
     End Sub

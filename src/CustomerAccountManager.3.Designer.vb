@@ -1107,8 +1107,8 @@ Partial Class CustomerAccountManager
         '
         'CAMcboAssignCompany
         '
-        Me.CAMcboAssignCompany.DataSource = Me.DS_tbl_COMPANY_INFO1
-        Me.CAMcboAssignCompany.DisplayMember = "tbl_COMPANY_INFO.COMPANY_NAME"
+        Me.CAMcboAssignCompany.DataSource = Me.DS_tbl_COMPANY_INFO1.tbl_COMPANY_INFO
+        Me.CAMcboAssignCompany.DisplayMember = "COMPANY_NAME"
         Me.CAMcboAssignCompany.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CAMcboAssignCompany.Location = New System.Drawing.Point(136, 72)
         Me.CAMcboAssignCompany.Name = "CAMcboAssignCompany"

@@ -1268,7 +1268,7 @@ Partial Class PropertyManager
 		'
 		'lblCourtFullName
 		'
-		Me.lblCourtFullName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_COURT1, "tbl_COURT.COURT_NAME", True))
+		Me.lblCourtFullName.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_COURT1.tbl_COURT, "COURT_NAME", True))
 		Me.lblCourtFullName.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold)
 		Me.lblCourtFullName.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.lblCourtFullName.Location = New System.Drawing.Point(222, 75)
@@ -1285,8 +1285,8 @@ Partial Class PropertyManager
 		'
 		'cboCourtID
 		'
-		Me.cboCourtID.DataSource = Me.DS_tbl_COURT1
-		Me.cboCourtID.DisplayMember = "tbl_COURT.COURT_CODE"
+		Me.cboCourtID.DataSource = Me.DS_tbl_COURT1.tbl_COURT
+		Me.cboCourtID.DisplayMember = "COURT_CODE"
 		Me.cboCourtID.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.cboCourtID.Location = New System.Drawing.Point(264, 48)
 		Me.cboCourtID.Name = "cboCourtID"
@@ -1335,7 +1335,7 @@ Partial Class PropertyManager
 		'
 		'PAMlblBillingNameData
 		'
-		Me.PAMlblBillingNameData.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_BILLING1, "tbl_BILLING.BILLING_NAME", True))
+		Me.PAMlblBillingNameData.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DS_tbl_BILLING1.tbl_BILLING, "BILLING_NAME", True))
 		Me.PAMlblBillingNameData.Location = New System.Drawing.Point(20, 20)
 		Me.PAMlblBillingNameData.Name = "PAMlblBillingNameData"
 		Me.PAMlblBillingNameData.Size = New System.Drawing.Size(0, 0)
@@ -1415,8 +1415,8 @@ Partial Class PropertyManager
 		'
 		'PAMcboBillingName
 		'
-		Me.PAMcboBillingName.DataSource = Me.DS_tbl_BILLING1
-		Me.PAMcboBillingName.DisplayMember = "tbl_BILLING.BILLING_NAME"
+		Me.PAMcboBillingName.DataSource = Me.DS_tbl_BILLING1.tbl_BILLING
+		Me.PAMcboBillingName.DisplayMember = "BILLING_NAME"
 		Me.PAMcboBillingName.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 		Me.PAMcboBillingName.Location = New System.Drawing.Point(56, 48)
 		Me.PAMcboBillingName.Name = "PAMcboBillingName"
@@ -1593,8 +1593,8 @@ Partial Class PropertyManager
 		'
 		'PAMcboCompany
 		'
-		Me.PAMcboCompany.DataSource = Me.DS_Company1
-		Me.PAMcboCompany.DisplayMember = "tbl_COMPANY_INFO.COMPANY_NAME"
+		Me.PAMcboCompany.DataSource = Me.DS_Company1.tbl_COMPANY_INFO
+		Me.PAMcboCompany.DisplayMember = "COMPANY_NAME"
 		Me.PAMcboCompany.Location = New System.Drawing.Point(372, 11)
 		Me.PAMcboCompany.Name = "PAMcboCompany"
 		Me.PAMcboCompany.Size = New System.Drawing.Size(196, 21)

@@ -12,14 +12,18 @@ Public Class ConfigurationJobTests
         End Using
     End Function
 
+    ' A licensed database holds its company; a new one has none, and none is added by the program.
+    Private Shared Sub AddCompany()
+        Scalar("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, COMPANY_PHONE, COMPANY_FAX, STREET_ADDRESS, STREET_CITY, STREET_STATE, STREET_ZIP, MAILING_ADDRESS, MAILING_CITY, MAILING_STATE, MAILING_ZIP, TAX_ID, AUTHORIZED_AGENT, RTTO, AUCTION_ADDRESS, AUCTION_CITY, AUCTION_STATE, AUCTION_ZIP, AUCTION_TIME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('Licensed Co', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', 0, 0, 0)")
+    End Sub
+
     ' J37: Configuration Manager adds an employee, a truck, an agency and a court, and edits the company; an
     ' inactive employee is listed only with Show Inactive; a column click sorts the list; a new impound offers
     ' the new truck and driver.
     <Fact>
     Public Sub ConfigurationManagerAddsEmployeeTruckAgencyCourtAndCompany()
         Dim w As TowAdmin.MainWindow = StartProgram()
-        ' A licensed database holds its company; a new one has none, and none is added here.
-        Scalar("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, COMPANY_PHONE, COMPANY_FAX, STREET_ADDRESS, STREET_CITY, STREET_STATE, STREET_ZIP, MAILING_ADDRESS, MAILING_CITY, MAILING_STATE, MAILING_ZIP, TAX_ID, AUTHORIZED_AGENT, RTTO, AUCTION_ADDRESS, AUCTION_CITY, AUCTION_STATE, AUCTION_ZIP, AUCTION_TIME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('Licensed Co', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', 0, 0, 0)")
+        AddCompany()
         Messages.Clear()
         Dim employees, withInactive As Integer
         Dim firstByName As String = ""
@@ -128,17 +132,22 @@ Public Class ConfigurationJobTests
                                 End Sub)
     End Sub
 
-    ' J38: a customer account with an authorized agent and a linked file.
+    ' J38: a customer account with an authorized agent and a linked file; the companies are offered.
     <Fact>
     Public Sub CustomerAccountWithAgentAndLinkedFile()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Dim file As String = IO.Path.Combine(TowAdmin.TowAdminGlobal.DBLocation, "contract.txt")
         IO.File.WriteAllText(file, "terms")
+        AddCompany()
+        Dim companies As New List(Of String)
         ' Mono's file dialog opens on the desktop folder ("c:\" is not found) and stops at a missing one.
         IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Messages.Clear()
         WhenShown("CustomerAccountManager", Sub(f)
                                                 Dim cam As TowAdmin.CustomerAccountManager = CType(f, TowAdmin.CustomerAccountManager)
+                                                For Each o As Object In cam.CAMcboAssignCompany.Items
+                                                    companies.Add(cam.CAMcboAssignCompany.GetItemText(o))
+                                                Next
                                                 Answer("C100")
                                                 Run(cam.CAMbtnAddNew, "PerformClick")
                                                 cam.CAMtxtCustomerName.Text = "Best Body Shop"
@@ -154,6 +163,7 @@ Public Class ConfigurationJobTests
                                             End Sub)
         Run(w.mnuAccountManager, "PerformClick")
         Assert.Equal("Best Body Shop", Scalar("SELECT BILLING_NAME FROM tbl_BILLING WHERE BILLING_CODE = 'C100'"))
+        Assert.Equal({"Licensed Co"}, companies)
         Assert.Equal("Ann Agent", Scalar("SELECT IP_NAME FROM tbl_INTERESTED_PARTIES WHERE IP_INVOICE_NUMBER = 'C100' AND IP_TYPE = 'CAM'"))
         Assert.Equal("contract.txt", Scalar("SELECT LINKED_FILE_NAME FROM tbl_LINKED_FILES WHERE LINKED_FILE_INVOICE_NUMBER = 'C100' AND LINKED_FILE_TYPE = 'CAM'"))
         Assert.Empty(Messages)

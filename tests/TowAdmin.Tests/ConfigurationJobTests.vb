@@ -170,10 +170,11 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J39: a private-property account.
+    ' J39: a private-property account, of the company.
     <Fact>
     Public Sub PropertyAccountIsSaved()
         Dim w As TowAdmin.MainWindow = StartProgram()
+        AddCompany()
         Messages.Clear()
         WhenShown("PropertyManager", Sub(f)
                                          Dim pam As TowAdmin.PropertyManager = CType(f, TowAdmin.PropertyManager)
@@ -186,6 +187,7 @@ Public Class ConfigurationJobTests
                                      End Sub)
         Run(w.mnuPropertyManager, "PerformClick")
         Assert.Equal("Mall Lot", Scalar("SELECT PROPERTY_NAME FROM tbl_PROPERTY WHERE PROPERTY_ACCOUNT_NUMBER = 'P200'"))
+        Assert.Equal("Licensed Co", Scalar("SELECT PROPERTY_COMPANY FROM tbl_PROPERTY WHERE PROPERTY_ACCOUNT_NUMBER = 'P200'"))
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub

@@ -11,13 +11,20 @@ Public Partial Class XProcessing
     ''' messages, so the caller's thread runs the ticks there until a tick has closed the dialog.
     ''' </summary>
     Public Shadows Function ShowDialog() As DialogResult
-        Dim xOwner As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.IsHandleCreated AndAlso f.InvokeRequired)
+        Dim xOwner As Form = WindowThreadForm()
         xOwner.Invoke(New MethodInvoker(AddressOf Show))
         While Not IsDisposed
             System.Threading.Thread.Sleep(Timer1.Interval)
             xOwner.Invoke(New EventHandler(AddressOf Timer1_Tick), Me, EventArgs.Empty)
         End While
         Return DialogResult.Cancel
+    End Function
+
+    ''' <summary>
+    ''' From another thread: an open form whose window the program's window thread made.
+    ''' </summary>
+    Friend Shared Function WindowThreadForm() As Form
+        Return Application.OpenForms.Cast(Of Form).First(Function(f) f.IsHandleCreated AndAlso f.InvokeRequired)
     End Function
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -17,9 +17,9 @@ Public Class ConfigurationJobTests
         Scalar("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, COMPANY_PHONE, COMPANY_FAX, STREET_ADDRESS, STREET_CITY, STREET_STATE, STREET_ZIP, MAILING_ADDRESS, MAILING_CITY, MAILING_STATE, MAILING_ZIP, TAX_ID, AUTHORIZED_AGENT, RTTO, AUCTION_ADDRESS, AUCTION_CITY, AUCTION_STATE, AUCTION_ZIP, AUCTION_TIME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('Licensed Co', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', 0, 0, 0)")
     End Sub
 
-    ' J37: Configuration Manager adds an employee, a truck, an agency and a court, and edits the company; an
-    ' inactive employee is listed only with Show Inactive; a column click sorts the list; a new impound offers
-    ' the new truck and driver.
+    ' J37: Configuration Manager adds an employee, a truck, an agency and a court, and edits the truck and the
+    ' company; an inactive employee is listed only with Show Inactive; a column click sorts the list; a new
+    ' impound offers the new truck and driver.
     <Fact>
     Public Sub ConfigurationManagerAddsEmployeeTruckAgencyCourtAndCompany()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -56,6 +56,14 @@ Public Class ConfigurationJobTests
                                                                   t.btnUpdate.PerformClick()
                                                               End Sub)
                                        Run(cm.mnuAddVehicle, "PerformClick")
+                                       Shown(cm.VEHlvwVehicleInfo)
+                                       cm.VEHlvwVehicleInfo.Items(0).Selected = True
+                                       WhenShown("TruckInfo", Sub(d)
+                                                                  Dim t As TowAdmin.TruckInfo = CType(d, TowAdmin.TruckInfo)
+                                                                  t.txtTRUCK_MODEL.Text = "F-450"
+                                                                  t.btnUpdate.PerformClick()
+                                                              End Sub)
+                                       Run(cm.mnuEditVehicle, "PerformClick")
                                        WhenShown("AgencyInfo", Sub(d)
                                                                    Dim a As TowAdmin.AgencyInfo = CType(d, TowAdmin.AgencyInfo)
                                                                    a.txtAGENCY_CODE.Text = "CHP"
@@ -85,6 +93,7 @@ Public Class ConfigurationJobTests
         Assert.Equal(2, withInactive)
         Assert.Equal("AB", firstByName)
         Assert.Equal("Ford", Scalar("SELECT TRUCK_MAKE FROM tbl_TRUCK WHERE TRUCK_NUMBER = 'T7'"))
+        Assert.Equal("F-450", Scalar("SELECT TRUCK_MODEL FROM tbl_TRUCK WHERE TRUCK_NUMBER = 'T7'"))
         Assert.Equal("Highway Patrol", Scalar("SELECT AGENCY_NAME FROM tbl_AGENCY WHERE AGENCY_CODE = 'CHP'"))
         Assert.Equal("Superior Court", Scalar("SELECT COURT_NAME FROM tbl_COURT WHERE COURT_CODE = 'SC1'"))
         Assert.Equal("Acme Towing", Scalar("SELECT COMPANY_NAME FROM tbl_COMPANY_INFO"))

@@ -11,7 +11,7 @@ Public Class DispatchJobTests
         WhenShown("DSPNewDispatch1", Sub(f)
                                          WhenShown("DSPInformation", Sub(g)
                                                                          Dim d As TowAdmin.DSPInformation = g
-                                                                         d.TOWtxtMake.Text = make
+                                                                         Type(d.TOWtxtMake, make)
                                                                          If fill IsNot Nothing Then fill(d)
                                                                          Run(d.btnApply, "PerformClick")
                                                                      End Sub)
@@ -21,6 +21,12 @@ Public Class DispatchJobTests
                                      End Sub)
         w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
         Run(w.MAINlblNewDispatch, "PerformClick")
+    End Sub
+
+    ' Types into a box of the call's form and leaves it (its binding writes the value).
+    Private Shared Sub Type(ByVal box As Windows.Forms.Control, ByVal text As String)
+        box.Text = text
+        box.DataBindings(0).WriteValue()
     End Sub
 
     ' Selects the call in the Dispatch Summary list, as a click on its row does.
@@ -158,8 +164,8 @@ Public Class DispatchJobTests
         Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C700", , Sub(d)
-                                     d.TOWtxtPickupAddress.Text = "1 MAIN ST" : d.TOWtxtPickupCity.Text = "OLYMPIA" : d.TOWtxtPickupState.Text = "WA"
-                                     d.TOWtxtDropAddress.Text = "9 LOT RD" : d.TOWtxtDropCity.Text = "LACEY" : d.TOWtxtDropState.Text = "WA"
+                                     Type(d.TOWtxtPickupAddress, "1 MAIN ST") : Type(d.TOWtxtPickupCity, "OLYMPIA") : Type(d.TOWtxtPickupState, "WA")
+                                     Type(d.TOWtxtDropAddress, "9 LOT RD") : Type(d.TOWtxtDropCity, "LACEY") : Type(d.TOWtxtDropState, "WA")
                                  End Sub)
             SelectCall(w, "C700")
             Dim before As Integer = Messages.Count
@@ -317,19 +323,21 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' A call number already taken is refused: one call stays, and its details page does not open.
+    ' A call number already taken is refused: one call stays, and the details page is not to open (ShowNext).
     <Fact>
     Public Sub DuplicateCallNumberIsRefused()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Messages.Clear()
         Try
             NewCall(w, "C900")
-            Dim details As Boolean = False
-            WhenShown("DSPInformation", Sub(f)
-                                            details = True
-                                            f.Close()
-                                        End Sub)
-            NewCall(w, "C900", "MAZDA")
+            WhenShown("DSPNewDispatch1", Sub(f)
+                                             Dim n As TowAdmin.DSPNewDispatch1 = f
+                                             n.txtInvoiceNumber.Text = "C900"
+                                             Run(n.btnAddNew, "PerformClick")
+                                         End Sub)
+            w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
+            Run(w.MAINlblNewDispatch, "PerformClick")
+            Assert.False(TowAdmin.TowAdminGlobal.ShowNext)
             Assert.Contains("Duplicate Call Number:", String.Join("|", Messages))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C900'")))
             Assert.Equal("FORD", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C900'"))

@@ -1,0 +1,268 @@
+' Liens and state forms (J21-J26), each job run from the main window on an impound of the test's own.
+Public Class LienJobTests
+
+    ' An impound as the program's forms write one (TestDatabase.AddRow), started 30 days ago, with the values given.
+    Private Shared Sub NewImpound(ByVal invoice As String, ParamArray values() As Object)
+        AddRow("tbl_IMPOUNDS", {"INVOICE_NUMBER", invoice, "IMPOUND_START", Today.AddDays(-30)}.Concat(values).ToArray)
+    End Sub
+
+    Private Shared Function Scalar(ByVal sql As String, ParamArray args() As Object) As Object
+        Return Query(sql, args).Rows(0)(0)
+    End Function
+
+    ' A failing job's exception carries the messages shown and the program's event log.
+    Private Shared Sub Dbg(ByVal a As Action)
+        Try
+            a()
+        Catch ex As Exception
+            Dim f As String = IO.Path.Combine(CurDir(), "EventLog.txt")
+            Throw New Exception(ex.ToString & vbLf & "MESSAGES: " & String.Join(vbLf, Messages) & vbLf & "LOG: " & If(IO.File.Exists(f), IO.File.ReadAllText(f), ""))
+        End Try
+    End Sub
+
+    ' Shows the impound in the main window's Impound Details, as the user does from the Inventory tab.
+    Private Shared Sub ShowImpound(ByVal w As TowAdmin.MainWindow, ByVal invoice As String)
+        w.MasterTab.SelectedTab = w.TPInventory
+        w.INVlvwInventory.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.Text = invoice).Selected = True
+        Run(w.INVbtnDetails, "PerformClick")
+    End Sub
+
+    ' Answers Yes to the questions (Yes/No message boxes) the job asks, before Run's timer closes them.
+    Private Shared Function SayYes() As Windows.Forms.Timer
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, AddressOf ClickYes
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Sub ClickYes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+            For Each b As Windows.Forms.Button In f.Controls.OfType(Of Windows.Forms.Button)
+                If f.GetType.Name.Contains("MessageBox") AndAlso b.Text.Replace("&", "") = "Yes" Then
+                    Messages.Add(f.Text & "? Yes")
+                    b.PerformClick()
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
+
+    ' As WhenShown, once the form has loaded (a form shows before its Load ends, and a question in Load lets
+    ' timers run).
+    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form), Optional ByVal wait As Func(Of Boolean) = Nothing)
+        WhenShown(typeName, Sub(f)
+                                If TowAdmin.TowAdminGlobal.SubFormLoading OrElse (wait IsNot Nothing AndAlso wait()) Then WhenLoaded(typeName, act, wait) Else act(f)
+                            End Sub)
+    End Sub
+
+    ' Answers the next InputBox (a plain Form under Mono) with the text given.
+    Private Shared Sub Answer(ByVal text As String)
+        WhenShown("Form", Sub(f)
+                                   Dim all As New List(Of Windows.Forms.Control)
+                                   Dim add As Action(Of Windows.Forms.Control) = Sub(c)
+                                                                                   all.Add(c)
+                                                                                   For Each x As Windows.Forms.Control In c.Controls
+                                                                                       add(x)
+                                                                                   Next
+                                                                               End Sub
+                                   add(f)
+                                   all.OfType(Of Windows.Forms.TextBox).First.Text = text
+                                   all.OfType(Of Windows.Forms.Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                               End Sub)
+    End Sub
+
+    ' The text of the PDF printed since the time given whose text holds what is looked for ("" if none within 20 s).
+    Private Shared Function Printed(ByVal since As Date, ByVal look As String) As String
+        For i As Integer = 1 To 40
+            For Each f As String In IO.Directory.GetFiles("/root/PDF", "*.pdf")
+                If IO.File.GetLastWriteTime(f) >= since Then
+                    Dim p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim text As String = p.StandardOutput.ReadToEnd
+                    p.WaitForExit()
+                    If text.Contains(look) Then Return text
+                End If
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
+    Private Shared Function Start(ByVal state As String) As TowAdmin.MainWindow
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        TowAdmin.TowAdminWA.StateName = state
+        Messages.Clear()
+        Return w
+    End Function
+
+    ' J21: the Lien Management Console loads the inventory, and a bulk update sets the auction date of the
+    ' impound checked.
+    <Fact>
+    Public Sub LienConsoleSetsTheAuctionDateOfTheImpoundsChecked()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        NewImpound("L21", "VEHICLE_LICENSE_NUMBER", "7ABC123", "VEHICLE_MAKE", "FORD")
+        Run(w.mnuLienManagement, "PerformClick")
+        Dim lm As TowAdmin.LienManagement = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.LienManagement).Single
+        Run(lm.INVbtnLoad, "PerformClick")
+        Dim item As Windows.Forms.ListViewItem = lm.INVlvwImpoundList.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.SubItems(1).Text = "L21")
+        item.Checked = True
+        lm.INVcboBUList.Text = "Auction Date"
+        lm.INVdtpBUUpdate.Value = #3/10/2027#
+        Run(lm.INVbtnBUExecute, "PerformClick")
+        Assert.Equal(#3/10/2027#, CDate(Scalar("SELECT AUCTION_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L21")).Date)
+        lm.Close()
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J22: a lien milestone (CA: INF 1126 printed) chosen in the lien dialog of the impound's details is saved.
+    <Fact>
+    Public Sub LienMilestoneIsSavedForTheImpound()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        NewImpound("L22", "VEHICLE_LICENSE_NUMBER", "7ABC123")
+        ShowImpound(w, "L22")
+        Dim yes As Windows.Forms.Timer = SayYes()
+        WhenLoaded("LienProcessing", Sub(f)
+                                        Dim lp As TowAdmin.LienProcessing = f
+                                        Run(lp.CAbtnSave1126Print, "PerformClick")
+                                        lp.LIENcalDateChooser.SetDate(#2/1/2027#)
+                                        Run(lp, "LIENcalDateChooser_DateSelected", lp.LIENcalDateChooser, New Windows.Forms.DateRangeEventArgs(#2/1/2027#, #2/1/2027#))
+                                        Run(lp.LIENbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        yes.Stop()
+        Assert.Equal(#2/1/2027#, CDate(Scalar("SELECT CA_INF1126_PRINT FROM tbl_LIEN_CA WHERE CA_INVOICE_NUMBER = ?", "L22")))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J23: a state notice (IN impound notice to the registered owner) printed from the Print menu reaches the
+    ' printer with the impound's data.
+    <Fact>
+    Public Sub StateNoticePrintsWithTheImpoundsData()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("IN")
+        NewImpound("L23", "VEHICLE_LICENSE_NUMBER", "9INP23", "RO_NAME", "ROE JANE")
+        Dim since As Date = Now
+        Answer("L23")
+        Run(w.mnuINImpoundNoticePrintRO, "PerformClick")
+        Assert.Contains("ROE JANE", Printed(since, "9INP23"))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' Starts the service stand-ins (stubs/services.sh) and points the program's service settings at them.
+    Private Shared Sub StartServices()
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
+            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+        TowAdmin.TowAdminGlobal_NoObfuscate.restUriAddress = "127.0.0.1:51972"
+        TowAdmin.My.MySettings.Default("TowAdmin_com_ellatro_AlletixOrderService_AlletixOrderServices") = "http://127.0.0.1:51972/DLOrderService/AlletixOrderService.asmx"
+    End Sub
+
+    ' J25: the DMV services queue the impound's vehicle, send the order to the DMV stand-in and write the
+    ' registered owner it returns into the impound.
+    <Fact>
+    Public Sub DmvLookupWritesTheOwnerIntoTheImpound()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        AddRow("tbl_COMPANY_INFO", "COMPANY_NAME", "L25 TOWING", "COMPANY_STATE", "CA")
+        NewImpound("L25", "COMPANY_NAME", "L25 TOWING", "VEHICLE_LICENSE_NUMBER", "7ABC123", "VEHICLE_VIN", "1FTFW1ET9DFA12345", "VEHICLE_MAKE", "FORD", "VEHICLE_MODEL", "F150", "VEHICLE_YEAR", "2013")
+        WhenLoaded("CA_DMV", Sub(f)
+                                 Dim d As TowAdmin.CA_DMV = f
+                                 ' The account settings: the default record first, then the account's user and client code.
+                                 WhenLoaded("DLSConfig", Sub(c)
+                                                             CType(c, TowAdmin.DLSConfig).DLStxtDataUserName.Text = "U1"
+                                                             CType(c, TowAdmin.DLSConfig).DLStxtDataClientCode.Text = "A1"
+                                                             c.ValidateChildren()
+                                                             Run(CType(c, TowAdmin.DLSConfig).DLSbtnApply, "PerformClick")
+                                                         End Sub, Function() TowAdmin.TowAdminGlobal.DLSConfigReload)
+                                 Run(d.mnuAlletixConfig, "PerformClick")
+                                 Assert.Equal("U1", TowAdmin.TowAdminGlobal.DLinkUserName)
+                                 d.NEWtxtInvoiceNumber.Text = "L25"
+                                 Run(d.NEWbtnLoadInvoice, "PerformClick")
+                                 Run(d.NEWbtnAddToQueue, "PerformClick")
+                                 WhenShown("DLSPassword", Sub(p)
+                                                              CType(p, TowAdmin.DLSPassword).txtPassword.Text = "secret"
+                                                              CType(p, TowAdmin.DLSPassword).btnOK.PerformClick()
+                                                          End Sub)
+                                 Run(d.NEWbtnProcessWS, "PerformClick")
+                                 d.Close()
+                             End Sub)
+        Run(w.mnuDMVServices, "PerformClick")
+        Assert.Equal("DOE JOHN Q", Scalar("SELECT RO_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L25"))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J26: with cloud auctions on, an auction date set in the lien dialog posts the vehicle to the cloud auction
+    ' (the services stand-in), which keeps its record under the auction id the impound keeps.
+    <Fact>
+    Public Sub AuctionDatePostsTheVehicleToTheCloudAuction()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        AddRow("tbl_WS_TOWWEB", "WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26")
+        NewImpound("L26", "VEHICLE_LICENSE_NUMBER", "8XYZ456", "VEHICLE_VIN", "1G1ZD5STXJF123456", "VEHICLE_MAKE", "CHEV", "VEHICLE_MODEL", "MALIBU", "VEHICLE_YEAR", "2018")
+        ShowImpound(w, "L26")
+        Dim yes As Windows.Forms.Timer = SayYes()
+        WhenLoaded("LienProcessing", Sub(f)
+                                         Dim lp As TowAdmin.LienProcessing = f
+                                         lp.CAchkPostToTowWeb.Checked = True
+                                         Run(lp.CAbtnSaveAuctionDate, "PerformClick")
+                                         lp.LIENcalDateChooser.SetDate(#4/6/2027#)
+                                         Run(lp, "LIENcalDateChooser_DateSelected", lp.LIENcalDateChooser, New Windows.Forms.DateRangeEventArgs(#4/6/2027#, #4/6/2027#))
+                                         Run(lp.LIENbtnApply, "PerformClick")
+                                     End Sub)
+        Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        yes.Stop()
+        Dim id As String = Scalar("SELECT WS_AUCTION_HISTORY_AUCTION_ID FROM tbl_WS_AUCTION_HISTORY WHERE WS_AUCTION_HISTORY_INVOICE_NUMBER = ?", "L26")
+        Assert.Contains("8XYZ456", IO.File.ReadAllText(IO.Path.Combine("/tmp/towadmin-services/auction", id & ".json")))
+        ' A bidder wins it on the auction site; the lien console fetches the bidder into the impound.
+        Using c As New Net.WebClient
+            c.UploadString("http://127.0.0.1:51972/portal", "Id=" & id & "&BidderName=ROE+JANE&BidderCity=OAKLAND&BidAmount=500")
+        End Using
+        Run(w.mnuLienManagement, "PerformClick")
+        Dim lm As TowAdmin.LienManagement = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.LienManagement).Single
+        Run(lm.INVbtnLoad, "PerformClick")
+        lm.INVlvwImpoundList.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.SubItems(1).Text = "L26").Checked = True
+        Try
+            Run(lm.mnuGetBidData, "PerformClick")
+        Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is ComponentModel.Win32Exception
+            ' Then the download report (a .txt) is opened with Process.Start, which Mono here refuses (reported).
+        End Try
+        Assert.Equal("ROE JANE", Scalar("SELECT AUCTION_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L26"))
+        lm.Close()
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J24: the WSP release forms of an agency's impounds released in a date range print with the impound's data.
+    <Fact>
+    Public Sub WspReleaseFormsPrintTheAgencysReleases()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        AddRow("tbl_AGENCY", "AGENCY_NAME", "WSP DISTRICT 2", "AGENCY_CODE", "WSP2")
+        NewImpound("L24", "AGENCY_NAME", "WSP DISTRICT 2", "RELEASE_DATE", Today.AddDays(-1), "VEHICLE_LICENSE_NUMBER", "WSP24A", "REMOVE_INVENTORY", True)
+        Dim since As Date = Now
+        WhenLoaded("IMPWSPRelease", Sub(f)
+                                        Dim r As TowAdmin.IMPWSPRelease = f
+                                        r.cboAgencyCode.Text = "WSP DISTRICT 2"
+                                        r.DateTimePicker1.Value = Today.AddDays(-7)
+                                        r.DateTimePicker2.Value = Today
+                                        Run(r.btnPrint, "PerformClick")
+                                        r.Close()
+                                    End Sub)
+        Run(w.mnuWSPRF, "PerformClick")
+        Assert.Contains("WSP DISTRICT 2", Printed(since, "WSP24A"))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+End Class

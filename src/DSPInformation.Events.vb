@@ -368,11 +368,6 @@ Partial Public Class DSPInformation
         If VEHlblVINDecodeModelInfo.Text <> "" And VEHlblVINDecodeModelInfo.Text <> "UNKNOWN" Then TOWtxtModel.Text = VEHlblVINDecodeModelInfo.Text
         If VEHlblVINDecodeYearInfo.Text <> "" And VEHlblVINDecodeYearInfo.Text <> "UNKNOWN" Then TOWtxtYear.Text = VEHlblVINDecodeYearInfo.Text
         If VEHlblVINDecodeBodyInfo.Text <> "" And VEHlblVINDecodeBodyInfo.Text <> "UNKNOWN" Then VEHtxtBody.Text = VEHlblVINDecodeBodyInfo.Text
-        ' Boxes filled by code never validate, so the values are also put in the row.
-        If DS_tbl_DISPATCH1.tbl_DISPATCH.Count = 0 Then Exit Sub
-        With DS_tbl_DISPATCH1.tbl_DISPATCH(0)
-            .VEHICLE_VIN = VEHtxtVINDecode.Text : .VEHICLE_MAKE = TOWtxtMake.Text : .VEHICLE_MODEL = TOWtxtModel.Text : .VEHICLE_YEAR = TOWtxtYear.Text
-        End With
     End Sub
 
     Private Sub VEHradUseVIN_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VEHradUseVIN.CheckedChanged
@@ -475,7 +470,7 @@ Partial Public Class DSPInformation
     Private Sub NoNulls()
         Dim WasNoEvents As Boolean = NoEvents
         NoEvents = True
-        BindingContext(DS_tbl_DISPATCH1, "tbl_DISPATCH").EndCurrentEdit()
+        EndEdit(BindingContext(DS_tbl_DISPATCH1, "tbl_DISPATCH"))
         For Each row As DataRow In DS_tbl_DISPATCH1.tbl_DISPATCH.Rows
             If row.RowState = DataRowState.Deleted Then Continue For
             For Each col As DataColumn In DS_tbl_DISPATCH1.tbl_DISPATCH.Columns

@@ -11,7 +11,7 @@ Public Class DispatchJobTests
         WhenShown("DSPNewDispatch1", Sub(f)
                                          WhenShown("DSPInformation", Sub(g)
                                                                          Dim d As TowAdmin.DSPInformation = g
-                                                                         Type(d.TOWtxtMake, make)
+                                                                         d.TOWtxtMake.Text = make
                                                                          If fill IsNot Nothing Then fill(d)
                                                                          Run(d.btnApply, "PerformClick")
                                                                      End Sub)
@@ -21,12 +21,6 @@ Public Class DispatchJobTests
                                      End Sub)
         w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
         Run(w.MAINlblNewDispatch, "PerformClick")
-    End Sub
-
-    ' Types into a box of the call's form and leaves it (its binding writes the value).
-    Private Shared Sub Type(ByVal box As Windows.Forms.Control, ByVal text As String)
-        box.Text = text
-        box.DataBindings(0).WriteValue()
     End Sub
 
     ' Selects the call in the Dispatch Summary list, as a click on its row does.
@@ -164,8 +158,8 @@ Public Class DispatchJobTests
         Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C700", , Sub(d)
-                                     Type(d.TOWtxtPickupAddress, "1 MAIN ST") : Type(d.TOWtxtPickupCity, "OLYMPIA") : Type(d.TOWtxtPickupState, "WA")
-                                     Type(d.TOWtxtDropAddress, "9 LOT RD") : Type(d.TOWtxtDropCity, "LACEY") : Type(d.TOWtxtDropState, "WA")
+                                     d.TOWtxtPickupAddress.Text = "1 MAIN ST" : d.TOWtxtPickupCity.Text = "OLYMPIA" : d.TOWtxtPickupState.Text = "WA"
+                                     d.TOWtxtDropAddress.Text = "9 LOT RD" : d.TOWtxtDropCity.Text = "LACEY" : d.TOWtxtDropState.Text = "WA"
                                  End Sub)
             SelectCall(w, "C700")
             Dim before As Integer = Messages.Count

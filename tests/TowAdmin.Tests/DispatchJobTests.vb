@@ -6,8 +6,8 @@ Public Class DispatchJobTests
         Return Query(text).Rows(0)(0)
     End Function
 
-    ' Main Menu > New Dispatch Call: the call number on page 1, the details (make) on page 2, Apply.
-    Private Shared Sub NewCall(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String, Optional ByVal make As String = "FORD", Optional ByVal fill As Action(Of TowAdmin.DSPInformation) = Nothing)
+    ' Main Menu > New Dispatch Call (or click): the call number on page 1, the details (make) on page 2, Apply.
+    Private Shared Sub NewCall(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String, Optional ByVal make As String = "FORD", Optional ByVal fill As Action(Of TowAdmin.DSPInformation) = Nothing, Optional ByVal click As Object = Nothing)
         WhenShown("DSPNewDispatch1", Sub(f)
                                          WhenShown("DSPInformation", Sub(g)
                                                                          Dim d As TowAdmin.DSPInformation = g
@@ -19,8 +19,11 @@ Public Class DispatchJobTests
                                          n.txtInvoiceNumber.Text = callNumber
                                          Run(n.btnAddNew, "PerformClick")
                                      End Sub)
-        w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
-        Run(w.MAINlblNewDispatch, "PerformClick")
+        If click Is Nothing Then
+            w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
+            click = w.MAINlblNewDispatch
+        End If
+        Run(click, "PerformClick")
     End Sub
 
     ' Selects the call in the Dispatch Summary list, as a click on its row does.
@@ -65,7 +68,7 @@ Public Class DispatchJobTests
         Return IO.Directory.GetFiles("/tmp/towadmin-services/outbox").Count(Function(f) IO.File.ReadAllText(f).Contains(text))
     End Function
 
-    ' J13
+    ' J13: a call taken from the Main Menu, the File menu and the Dispatch Summary.
     <Fact>
     Public Sub J13_NewDispatchCall()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -73,6 +76,11 @@ Public Class DispatchJobTests
             NewCall(w, "C100")
             Assert.Equal("FORD", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C100'"))
             Assert.Equal(w.TPDispatchSummary.TabIndex, w.DispatchTab.SelectedIndex)
+            ' File > New Dispatch Call, and Create New on the Dispatch Summary.
+            NewCall(w, "C101", "KIA", , w.mnuNewDispatch)
+            NewCall(w, "C102", "VOLVO", , w.DSPbtnCreateNew)
+            Assert.Equal("C100,C101,C102", Listed(w))
+            Assert.Equal("VOLVO", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C102'"))
         Finally
             w.MdiParent.Close()
         End Try
@@ -296,7 +304,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J17: Quick Find opens the call in Dispatch Details; Delete, Yes removes it.
+    ' J17: Quick Find opens the call in Dispatch Details (its links edit it); Delete, Yes removes it.
     <Fact>
     Public Sub J17_DeleteCall()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -306,6 +314,14 @@ Public Class DispatchJobTests
             w.MAINtxtDSPQuickFind.Text = "C500"
             Run(w.MAINbtnDSPQuickFind, "PerformClick")
             Assert.Equal("C500", w.DSPlblCallNumberData.Text)
+            ' Its Vehicle link opens the call; the change shows on the details.
+            WhenShown("DSPInformation", Sub(f)
+                                            Dim d As TowAdmin.DSPInformation = f
+                                            d.TOWtxtModel.Text = "F150"
+                                            Run(d.btnApply, "PerformClick")
+                                        End Sub)
+            Run(w.DSPVehicleInfo, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+            Assert.Equal("F150", w.DSPlblVehicleModelData.Text)
             WhenShown("DSPDelete", Sub(f) Run(CType(f, TowAdmin.DSPDelete).btnYes, "PerformClick"))
             ' The lockdown of a new database turned Delete off (SecurityDisable) and no security level turns it
             ' on again; StartProgram reopens the New buttons so.

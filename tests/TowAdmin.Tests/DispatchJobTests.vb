@@ -114,7 +114,7 @@ Public Class DispatchJobTests
     End Sub
 
     ' J18: Dispatch (send text express) texts the call to its driver through the relay; Send Text Message
-    ' sends one by hand and schedules one; its history lists both.
+    ' sends one by hand and schedules one; its history lists them and cancels the scheduled one.
     <Fact>
     Public Sub J18_TextTheDriver()
         Dim subject As String = "Dispatch #C" & Now.Ticks
@@ -140,8 +140,12 @@ Public Class DispatchJobTests
                                            t.radSendLater.Checked = True
                                            t.dtpSendDateTime.Value = Now.AddHours(1)
                                            Run(t.btnSendTxt, "PerformClick")
+                                           ' The history lists the three; the scheduled one is cancelled.
                                            WhenShown("TextMessagingHistory", Sub(g)
-                                                                                 history = CType(g, TowAdmin.TextMessagingHistory).lvwHistory.Items.Count
+                                                                                 Dim h As TowAdmin.TextMessagingHistory = g
+                                                                                 history = h.lvwHistory.Items.Count
+                                                                                 h.lvwHistory.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.SubItems(1).Text = "LATER").Selected = True
+                                                                                 Run(h.btnCancel, "PerformClick")
                                                                                  g.Close()
                                                                              End Sub)
                                            Run(t.mnuViewHistory, "PerformClick")
@@ -151,7 +155,7 @@ Public Class DispatchJobTests
             Assert.Equal("5551234567@sms.example", recipient)
             Assert.Equal(2, Relayed(subject))
             Assert.Equal(3, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_SUBJECT = '" & subject & "'")))
-            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_STATUS = 2")))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_STATUS = 3")))
             Assert.Equal(3, history)
         Finally
             w.MdiParent.Close()

@@ -114,7 +114,8 @@ Public Class DispatchJobTests
     End Sub
 
     ' J18: Dispatch (send text express) texts the call to its driver through the relay; Send Text Message
-    ' sends one by hand and schedules one; its history lists them and cancels the scheduled one.
+    ' sends one by hand and schedules one; its history lists them and cancels the scheduled one;
+    ' Send Dispatch on the call's form sends it again.
     <Fact>
     Public Sub J18_TextTheDriver()
         Dim subject As String = "Dispatch #C" & Now.Ticks
@@ -157,6 +158,20 @@ Public Class DispatchJobTests
             Assert.Equal(3, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_SUBJECT = '" & subject & "'")))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_STATUS = 3")))
             Assert.Equal(3, history)
+
+            ' Send Dispatch on the call's form texts it too.
+            SelectCall(w, callNumber)
+            WhenShown("DSPInformation", Sub(f)
+                                            Dim d As TowAdmin.DSPInformation = f
+                                            WhenShown("TextMessaging", Sub(g)
+                                                                           Run(CType(g, TowAdmin.TextMessaging).btnSendTxt, "PerformClick")
+                                                                           g.Close()
+                                                                       End Sub)
+                                            Run(d.TOWbtnSendDispatch, "PerformClick")
+                                            Run(d.btnApply, "PerformClick")
+                                        End Sub)
+            Run(w.mnuDSPAssignTo_lvw, "PerformClick")
+            Assert.Equal(3, Relayed(subject))
         Finally
             w.MdiParent.Close()
         End Try

@@ -281,6 +281,10 @@ Public Class DispatchJobTests
             SelectCall(w, "C301")
             Run(w.mnuDSPStatusCancel_lvw, "PerformClick")
             Assert.Equal("CANCELLED", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C301'"))
+            ' Complete and clear closes the call (it leaves the active view).
+            SelectCall(w, "C300")
+            Run(w.mnuDSPStatusCompleteClear_lvw, "PerformClick")
+            Assert.True(CBool(Sql("SELECT DISPATCH_COMPLETE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C300'")))
         Finally
             w.MdiParent.Close()
         End Try
@@ -305,7 +309,7 @@ Public Class DispatchJobTests
             Assert.Equal("C400", Sql("SELECT CALL_NUMBER FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
             Assert.Equal("I400", Sql("SELECT INVOICE_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C400'"))
             Assert.Equal("COMPLETE", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C400'"))
-            Assert.Equal(w.TPImpoundDetails.TabIndex, w.ImpoundTab.SelectedIndex)
+            Assert.Equal("New Impound - Invoice Number I400", w.IMPlblQueryType.Text)
 
             NewCall(w, "C401", "TOYOTA")
             SelectCall(w, "C401")
@@ -318,6 +322,8 @@ Public Class DispatchJobTests
             Run(w.mnuDSPStatusCompleteTransport_lvw, "PerformClick")
             Assert.Equal("TOYOTA", Sql("SELECT VEHICLE_MAKE FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'S401'"))
             Assert.Equal("S401", Sql("SELECT INVOICE_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C401'"))
+            Assert.Equal("COMPLETE", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C401'"))
+            Assert.Equal("New Transport - Invoice Number S401", w.TRNlblQueryType.Text)
         Finally
             w.MdiParent.Close()
         End Try

@@ -211,7 +211,7 @@ Public Class DispatchJobTests
         Return String.Join(",", w.DSPlvwQueueSum.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
     End Function
 
-    ' J20: Change View (active, complete, all, by truck) is kept as the default; Show Legend; Edit Default
+    ' J20: Change View (active, complete, all, by truck, alerts, refresh) is kept as the default; Show Legend; Edit Default
     ' Dispatch Settings shows the view chosen as the default.
     <Fact>
     Public Sub J20_ViewsLegendAndDefaults()
@@ -235,6 +235,14 @@ Public Class DispatchJobTests
             Assert.Equal(Not byTruck, w.mnuDSPTruckQ.Checked)
             Assert.Equal(Not byTruck, CBool(Sql("SELECT DEFAULT_DSP_VIEW_BYTRUCK FROM tbl_DEFAULT_SETTINGS")))
             Assert.Equal(If(byTruck, 2, 1), w.DSPtvwCallQueue.Nodes.Count)
+
+            ' Audible alerts and auto refresh are switched.
+            Dim alerts As Boolean = w.mnuDSPSound.Checked
+            Run(w.mnuDSPSound, "PerformClick")
+            Assert.Equal(alerts, CBool(Sql("SELECT DEFAULT_SUPPRESS_ALERT FROM tbl_DEFAULT_SETTINGS")))
+            Dim refresh As Boolean = w.mnuDSPRefresh.Checked
+            Run(w.mnuDSPRefresh, "PerformClick")
+            Assert.Equal(Not refresh, TowAdmin.TowAdminGlobal.DispatchQueueRefresh)
 
             Dim legend As Boolean = False
             WhenShown("DSPLegend", Sub(f)

@@ -304,7 +304,10 @@ Public Class DispatchJobTests
     Public Sub J16_CompleteIntoImpoundAndStandardTow()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Try
-            NewCall(w, "C400", "HONDA")
+            NewCall(w, "C400", "HONDA", Sub(d)
+                                            d.TOWtxtPickupAddress.Text = "1 MAIN ST"
+                                            d.TOWtxtPickupCity.Text = "OLYMPIA"
+                                        End Sub)
             SelectCall(w, "C400")
             WhenShown("DSPNewImpound1", Sub(f)
                                             WhenShown("IMPInformation", Sub(g) Run(g, "Close"))
@@ -315,6 +318,8 @@ Public Class DispatchJobTests
             Run(w.mnuDSPStatusCompleteImpound_lvw, "PerformClick")
             Assert.Equal("HONDA", Sql("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
             Assert.Equal("C400", Sql("SELECT CALL_NUMBER FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
+            Assert.Equal("1 MAIN ST", Sql("SELECT IMPOUND_LOC_ST_ADD FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
+            Assert.Equal("OLYMPIA", Sql("SELECT IMPOUND_LOC_CITY FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
             Assert.Equal("I400", Sql("SELECT INVOICE_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C400'"))
             Assert.Equal("COMPLETE", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C400'"))
             Assert.Equal("New Impound - Invoice Number I400", w.IMPlblQueryType.Text)

@@ -212,7 +212,7 @@ Public Class DispatchJobTests
     End Function
 
     ' J20: Change View (active, complete, all, by truck, alerts, refresh) is kept as the default; Show Legend; Edit Default
-    ' Dispatch Settings shows the view chosen as the default.
+    ' Dispatch Settings shows the view chosen as the default and saves the next call number.
     <Fact>
     Public Sub J20_ViewsLegendAndDefaults()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -252,16 +252,22 @@ Public Class DispatchJobTests
             Run(w.DSPbtnShowLegend, "PerformClick")
             Assert.True(legend)
 
+            ' The parameters row that a licensed database holds, here with no key in it.
+            Query("INSERT INTO tbl_DB_PARAMETERS (EXPIRATION_CODE1, EXPIRATION_CODE2, EXPIRATION_CODE3, EXPIRATION_CODE4, EXPIRATION_CODE5, NETWORK_LOCATION, LF_NETWORK_LOCATION, SQL_SERVER_ID, SQL_WORKSTATION_ID) VALUES ('.', '.', '.', '.', '.', '.', '.', '.', '.')")
             Dim allByDefault As Boolean = False
             WhenShown("DB_Parameters", Sub(f)
                                            Dim d As TowAdmin.DB_Parameters = f
                                            allByDefault = d.DEFradDispatchAll.Checked
-                                           Run(d.btnCancelAll, "PerformClick")
+                                           d.TCMaster.SelectedTab = d.TPDefault
+                                           Windows.Forms.Application.DoEvents()
+                                           d.DEFchkAutoDSP.Checked = True
+                                           d.DEFtxtNextAutoDSP.Text = "5000"
+                                           Run(d.btnUpdate, "PerformClick")
                                        End Sub)
-            ' After the reload, the licence check DBIntegrity reads the parameters row that a new database
-            ' has not (it throws; it stays as it is).
-            Assert.IsType(Of IndexOutOfRangeException)(Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Run(w.DSPlnkDefaultsSummary, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))).GetBaseException)
+            Run(w.DSPlnkDefaultsSummary, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
             Assert.True(allByDefault)
+            Assert.Equal(5000, CInt(Sql("SELECT DEFAULT_AUTOGEN_SEED_DSP FROM tbl_DEFAULT_SETTINGS")))
+            Assert.Equal(5000, TowAdmin.TowAdminGlobal.DEFAutoNumberDSP)
         Finally
             w.MdiParent.Close()
         End Try

@@ -32,6 +32,11 @@ Public Class DispatchJobTests
         w.DSPlvwQueueSum.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = callNumber).Selected = True
     End Sub
 
+    ' The calls the Dispatch Summary list shows.
+    Private Shared Function Listed(ByVal w As TowAdmin.MainWindow) As String
+        Return String.Join(",", w.DSPlvwQueueSum.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
+    End Function
+
     ' A choice in a list of the call's form, as the user makes it.
     Private Shared Sub Choose(ByVal c As Windows.Forms.ComboBox, ByVal item As String)
         c.SelectedIndex = c.Items.IndexOf(item)
@@ -205,11 +210,6 @@ Public Class DispatchJobTests
             w.MdiParent.Close()
         End Try
     End Sub
-
-    ' The calls the Dispatch Summary list shows.
-    Private Shared Function Listed(ByVal w As TowAdmin.MainWindow) As String
-        Return String.Join(",", w.DSPlvwQueueSum.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
-    End Function
 
     ' J20: Change View (active, complete, all, by truck, alerts, refresh) is kept as the default; Show Legend; Edit Default
     ' Dispatch Settings shows the view chosen as the default and saves the next call number.

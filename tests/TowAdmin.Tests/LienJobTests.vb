@@ -71,20 +71,21 @@ Public Class LienJobTests
                                End Sub)
     End Sub
 
-    ' The text of the PDF printed since the time given whose text holds what is looked for ("" if none within 20 s).
-    Private Shared Function Printed(ByVal since As Date, ByVal look As String) As String
+    ' The text of the PDF printed since the time given whose text holds what is looked for, or that holds no
+    ' text (imageOnly: a form printed as page images); Nothing if none within 20 s.
+    Private Shared Function Printed(ByVal since As Date, ByVal look As String, Optional ByVal imageOnly As Boolean = False) As String
         For i As Integer = 1 To 40
             For Each f As String In IO.Directory.GetFiles("/root/PDF", "*.pdf")
                 If IO.File.GetLastWriteTime(f) >= since Then
                     Dim p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Dim text As String = p.StandardOutput.ReadToEnd
                     p.WaitForExit()
-                    If text.Contains(look) Then Return text
+                    If If(imageOnly, text.Trim = "", text.Contains(look)) Then Return text
                 End If
             Next
             Threading.Thread.Sleep(500)
         Next
-        Return ""
+        Return Nothing
     End Function
 
     Private Shared Function Start(ByVal state As String) As TowAdmin.MainWindow
@@ -261,6 +262,35 @@ Public Class LienJobTests
                                     End Sub)
         Run(w.mnuWSPRF, "PerformClick")
         Assert.Contains("WSP DISTRICT 2", Printed(since, "WSP24A"))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J24: the batch of WA notices of impound due fills the state form for each due impound; viewed, then printed
+    ' from the viewer, it marks them printed.
+    <Fact>
+    Public Sub NoticeOfImpoundBatchPrintsTheDueNoticesAndMarksThem()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        ' The state forms, as the start's LOAD thread fetches them (not started by the start yet) into the
+        ' install's TAFiles folder.
+        IO.Directory.CreateDirectory("TAFiles")
+        Call New TowAdmin.TowAdminGlobal_NoObfuscate.AzureServices().GetFormList()
+        NewImpound("L24N", "VEHICLE_LICENSE_NUMBER", "NOI24B")
+        Dim since As Date = Now
+        WhenLoaded("IMPPrintNOIDue", Sub(f)
+                                         WhenShown("PRINT_VIEW", Sub(v)
+                                                                     Run(CType(v, TowAdmin.PRINT_VIEW).btnExport, "PerformClick")
+                                                                     v.Close()
+                                                                 End Sub)
+                                         Run(CType(f, TowAdmin.IMPPrintNOIDue).btnView, "PerformClick")
+                                         f.Close()
+                                     End Sub)
+        Run(w.mnuAllNOIPrint, "PerformClick")
+        ' The filled form prints as page images: the printer's output holds no text to read back.
+        Assert.NotNull(Printed(since, "", True))
+        Assert.True(CBool(Scalar("SELECT PRINT_NOI FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L24N")))
         w.MdiParent.Close()
         End Sub)
     End Sub

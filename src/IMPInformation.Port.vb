@@ -172,7 +172,7 @@ Partial Public Class IMPInformation
             If Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").Count > 0 Then
                 IMPlblInvoiceNumber.Text = "Invoice #" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).INVOICE_NUMBER
                 If STOlblReleaseDate.Text <> "" AndAlso IsDate(STOlblReleaseDate.Text) AndAlso CDate(STOlblReleaseDate.Text).Date > #1/2/1901# Then
-                    STOdtpReleaseDate.Text = STOlblReleaseDate.Text
+                    STOdtpReleaseDate.Value = CDate(STOlblReleaseDate.Text)
                 End If
                 SetStorageInfo()
                 SetLienSaleInfo()
@@ -632,7 +632,7 @@ Partial Public Class IMPInformation
             Exit Sub
         End If
         Dim lclDate As Date = CDate(TOWdtpImpoundStart.Text).Date.AddDays(lclDays)
-        STOdtpAuctionDate.Text = FormatDateTime(lclDate, DateFormat.ShortDate) & " " & PrimaryAuctionTime
+        STOdtpAuctionDate.Value = CDate(FormatDateTime(lclDate, DateFormat.ShortDate) & " " & PrimaryAuctionTime)
         SetAuction(True, True, False)
     End Sub
 
@@ -755,27 +755,29 @@ Partial Public Class IMPInformation
 #Region " Tabs "
 
     Private Sub TPTowInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPTowInfo.VisibleChanged
-        If TPTowInfo.Visible Then SubTPIndex = 0
+        If TPTowInfo.Visible And Not SubFormLoading Then SubTPIndex = 0
     End Sub
 
     Private Sub TPVehicleInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPVehicleInfo.VisibleChanged
-        If TPVehicleInfo.Visible Then SubTPIndex = 1
+        If TPVehicleInfo.Visible And Not SubFormLoading Then SubTPIndex = 1
     End Sub
 
     Private Sub TPOwnerInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPOwnerInfo.VisibleChanged
-        If TPOwnerInfo.Visible Then SubTPIndex = 2
+        If TPOwnerInfo.Visible And Not SubFormLoading Then SubTPIndex = 2
     End Sub
 
     Private Sub TPStorageInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPStorageInfo.VisibleChanged
-        If TPStorageInfo.Visible Then SubTPIndex = 3
+        lclShowStorage = TPStorageInfo.Visible
+        If TPStorageInfo.Visible And Not SubFormLoading Then SubTPIndex = 3
     End Sub
 
     Private Sub TPBillingInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPBillingInfo.VisibleChanged
-        If TPBillingInfo.Visible Then SubTPIndex = 4
+        lclShowBilling = TPBillingInfo.Visible
+        If TPBillingInfo.Visible And Not SubFormLoading Then SubTPIndex = 4
     End Sub
 
     Private Sub TPMiscInfo_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TPMiscInfo.VisibleChanged
-        If TPMiscInfo.Visible Then SubTPIndex = 5
+        If TPMiscInfo.Visible And Not SubFormLoading Then SubTPIndex = 5
     End Sub
 
 #End Region

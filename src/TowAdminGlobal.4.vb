@@ -452,10 +452,10 @@ Partial Module TowAdminGlobal
     Friend Function GetFileName(ByVal Location As String) As String
         Dim SubLoc As Integer
 
-        SubLoc = Location.IndexOf("\"c)
+        SubLoc = Location.IndexOfAny("\/".ToCharArray)
         Do Until SubLoc < 0
             Location = Location.Remove(0, SubLoc + 1)
-            SubLoc = Location.IndexOf("\"c)
+            SubLoc = Location.IndexOfAny("\/".ToCharArray)
         Loop
         Return Location.ToString
     End Function
@@ -759,6 +759,19 @@ Partial Module TowAdminGlobal
                 GlobalSB.Append(vbCrLf)
             End If
         End If
+    End Sub
+
+    ' EndCurrentEdit as .NET does it: the bound controls' values (those set by code too) go into the row first,
+    ' a value that does not parse leaves the row's; Mono's EndCurrentEdit takes only what a control's
+    ' Validating took.
+    Friend Sub EndEdit(ByVal m As System.Windows.Forms.BindingManagerBase)
+        For Each b As System.Windows.Forms.Binding In m.Bindings
+            Try
+                b.WriteValue()
+            Catch ex As Exception
+            End Try
+        Next
+        m.EndCurrentEdit()
     End Sub
 
     Friend Sub LogGSB()

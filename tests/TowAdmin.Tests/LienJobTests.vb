@@ -295,4 +295,23 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
+    ' J22 in WA: the AVR return date entered in the impound's AVR dialog is saved with the impound.
+    <Fact>
+    Public Sub WashingtonAvrReturnDateIsSaved()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        NewImpound("L22W", "VEHICLE_LICENSE_NUMBER", "WA22AVR")
+        ShowImpound(w, "L22W")
+        WhenLoaded("IMPAVRReturn", Sub(f)
+                                       Dim a As TowAdmin.IMPAVRReturn = f
+                                       a.dtpAVRDate.Value = #3/3/2027#
+                                       Run(a.btnSaveAVR, "PerformClick")
+                                       Run(a.btnUpdate, "PerformClick")
+                                   End Sub)
+        Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        Assert.Equal(#3/3/2027#, CDate(Scalar("SELECT AVR_RETURNED FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L22W")))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
 End Class

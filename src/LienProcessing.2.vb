@@ -84,6 +84,8 @@ Partial Public Class LienProcessing
                 mnuIN.Visible = True
                 mnuWA.Visible = False
                 TPMain.Controls.Remove(CA_TabPage)
+                ' Mono shows no page once the selected one is removed: the IN page is selected anew.
+                TPMain.SelectedIndex = -1 : TPMain.SelectedIndex = 0
             Case "WA"
                 mnuCA.Visible = False
                 mnuIN.Visible = False

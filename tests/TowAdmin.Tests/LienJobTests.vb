@@ -314,4 +314,26 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
+    ' J22 in IN: the BMV owner-request date chosen in the lien dialog is saved in the impound's IN lien history.
+    <Fact>
+    Public Sub IndianaBmvRequestDateIsSaved()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("IN")
+        NewImpound("L22I", "VEHICLE_LICENSE_NUMBER", "IN22BMV")
+        ShowImpound(w, "L22I")
+        Dim yes As Windows.Forms.Timer = SayYes()
+        WhenLoaded("LienProcessing", Sub(f)
+                                         Dim lp As TowAdmin.LienProcessing = f
+                                         Run(lp.INbtnBMVInfo_Save, "PerformClick")
+                                         lp.LIENcalDateChooser.SetDate(#2/2/2027#)
+                                         Run(lp, "LIENcalDateChooser_DateSelected", lp.LIENcalDateChooser, New Windows.Forms.DateRangeEventArgs(#2/2/2027#, #2/2/2027#))
+                                         Run(lp.LIENbtnApply, "PerformClick")
+                                     End Sub)
+        Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        yes.Stop()
+        Assert.Equal(#2/2/2027#, CDate(Scalar("SELECT IN_BMV_OWNER_INFO_DATE FROM tbl_LIEN_IN WHERE IN_INVOICE_NUMBER = ?", "L22I")))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
 End Class

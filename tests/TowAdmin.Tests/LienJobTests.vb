@@ -336,4 +336,25 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
+    ' J24: the RTTO master log of the company's impounds in a date range prints with the impound's data.
+    <Fact>
+    Public Sub RttoMasterLogPrintsTheCompanysImpounds()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        AddRow("tbl_COMPANY_INFO", "COMPANY_NAME", "L24 TOWING", "COMPANY_STATE", "WA")
+        NewImpound("L24R", "COMPANY_NAME", "L24 TOWING", "VEHICLE_LICENSE_NUMBER", "RTTO24C")
+        Dim since As Date = Now
+        WhenLoaded("IMPPrintRTTOML", Sub(f)
+                                         Dim r As TowAdmin.IMPPrintRTTOML = f
+                                         r.DateTimePicker1.Value = Today.AddDays(-40)
+                                         r.DateTimePicker2.Value = Today
+                                         Run(r.btnPrint, "PerformClick")
+                                         r.Close()
+                                     End Sub)
+        Run(w.mnuRTTOML, "PerformClick")
+        Assert.NotNull(Printed(since, "RTTO24C"))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
 End Class

@@ -357,4 +357,31 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
+    ' J26 in WA: an auction date saved in the AVR dialog posts the vehicle; a later date updates the same cloud record.
+    <Fact>
+    Public Sub WashingtonAuctionDateUpdatesTheCloudRecord()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        AddRow("tbl_WS_TOWWEB", "WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26")
+        NewImpound("L26W", "VEHICLE_LICENSE_NUMBER", "WA26AUC", "VEHICLE_VIN", "JTDKN3DU8A1234567", "VEHICLE_MAKE", "TOYT", "VEHICLE_MODEL", "PRIUS", "VEHICLE_YEAR", "2010")
+        ShowImpound(w, "L26W")
+        For Each d As Date In {#5/4/2027#, #5/11/2027#}
+            WhenLoaded("IMPAVRReturn", Sub(f)
+                                           Dim a As TowAdmin.IMPAVRReturn = f
+                                           a.chkPostToTowWeb.Checked = True
+                                           a.dtpAuctionDate.Value = d
+                                           Run(a.btnSaveAuctionDate, "PerformClick")
+                                           Run(a.btnUpdate, "PerformClick")
+                                       End Sub)
+            Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        Next
+        Dim ids As DataTable = Query("SELECT WS_AUCTION_HISTORY_AUCTION_ID FROM tbl_WS_AUCTION_HISTORY WHERE WS_AUCTION_HISTORY_INVOICE_NUMBER = ?", "L26W")
+        Assert.Equal(1, ids.Rows.Count)
+        Dim record As String = IO.File.ReadAllText(IO.Path.Combine("/tmp/towadmin-services/auction", ids.Rows(0)(0) & ".json"))
+        Assert.Contains("""AuctionDate_Day"":""11""", record)
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
 End Class

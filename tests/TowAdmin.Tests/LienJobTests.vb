@@ -27,26 +27,6 @@ Public Class LienJobTests
         Run(w.INVbtnDetails, "PerformClick")
     End Sub
 
-    ' Answers Yes to the questions (Yes/No message boxes) the job asks, before Run's timer closes them.
-    Private Shared Function SayYes() As Windows.Forms.Timer
-        Dim t As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, AddressOf ClickYes
-        t.Start()
-        Return t
-    End Function
-
-    Private Shared Sub ClickYes(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
-            For Each b As Windows.Forms.Button In f.Controls.OfType(Of Windows.Forms.Button)
-                If f.GetType.Name.Contains("MessageBox") AndAlso b.Text.Replace("&", "") = "Yes" Then
-                    Messages.Add(f.Text & "? Yes")
-                    b.PerformClick()
-                    Exit For
-                End If
-            Next
-        Next
-    End Sub
-
     ' As WhenShown, once the form has loaded (a form shows before its Load ends, and a question in Load lets
     ' timers run).
     Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form), Optional ByVal wait As Func(Of Boolean) = Nothing)
@@ -122,8 +102,8 @@ Public Class LienJobTests
         Dbg(Sub()
         Dim w As TowAdmin.MainWindow = Start("CA")
         NewImpound("L22", "VEHICLE_LICENSE_NUMBER", "7ABC123")
+        AddRow("tbl_LIEN_CA", "CA_INVOICE_NUMBER", "L22")
         ShowImpound(w, "L22")
-        Dim yes As Windows.Forms.Timer = SayYes()
         WhenLoaded("LienProcessing", Sub(f)
                                         Dim lp As TowAdmin.LienProcessing = f
                                         Run(lp.CAbtnSave1126Print, "PerformClick")
@@ -132,7 +112,6 @@ Public Class LienJobTests
                                         Run(lp.LIENbtnApply, "PerformClick")
                                     End Sub)
         Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
-        yes.Stop()
         Assert.Equal(#2/1/2027#, CDate(Scalar("SELECT CA_INF1126_PRINT FROM tbl_LIEN_CA WHERE CA_INVOICE_NUMBER = ?", "L22")))
         w.MdiParent.Close()
         End Sub)
@@ -211,8 +190,8 @@ Public Class LienJobTests
         Dim w As TowAdmin.MainWindow = Start("CA")
         AddRow("tbl_WS_TOWWEB", "WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26")
         NewImpound("L26", "VEHICLE_LICENSE_NUMBER", "8XYZ456", "VEHICLE_VIN", "1G1ZD5STXJF123456", "VEHICLE_MAKE", "CHEV", "VEHICLE_MODEL", "MALIBU", "VEHICLE_YEAR", "2018")
+        AddRow("tbl_LIEN_CA", "CA_INVOICE_NUMBER", "L26")
         ShowImpound(w, "L26")
-        Dim yes As Windows.Forms.Timer = SayYes()
         WhenLoaded("LienProcessing", Sub(f)
                                          Dim lp As TowAdmin.LienProcessing = f
                                          lp.CAchkPostToTowWeb.Checked = True
@@ -222,7 +201,6 @@ Public Class LienJobTests
                                          Run(lp.LIENbtnApply, "PerformClick")
                                      End Sub)
         Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
-        yes.Stop()
         Dim id As String = Scalar("SELECT WS_AUCTION_HISTORY_AUCTION_ID FROM tbl_WS_AUCTION_HISTORY WHERE WS_AUCTION_HISTORY_INVOICE_NUMBER = ?", "L26")
         Assert.Contains("8XYZ456", IO.File.ReadAllText(IO.Path.Combine("/tmp/towadmin-services/auction", id & ".json")))
         ' A bidder wins it on the auction site; the lien console fetches the bidder into the impound.
@@ -320,8 +298,8 @@ Public Class LienJobTests
         Dbg(Sub()
         Dim w As TowAdmin.MainWindow = Start("IN")
         NewImpound("L22I", "VEHICLE_LICENSE_NUMBER", "IN22BMV")
+        AddRow("tbl_LIEN_IN", "IN_INVOICE_NUMBER", "L22I")
         ShowImpound(w, "L22I")
-        Dim yes As Windows.Forms.Timer = SayYes()
         WhenLoaded("LienProcessing", Sub(f)
                                          Dim lp As TowAdmin.LienProcessing = f
                                          Run(lp.INbtnBMVInfo_Save, "PerformClick")
@@ -330,7 +308,6 @@ Public Class LienJobTests
                                          Run(lp.LIENbtnApply, "PerformClick")
                                      End Sub)
         Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
-        yes.Stop()
         Assert.Equal(#2/2/2027#, CDate(Scalar("SELECT IN_BMV_OWNER_INFO_DATE FROM tbl_LIEN_IN WHERE IN_INVOICE_NUMBER = ?", "L22I")))
         w.MdiParent.Close()
         End Sub)

@@ -245,7 +245,7 @@ Public Class LienJobTests
     End Sub
 
     ' J24: the batch of WA notices of impound due fills the state form for each due impound; viewed, then printed
-    ' from the viewer, it marks them printed.
+    ' from the viewer, it marks them printed, and the impound's print history shows it.
     <Fact>
     Public Sub NoticeOfImpoundBatchPrintsTheDueNoticesAndMarksThem()
         Dbg(Sub()
@@ -269,6 +269,15 @@ Public Class LienJobTests
         ' The filled form prints as page images: the printer's output holds no text to read back.
         Assert.NotNull(Printed(since, "", True))
         Assert.True(CBool(Scalar("SELECT PRINT_NOI FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L24N")))
+        ' The impound's print history shows that notice.
+        ShowImpound(w, "L24N")
+        Dim history As Integer = -1
+        WhenLoaded("IMPPrintHistory", Sub(f)
+                                          history = CType(CType(f, TowAdmin.IMPPrintHistory).DS_Print_NOI1, DataSet).Tables(0).Rows.Count
+                                          f.Close()
+                                      End Sub)
+        Run(w, "IMPPrintHistory_LinkClicked", w.IMPPrintHistory, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        Assert.Equal(1, history)
         w.MdiParent.Close()
         End Sub)
     End Sub

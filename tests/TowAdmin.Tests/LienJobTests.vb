@@ -38,17 +38,9 @@ Public Class LienJobTests
     ' Answers the next InputBox (a plain Form under Mono) with the text given.
     Private Shared Sub Answer(ByVal text As String)
         WhenShown("Form", Sub(f)
-                                   Dim all As New List(Of Windows.Forms.Control)
-                                   Dim add As Action(Of Windows.Forms.Control) = Sub(c)
-                                                                                   all.Add(c)
-                                                                                   For Each x As Windows.Forms.Control In c.Controls
-                                                                                       add(x)
-                                                                                   Next
-                                                                               End Sub
-                                   add(f)
-                                   all.OfType(Of Windows.Forms.TextBox).First.Text = text
-                                   all.OfType(Of Windows.Forms.Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
-                               End Sub)
+                              f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
+                              f.Controls.OfType(Of Windows.Forms.Button).First(Function(b) b.Text = "OK").PerformClick()
+                          End Sub)
     End Sub
 
     ' The text of the PDF printed since the time given whose text holds what is looked for, or that holds no

@@ -603,6 +603,8 @@ Partial Class LienManagement
         Me.INVdtpAutoSetAuction.Size = New System.Drawing.Size(150, 22)
         Me.INVdtpAutoSetAuction.Name = "INVdtpAutoSetAuction"
         Me.INVdtpAutoSetAuction.TabIndex = 37
+        Me.INVdtpAutoSetAuction.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.INVdtpAutoSetAuction.CustomFormat = "dddd, MM/dd/yyyy HH:mm"
         'INVcboAutoSetAuction
         Me.INVcboAutoSetAuction.Location = New System.Drawing.Point(204, 154)
         Me.INVcboAutoSetAuction.Size = New System.Drawing.Size(170, 24)

@@ -22,37 +22,37 @@ Partial Public Class LienManagement
                 Do Until DateAdd(DateInterval.Day, DayAllowance, Now).DayOfWeek = DayOfWeek.Sunday
                     DayAllowance += 1
                 Loop
-                INVdtpAutoSetAuction.Text = CStr(DateAdd(DateInterval.Day, DayAllowance, Now))
+                INVdtpAutoSetAuction.Value = DateAdd(DateInterval.Day, DayAllowance, Now)
             Case "Monday"
                 Do Until DateAdd(DateInterval.Day, DayAllowance, Now).DayOfWeek = DayOfWeek.Monday
                     DayAllowance += 1
                 Loop
-                INVdtpAutoSetAuction.Text = CStr(DateAdd(DateInterval.Day, DayAllowance, Now))
+                INVdtpAutoSetAuction.Value = DateAdd(DateInterval.Day, DayAllowance, Now)
             Case "Tuesday"
                 Do Until DateAdd(DateInterval.Day, DayAllowance, Now).DayOfWeek = DayOfWeek.Tuesday
                     DayAllowance += 1
                 Loop
-                INVdtpAutoSetAuction.Text = CStr(DateAdd(DateInterval.Day, DayAllowance, Now))
+                INVdtpAutoSetAuction.Value = DateAdd(DateInterval.Day, DayAllowance, Now)
             Case "Wednesday"
                 Do Until DateAdd(DateInterval.Day, DayAllowance, Now).DayOfWeek = DayOfWeek.Wednesday
                     DayAllowance += 1
                 Loop
-                INVdtpAutoSetAuction.Text = CStr(DateAdd(DateInterval.Day, DayAllowance, Now))
+                INVdtpAutoSetAuction.Value = DateAdd(DateInterval.Day, DayAllowance, Now)
             Case "Thursday"
                 Do Until DateAdd(DateInterval.Day, DayAllowance, Now).DayOfWeek = DayOfWeek.Thursday
                     DayAllowance += 1
                 Loop
-                INVdtpAutoSetAuction.Text = CStr(DateAdd(DateInterval.Day, DayAllowance, Now))
+                INVdtpAutoSetAuction.Value = DateAdd(DateInterval.Day, DayAllowance, Now)
             Case "Friday"
                 Do Until DateAdd(DateInterval.Day, DayAllowance, Now).DayOfWeek = DayOfWeek.Friday
                     DayAllowance += 1
                 Loop
-                INVdtpAutoSetAuction.Text = CStr(DateAdd(DateInterval.Day, DayAllowance, Now))
+                INVdtpAutoSetAuction.Value = DateAdd(DateInterval.Day, DayAllowance, Now)
             Case "Saturday"
                 Do Until DateAdd(DateInterval.Day, DayAllowance, Now).DayOfWeek = DayOfWeek.Saturday
                     DayAllowance += 1
                 Loop
-                INVdtpAutoSetAuction.Text = CStr(DateAdd(DateInterval.Day, DayAllowance, Now))
+                INVdtpAutoSetAuction.Value = DateAdd(DateInterval.Day, DayAllowance, Now)
         End Select
 
     End Sub
@@ -79,7 +79,7 @@ Partial Public Class LienManagement
             INVcboAutoSetAuction.Enabled = True
             ' This resets the date to exactly 31 days out, with no weekday snapping. A weekday
             ' already in the combo is not applied until its text changes again.
-            INVdtpAutoSetAuction.Text = CStr(DateAdd(DateInterval.Day, 31, Now))
+            INVdtpAutoSetAuction.Value = DateAdd(DateInterval.Day, 31, Now)
         Else
             INVdtpAutoSetAuction.Enabled = False
             INVcboAutoSetAuction.Enabled = False

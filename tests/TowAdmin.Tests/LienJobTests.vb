@@ -362,4 +362,25 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
+    ' J21: the console's auto-set auction date is the first chosen weekday 31 days or more ahead.
+    <Fact>
+    Public Sub LienConsoleAutoSetsTheAuctionWeekday()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        NewImpound("L21A", "VEHICLE_LICENSE_NUMBER", "AUTO21")
+        Run(w.mnuLienManagement, "PerformClick")
+        Dim lm As TowAdmin.LienManagement = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.LienManagement).Single
+        Run(lm.INVbtnLoad, "PerformClick")
+        lm.INVlvwImpoundList.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.SubItems(1).Text = "L21A").Checked = True
+        lm.INVchkAutoSetAuction.Checked = True
+        lm.INVcboAutoSetAuction.Text = "Tuesday"
+        Run(lm.INVbtnAutoSetAuction, "PerformClick")
+        Dim d As Date = CDate(Scalar("SELECT AUCTION_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L21A"))
+        Assert.Equal(DayOfWeek.Tuesday, d.DayOfWeek)
+        Assert.InRange((d.Date - Today).Days, 31, 37)
+        lm.Close()
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
 End Class

@@ -27,26 +27,6 @@ Public Class LienJobTests
         Run(w.INVbtnDetails, "PerformClick")
     End Sub
 
-    ' Answers Yes to the questions (Yes/No message boxes) the job asks, before Run's timer closes them.
-    Private Shared Function SayYes() As Windows.Forms.Timer
-        Dim t As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, AddressOf ClickYes
-        t.Start()
-        Return t
-    End Function
-
-    Private Shared Sub ClickYes(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
-            For Each b As Windows.Forms.Button In f.Controls.OfType(Of Windows.Forms.Button)
-                If f.GetType.Name.Contains("MessageBox") AndAlso b.Text.Replace("&", "") = "Yes" Then
-                    Messages.Add(f.Text & "? Yes")
-                    b.PerformClick()
-                    Exit For
-                End If
-            Next
-        Next
-    End Sub
-
     ' As WhenShown, once the form has loaded (a form shows before its Load ends, and a question in Load lets
     ' timers run).
     Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form), Optional ByVal wait As Func(Of Boolean) = Nothing)
@@ -58,33 +38,26 @@ Public Class LienJobTests
     ' Answers the next InputBox (a plain Form under Mono) with the text given.
     Private Shared Sub Answer(ByVal text As String)
         WhenShown("Form", Sub(f)
-                                   Dim all As New List(Of Windows.Forms.Control)
-                                   Dim add As Action(Of Windows.Forms.Control) = Sub(c)
-                                                                                   all.Add(c)
-                                                                                   For Each x As Windows.Forms.Control In c.Controls
-                                                                                       add(x)
-                                                                                   Next
-                                                                               End Sub
-                                   add(f)
-                                   all.OfType(Of Windows.Forms.TextBox).First.Text = text
-                                   all.OfType(Of Windows.Forms.Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
-                               End Sub)
+                              f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
+                              f.Controls.OfType(Of Windows.Forms.Button).First(Function(b) b.Text = "OK").PerformClick()
+                          End Sub)
     End Sub
 
-    ' The text of the PDF printed since the time given whose text holds what is looked for ("" if none within 20 s).
-    Private Shared Function Printed(ByVal since As Date, ByVal look As String) As String
+    ' The text of the PDF printed since the time given whose text holds what is looked for, or that holds no
+    ' text (imageOnly: a form printed as page images); Nothing if none within 20 s.
+    Private Shared Function Printed(ByVal since As Date, ByVal look As String, Optional ByVal imageOnly As Boolean = False) As String
         For i As Integer = 1 To 40
             For Each f As String In IO.Directory.GetFiles("/root/PDF", "*.pdf")
                 If IO.File.GetLastWriteTime(f) >= since Then
                     Dim p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Dim text As String = p.StandardOutput.ReadToEnd
                     p.WaitForExit()
-                    If text.Contains(look) Then Return text
+                    If If(imageOnly, text.Trim = "", text.Contains(look)) Then Return text
                 End If
             Next
             Threading.Thread.Sleep(500)
         Next
-        Return ""
+        Return Nothing
     End Function
 
     Private Shared Function Start(ByVal state As String) As TowAdmin.MainWindow
@@ -121,8 +94,8 @@ Public Class LienJobTests
         Dbg(Sub()
         Dim w As TowAdmin.MainWindow = Start("CA")
         NewImpound("L22", "VEHICLE_LICENSE_NUMBER", "7ABC123")
+        AddRow("tbl_LIEN_CA", "CA_INVOICE_NUMBER", "L22")
         ShowImpound(w, "L22")
-        Dim yes As Windows.Forms.Timer = SayYes()
         WhenLoaded("LienProcessing", Sub(f)
                                         Dim lp As TowAdmin.LienProcessing = f
                                         Run(lp.CAbtnSave1126Print, "PerformClick")
@@ -131,7 +104,6 @@ Public Class LienJobTests
                                         Run(lp.LIENbtnApply, "PerformClick")
                                     End Sub)
         Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
-        yes.Stop()
         Assert.Equal(#2/1/2027#, CDate(Scalar("SELECT CA_INF1126_PRINT FROM tbl_LIEN_CA WHERE CA_INVOICE_NUMBER = ?", "L22")))
         w.MdiParent.Close()
         End Sub)
@@ -210,8 +182,8 @@ Public Class LienJobTests
         Dim w As TowAdmin.MainWindow = Start("CA")
         AddRow("tbl_WS_TOWWEB", "WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26")
         NewImpound("L26", "VEHICLE_LICENSE_NUMBER", "8XYZ456", "VEHICLE_VIN", "1G1ZD5STXJF123456", "VEHICLE_MAKE", "CHEV", "VEHICLE_MODEL", "MALIBU", "VEHICLE_YEAR", "2018")
+        AddRow("tbl_LIEN_CA", "CA_INVOICE_NUMBER", "L26")
         ShowImpound(w, "L26")
-        Dim yes As Windows.Forms.Timer = SayYes()
         WhenLoaded("LienProcessing", Sub(f)
                                          Dim lp As TowAdmin.LienProcessing = f
                                          lp.CAchkPostToTowWeb.Checked = True
@@ -221,7 +193,6 @@ Public Class LienJobTests
                                          Run(lp.LIENbtnApply, "PerformClick")
                                      End Sub)
         Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
-        yes.Stop()
         Dim id As String = Scalar("SELECT WS_AUCTION_HISTORY_AUCTION_ID FROM tbl_WS_AUCTION_HISTORY WHERE WS_AUCTION_HISTORY_INVOICE_NUMBER = ?", "L26")
         Assert.Contains("8XYZ456", IO.File.ReadAllText(IO.Path.Combine("/tmp/towadmin-services/auction", id & ".json")))
         ' A bidder wins it on the auction site; the lien console fetches the bidder into the impound.
@@ -261,6 +232,153 @@ Public Class LienJobTests
                                     End Sub)
         Run(w.mnuWSPRF, "PerformClick")
         Assert.Contains("WSP DISTRICT 2", Printed(since, "WSP24A"))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J24: the batch of WA notices of impound due fills the state form for each due impound; viewed, then printed
+    ' from the viewer, it marks them printed, and the impound's print history shows it.
+    <Fact>
+    Public Sub NoticeOfImpoundBatchPrintsTheDueNoticesAndMarksThem()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        ' The state forms, as the start's LOAD thread fetches them (not started by the start yet) into the
+        ' install's TAFiles folder.
+        IO.Directory.CreateDirectory("TAFiles")
+        Call New TowAdmin.TowAdminGlobal_NoObfuscate.AzureServices().GetFormList()
+        NewImpound("L24N", "VEHICLE_LICENSE_NUMBER", "NOI24B")
+        Dim since As Date = Now
+        WhenLoaded("IMPPrintNOIDue", Sub(f)
+                                         WhenShown("PRINT_VIEW", Sub(v)
+                                                                     Run(CType(v, TowAdmin.PRINT_VIEW).btnExport, "PerformClick")
+                                                                     v.Close()
+                                                                 End Sub)
+                                         Run(CType(f, TowAdmin.IMPPrintNOIDue).btnView, "PerformClick")
+                                         f.Close()
+                                     End Sub)
+        Run(w.mnuAllNOIPrint, "PerformClick")
+        ' The filled form prints as page images: the printer's output holds no text to read back.
+        Assert.NotNull(Printed(since, "", True))
+        Assert.True(CBool(Scalar("SELECT PRINT_NOI FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L24N")))
+        ' The impound's print history shows that notice.
+        ShowImpound(w, "L24N")
+        Dim history As Integer = -1
+        WhenLoaded("IMPPrintHistory", Sub(f)
+                                          history = CType(CType(f, TowAdmin.IMPPrintHistory).DS_Print_NOI1, DataSet).Tables(0).Rows.Count
+                                          f.Close()
+                                      End Sub)
+        Run(w, "IMPPrintHistory_LinkClicked", w.IMPPrintHistory, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        Assert.Equal(1, history)
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J22 in WA: the AVR return date entered in the impound's AVR dialog is saved with the impound.
+    <Fact>
+    Public Sub WashingtonAvrReturnDateIsSaved()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        NewImpound("L22W", "VEHICLE_LICENSE_NUMBER", "WA22AVR")
+        ShowImpound(w, "L22W")
+        WhenLoaded("IMPAVRReturn", Sub(f)
+                                       Dim a As TowAdmin.IMPAVRReturn = f
+                                       a.dtpAVRDate.Value = #3/3/2027#
+                                       Run(a.btnSaveAVR, "PerformClick")
+                                       Run(a.btnUpdate, "PerformClick")
+                                   End Sub)
+        Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        Assert.Equal(#3/3/2027#, CDate(Scalar("SELECT AVR_RETURNED FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L22W")))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J22 in IN: the BMV owner-request date chosen in the lien dialog is saved in the impound's IN lien history.
+    <Fact>
+    Public Sub IndianaBmvRequestDateIsSaved()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("IN")
+        NewImpound("L22I", "VEHICLE_LICENSE_NUMBER", "IN22BMV")
+        AddRow("tbl_LIEN_IN", "IN_INVOICE_NUMBER", "L22I")
+        ShowImpound(w, "L22I")
+        WhenLoaded("LienProcessing", Sub(f)
+                                         Dim lp As TowAdmin.LienProcessing = f
+                                         Run(lp.INbtnBMVInfo_Save, "PerformClick")
+                                         lp.LIENcalDateChooser.SetDate(#2/2/2027#)
+                                         Run(lp, "LIENcalDateChooser_DateSelected", lp.LIENcalDateChooser, New Windows.Forms.DateRangeEventArgs(#2/2/2027#, #2/2/2027#))
+                                         Run(lp.LIENbtnApply, "PerformClick")
+                                     End Sub)
+        Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        Assert.Equal(#2/2/2027#, CDate(Scalar("SELECT IN_BMV_OWNER_INFO_DATE FROM tbl_LIEN_IN WHERE IN_INVOICE_NUMBER = ?", "L22I")))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J24: the RTTO master log of the company's impounds in a date range prints with the impound's data.
+    <Fact>
+    Public Sub RttoMasterLogPrintsTheCompanysImpounds()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        AddRow("tbl_COMPANY_INFO", "COMPANY_NAME", "L24 TOWING", "COMPANY_STATE", "WA")
+        NewImpound("L24R", "COMPANY_NAME", "L24 TOWING", "VEHICLE_LICENSE_NUMBER", "RTTO24C")
+        Dim since As Date = Now
+        WhenLoaded("IMPPrintRTTOML", Sub(f)
+                                         Dim r As TowAdmin.IMPPrintRTTOML = f
+                                         r.DateTimePicker1.Value = Today.AddDays(-40)
+                                         r.DateTimePicker2.Value = Today
+                                         Run(r.btnPrint, "PerformClick")
+                                         r.Close()
+                                     End Sub)
+        Run(w.mnuRTTOML, "PerformClick")
+        Assert.NotNull(Printed(since, "RTTO24C"))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J26 in WA: an auction date saved in the AVR dialog posts the vehicle; a later date updates the same cloud record.
+    <Fact>
+    Public Sub WashingtonAuctionDateUpdatesTheCloudRecord()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        AddRow("tbl_WS_TOWWEB", "WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26")
+        NewImpound("L26W", "VEHICLE_LICENSE_NUMBER", "WA26AUC", "VEHICLE_VIN", "JTDKN3DU8A1234567", "VEHICLE_MAKE", "TOYT", "VEHICLE_MODEL", "PRIUS", "VEHICLE_YEAR", "2010")
+        ShowImpound(w, "L26W")
+        For Each d As Date In {#5/4/2027#, #5/11/2027#}
+            WhenLoaded("IMPAVRReturn", Sub(f)
+                                           Dim a As TowAdmin.IMPAVRReturn = f
+                                           a.chkPostToTowWeb.Checked = True
+                                           a.dtpAuctionDate.Value = d
+                                           Run(a.btnSaveAuctionDate, "PerformClick")
+                                           Run(a.btnUpdate, "PerformClick")
+                                       End Sub)
+            Run(w, "IMPlblAVRReturned_LinkClicked", w.IMPlblAVRReturned, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+        Next
+        Dim ids As DataTable = Query("SELECT WS_AUCTION_HISTORY_AUCTION_ID FROM tbl_WS_AUCTION_HISTORY WHERE WS_AUCTION_HISTORY_INVOICE_NUMBER = ?", "L26W")
+        Assert.Equal(1, ids.Rows.Count)
+        Dim record As String = IO.File.ReadAllText(IO.Path.Combine("/tmp/towadmin-services/auction", ids.Rows(0)(0) & ".json"))
+        Assert.Contains("""AuctionDate_Day"":""11""", record)
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
+    ' J21: the console's auto-set auction date is the first chosen weekday 31 days or more ahead.
+    <Fact>
+    Public Sub LienConsoleAutoSetsTheAuctionWeekday()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("WA")
+        NewImpound("L21A", "VEHICLE_LICENSE_NUMBER", "AUTO21")
+        Run(w.mnuLienManagement, "PerformClick")
+        Dim lm As TowAdmin.LienManagement = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.LienManagement).Single
+        Run(lm.INVbtnLoad, "PerformClick")
+        lm.INVlvwImpoundList.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.SubItems(1).Text = "L21A").Checked = True
+        lm.INVchkAutoSetAuction.Checked = True
+        lm.INVcboAutoSetAuction.Text = "Tuesday"
+        Run(lm.INVbtnAutoSetAuction, "PerformClick")
+        Dim d As Date = CDate(Scalar("SELECT AUCTION_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L21A"))
+        Assert.Equal(DayOfWeek.Tuesday, d.DayOfWeek)
+        Assert.InRange((d.Date - Today).Days, 31, 37)
+        lm.Close()
         w.MdiParent.Close()
         End Sub)
     End Sub

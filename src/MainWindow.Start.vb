@@ -186,6 +186,9 @@ Partial Public Class MainWindow
         Loading = False
         MainWindowLoading = False
         Timer1.Start()
+        '--- Registration and the state form list (TAFiles), on a resource thread
+        Dim xLoadThread As New ClassResourceThreads(17, "LOAD", #1/1/1901#)
+        xLoadThread.Start()
         AppendSB("End Loading Tow Administrator")
         LogGSB()
     End Sub

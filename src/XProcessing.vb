@@ -12,6 +12,7 @@ Public Partial Class XProcessing
     ''' </summary>
     Public Shadows Function ShowDialog() As DialogResult
         Dim xOwner As Form = WindowThreadForm()
+        If xOwner Is Nothing Then Return DialogResult.None ' no window yet (the main window is being made)
         xOwner.Invoke(New MethodInvoker(AddressOf Show))
         While Not IsDisposed
             System.Threading.Thread.Sleep(Timer1.Interval)
@@ -21,10 +22,10 @@ Public Partial Class XProcessing
     End Function
 
     ''' <summary>
-    ''' From another thread: an open form whose window the program's window thread made.
+    ''' From another thread: an open form whose window the program's window thread made, if any.
     ''' </summary>
     Friend Shared Function WindowThreadForm() As Form
-        Return Application.OpenForms.Cast(Of Form).First(Function(f) f.IsHandleCreated AndAlso f.InvokeRequired)
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.InvokeRequired)
     End Function
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick

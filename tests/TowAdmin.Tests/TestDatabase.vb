@@ -70,6 +70,7 @@ Public Module TestDatabase
             Next
         End While
         w.MAINlblNewImpound.Enabled = True : w.MAINlblNewTransport.Enabled = True : w.MAINlblNewDispatch.Enabled = True
+        w.IMPbtnDelete.Enabled = True : w.TRNbtnDelete.Enabled = True : w.DSPbtnDelete.Enabled = True
         Return w
     End Function
 

@@ -6,8 +6,8 @@ Public Class DispatchJobTests
         Return Query(text).Rows(0)(0)
     End Function
 
-    ' Main Menu > New Dispatch Call: the call number on page 1, the details (make) on page 2, Apply.
-    Private Shared Sub NewCall(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String, Optional ByVal make As String = "FORD", Optional ByVal fill As Action(Of TowAdmin.DSPInformation) = Nothing)
+    ' Main Menu > New Dispatch Call (or click): the call number on page 1, the details (make) on page 2, Apply.
+    Private Shared Sub NewCall(ByVal w As TowAdmin.MainWindow, ByVal callNumber As String, Optional ByVal make As String = "FORD", Optional ByVal fill As Action(Of TowAdmin.DSPInformation) = Nothing, Optional ByVal click As Object = Nothing)
         WhenShown("DSPNewDispatch1", Sub(f)
                                          WhenShown("DSPInformation", Sub(g)
                                                                          Dim d As TowAdmin.DSPInformation = g
@@ -19,8 +19,11 @@ Public Class DispatchJobTests
                                          n.txtInvoiceNumber.Text = callNumber
                                          Run(n.btnAddNew, "PerformClick")
                                      End Sub)
-        w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
-        Run(w.MAINlblNewDispatch, "PerformClick")
+        If click Is Nothing Then
+            w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
+            click = w.MAINlblNewDispatch
+        End If
+        Run(click, "PerformClick")
     End Sub
 
     ' Selects the call in the Dispatch Summary list, as a click on its row does.
@@ -28,6 +31,11 @@ Public Class DispatchJobTests
         w.DSPlvwQueueSum.SelectedItems.Clear()
         w.DSPlvwQueueSum.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = callNumber).Selected = True
     End Sub
+
+    ' The calls the Dispatch Summary list shows.
+    Private Shared Function Listed(ByVal w As TowAdmin.MainWindow) As String
+        Return String.Join(",", w.DSPlvwQueueSum.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
+    End Function
 
     ' A choice in a list of the call's form, as the user makes it.
     Private Shared Sub Choose(ByVal c As Windows.Forms.ComboBox, ByVal item As String)
@@ -65,7 +73,7 @@ Public Class DispatchJobTests
         Return IO.Directory.GetFiles("/tmp/towadmin-services/outbox").Count(Function(f) IO.File.ReadAllText(f).Contains(text))
     End Function
 
-    ' J13
+    ' J13: a call taken from the Main Menu, the File menu and the Dispatch Summary.
     <Fact>
     Public Sub J13_NewDispatchCall()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -73,6 +81,11 @@ Public Class DispatchJobTests
             NewCall(w, "C100")
             Assert.Equal("FORD", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C100'"))
             Assert.Equal(w.TPDispatchSummary.TabIndex, w.DispatchTab.SelectedIndex)
+            ' File > New Dispatch Call, and Create New on the Dispatch Summary.
+            NewCall(w, "C101", "KIA", , w.mnuNewDispatch)
+            NewCall(w, "C102", "VOLVO", , w.DSPbtnCreateNew)
+            Assert.Equal("C100,C101,C102", Listed(w))
+            Assert.Equal("VOLVO", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C102'"))
         Finally
             w.MdiParent.Close()
         End Try
@@ -106,7 +119,8 @@ Public Class DispatchJobTests
     End Sub
 
     ' J18: Dispatch (send text express) texts the call to its driver through the relay; Send Text Message
-    ' sends one by hand and schedules one; its history lists both.
+    ' sends one by hand and schedules one; its history lists them and cancels the scheduled one;
+    ' Send Dispatch on the call's form sends it again.
     <Fact>
     Public Sub J18_TextTheDriver()
         Dim subject As String = "Dispatch #C" & Now.Ticks
@@ -132,8 +146,12 @@ Public Class DispatchJobTests
                                            t.radSendLater.Checked = True
                                            t.dtpSendDateTime.Value = Now.AddHours(1)
                                            Run(t.btnSendTxt, "PerformClick")
+                                           ' The history lists the three; the scheduled one is cancelled.
                                            WhenShown("TextMessagingHistory", Sub(g)
-                                                                                 history = CType(g, TowAdmin.TextMessagingHistory).lvwHistory.Items.Count
+                                                                                 Dim h As TowAdmin.TextMessagingHistory = g
+                                                                                 history = h.lvwHistory.Items.Count
+                                                                                 h.lvwHistory.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.SubItems(1).Text = "LATER").Selected = True
+                                                                                 Run(h.btnCancel, "PerformClick")
                                                                                  g.Close()
                                                                              End Sub)
                                            Run(t.mnuViewHistory, "PerformClick")
@@ -143,8 +161,22 @@ Public Class DispatchJobTests
             Assert.Equal("5551234567@sms.example", recipient)
             Assert.Equal(2, Relayed(subject))
             Assert.Equal(3, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_SUBJECT = '" & subject & "'")))
-            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_STATUS = 2")))
+            Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_STATUS = 3")))
             Assert.Equal(3, history)
+
+            ' Send Dispatch on the call's form texts it too.
+            SelectCall(w, callNumber)
+            WhenShown("DSPInformation", Sub(f)
+                                            Dim d As TowAdmin.DSPInformation = f
+                                            WhenShown("TextMessaging", Sub(g)
+                                                                           Run(CType(g, TowAdmin.TextMessaging).btnSendTxt, "PerformClick")
+                                                                           g.Close()
+                                                                       End Sub)
+                                            Run(d.TOWbtnSendDispatch, "PerformClick")
+                                            Run(d.btnApply, "PerformClick")
+                                        End Sub)
+            Run(w.mnuDSPAssignTo_lvw, "PerformClick")
+            Assert.Equal(3, Relayed(subject))
         Finally
             w.MdiParent.Close()
         End Try
@@ -179,13 +211,8 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' The calls the Dispatch Summary list shows.
-    Private Shared Function Listed(ByVal w As TowAdmin.MainWindow) As String
-        Return String.Join(",", w.DSPlvwQueueSum.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
-    End Function
-
-    ' J20: Change View (active, complete, all, by truck) is kept as the default; Show Legend; Edit Default
-    ' Dispatch Settings shows the view chosen as the default.
+    ' J20: Change View (active, complete, all, by truck, alerts, refresh) is kept as the default; Show Legend; Edit Default
+    ' Dispatch Settings shows the view chosen as the default and saves the next call number.
     <Fact>
     Public Sub J20_ViewsLegendAndDefaults()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -209,6 +236,14 @@ Public Class DispatchJobTests
             Assert.Equal(Not byTruck, CBool(Sql("SELECT DEFAULT_DSP_VIEW_BYTRUCK FROM tbl_DEFAULT_SETTINGS")))
             Assert.Equal(If(byTruck, 2, 1), w.DSPtvwCallQueue.Nodes.Count)
 
+            ' Audible alerts and auto refresh are switched.
+            Dim alerts As Boolean = w.mnuDSPSound.Checked
+            Run(w.mnuDSPSound, "PerformClick")
+            Assert.Equal(alerts, CBool(Sql("SELECT DEFAULT_SUPPRESS_ALERT FROM tbl_DEFAULT_SETTINGS")))
+            Dim refresh As Boolean = w.mnuDSPRefresh.Checked
+            Run(w.mnuDSPRefresh, "PerformClick")
+            Assert.Equal(Not refresh, TowAdmin.TowAdminGlobal.DispatchQueueRefresh)
+
             Dim legend As Boolean = False
             WhenShown("DSPLegend", Sub(f)
                                        legend = True
@@ -217,16 +252,22 @@ Public Class DispatchJobTests
             Run(w.DSPbtnShowLegend, "PerformClick")
             Assert.True(legend)
 
+            ' The parameters row that a licensed database holds, here with no key in it.
+            Query("INSERT INTO tbl_DB_PARAMETERS (EXPIRATION_CODE1, EXPIRATION_CODE2, EXPIRATION_CODE3, EXPIRATION_CODE4, EXPIRATION_CODE5, NETWORK_LOCATION, LF_NETWORK_LOCATION, SQL_SERVER_ID, SQL_WORKSTATION_ID) VALUES ('.', '.', '.', '.', '.', '.', '.', '.', '.')")
             Dim allByDefault As Boolean = False
             WhenShown("DB_Parameters", Sub(f)
                                            Dim d As TowAdmin.DB_Parameters = f
                                            allByDefault = d.DEFradDispatchAll.Checked
-                                           Run(d.btnCancelAll, "PerformClick")
+                                           d.TCMaster.SelectedTab = d.TPDefault
+                                           Windows.Forms.Application.DoEvents()
+                                           d.DEFchkAutoDSP.Checked = True
+                                           d.DEFtxtNextAutoDSP.Text = "5000"
+                                           Run(d.btnUpdate, "PerformClick")
                                        End Sub)
-            ' After the reload, the licence check DBIntegrity reads the parameters row that a new database
-            ' has not (it throws; it stays as it is).
-            Assert.IsType(Of IndexOutOfRangeException)(Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Run(w.DSPlnkDefaultsSummary, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))).GetBaseException)
+            Run(w.DSPlnkDefaultsSummary, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
             Assert.True(allByDefault)
+            Assert.Equal(5000, CInt(Sql("SELECT DEFAULT_AUTOGEN_SEED_DSP FROM tbl_DEFAULT_SETTINGS")))
+            Assert.Equal(5000, TowAdmin.TowAdminGlobal.DEFAutoNumberDSP)
         Finally
             w.MdiParent.Close()
         End Try
@@ -254,6 +295,10 @@ Public Class DispatchJobTests
             SelectCall(w, "C301")
             Run(w.mnuDSPStatusCancel_lvw, "PerformClick")
             Assert.Equal("CANCELLED", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C301'"))
+            ' Complete and clear closes the call (it leaves the active view).
+            SelectCall(w, "C300")
+            Run(w.mnuDSPStatusCompleteClear_lvw, "PerformClick")
+            Assert.True(CBool(Sql("SELECT DISPATCH_COMPLETE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C300'")))
         Finally
             w.MdiParent.Close()
         End Try
@@ -265,7 +310,10 @@ Public Class DispatchJobTests
     Public Sub J16_CompleteIntoImpoundAndStandardTow()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Try
-            NewCall(w, "C400", "HONDA")
+            NewCall(w, "C400", "HONDA", Sub(d)
+                                            d.TOWtxtPickupAddress.Text = "1 MAIN ST"
+                                            d.TOWtxtPickupCity.Text = "OLYMPIA"
+                                        End Sub)
             SelectCall(w, "C400")
             WhenShown("DSPNewImpound1", Sub(f)
                                             WhenShown("IMPInformation", Sub(g) Run(g, "Close"))
@@ -276,9 +324,11 @@ Public Class DispatchJobTests
             Run(w.mnuDSPStatusCompleteImpound_lvw, "PerformClick")
             Assert.Equal("HONDA", Sql("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
             Assert.Equal("C400", Sql("SELECT CALL_NUMBER FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
+            Assert.Equal("1 MAIN ST", Sql("SELECT IMPOUND_LOC_ST_ADD FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
+            Assert.Equal("OLYMPIA", Sql("SELECT IMPOUND_LOC_CITY FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'I400'"))
             Assert.Equal("I400", Sql("SELECT INVOICE_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C400'"))
             Assert.Equal("COMPLETE", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C400'"))
-            Assert.Equal(w.TPImpoundDetails.TabIndex, w.ImpoundTab.SelectedIndex)
+            Assert.Equal("New Impound - Invoice Number I400", w.IMPlblQueryType.Text)
 
             NewCall(w, "C401", "TOYOTA")
             SelectCall(w, "C401")
@@ -291,12 +341,14 @@ Public Class DispatchJobTests
             Run(w.mnuDSPStatusCompleteTransport_lvw, "PerformClick")
             Assert.Equal("TOYOTA", Sql("SELECT VEHICLE_MAKE FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'S401'"))
             Assert.Equal("S401", Sql("SELECT INVOICE_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C401'"))
+            Assert.Equal("COMPLETE", Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C401'"))
+            Assert.Equal("New Transport - Invoice Number S401", w.TRNlblQueryType.Text)
         Finally
             w.MdiParent.Close()
         End Try
     End Sub
 
-    ' J17: Quick Find opens the call in Dispatch Details; Delete, Yes removes it.
+    ' J17: Quick Find opens the call in Dispatch Details (its links edit it); Delete, Yes removes it.
     <Fact>
     Public Sub J17_DeleteCall()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -306,6 +358,14 @@ Public Class DispatchJobTests
             w.MAINtxtDSPQuickFind.Text = "C500"
             Run(w.MAINbtnDSPQuickFind, "PerformClick")
             Assert.Equal("C500", w.DSPlblCallNumberData.Text)
+            ' Its Vehicle link opens the call; the change shows on the details.
+            WhenShown("DSPInformation", Sub(f)
+                                            Dim d As TowAdmin.DSPInformation = f
+                                            d.TOWtxtModel.Text = "F150"
+                                            Run(d.btnApply, "PerformClick")
+                                        End Sub)
+            Run(w.DSPVehicleInfo, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
+            Assert.Equal("F150", w.DSPlblVehicleModelData.Text)
             WhenShown("DSPDelete", Sub(f) Run(CType(f, TowAdmin.DSPDelete).btnYes, "PerformClick"))
             ' The lockdown of a new database turned Delete off (SecurityDisable) and no security level turns it
             ' on again; StartProgram reopens the New buttons so.
@@ -317,19 +377,21 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' A call number already taken is refused: one call stays, and its details page does not open.
+    ' A call number already taken is refused: one call stays, and the details page is not to open (ShowNext).
     <Fact>
     Public Sub DuplicateCallNumberIsRefused()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Messages.Clear()
         Try
             NewCall(w, "C900")
-            Dim details As Boolean = False
-            WhenShown("DSPInformation", Sub(f)
-                                            details = True
-                                            f.Close()
-                                        End Sub)
-            NewCall(w, "C900", "MAZDA")
+            WhenShown("DSPNewDispatch1", Sub(f)
+                                             Dim n As TowAdmin.DSPNewDispatch1 = f
+                                             n.txtInvoiceNumber.Text = "C900"
+                                             Run(n.btnAddNew, "PerformClick")
+                                         End Sub)
+            w.MasterTab.SelectedIndex = w.TPMainMenu.TabIndex
+            Run(w.MAINlblNewDispatch, "PerformClick")
+            Assert.False(TowAdmin.TowAdminGlobal.ShowNext)
             Assert.Contains("Duplicate Call Number:", String.Join("|", Messages))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C900'")))
             Assert.Equal("FORD", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C900'"))

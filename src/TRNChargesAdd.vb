@@ -42,6 +42,7 @@ Public Partial Class TRNChargesAdd
 
     End Sub
     Private Sub TRNChargesAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BindLists(Me)
         ' SubFormLoading keeps the change handlers from logging or validating while the controls
         ' are being filled.
         SubFormLoading = True

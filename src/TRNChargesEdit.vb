@@ -39,6 +39,7 @@ Public Partial Class TRNChargesEdit
     End Sub
 
     Private Sub TRNChargesEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BindLists(Me)
 
 
         ' SubFormLoading and NoEvents stay on through the fills and combo positioning. This keeps

@@ -445,7 +445,7 @@ Partial Public Class TRNInformation
 
         Dim ChangedRows As New DS_tbl_TRANSPORTS()
         ' Same commit of pending edits as in the lien save, for the transport binding.
-        Me.BindingContext(Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS").EndCurrentEdit()
+        EndEdit(Me.BindingContext(Me.DS_tbl_TRANSPORTS1, "tbl_TRANSPORTS"))
         ChangedRows = CType(DS_tbl_TRANSPORTS1.GetChanges(), DS_tbl_TRANSPORTS)
 
         If ChangedRows IsNot Nothing Then

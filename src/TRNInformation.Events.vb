@@ -13,6 +13,7 @@ Partial Public Class TRNInformation
     ''' form. Events stay off until Timer2 ticks after the form is up.
     ''' </summary>
     Private Sub TRNInformation_Load(sender As Object, e As EventArgs) Handles Me.Load
+        BindLists(Me)
         SubFormLoading = True
         NoEvents = True
         AppendSB("Begin Load Standard Tow " & TRNSQLCriteria)

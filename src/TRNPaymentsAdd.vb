@@ -11,6 +11,7 @@ Public Partial Class TRNPaymentsAdd
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub TRNPaymentsAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BindLists(Me)
 
         ' While SubFormLoading is set, the change and focus handlers do nothing. This keeps setup
         ' values from triggering recalculation or audit entries.

@@ -13,6 +13,7 @@ Partial Public Class TRNPaymentsEdit
 #Region " Load Form "
 
     Private Sub TRNPaymentsEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BindLists(Me)
         ' SubFormLoading keeps the TextChanged and CheckedChanged handlers from recalculating or
         ' logging while the bound controls fill.
         SubFormLoading = True

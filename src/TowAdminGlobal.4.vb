@@ -749,6 +749,22 @@ Partial Module TowAdminGlobal
         bm.EndCurrentEdit()
     End Sub
 
+    ' Mono's lists read no "table.column" DisplayMember of a DataSet (they list the DataSet itself): each such
+    ' list of the form shows its table, and its selection moves the table's position, as .NET's does.
+    Friend Sub BindLists(ByVal c As System.Windows.Forms.Control)
+        For Each d As System.Windows.Forms.Control In c.Controls
+            Dim l As System.Windows.Forms.ListControl = TryCast(d, System.Windows.Forms.ListControl)
+            If l IsNot Nothing AndAlso TypeOf l.DataSource Is DataSet AndAlso l.DisplayMember.Contains(".") Then
+                Dim ds As DataSet = l.DataSource
+                Dim p() As String = l.DisplayMember.Split("."c)
+                l.DataSource = ds.Tables(p(0))
+                l.DisplayMember = p(1)
+                AddHandler l.SelectedValueChanged, Sub() If l.SelectedIndex >= 0 Then c.FindForm.BindingContext(ds, p(0)).Position = l.SelectedIndex
+            End If
+            BindLists(d)
+        Next
+    End Sub
+
 #Region "Log Processing"
     Friend Sub AppendSB(ByVal AddText As String)
         If GlobalSB.Length = 0 Then

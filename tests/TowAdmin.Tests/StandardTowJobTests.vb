@@ -46,6 +46,12 @@ Public Class StandardTowJobTests
         Run(w.MAINlblNewTransport, "PerformClick")
     End Sub
 
+    ' An invoice of a configured company (the charge and payment dialogs list the invoice's company).
+    Private Shared Sub OfCompany(ByVal number As String)
+        Saved("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, TAX_RATE) VALUES ('ACME', 0)")
+        Saved("UPDATE tbl_TRANSPORTS SET COMPANY_NAME = 'ACME' WHERE INVOICE_NUMBER = '" & number & "'")
+    End Sub
+
     ' Clicks a link of the Standard Tow Details tab.
     Private Shared Sub Click(ByVal w As TowAdmin.MainWindow, ByVal link As Windows.Forms.LinkLabel)
         Run(w, link.Name & "_LinkClicked", link, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
@@ -77,6 +83,7 @@ Public Class StandardTowJobTests
         Dim w As TowAdmin.MainWindow = Start()
         Saved("INSERT INTO tbl_CHARGES (CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_BASE, CHARGE_TAX) VALUES ('WINCH', 'WINCHING', 25, 0)")
         NewInvoice(w, "T-200")
+        OfCompany("T-200")
         Dim seen As New List(Of String)
         WhenReady("TRNInformation", Sub(f)
                                         Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
@@ -89,6 +96,7 @@ Public Class StandardTowJobTests
                                                                    End Sub)
                                         Run(t.BILbtnChargeAdd, "PerformClick")
                                         seen.Add(t.BILlvwCharges.Items.Count & " " & t.BILlblChargeNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        seen.Add(Saved("SELECT CHARGE_CODE FROM tbl_CHARGES_TRANSPORT") & " " & t.BILlvwCharges.Items(0).SubItems(1).Text)
                                         t.BILlvwCharges.Items(0).Selected = True
                                         WhenReady("TRNChargesEdit", Sub(c)
                                                                         Dim d As TowAdmin.TRNChargesEdit = CType(c, TowAdmin.TRNChargesEdit)
@@ -104,7 +112,7 @@ Public Class StandardTowJobTests
                                         Run(t.IMPbtnApply, "PerformClick")
                                     End Sub)
         Click(w, w.TRNCharges)
-        Assert.Equal({"1 " & FormatCurrency(50) & " " & FormatCurrency(50), "1 " & FormatCurrency(75) & " " & FormatCurrency(75), "0 " & FormatCurrency(0) & " " & FormatCurrency(0)}, seen)
+        Assert.Equal({"1 " & FormatCurrency(50) & " " & FormatCurrency(50), "WINCH WINCHING", "1 " & FormatCurrency(75) & " " & FormatCurrency(75), "0 " & FormatCurrency(0) & " " & FormatCurrency(0)}, seen)
         Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_CHARGES_TRANSPORT WHERE INVOICE_NUMBER = 'T-200'")))
         Assert.Empty(Messages)
         w.MdiParent.Close()
@@ -115,6 +123,7 @@ Public Class StandardTowJobTests
     Public Sub PaymentsAddEditDelete()
         Dim w As TowAdmin.MainWindow = Start()
         NewInvoice(w, "T-300")
+        OfCompany("T-300")
         Saved("INSERT INTO tbl_CHARGES_TRANSPORT (CHARGE_BASE_RATE, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_QTY, CHARGE_TAX_RATE, INVOICE_NUMBER) VALUES (25, 'WINCH', 'WINCHING', 2, 0, 'T-300')")
         Dim seen As New List(Of String)
         WhenReady("TRNInformation", Sub(f)
@@ -143,6 +152,46 @@ Public Class StandardTowJobTests
         Click(w, w.TRNPayments)
         Assert.Equal({"1 " & FormatCurrency(30) & " " & FormatCurrency(20), "1 " & FormatCurrency(40) & " " & FormatCurrency(10), "0 " & FormatCurrency(0) & " " & FormatCurrency(50)}, seen)
         Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = 'T-300'")))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
+    ' J09: the tow, vehicle, billing and misc tabs edited, a discount applied and collections set; all read back
+    ' on reopening.
+    <Fact>
+    Public Sub EditTabsDiscountAndCollections()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewInvoice(w, "T-500")
+        Saved("INSERT INTO tbl_CHARGES_TRANSPORT (CHARGE_BASE_RATE, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_QTY, CHARGE_TAX_RATE, INVOICE_NUMBER) VALUES (25, 'WINCH', 'WINCHING', 2, 0, 'T-500')")
+        Saved("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, EMPLOYEE_NAME, INACTIVE) VALUES ('DRV1', 'DRIVER ONE', 0)")
+        WhenReady("TRNInformation", Sub(f)
+                                        Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
+                                        Type(t.TOWtxtContactName, "JANE")
+                                        t.TOWcboDriver.SelectedIndex = t.TOWcboDriver.FindStringExact("DRV1")
+                                        Run(t, "TOWcboDriver_SelectionChangeCommitted")
+                                        t.IMPtbcMain.SelectedIndex = 1
+                                        Type(t.VEHtxtMake, "FORD")
+                                        t.IMPtbcMain.SelectedIndex = 2
+                                        Type(t.BILtxtPONumber, "PO-7")
+                                        Type(t.BILtxtCustDiscount, "10")
+                                        Run(t.BILbtnApplyDiscount, "PerformClick")
+                                        t.BILchkCollections.Checked = True
+                                        Run(t.BILbtnCollectionsDate, "PerformClick")
+                                        t.IMPtbcMain.SelectedIndex = 3
+                                        Run(t.MSCbtnEditComments, "PerformClick")
+                                        Type(t.MSCtxtComments, "CALLED OWNER")
+                                        Run(t.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Click(w, w.TRNTowInformation)
+        Dim seen As String = ""
+        WhenReady("TRNInformation", Sub(f)
+                                        Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
+                                        seen = String.Join(" ", t.TOWtxtContactName.Text, t.TOWcboDriver.Text, t.VEHtxtMake.Text, t.BILtxtPONumber.Text, Val(t.BILtxtCollections.Text), t.TRNlblBalanceDue.Text, t.BILchkCollections.Checked, t.BILlblCollectionsDate.Text <> "", t.MSCtxtComments.Text)
+                                        Run(t.IMPbtnCancel, "PerformClick")
+                                    End Sub)
+        Click(w, w.TRNVehicleInformation)
+        Assert.Equal("JANE DRV1 FORD PO-7 5 " & FormatCurrency(45) & " True True CALLED OWNER", seen)
+        Assert.Equal("DRV1", Saved("SELECT EMPLOYEE_CODE FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-500'"))
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub

@@ -985,7 +985,7 @@ Public Partial Class TRNChargesEdit
             While DBLocked = True 'database lock retry checker
                 Try 'Save
                     Try 'Save DS
-                        BindingContext(DS_tbl_CHARGES_TRANSPORT1, "tbl_CHARGES_TRANSPORT").EndCurrentEdit()
+                        EndEdit(BindingContext(DS_tbl_CHARGES_TRANSPORT1, "tbl_CHARGES_TRANSPORT"))
                         Dim NewV As New DS_tbl_CHARGES_TRANSPORT
                         NewV = DS_tbl_CHARGES_TRANSPORT1.GetChanges
                         If NewV Is Nothing Then

@@ -28,7 +28,7 @@ Partial Public Class TRNInformation
                 Try
                     ' Commits the edit still open in the bound controls. Without this, the last
                     ' typed value is missing from GetChanges.
-                    Me.BindingContext.Item(DS_tbl_RC_DATA1, "tbl_RC_DATA").EndCurrentEdit()
+                    EndEdit(Me.BindingContext.Item(DS_tbl_RC_DATA1, "tbl_RC_DATA"))
                     Dim TabledsChanges As New DS_tbl_RC_DATA
                     ' GetChanges returns Nothing when no row is added, changed or deleted. In that
                     ' case nothing is sent and the loop ends as a success.

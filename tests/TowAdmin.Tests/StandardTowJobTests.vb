@@ -169,6 +169,7 @@ Public Class StandardTowJobTests
                                         Type(t.TOWtxtContactName, "JANE")
                                         t.TOWcboDriver.SelectedIndex = t.TOWcboDriver.FindStringExact("DRV1")
                                         Run(t, "TOWcboDriver_SelectionChangeCommitted")
+                                        Type(t.TOWcboCondition, "RUNS")
                                         t.IMPtbcMain.SelectedIndex = 1
                                         Type(t.VEHtxtMake, "FORD")
                                         t.IMPtbcMain.SelectedIndex = 2
@@ -186,11 +187,11 @@ Public Class StandardTowJobTests
         Dim seen As String = ""
         WhenReady("TRNInformation", Sub(f)
                                         Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
-                                        seen = String.Join(" ", t.TOWtxtContactName.Text, t.TOWcboDriver.Text, t.VEHtxtMake.Text, t.BILtxtPONumber.Text, Val(t.BILtxtCollections.Text), t.TRNlblBalanceDue.Text, t.BILchkCollections.Checked, t.BILlblCollectionsDate.Text <> "", t.MSCtxtComments.Text)
+                                        seen = String.Join(" ", t.TOWtxtContactName.Text, t.TOWcboDriver.Text, t.TOWcboCondition.Text, t.VEHtxtMake.Text, t.BILtxtPONumber.Text, Val(t.BILtxtCollections.Text), t.TRNlblBalanceDue.Text, t.BILchkCollections.Checked, t.BILlblCollectionsDate.Text <> "", t.MSCtxtComments.Text)
                                         Run(t.IMPbtnCancel, "PerformClick")
                                     End Sub)
         Click(w, w.TRNVehicleInformation)
-        Assert.Equal("JANE DRV1 FORD PO-7 5 " & FormatCurrency(45) & " True True CALLED OWNER", seen)
+        Assert.Equal("JANE DRV1 RUNS FORD PO-7 5 " & FormatCurrency(45) & " True True CALLED OWNER", seen)
         Assert.Equal("DRV1", Saved("SELECT EMPLOYEE_CODE FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-500'"))
         Assert.Empty(Messages)
         w.MdiParent.Close()

@@ -46,10 +46,10 @@ Public Class StandardTowJobTests
         Run(w.MAINlblNewTransport, "PerformClick")
     End Sub
 
-    ' An invoice of a configured company (the charge and payment dialogs list the invoice's company).
-    Private Shared Sub OfCompany(ByVal number As String)
+    ' Invoices of a configured company (the charge and payment dialogs list the invoice's company).
+    Private Shared Sub OfCompany()
         Saved("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, TAX_RATE) VALUES ('ACME', 0)")
-        Saved("UPDATE tbl_TRANSPORTS SET COMPANY_NAME = 'ACME' WHERE INVOICE_NUMBER = '" & number & "'")
+        Saved("UPDATE tbl_TRANSPORTS SET COMPANY_NAME = 'ACME'")
     End Sub
 
     ' Clicks a link of the Standard Tow Details tab.
@@ -77,13 +77,31 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' J08's rule: a number in use is refused (the wizard stays open) and no second invoice is made.
+    <Fact>
+    Public Sub InvoiceNumberInUseIsRefused()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewInvoice(w, "T-600")
+        WhenReady("TRNNewTransport1", Sub(f)
+                                          Dim n As TowAdmin.TRNNewTransport1 = CType(f, TowAdmin.TRNNewTransport1)
+                                          n.txtInvoiceNumber.Text = "T-600"
+                                          Run(n.btnAddNew, "PerformClick")
+                                          Run(n.btnCancel, "PerformClick")
+                                      End Sub)
+        w.MasterTab.SelectedTab = w.TPMainMenu
+        Run(w.MAINlblNewTransport, "PerformClick")
+        Assert.Equal({"Create New Invoice: OK"}, Messages)
+        Assert.Equal(1, CInt(Saved("SELECT COUNT(*) FROM tbl_TRANSPORTS")))
+        w.MdiParent.Close()
+    End Sub
+
     ' J09: charges added, edited and deleted from the billing tab; the totals and balance follow them.
     <Fact>
     Public Sub ChargesAddEditDelete()
         Dim w As TowAdmin.MainWindow = Start()
         Saved("INSERT INTO tbl_CHARGES (CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_BASE, CHARGE_TAX) VALUES ('WINCH', 'WINCHING', 25, 0)")
         NewInvoice(w, "T-200")
-        OfCompany("T-200")
+        OfCompany()
         Dim seen As New List(Of String)
         WhenReady("TRNInformation", Sub(f)
                                         Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
@@ -123,7 +141,7 @@ Public Class StandardTowJobTests
     Public Sub PaymentsAddEditDelete()
         Dim w As TowAdmin.MainWindow = Start()
         NewInvoice(w, "T-300")
-        OfCompany("T-300")
+        OfCompany()
         Saved("INSERT INTO tbl_CHARGES_TRANSPORT (CHARGE_BASE_RATE, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_QTY, CHARGE_TAX_RATE, INVOICE_NUMBER) VALUES (25, 'WINCH', 'WINCHING', 2, 0, 'T-300')")
         Dim seen As New List(Of String)
         WhenReady("TRNInformation", Sub(f)

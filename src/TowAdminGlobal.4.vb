@@ -452,10 +452,10 @@ Partial Module TowAdminGlobal
     Friend Function GetFileName(ByVal Location As String) As String
         Dim SubLoc As Integer
 
-        SubLoc = Location.IndexOf("\"c)
+        SubLoc = Location.IndexOfAny("\/".ToCharArray)
         Do Until SubLoc < 0
             Location = Location.Remove(0, SubLoc + 1)
-            SubLoc = Location.IndexOf("\"c)
+            SubLoc = Location.IndexOfAny("\/".ToCharArray)
         Loop
         Return Location.ToString
     End Function
@@ -740,15 +740,6 @@ Partial Module TowAdminGlobal
     End Function
 #End Region
 
-    ' EndCurrentEdit as .NET does it: each binding of the row first writes its control's value (Mono's leaves out
-    ' the values that code set in bound controls, such as the hidden labels).
-    Friend Sub EndEdit(ByVal bm As System.Windows.Forms.BindingManagerBase)
-        For Each b As System.Windows.Forms.Binding In bm.Bindings
-            b.WriteValue()
-        Next
-        bm.EndCurrentEdit()
-    End Sub
-
     ' Mono's lists read no "table.column" DisplayMember of a DataSet (they list the DataSet itself): each such
     ' list of the form shows its table, and its selection moves the table's position, as .NET's does.
     Friend Sub BindLists(ByVal c As System.Windows.Forms.Control)
@@ -784,6 +775,19 @@ Partial Module TowAdminGlobal
                 GlobalSB.Append(vbCrLf)
             End If
         End If
+    End Sub
+
+    ' EndCurrentEdit as .NET does it: the bound controls' values (those set by code too) go into the row first,
+    ' a value that does not parse leaves the row's; Mono's EndCurrentEdit takes only what a control's
+    ' Validating took.
+    Friend Sub EndEdit(ByVal m As System.Windows.Forms.BindingManagerBase)
+        For Each b As System.Windows.Forms.Binding In m.Bindings
+            Try
+                b.WriteValue()
+            Catch ex As Exception
+            End Try
+        Next
+        m.EndCurrentEdit()
     End Sub
 
     Friend Sub LogGSB()

@@ -1,0 +1,132 @@
+' Printing and billing (J27-J31), each job run from the main window's menus on records that the test inserts;
+' printed reports end as PDFs of the PDF printer (stubs/printer.sh) in ~/PDF.
+Public Class PrintingJobTests
+
+    ' The rows of a query, or of nothing after a statement, on the program's database through its OleDb
+    ' stand-in; values as parameters.
+    Private Shared Function Query(ByVal sql As String, ParamArray values() As Object) As DataTable
+        Dim asm As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
+        Using cn = CType(Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbConnection"), Connection()), Common.DbConnection)
+            cn.Open()
+            Dim cmd As Common.DbCommand = cn.CreateCommand()
+            cmd.CommandText = sql
+            For Each v As Object In values
+                Dim p As Common.DbParameter = cmd.CreateParameter()
+                p.Value = v
+                cmd.Parameters.Add(p)
+            Next
+            Dim t As New DataTable
+            t.Load(cmd.ExecuteReader())
+            Return t
+        End Using
+    End Function
+
+    ' Answers the next InputBox with text.
+    Private Shared Sub Answer(ByVal text As String)
+        WhenShown("Form", Sub(f)
+                              f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
+                              CType(f.AcceptButton, Windows.Forms.Button).PerformClick()
+                          End Sub)
+    End Sub
+
+    ' Whether the PDF printer wrote, in the last minutes, a file that holds each text (waits for CUPS to write it).
+    Private Shared Function Printed(ParamArray texts() As String) As Boolean
+        Dim dir As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim until As Date = Now.AddSeconds(30)
+        Do
+            For Each f As String In If(IO.Directory.Exists(dir), IO.Directory.GetFiles(dir, "*.pdf"), {})
+                If IO.File.GetLastWriteTime(f) > Now.AddMinutes(-5) Then
+                    Dim txt As String = IO.Path.GetTempFileName()
+                    Process.Start("pdftotext", "-layout """ & f & """ " & txt).WaitForExit()
+                    Dim s As String = IO.File.ReadAllText(txt)
+                    If texts.All(Function(x) s.Contains(x)) Then Return True
+                End If
+            Next
+            Threading.Thread.Sleep(500)
+        Loop While Now < until
+        Return False
+    End Function
+
+    ' Clicks a menu item that asks for an invoice number and opens the print view; returns what the view shows
+    ' (a report printed straight to the printer shows nothing), after printing it from the view when print is set.
+    Private Shared Function Preview(ByVal item As Windows.Forms.MenuItem, ByVal inv As String, Optional ByVal print As Boolean = False) As String
+        Dim shown As String = ""
+        Answer(inv)
+        WhenShown("PRINT_VIEW", Sub(f)
+                                    Dim v As Windows.Forms.Control = f.Controls.Find("CrystalReportViewer1", True)(0)
+                                    If v.Visible Then shown = v.Controls(0).Text
+                                    If print Then Run(f, "btnPrint_Click")
+                                    f.Close()
+                                End Sub)
+        Run(item, "PerformClick")
+        Return shown
+    End Function
+
+    ''' <summary>J27: impound and standard tow invoices, a receipt, a notice and a summary viewed (the invoice printed
+    ''' from the view); an envelope and an address label printed straight to the printer and logged.</summary>
+    <Fact>
+    Public Sub InvoicesReceiptsEnvelopesAndLabelsPrint()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim inv As String = "P" & Now.ToString("HHmmssfff")
+        Query("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, RO_NAME, RO_ADDRESS, RO_CITY) VALUES (?, ?, ?, ?)", inv, "RO " & inv, "12 ELM ST", "SALEM")
+        Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME) VALUES (?, ?)", inv, "OWNER " & inv)
+        Assert.Contains("RO " & inv, Preview(w.mnuItemizedImpoundRO, inv, True))
+        Assert.True(Printed("Report CR_XI_BILLING_IMPOUND_RO2", "RO " & inv))
+        Assert.Contains("OWNER " & inv, Preview(w.mnuItemizedTransportIN, inv))
+        Assert.Contains("RO " & inv, Preview(w.mnuReceiptRO, inv))
+        Assert.Contains("RO " & inv, Preview(w.mnuOptionsNotice, inv))
+        Assert.Contains("RO " & inv, Preview(w.mnuInvoiceSummaryIMP, inv))
+        Assert.Equal("", Preview(w.mnuEnvelopeRO, inv))
+        Assert.True(Printed("Report CR_XI_ENVELOPE_RO_x", "RO " & inv))
+        Preview(w.mnuLabelAddressRO, inv)
+        Assert.True(Printed("Report CR_XI_ADDRESS_RO", "RO " & inv))
+        Assert.Equal(2L, CLng(Query("SELECT COUNT(*) FROM tbl_PRINT_LOG WHERE PRINT_LOG_INVOICE = ?", inv).Rows(0)(0)))
+        w.MdiParent.Close()
+    End Sub
+
+    ' A control of a form by name.
+    Private Shared Function Ctl(ByVal f As Windows.Forms.Form, ByVal name As String) As Object
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    ' A standard tow by the company TOWCO for the billing account ACME, towed 40 days ago, with a base rate and no tax.
+    Private Shared Sub NewTow(ByVal inv As String, ByVal rate As Decimal)
+        If Query("SELECT COUNT(*) FROM tbl_COMPANY_INFO").Rows(0)(0) = 0 Then
+            Query("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('TOWCO', 0, 0, 0)")
+            Query("INSERT INTO tbl_BILLING (BILLING_CODE, BILLING_NAME, INACTIVE) VALUES ('ACME', 'ACME', FALSE)")
+        End If
+        Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME, COMPANY_NAME, BILLING_NAME, BASE_RATE, TAX_RATE, EXTRA_MILES, EXTRA_MILES_RATE, PICKUP_DISTANCE, PICKUP_RATE, DROP_DISTANCE, DROP_RATE, COLLECTIONS, TOW_START, TOW_END) VALUES (?, ?, 'TOWCO', 'ACME', ?, 0, 0, 0, 0, 0, 0, 0, 0, ?, ?)",
+              inv, "OWNER " & inv, rate, Today.AddDays(-40), Today.AddDays(-40))
+    End Sub
+
+    ''' <summary>J28: payments received from one billing account against two of its standard tow invoices, the second
+    ''' larger than owed (saved in full as the code does; the invoice leaves the list of balances due).</summary>
+    <Fact>
+    Public Sub PaymentsReceivedAgainstTheInvoicesOfAnAccount()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim inv As String = "R" & Now.ToString("HHmmssfff")
+        NewTow(inv & "A", 100) : NewTow(inv & "B", 80)
+        Dim listed As New List(Of String)
+        WhenShown("ReceivePayments", Sub(f)
+                                         Dim list As Windows.Forms.ListView = Ctl(f, "STDlvwInvoiceList")
+                                         Ctl(f, "STDcboReceived").Text = "ACME"
+                                         Run(f, "STDbtnInvoiceSearch_Click")
+                                         For Each pay As String() In {({"A", "60"}), ({"B", "95"})}
+                                             list.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = inv & pay(0)).Checked = True
+                                             Run(f, "STDbtnNewPayment_Click")
+                                             Ctl(f, "STDtxtAmountPaid").Text = pay(1)
+                                             Ctl(f, "STDchkCash").Checked = True
+                                             Run(f, "STDbtnApply_Click")
+                                         Next
+                                         listed.AddRange(list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(2).Text))
+                                         f.Close()
+                                     End Sub)
+        Run(w.mnuReceivePayments, "PerformClick")
+        Assert.Equal({inv & "A $40.00"}, listed)
+        Dim paid As DataTable = Query("SELECT INVOICE_NUMBER, PAYMENT_BASE_AMOUNT, PAYMENT_CASH FROM tbl_PAYMENTS_TRANSPORT ORDER BY INVOICE_NUMBER")
+        Assert.Equal({inv & "A", inv & "B"}, paid.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
+        Assert.Equal({60D, 95D}, paid.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(1))))
+        w.MdiParent.Close()
+    End Sub
+
+End Class

@@ -1,13 +1,10 @@
 ' Standard tows (J08-J10), each run from the main window as its user does it.
 Public Class StandardTowJobTests
 
-    ' A value as saved (the program's OleDb stand-in: System.Data.OleDb is ambiguous here).
+    ' The first value that a SELECT reads from the test's database, or the SQL run.
     Private Shared Function Saved(ByVal sql As String) As Object
-        Dim a As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
-        Using c As Common.DbConnection = CType(Activator.CreateInstance(a.GetType("System.Data.OleDb.OleDbConnection"), Connection()), Common.DbConnection)
-            c.Open()
-            Return CType(Activator.CreateInstance(a.GetType("System.Data.OleDb.OleDbCommand"), sql, c), Common.DbCommand).ExecuteScalar()
-        End Using
+        Dim t As DataTable = Query(sql)
+        Return If(t.Rows.Count > 0, t.Rows(0)(0), Nothing)
     End Function
 
     ' WhenShown, once the form has loaded (the busy dialog that a Load shows lets the timer in before its end).
@@ -17,10 +14,9 @@ Public Class StandardTowJobTests
                             End Sub)
     End Sub
 
-    ' StartProgram, a second time in the process too (MainWindowLoading is True at the program's start), with
-    ' the details tab's Delete enabled as a licensed start leaves it (MainWindow.44.vb).
+    ' StartProgram, with the message boxes of the test only and the details tab's Delete enabled as a licensed
+    ' start leaves it (MainWindow.44.vb; StartProgram leaves it off).
     Private Shared Function Start() As TowAdmin.MainWindow
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
         Messages.Clear()
         Dim w As TowAdmin.MainWindow = StartProgram()
         w.TRNbtnDelete.Enabled = True

@@ -39,6 +39,7 @@ Public Partial Class TRNChargesEdit
     End Sub
 
     Private Sub TRNChargesEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BindLists(Me)
 
 
         ' SubFormLoading and NoEvents stay on through the fills and combo positioning. This keeps
@@ -984,7 +985,7 @@ Public Partial Class TRNChargesEdit
             While DBLocked = True 'database lock retry checker
                 Try 'Save
                     Try 'Save DS
-                        BindingContext(DS_tbl_CHARGES_TRANSPORT1, "tbl_CHARGES_TRANSPORT").EndCurrentEdit()
+                        EndEdit(BindingContext(DS_tbl_CHARGES_TRANSPORT1, "tbl_CHARGES_TRANSPORT"))
                         Dim NewV As New DS_tbl_CHARGES_TRANSPORT
                         NewV = DS_tbl_CHARGES_TRANSPORT1.GetChanges
                         If NewV Is Nothing Then

@@ -543,7 +543,7 @@ Partial Public Class Archive
                 Try
 
                     If parType = "*" Then ' Load All
-                        DA_tbl_COMMISSION.SelectCommand.CommandText = "SELECT " & FieldList_tbl_COMMISSION() & " FROM tbl_COMMISSION" & parWhereClause & "'"
+                        DA_tbl_COMMISSION.SelectCommand.CommandText = "SELECT " & FieldList_tbl_COMMISSION() & " FROM tbl_COMMISSION" & parWhereClause
                     Else
                         ' This branch appends AND, so parWhereClause must already contain a WHERE
                         ' condition. Apostrophes in parType are doubled to keep the value inside

@@ -482,6 +482,8 @@ Partial Public Class MainWindow
         If TPResources.Visible Then
 
             AppendSB("Resources Tab Visible")
+            ' The calendar's lists open with the default filter (active appointments and tasks).
+            If TaskSQL Is Nothing Then RESCALbtnFilterAppt_Click(Nothing, Nothing) : RESCALbtnFilterTask_Click(Nothing, Nothing)
 
             CloseSubForms = True
 

@@ -19,7 +19,11 @@ Partial Public Class MainWindow
 		If parScanLevel >= 1 Then
 
 			Using F As New SplashScreen
-				F.ShowDialog(Me)
+				Try
+					F.ShowDialog(Me)
+				Catch ex As ObjectDisposedException
+					' Under Mono a dialog that closes itself in Load is gone before ShowDialog's loop.
+				End Try
 			End Using
 
 			' The Import40 clean runs only for the MDE database type. A failure is logged and the

@@ -434,6 +434,10 @@ Partial Public Class SecurityEdit
     ''' </summary>
     Public Sub UpdateDataSet()
         Dim ds_tblChange As New DS_tbl_SECURITY
+        ' Mono's EndCurrentEdit does not read the bound labels back into the row.
+        For Each b As Binding In Me.BindingContext(DS_tbl_SECURITY1, "tbl_SECURITY").Bindings
+            b.WriteValue()
+        Next
         Me.BindingContext(DS_tbl_SECURITY1, "tbl_SECURITY").EndCurrentEdit()
         ds_tblChange = CType(DS_tbl_SECURITY1.GetChanges, DS_tbl_SECURITY)
         If Not ds_tblChange Is Nothing Then

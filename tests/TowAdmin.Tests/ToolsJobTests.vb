@@ -3,7 +3,7 @@
 Public Class ToolsJobTests
 
     ' The program's OleDb types (the stand-in); the name is ambiguous in this assembly.
-    Private Shared Function Execute(ByVal sql As String, Optional ByVal archive As Boolean = False) As Object
+    Friend Shared Function Execute(ByVal sql As String, Optional ByVal archive As Boolean = False) As Object
         Dim asm As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
         Dim cn As Common.DbConnection = Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbConnection"), TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", archive))
         cn.Open()
@@ -16,8 +16,8 @@ Public Class ToolsJobTests
     End Function
 
     ' As Run, but a message box is answered Yes where it asks, and its text (title: message) kept in Shown.
-    Private Shared Shown As New List(Of String)
-    Private Shared Function Answer(ByVal target As Object, ByVal name As String) As Object
+    Friend Shared Shown As New List(Of String)
+    Friend Shared Function Answer(ByVal target As Object, ByVal name As String) As Object
         Dim t As New Windows.Forms.Timer With {.Interval = 150}
         AddHandler t.Tick, Sub()
                                For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
@@ -39,7 +39,7 @@ Public Class ToolsJobTests
     End Function
 
     ' As WhenShown, for a form that match picks (a form of another thread may change the list of open forms).
-    Private Shared Sub WhenOpen(ByVal match As Func(Of Windows.Forms.Form, Boolean), ByVal act As Action(Of Windows.Forms.Form))
+    Friend Shared Sub WhenOpen(ByVal match As Func(Of Windows.Forms.Form, Boolean), ByVal act As Action(Of Windows.Forms.Form))
         Dim t As New Windows.Forms.Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                Dim f As Windows.Forms.Form = Nothing
@@ -57,12 +57,12 @@ Public Class ToolsJobTests
         t.Start()
     End Sub
 
-    Private Shared Sub WhenOpen(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+    Friend Shared Sub WhenOpen(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
         WhenOpen(Function(f) f.GetType.Name = typeName, act)
     End Sub
 
     ' The program's start as a test begins it; MainWindowLoading is set as at a first start in the process.
-    Private Shared Function Start() As TowAdmin.MainWindow
+    Friend Shared Function Start() As TowAdmin.MainWindow
         TowAdmin.TowAdminGlobal.MainWindowLoading = True
         Shown.Clear()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -262,15 +262,21 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J52: File > Verify Database > Level 1 cleans the invoices: a company name left as "." is filled in.
+    ' J52: File > Update Database imports a previous version's database; where there is none, the import stops
+    ' and the database stays as it was.
     <Fact>
-    Public Sub VerifyDatabaseFillsMissingCompanyNames()
+    Public Sub UpdateDatabaseWithoutAPreviousVersionKeepsTheData()
         Dim w As TowAdmin.MainWindow = Start()
-        TowAdmin.TowAdminCo.CompanyName1 = "VERIFY CO"
-        Execute("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, COMPANY_NAME) VALUES ('V1', '.')")
-        WhenOpen("PrintConfig", Sub(f) f.Close())
-        Answer(w.mnuVerifyDatabaseL1, "PerformClick")
-        Assert.Equal("VERIFY CO", Execute("SELECT COMPANY_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'V1'"))
+        Execute("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, COMPANY_NAME) VALUES ('KEEP1', 'CO')")
+        Dim status As String = ""
+        WhenOpen("Import40", Sub(f)
+                                 Answer(f, "btnBeginImport_Click")
+                                 status = CType(f, TowAdmin.Import40).lblStatus.Text
+                                 Answer(f, "btnClose_Click")
+                             End Sub)
+        Answer(w.mnuUpdate, "PerformClick")
+        Assert.Equal("Update Failure", status)
+        Assert.Equal(1, CInt(Execute("SELECT COUNT(*) FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'KEEP1'")))
         w.MdiParent.Close()
     End Sub
 
@@ -282,7 +288,8 @@ Public Class ToolsJobTests
         ' The company that the configuration (J37) made.
         TowAdmin.TowAdminCo.CompanyName1 = "TOOLS CO"
         Execute("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES ('TOOLS CO')")
-        Dim users As Integer
+        Dim users, audited As Integer
+        IO.File.Delete("AUDIT.csv")
         WhenOpen("Security", Sub(f)
                                   With CType(f, TowAdmin.Security)
                                       WhenOpen(Function(i) i.Text = "Create ADMIN Account", Sub(i)
@@ -299,6 +306,28 @@ Public Class ToolsJobTests
                                                                    Answer(a, "btnUpdate_Click")
                                                                End Sub)
                                       Answer(f, "btnAdd_Click")
+                                      WhenOpen("SecurityAdd", Sub(a)
+                                                                   With CType(a, TowAdmin.SecurityAdd)
+                                                                       .txtAlias.Text = "TEMP" : .txtFirst.Text = "Tim" : .txtLast.Text = "Ray"
+                                                                       .txtPassword.Text = "temppw" : .txtConfirmPassword.Text = "temppw"
+                                                                   End With
+                                                                   Answer(a, "btnUpdate_Click")
+                                                               End Sub)
+                                      Answer(f, "btnAdd_Click")
+                                      ' CLERK is given the right to delete impounds; TEMP is deleted.
+                                      Dim handle As IntPtr = .lvwViewUsers.Handle
+                                      .lvwViewUsers.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = "CLERK").Selected = True
+                                      WhenOpen("SecurityEdit", Sub(ed)
+                                                                    With CType(ed, TowAdmin.SecurityEdit)
+                                                                        .txtConfirmPassword.Text = .txtPassword.Text
+                                                                        .chkImpoundDelete.Checked = True
+                                                                    End With
+                                                                    Answer(ed, "btnUpdate_Click")
+                                                                End Sub)
+                                      Answer(f, "btnEdit_Click")
+                                      .lvwViewUsers.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = "TEMP").Selected = True
+                                      WhenOpen("SecurityDelete", Sub(d) Answer(d, "btnYes_Click"))
+                                      Answer(f, "btnDelete_Click")
                                       users = .lvwViewUsers.Items.Count
                                       WhenOpen("SecurityPasswordRules", Sub(r)
                                                                              With CType(r, TowAdmin.SecurityPasswordRules)
@@ -312,11 +341,17 @@ Public Class ToolsJobTests
                                                                              Answer(r, "btnLogin_Click")
                                                                          End Sub)
                                       Answer(f, "SECbtnEditPasswordRules_Click")
+                                      ' The audit log lists the changes and is exported.
+                                      Answer(f, "AUDbtnExecute_Click")
+                                      audited = .AUDlvwAuditData.Items.Count
+                                      Answer(f, "AUDbtnExport_Click")
                                   End With
                                   f.Close()
                               End Sub)
         Answer(w.mnuDBSecurity, "PerformClick")
         Assert.Equal(2, users)
+        Assert.True(audited > 0)
+        Assert.Equal(audited + 1, IO.File.ReadAllLines("AUDIT.csv").Length)
         Dim enc As Func(Of String, String) = Function(s) TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(s)))
         Assert.Equal(True, CBool(Execute("SELECT SECURITY_ACTIVATE FROM tbl_SECURITY WHERE SECURITY_ALIAS = '" & enc("ADMIN") & "'")))
 
@@ -350,7 +385,8 @@ Public Class ToolsJobTests
         Assert.Equal(1, CInt(Execute("SELECT COUNT(*) FROM tbl_PWD_HISTORY")))
         Assert.True(TowAdmin.TowAdminGlobal.Security_Print)
         Assert.True(TowAdmin.TowAdminGlobal.Security_Impound_Add)
-        Assert.False(TowAdmin.TowAdminGlobal.Security_Impound_Delete)
+        Assert.True(TowAdmin.TowAdminGlobal.Security_Impound_Delete)
+        Assert.False(TowAdmin.TowAdminGlobal.Security_Configuration_Delete)
         w.MdiParent.Close()
     End Sub
 

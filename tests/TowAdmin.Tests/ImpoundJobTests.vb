@@ -18,6 +18,17 @@ Public Class ImpoundJobTests
         Return w
     End Function
 
+    ' WhenShown once the form's Load has ended: under Mono a dialog is visible during its Load, and a message
+    ' box there runs the timers inside the Load.
+    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+        WhenShown(typeName, Sub(f)
+                                If New Diagnostics.StackTrace().GetFrames().Any(Function(x) x.GetMethod.Name = "OnLoad") Then WhenLoaded(typeName, act) Else act(f)
+                            End Sub)
+    End Sub
+
+    ' A charge in the charge list (Configuration), which the charge form offers.
+    Private Const ChargeList As String = "INSERT INTO tbl_CHARGES (CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_BASE, CHARGE_TAX) VALUES ('WINCH', 'WINCHING', 25, 0)"
+
     ' Types text into a control as its user does: opens its tab, enters it, types, and leaves it.
     Private Shared Sub Type(ByVal c As Windows.Forms.Control, ByVal text As String)
         Seen(c)
@@ -39,8 +50,8 @@ Public Class ImpoundJobTests
 
     ' J01: New Impound Invoice, the wizard's first page, then IMPInformation; the invoice is stored.
     Private Shared Sub NewImpound(ByVal w As TowAdmin.MainWindow, ByVal invoice As String)
-        WhenShown("IMPNewImpound1", Sub(f)
-                                        WhenShown("IMPInformation", Sub(i)
+        WhenLoaded("IMPNewImpound1", Sub(f)
+                                        WhenLoaded("IMPInformation", Sub(i)
                                                                         Type(CType(i, TowAdmin.IMPInformation).VEHtxtMake, "FORD")
                                                                         Run(CType(i, TowAdmin.IMPInformation).IMPbtnApply, "PerformClick")
                                                                     End Sub)
@@ -64,13 +75,13 @@ Public Class ImpoundJobTests
     Public Sub EditImpoundTabs()
         Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T200")
-        WhenShown("IMPInformation", Sub(f)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
                                         Assert.Equal(1, i.IMPtbcMain.SelectedIndex)
                                         Type(i.TOWtxtOfficerName, "SMITH")
                                         Type(i.VEHtxtLicensePlateNumber, "ABC123")
                                         Type(i.OWNtxtROName, "JANE ROE")
-                                        WhenShown("IPAdd", Sub(a)
+                                        WhenLoaded("IPAdd", Sub(a)
                                                                Type(CType(a, TowAdmin.IPAdd).IPtxtName, "LIEN BANK")
                                                                Run(CType(a, TowAdmin.IPAdd).IPbtnApply, "PerformClick")
                                                            End Sub)
@@ -79,7 +90,7 @@ Public Class ImpoundJobTests
                                     End Sub)
         Run(w, "IMPVehicleInformation_LinkClicked", w, Nothing)
         Dim got As String = ""
-        WhenShown("IMPInformation", Sub(f)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
                                         got = i.IMPtbcMain.SelectedIndex & " " & i.OWNtxtROName.Text & " " & i.OWNlvwIP.Items.Count & " " & i.OWNlvwIP.Items(0).SubItems(1).Text & " " & Seen(i.TOWtxtOfficerName) & " " & Seen(i.VEHtxtLicensePlateNumber)
                                         Run(i.IMPbtnCancel, "PerformClick")
@@ -96,20 +107,19 @@ Public Class ImpoundJobTests
     Public Sub AddEditDeleteCharge()
         Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T300")
+        Scalar(ChargeList)
         Dim got As New List(Of String)
-        WhenShown("IMPInformation", Sub(f)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
-                                        WhenShown("IMPChargesAdd", Sub(a)
+                                        WhenLoaded("IMPChargesAdd", Sub(a)
                                                                        Dim c As TowAdmin.IMPChargesAdd = CType(a, TowAdmin.IMPChargesAdd)
-                                                                       Type(c.txtDescription, "WINCH")
-                                                                       Type(c.txtBaseCharge, "25")
                                                                        Type(c.txtQTY, "2")
                                                                        Run(c.btnUpdate, "PerformClick")
                                                                    End Sub)
                                         Run(i.BILbtnChargeAdd, "PerformClick")
                                         got.Add(i.IMPtbcMain.SelectedIndex & " " & i.BILlvwCharges.Items.Count & " " & i.BILlvwCharges.Items(0).SubItems(1).Text & " " & i.BILlvwCharges.Items(0).SubItems(7).Text)
                                         i.BILlvwCharges.Items(0).Selected = True
-                                        WhenShown("IMPChargeEdit", Sub(a)
+                                        WhenLoaded("IMPChargeEdit", Sub(a)
                                                                        Dim c As TowAdmin.IMPChargeEdit = CType(a, TowAdmin.IMPChargeEdit)
                                                                        Type(c.txtQTY, "3")
                                                                        Run(c.btnUpdate, "PerformClick")
@@ -117,13 +127,13 @@ Public Class ImpoundJobTests
                                         Run(i.BILbtnChargeEdit, "PerformClick")
                                         got.Add(i.BILlvwCharges.Items(0).SubItems(7).Text & " " & Scalar("SELECT CHARGE_QTY FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'").ToString)
                                         i.BILlvwCharges.Items(0).Selected = True
-                                        WhenShown("IMPChargesDelete", Sub(a) Run(CType(a, TowAdmin.IMPChargesDelete).btnYes, "PerformClick"))
+                                        WhenLoaded("IMPChargesDelete", Sub(a) Run(CType(a, TowAdmin.IMPChargesDelete).btnYes, "PerformClick"))
                                         Run(i.BILbtnChargeDelete, "PerformClick")
                                         got.Add(i.BILlvwCharges.Items.Count.ToString)
                                         Run(i.IMPbtnApply, "PerformClick")
                                     End Sub)
         Run(w, "IMPCharges_LinkClicked", w, Nothing)
-        Assert.Equal({"4 1 WINCH $50.00", "$75.00 3", "0"}, got.ToArray)
+        Assert.Equal({"4 1 WINCHING $50.00", "$75.00 3", "0"}, got.ToArray)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'")))
         w.MdiParent.Close()
     End Sub
@@ -135,9 +145,9 @@ Public Class ImpoundJobTests
         Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T400")
         Dim got As New List(Of String)
-        WhenShown("IMPInformation", Sub(f)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
-                                        WhenShown("IMPPaymentsAdd", Sub(a)
+                                        WhenLoaded("IMPPaymentsAdd", Sub(a)
                                                                         Dim p As TowAdmin.IMPPaymentsAdd = CType(a, TowAdmin.IMPPaymentsAdd)
                                                                         p.chkCash.Checked = True
                                                                         Type(p.txtAmountPaid, "40")
@@ -146,14 +156,14 @@ Public Class ImpoundJobTests
                                         Run(i.BILbtnPaymentAdd, "PerformClick")
                                         got.Add(i.IMPtbcMain.SelectedIndex & " " & i.BILlvwPayments.Items.Count & " " & i.BILlblPaymentNet.Text & " " & i.IMPlblBalanceDue.Text)
                                         i.BILlvwPayments.Items(0).Selected = True
-                                        WhenShown("IMPPaymentsEdit", Sub(a)
+                                        WhenLoaded("IMPPaymentsEdit", Sub(a)
                                                                          Type(CType(a, TowAdmin.IMPPaymentsEdit).txtAmountPaid, "30")
                                                                          Run(CType(a, TowAdmin.IMPPaymentsEdit).btnUpdate, "PerformClick")
                                                                      End Sub)
                                         Run(i.BILbtnPaymentEdit, "PerformClick")
                                         got.Add(i.BILlblPaymentNet.Text & " " & i.IMPlblBalanceDue.Text & " " & CDec(Scalar("SELECT PAYMENT_BASE_AMOUNT FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = 'T400'")))
                                         i.BILlvwPayments.Items(0).Selected = True
-                                        WhenShown("IMPPaymentsDelete", Sub(a) Run(CType(a, TowAdmin.IMPPaymentsDelete).btnYes, "PerformClick"))
+                                        WhenLoaded("IMPPaymentsDelete", Sub(a) Run(CType(a, TowAdmin.IMPPaymentsDelete).btnYes, "PerformClick"))
                                         Run(i.BILbtnPaymentDelete, "PerformClick")
                                         got.Add(i.BILlvwPayments.Items.Count & " " & i.IMPlblBalanceDue.Text)
                                         Run(i.IMPbtnApply, "PerformClick")
@@ -171,7 +181,7 @@ Public Class ImpoundJobTests
         Dim w As TowAdmin.MainWindow = Start()
         For Each inv As String In {"T500", "T501"}
             NewImpound(w, inv)
-            WhenShown("IMPInformation", Sub(f)
+            WhenLoaded("IMPInformation", Sub(f)
                                             Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
                                             Run(i.STOchkRemoveStorage, "OnClick", EventArgs.Empty)
                                             Type(If(inv = "T500", i.STOtxtReleaseName, i.STOtxtAuctionName), "JANE ROE")
@@ -191,7 +201,7 @@ Public Class ImpoundJobTests
     Public Sub DeleteImpound()
         Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T600")
-        WhenShown("IMPDelete", Sub(f) Run(CType(f, TowAdmin.IMPDelete).btnYes, "PerformClick"))
+        WhenLoaded("IMPDelete", Sub(f) Run(CType(f, TowAdmin.IMPDelete).btnYes, "PerformClick"))
         Run(w.IMPbtnDelete, "PerformClick")
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T600'")))
         w.MdiParent.Close()
@@ -202,7 +212,7 @@ Public Class ImpoundJobTests
     Public Sub AddNote()
         Dim w As TowAdmin.MainWindow = Start()
         NewImpound(w, "T700")
-        WhenShown("NotesAddEdit", Sub(f)
+        WhenLoaded("NotesAddEdit", Sub(f)
                                       Type(CType(f, TowAdmin.NotesAddEdit).txtNotes, "KEYS IN OFFICE")
                                       Run(CType(f, TowAdmin.NotesAddEdit).btnSave, "PerformClick")
                                   End Sub)
@@ -235,16 +245,17 @@ Public Class ImpoundJobTests
     Public Sub RefusesEmptyInvoiceAndUnparsableAmount()
         Dim w As TowAdmin.MainWindow = Start()
         Messages.Clear()
-        WhenShown("IMPNewImpound1", Sub(f)
+        WhenLoaded("IMPNewImpound1", Sub(f)
                                         Run(CType(f, TowAdmin.IMPNewImpound1).btnAddNew, "PerformClick")
                                         Run(CType(f, TowAdmin.IMPNewImpound1).btnCancel, "PerformClick")
                                     End Sub)
         Run(w, "MAINlblNewImpound_Click")
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS")))
         NewImpound(w, "T130")
-        WhenShown("IMPInformation", Sub(f)
+        Scalar(ChargeList)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
-                                        WhenShown("IMPChargesAdd", Sub(a)
+                                        WhenLoaded("IMPChargesAdd", Sub(a)
                                                                        Type(CType(a, TowAdmin.IMPChargesAdd).txtBaseCharge, "abc")
                                                                        Run(CType(a, TowAdmin.IMPChargesAdd).btnCancelAll, "PerformClick")
                                                                    End Sub)
@@ -253,8 +264,8 @@ Public Class ImpoundJobTests
                                     End Sub)
         Run(w, "IMPCharges_LinkClicked", w, Nothing)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND")))
-        ' The last box is the untitled "Non numeric data entered!" (its text is drawn, not a control's).
-        Assert.Equal({"Missing Invoice Number: OK", "No Charges Defined: OK", "TowAdmin: OK"}, Messages.ToArray)
+        ' The second box is the untitled "Non numeric data entered!" (its text is drawn, not a control's).
+        Assert.Equal({"Missing Invoice Number: OK", "TowAdmin: OK"}, Messages.ToArray)
         w.MdiParent.Close()
     End Sub
 

@@ -42,7 +42,7 @@ Partial Public Class IMPInformation
             ' With no stored auction date, the picker keeps its current day and its time of day is
             ' replaced by PrimaryAuctionTime. The joined text is then parsed again as a full date
             ' and time.
-            STOdtpAuctionDate.Value = CDate(FormatDateTime(FormatDateTime(CDate(STOdtpAuctionDate.Text), DateFormat.ShortDate) & " " & PrimaryAuctionTime, DateFormat.GeneralDate))
+            STOdtpAuctionDate.Value = CDate(FormatDateTime(FormatDateTime(STOdtpAuctionDate.Value, DateFormat.ShortDate) & " " & PrimaryAuctionTime, DateFormat.GeneralDate))
         Else
             STOdtpAuctionDate.Value = CDate(STOlblAuctionDate.Text)
             ' When the auction date has passed and storage was removed, Auction is forced and

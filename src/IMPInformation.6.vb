@@ -209,7 +209,7 @@ Partial Public Class IMPInformation
         End If
 
         TowAdminGlobal.AppendSB("Begin Set Auction")
-        STOdtpAuctionDate.Value = CDate(FormatDateTime(FormatDateTime(STOdtpAuctionDate.Text, DateFormat.ShortDate) _
+        STOdtpAuctionDate.Value = CDate(FormatDateTime(FormatDateTime(STOdtpAuctionDate.Value, DateFormat.ShortDate) _
          & " " & TowAdminGlobal.PrimaryAuctionTime, DateFormat.GeneralDate))
         '---------------------------------------------------------------------------
         '   1) Save Change in Status

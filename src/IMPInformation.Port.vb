@@ -26,6 +26,7 @@ Partial Public Class IMPInformation
         Dim lclFound As Boolean = False
         Try
             OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
+            DatePickerFormats(Me)
             Load_tbl_REPORT_CODES()
             Load_tbl_COMMISSION_RATE()
             Load_tbl_DB_PARAMETERS("")

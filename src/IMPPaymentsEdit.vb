@@ -10,6 +10,7 @@ Partial Public Class IMPPaymentsEdit
     Private Sub IMPPaymentsEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Set form loading bit
         SubFormLoading = True
+        DatePickerFormats(Me)
 
         'Set working bit true
         WorkingBit = True

@@ -774,6 +774,21 @@ Partial Module TowAdminGlobal
         m.EndCurrentEdit()
     End Sub
 
+    ' Mono's DateTimePicker takes a Text only in its own format, so a date bound to a picker's Text is shown
+    ' (and saved back) in that format, as .NET parses any date text; Mono's Binding(..., True) leaves
+    ' formatting off.
+    Friend Sub DatePickerFormats(ByVal c As System.Windows.Forms.Control)
+        For Each d As System.Windows.Forms.Control In c.Controls
+            DatePickerFormats(d)
+        Next
+        Dim p As System.Windows.Forms.DateTimePicker = TryCast(c, System.Windows.Forms.DateTimePicker)
+        If p Is Nothing Then Exit Sub
+        For Each b As System.Windows.Forms.Binding In p.DataBindings
+            b.FormattingEnabled = True
+            If b.PropertyName = "Text" Then b.FormatString = If(p.Format = System.Windows.Forms.DateTimePickerFormat.Custom, p.CustomFormat, If(p.Format = System.Windows.Forms.DateTimePickerFormat.Long, "D", If(p.Format = System.Windows.Forms.DateTimePickerFormat.Short, "d", "T")))
+        Next
+    End Sub
+
     Friend Sub LogGSB()
         Try
             AppendSB(Now)

@@ -269,4 +269,23 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' The times the tabs show are the stored ones (Mono's date pickers), and a save keeps them.
+    <Fact>
+    Public Sub StoredTimesAreShownAndKept()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T900")
+        Scalar("UPDATE tbl_IMPOUNDS SET DROP_TIME_ACTUAL = #2020-01-02 03:04:00#, CALL_TIME = #2020-01-02 03:04:00# WHERE INVOICE_NUMBER = 'T900'")
+        Dim got As String = ""
+        WhenLoaded("IMPInformation", Sub(f)
+                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                         got = Seen(i.STOdtpYardArrival) & "|" & Seen(i.MSCdtpCallTime)
+                                         Run(i.IMPbtnApply, "PerformClick")
+                                     End Sub)
+        Run(w, "IMPStorageInformation_LinkClicked", w, Nothing)
+        Assert.Equal("01/02/2020 03:04|01/02/2020 03:04", got)
+        Assert.Equal(#1/2/2020 3:04:00 AM#, CDate(Scalar("SELECT DROP_TIME_ACTUAL FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T900'")))
+        Assert.Equal(#1/2/2020 3:04:00 AM#, CDate(Scalar("SELECT CALL_TIME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T900'")))
+        w.MdiParent.Close()
+    End Sub
+
 End Class

@@ -9,15 +9,6 @@ Public Class ImpoundJobTests
         End Using
     End Function
 
-    ' StartProgram as in a new process, where the main window's designer code finds MainWindowLoading set;
-    ' the impound Delete button that the lockdown turned off is on, as StartProgram does for the New buttons.
-    Private Shared Function Start() As TowAdmin.MainWindow
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
-        Dim w As TowAdmin.MainWindow = StartProgram()
-        w.IMPbtnDelete.Enabled = True
-        Return w
-    End Function
-
     ' WhenShown once the form's Load has ended: under Mono a dialog is visible during its Load, and a message
     ' box there runs the timers inside the Load.
     Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
@@ -63,7 +54,7 @@ Public Class ImpoundJobTests
 
     <Fact>
     Public Sub NewImpoundInvoice()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T100")
         Assert.Equal("FORD", Scalar("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T100'"))
         w.MdiParent.Close()
@@ -73,7 +64,7 @@ Public Class ImpoundJobTests
     ' misc tabs and a new interested party are saved and shown again when the invoice is reopened.
     <Fact>
     Public Sub EditImpoundTabs()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T200")
         WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
@@ -105,7 +96,7 @@ Public Class ImpoundJobTests
     ' charge list follows.
     <Fact>
     Public Sub AddEditDeleteCharge()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T300")
         Scalar(ChargeList)
         Dim got As New List(Of String)
@@ -142,7 +133,7 @@ Public Class ImpoundJobTests
     ' the payment total and the balance follow.
     <Fact>
     Public Sub RecordEditDeletePayment()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T400")
         Dim got As New List(Of String)
         WhenLoaded("IMPInformation", Sub(f)
@@ -178,7 +169,7 @@ Public Class ImpoundJobTests
     ' (date, name); on a second impound Sold at Auction records the auction sale.
     <Fact>
     Public Sub ReleaseToOwnerAndAuctionSale()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         For Each inv As String In {"T500", "T501"}
             NewImpound(w, inv)
             WhenLoaded("IMPInformation", Sub(f)
@@ -199,7 +190,7 @@ Public Class ImpoundJobTests
     ' J06: Delete on Impound Details, confirmed, removes the impound and its charges.
     <Fact>
     Public Sub DeleteImpound()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T600")
         WhenLoaded("IMPDelete", Sub(f) Run(CType(f, TowAdmin.IMPDelete).btnYes, "PerformClick"))
         Run(w.IMPbtnDelete, "PerformClick")
@@ -210,7 +201,7 @@ Public Class ImpoundJobTests
     ' J07: Add Note on Impound Details stores the note, and the details show it.
     <Fact>
     Public Sub AddNote()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T700")
         WhenLoaded("NotesAddEdit", Sub(f)
                                       Type(CType(f, TowAdmin.NotesAddEdit).txtNotes, "KEYS IN OFFICE")
@@ -226,7 +217,7 @@ Public Class ImpoundJobTests
     ' opens the selected one on Impound Details.
     <Fact>
     Public Sub InventoryListsImpounds()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T120")
         NewImpound(w, "T121")
         w.MasterTab.SelectedIndex = 0
@@ -243,7 +234,7 @@ Public Class ImpoundJobTests
     ' that is not a number; neither stores anything.
     <Fact>
     Public Sub RefusesEmptyInvoiceAndUnparsableAmount()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Messages.Clear()
         WhenLoaded("IMPNewImpound1", Sub(f)
                                         Run(CType(f, TowAdmin.IMPNewImpound1).btnAddNew, "PerformClick")
@@ -272,7 +263,7 @@ Public Class ImpoundJobTests
     ' The times the tabs show are the stored ones (Mono's date pickers), and a save keeps them.
     <Fact>
     Public Sub StoredTimesAreShownAndKept()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T900")
         Scalar("UPDATE tbl_IMPOUNDS SET DROP_TIME_ACTUAL = #2020-01-02 03:04:00#, CALL_TIME = #2020-01-02 03:04:00# WHERE INVOICE_NUMBER = 'T900'")
         Dim got As String = ""

@@ -9,14 +9,16 @@ Public Class ImpoundJobTests
         End Using
     End Function
 
-    ' StartProgram as in a new process, where the main window's designer code finds MainWindowLoading set;
-    ' the impound Delete button that the lockdown turned off is on, as StartProgram does for the New buttons.
-    Private Shared Function Start() As TowAdmin.MainWindow
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
-        Dim w As TowAdmin.MainWindow = StartProgram()
-        w.IMPbtnDelete.Enabled = True
-        Return w
-    End Function
+    ' WhenShown once the form's Load has ended: under Mono a dialog is visible during its Load, and a message
+    ' box there runs the timers inside the Load.
+    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+        WhenShown(typeName, Sub(f)
+                                If New Diagnostics.StackTrace().GetFrames().Any(Function(x) x.GetMethod.Name = "OnLoad") Then WhenLoaded(typeName, act) Else act(f)
+                            End Sub)
+    End Sub
+
+    ' A charge in the charge list (Configuration), which the charge form offers.
+    Private Const ChargeList As String = "INSERT INTO tbl_CHARGES (CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_BASE, CHARGE_TAX) VALUES ('WINCH', 'WINCHING', 25, 0)"
 
     ' Types text into a control as its user does: opens its tab, enters it, types, and leaves it.
     Private Shared Sub Type(ByVal c As Windows.Forms.Control, ByVal text As String)
@@ -39,8 +41,8 @@ Public Class ImpoundJobTests
 
     ' J01: New Impound Invoice, the wizard's first page, then IMPInformation; the invoice is stored.
     Private Shared Sub NewImpound(ByVal w As TowAdmin.MainWindow, ByVal invoice As String)
-        WhenShown("IMPNewImpound1", Sub(f)
-                                        WhenShown("IMPInformation", Sub(i)
+        WhenLoaded("IMPNewImpound1", Sub(f)
+                                        WhenLoaded("IMPInformation", Sub(i)
                                                                         Type(CType(i, TowAdmin.IMPInformation).VEHtxtMake, "FORD")
                                                                         Run(CType(i, TowAdmin.IMPInformation).IMPbtnApply, "PerformClick")
                                                                     End Sub)
@@ -52,7 +54,7 @@ Public Class ImpoundJobTests
 
     <Fact>
     Public Sub NewImpoundInvoice()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T100")
         Assert.Equal("FORD", Scalar("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T100'"))
         w.MdiParent.Close()
@@ -62,15 +64,15 @@ Public Class ImpoundJobTests
     ' misc tabs and a new interested party are saved and shown again when the invoice is reopened.
     <Fact>
     Public Sub EditImpoundTabs()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T200")
-        WhenShown("IMPInformation", Sub(f)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
                                         Assert.Equal(1, i.IMPtbcMain.SelectedIndex)
                                         Type(i.TOWtxtOfficerName, "SMITH")
                                         Type(i.VEHtxtLicensePlateNumber, "ABC123")
                                         Type(i.OWNtxtROName, "JANE ROE")
-                                        WhenShown("IPAdd", Sub(a)
+                                        WhenLoaded("IPAdd", Sub(a)
                                                                Type(CType(a, TowAdmin.IPAdd).IPtxtName, "LIEN BANK")
                                                                Run(CType(a, TowAdmin.IPAdd).IPbtnApply, "PerformClick")
                                                            End Sub)
@@ -79,7 +81,7 @@ Public Class ImpoundJobTests
                                     End Sub)
         Run(w, "IMPVehicleInformation_LinkClicked", w, Nothing)
         Dim got As String = ""
-        WhenShown("IMPInformation", Sub(f)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
                                         got = i.IMPtbcMain.SelectedIndex & " " & i.OWNtxtROName.Text & " " & i.OWNlvwIP.Items.Count & " " & i.OWNlvwIP.Items(0).SubItems(1).Text & " " & Seen(i.TOWtxtOfficerName) & " " & Seen(i.VEHtxtLicensePlateNumber)
                                         Run(i.IMPbtnCancel, "PerformClick")
@@ -94,22 +96,21 @@ Public Class ImpoundJobTests
     ' charge list follows.
     <Fact>
     Public Sub AddEditDeleteCharge()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T300")
+        Scalar(ChargeList)
         Dim got As New List(Of String)
-        WhenShown("IMPInformation", Sub(f)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
-                                        WhenShown("IMPChargesAdd", Sub(a)
+                                        WhenLoaded("IMPChargesAdd", Sub(a)
                                                                        Dim c As TowAdmin.IMPChargesAdd = CType(a, TowAdmin.IMPChargesAdd)
-                                                                       Type(c.txtDescription, "WINCH")
-                                                                       Type(c.txtBaseCharge, "25")
                                                                        Type(c.txtQTY, "2")
                                                                        Run(c.btnUpdate, "PerformClick")
                                                                    End Sub)
                                         Run(i.BILbtnChargeAdd, "PerformClick")
                                         got.Add(i.IMPtbcMain.SelectedIndex & " " & i.BILlvwCharges.Items.Count & " " & i.BILlvwCharges.Items(0).SubItems(1).Text & " " & i.BILlvwCharges.Items(0).SubItems(7).Text)
                                         i.BILlvwCharges.Items(0).Selected = True
-                                        WhenShown("IMPChargeEdit", Sub(a)
+                                        WhenLoaded("IMPChargeEdit", Sub(a)
                                                                        Dim c As TowAdmin.IMPChargeEdit = CType(a, TowAdmin.IMPChargeEdit)
                                                                        Type(c.txtQTY, "3")
                                                                        Run(c.btnUpdate, "PerformClick")
@@ -117,13 +118,13 @@ Public Class ImpoundJobTests
                                         Run(i.BILbtnChargeEdit, "PerformClick")
                                         got.Add(i.BILlvwCharges.Items(0).SubItems(7).Text & " " & Scalar("SELECT CHARGE_QTY FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'").ToString)
                                         i.BILlvwCharges.Items(0).Selected = True
-                                        WhenShown("IMPChargesDelete", Sub(a) Run(CType(a, TowAdmin.IMPChargesDelete).btnYes, "PerformClick"))
+                                        WhenLoaded("IMPChargesDelete", Sub(a) Run(CType(a, TowAdmin.IMPChargesDelete).btnYes, "PerformClick"))
                                         Run(i.BILbtnChargeDelete, "PerformClick")
                                         got.Add(i.BILlvwCharges.Items.Count.ToString)
                                         Run(i.IMPbtnApply, "PerformClick")
                                     End Sub)
         Run(w, "IMPCharges_LinkClicked", w, Nothing)
-        Assert.Equal({"4 1 WINCH $50.00", "$75.00 3", "0"}, got.ToArray)
+        Assert.Equal({"4 1 WINCHING $50.00", "$75.00 3", "0"}, got.ToArray)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'")))
         w.MdiParent.Close()
     End Sub
@@ -132,12 +133,12 @@ Public Class ImpoundJobTests
     ' the payment total and the balance follow.
     <Fact>
     Public Sub RecordEditDeletePayment()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T400")
         Dim got As New List(Of String)
-        WhenShown("IMPInformation", Sub(f)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
-                                        WhenShown("IMPPaymentsAdd", Sub(a)
+                                        WhenLoaded("IMPPaymentsAdd", Sub(a)
                                                                         Dim p As TowAdmin.IMPPaymentsAdd = CType(a, TowAdmin.IMPPaymentsAdd)
                                                                         p.chkCash.Checked = True
                                                                         Type(p.txtAmountPaid, "40")
@@ -146,14 +147,14 @@ Public Class ImpoundJobTests
                                         Run(i.BILbtnPaymentAdd, "PerformClick")
                                         got.Add(i.IMPtbcMain.SelectedIndex & " " & i.BILlvwPayments.Items.Count & " " & i.BILlblPaymentNet.Text & " " & i.IMPlblBalanceDue.Text)
                                         i.BILlvwPayments.Items(0).Selected = True
-                                        WhenShown("IMPPaymentsEdit", Sub(a)
+                                        WhenLoaded("IMPPaymentsEdit", Sub(a)
                                                                          Type(CType(a, TowAdmin.IMPPaymentsEdit).txtAmountPaid, "30")
                                                                          Run(CType(a, TowAdmin.IMPPaymentsEdit).btnUpdate, "PerformClick")
                                                                      End Sub)
                                         Run(i.BILbtnPaymentEdit, "PerformClick")
                                         got.Add(i.BILlblPaymentNet.Text & " " & i.IMPlblBalanceDue.Text & " " & CDec(Scalar("SELECT PAYMENT_BASE_AMOUNT FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = 'T400'")))
                                         i.BILlvwPayments.Items(0).Selected = True
-                                        WhenShown("IMPPaymentsDelete", Sub(a) Run(CType(a, TowAdmin.IMPPaymentsDelete).btnYes, "PerformClick"))
+                                        WhenLoaded("IMPPaymentsDelete", Sub(a) Run(CType(a, TowAdmin.IMPPaymentsDelete).btnYes, "PerformClick"))
                                         Run(i.BILbtnPaymentDelete, "PerformClick")
                                         got.Add(i.BILlvwPayments.Items.Count & " " & i.IMPlblBalanceDue.Text)
                                         Run(i.IMPbtnApply, "PerformClick")
@@ -168,10 +169,10 @@ Public Class ImpoundJobTests
     ' (date, name); on a second impound Sold at Auction records the auction sale.
     <Fact>
     Public Sub ReleaseToOwnerAndAuctionSale()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         For Each inv As String In {"T500", "T501"}
             NewImpound(w, inv)
-            WhenShown("IMPInformation", Sub(f)
+            WhenLoaded("IMPInformation", Sub(f)
                                             Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
                                             Run(i.STOchkRemoveStorage, "OnClick", EventArgs.Empty)
                                             Type(If(inv = "T500", i.STOtxtReleaseName, i.STOtxtAuctionName), "JANE ROE")
@@ -189,9 +190,9 @@ Public Class ImpoundJobTests
     ' J06: Delete on Impound Details, confirmed, removes the impound and its charges.
     <Fact>
     Public Sub DeleteImpound()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T600")
-        WhenShown("IMPDelete", Sub(f) Run(CType(f, TowAdmin.IMPDelete).btnYes, "PerformClick"))
+        WhenLoaded("IMPDelete", Sub(f) Run(CType(f, TowAdmin.IMPDelete).btnYes, "PerformClick"))
         Run(w.IMPbtnDelete, "PerformClick")
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T600'")))
         w.MdiParent.Close()
@@ -200,9 +201,9 @@ Public Class ImpoundJobTests
     ' J07: Add Note on Impound Details stores the note, and the details show it.
     <Fact>
     Public Sub AddNote()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T700")
-        WhenShown("NotesAddEdit", Sub(f)
+        WhenLoaded("NotesAddEdit", Sub(f)
                                       Type(CType(f, TowAdmin.NotesAddEdit).txtNotes, "KEYS IN OFFICE")
                                       Run(CType(f, TowAdmin.NotesAddEdit).btnSave, "PerformClick")
                                   End Sub)
@@ -216,7 +217,7 @@ Public Class ImpoundJobTests
     ' opens the selected one on Impound Details.
     <Fact>
     Public Sub InventoryListsImpounds()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         NewImpound(w, "T120")
         NewImpound(w, "T121")
         w.MasterTab.SelectedIndex = 0
@@ -233,18 +234,19 @@ Public Class ImpoundJobTests
     ' that is not a number; neither stores anything.
     <Fact>
     Public Sub RefusesEmptyInvoiceAndUnparsableAmount()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Messages.Clear()
-        WhenShown("IMPNewImpound1", Sub(f)
+        WhenLoaded("IMPNewImpound1", Sub(f)
                                         Run(CType(f, TowAdmin.IMPNewImpound1).btnAddNew, "PerformClick")
                                         Run(CType(f, TowAdmin.IMPNewImpound1).btnCancel, "PerformClick")
                                     End Sub)
         Run(w, "MAINlblNewImpound_Click")
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS")))
         NewImpound(w, "T130")
-        WhenShown("IMPInformation", Sub(f)
+        Scalar(ChargeList)
+        WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
-                                        WhenShown("IMPChargesAdd", Sub(a)
+                                        WhenLoaded("IMPChargesAdd", Sub(a)
                                                                        Type(CType(a, TowAdmin.IMPChargesAdd).txtBaseCharge, "abc")
                                                                        Run(CType(a, TowAdmin.IMPChargesAdd).btnCancelAll, "PerformClick")
                                                                    End Sub)
@@ -253,8 +255,27 @@ Public Class ImpoundJobTests
                                     End Sub)
         Run(w, "IMPCharges_LinkClicked", w, Nothing)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND")))
-        ' The last box is the untitled "Non numeric data entered!" (its text is drawn, not a control's).
-        Assert.Equal({"Missing Invoice Number: OK", "No Charges Defined: OK", "TowAdmin: OK"}, Messages.ToArray)
+        ' The second box is the untitled "Non numeric data entered!" (its text is drawn, not a control's).
+        Assert.Equal({"Missing Invoice Number: OK", "TowAdmin: OK"}, Messages.ToArray)
+        w.MdiParent.Close()
+    End Sub
+
+    ' The times the tabs show are the stored ones (Mono's date pickers), and a save keeps them.
+    <Fact>
+    Public Sub StoredTimesAreShownAndKept()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        NewImpound(w, "T900")
+        Scalar("UPDATE tbl_IMPOUNDS SET DROP_TIME_ACTUAL = #2020-01-02 03:04:00#, CALL_TIME = #2020-01-02 03:04:00# WHERE INVOICE_NUMBER = 'T900'")
+        Dim got As String = ""
+        WhenLoaded("IMPInformation", Sub(f)
+                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                         got = Seen(i.STOdtpYardArrival) & "|" & Seen(i.MSCdtpCallTime)
+                                         Run(i.IMPbtnApply, "PerformClick")
+                                     End Sub)
+        Run(w, "IMPStorageInformation_LinkClicked", w, Nothing)
+        Assert.Equal("01/02/2020 03:04|01/02/2020 03:04", got)
+        Assert.Equal(#1/2/2020 3:04:00 AM#, CDate(Scalar("SELECT DROP_TIME_ACTUAL FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T900'")))
+        Assert.Equal(#1/2/2020 3:04:00 AM#, CDate(Scalar("SELECT CALL_TIME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T900'")))
         w.MdiParent.Close()
     End Sub
 

@@ -185,9 +185,8 @@ Partial Public Class BillingSoA
         Else
             sDate &= " BETWEEN '" & yStartYear & yStartMonth & yStartDay & "' AND '" & yStopYear & yStopMonth & yStopDay & "'"
         End If
-        sDate &= If(isSQL, " ORDER BY INVOICE_NUMBER", " ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-        SQLSelectClause = sSelect & sDate
-        Return sWhere & sDate
+        SQLSelectClause = sSelect & sDate & " ORDER BY INVOICE_NUMBER"
+        Return sWhere & sDate & If(isSQL, " ORDER BY INVOICE_NUMBER", " ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
     End Function
 
 End Class

@@ -39,6 +39,7 @@ Partial Public Class PRINT_VIEW
             Dim rptType As System.Type = GetType(PRINT_VIEW).Assembly.GetType("TowAdmin." & ReportType)
             If rptType Is Nothing Then
                 oRPT = New CrystalDecisions.CrystalReports.Engine.ReportDocument
+                oRPT.Load(ReportType & ".rpt")
             Else
                 oRPT = CType(System.Activator.CreateInstance(rptType), CrystalDecisions.CrystalReports.Engine.ReportDocument)
             End If

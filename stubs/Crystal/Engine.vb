@@ -32,9 +32,15 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Inherits System.ComponentModel.Component
 
         Private data As DataSet
+        Private name As String
         Public ReadOnly Property PrintOptions As New PrintOptions
         Public ReadOnly Property ExportOptions As New CrystalDecisions.Shared.ExportOptions
         Public ReadOnly Property ReportDefinition As New ReportDefinition
+
+        ''' <summary>Loads the report of a layout file: here, takes its name for the listing.</summary>
+        Public Sub Load(ByVal filename As String)
+            name = System.IO.Path.GetFileNameWithoutExtension(filename)
+        End Sub
 
         Public Sub SetDataSource(ByVal dataSet As DataSet)
             data = dataSet
@@ -43,7 +49,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         ''' <summary>The report's name, then for each table its name, row count, columns and rows; a line longer than width goes on in the next, cut
         ''' at a column where it can be.</summary>
         Friend Function Listing(ByVal width As Integer) As List(Of String)
-            Dim text As New List(Of String) From {"Report " & Me.GetType().Name}
+            Dim text As New List(Of String) From {"Report " & If(name, Me.GetType().Name)}
             If data IsNot Nothing Then
                 text.Add("Data source: " & data.DataSetName)
                 For Each t As DataTable In data.Tables

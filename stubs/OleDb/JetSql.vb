@@ -5,8 +5,8 @@ Namespace Global.System.Data.OleDb
 
     Friend NotInheritable Class JetSql
 
-        ' Tokens: 'text', "text", #date#, [name], words and numbers (dotted), two-char operators, any other char.
-        Private Shared ReadOnly Tok As New Global.System.Text.RegularExpressions.Regex("'(?:[^']|'')*'|""(?:[^""]|"""")*""|#[^#]*#|\[[^\]]*\]|[A-Za-z0-9_]+(?:\.[A-Za-z0-9_]+)*|<>|<=|>=|!=|\|\||\S")
+        ' Tokens: 'text', "text", #date#, [name], `name`, words and numbers (dotted), two-char operators, any other char.
+        Private Shared ReadOnly Tok As New Global.System.Text.RegularExpressions.Regex("'(?:[^']|'')*'|""(?:[^""]|"""")*""|#[^#]*#|\[[^\]]*\]|`[^`]*`|[A-Za-z0-9_]+(?:\.[A-Za-z0-9_]+)*|<>|<=|>=|!=|\|\||\S")
         ' FORMAT(...) & FORMAT(...) & ...: the yyyymmdd key, a string; its TEXT affinity makes a number on the other side compare as text too.
         Private Shared ReadOnly Chain As New Global.System.Text.RegularExpressions.Regex("\x01[^\x01\x02]*\x02(?:\s*\|\|\s*\x01[^\x01\x02]*\x02)*")
         Private Shared ReadOnly EnUS As New Global.System.Globalization.CultureInfo("en-US")

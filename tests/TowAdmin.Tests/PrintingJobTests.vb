@@ -21,6 +21,13 @@ Public Class PrintingJobTests
         End Using
     End Function
 
+    ' StartProgram as at the program's first start, when MainWindowLoading is still True (a test before left it
+    ' False, and MainWindow's InitializeComponent then fills the inventory before its adapters exist).
+    Private Shared Function Start() As TowAdmin.MainWindow
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        Return StartProgram()
+    End Function
+
     ' Answers the next InputBox with text.
     Private Shared Sub Answer(ByVal text As String)
         WhenShown("Form", Sub(f)
@@ -66,7 +73,7 @@ Public Class PrintingJobTests
     ''' from the view); an envelope and an address label printed straight to the printer and logged.</summary>
     <Fact>
     Public Sub InvoicesReceiptsEnvelopesAndLabelsPrint()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         Dim inv As String = "P" & Now.ToString("HHmmssfff")
         Query("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, RO_NAME, RO_ADDRESS, RO_CITY) VALUES (?, ?, ?, ?)", inv, "RO " & inv, "12 ELM ST", "SALEM")
         Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME) VALUES (?, ?)", inv, "OWNER " & inv)
@@ -93,17 +100,21 @@ Public Class PrintingJobTests
     Private Shared Sub NewTow(ByVal inv As String, ByVal rate As Decimal)
         If Query("SELECT COUNT(*) FROM tbl_COMPANY_INFO").Rows(0)(0) = 0 Then
             Query("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('TOWCO', 0, 0, 0)")
-            Query("INSERT INTO tbl_BILLING (BILLING_CODE, BILLING_NAME, INACTIVE) VALUES ('ACME', 'ACME', FALSE)")
+            Query("INSERT INTO tbl_BILLING (BILLING_CODE, BILLING_NAME, BILLING_ADDRESS, BILLING_CITY, BILLING_STATE, BILLING_ZIP, BILLING_PHONE, BILLING_BASE, BILLING_RATE, BILLING_COMPANY) VALUES ('ACME', 'ACME', '1 MAIN ST', 'SALEM', 'OR', '97301', '555-0100', 0, 0, 'TOWCO')")
         End If
         Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME, COMPANY_NAME, BILLING_NAME, BASE_RATE, TAX_RATE, EXTRA_MILES, EXTRA_MILES_RATE, PICKUP_DISTANCE, PICKUP_RATE, DROP_DISTANCE, DROP_RATE, COLLECTIONS, TOW_START, TOW_END) VALUES (?, ?, 'TOWCO', 'ACME', ?, 0, 0, 0, 0, 0, 0, 0, 0, ?, ?)",
               inv, "OWNER " & inv, rate, Today.AddDays(-40), Today.AddDays(-40))
+        ' As the program keeps them: "." in each text field left empty.
+        For Each c As DataColumn In Query("SELECT * FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = ?", inv).Columns
+            If c.DataType Is GetType(String) Then Query("UPDATE tbl_TRANSPORTS SET " & c.ColumnName & " = '.' WHERE " & c.ColumnName & " IS NULL")
+        Next
     End Sub
 
     ''' <summary>J28: payments received from one billing account against two of its standard tow invoices, the second
     ''' larger than owed (saved in full as the code does; the invoice leaves the list of balances due).</summary>
     <Fact>
     Public Sub PaymentsReceivedAgainstTheInvoicesOfAnAccount()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         Dim inv As String = "R" & Now.ToString("HHmmssfff")
         NewTow(inv & "A", 100) : NewTow(inv & "B", 80)
         Dim listed As New List(Of String)
@@ -126,6 +137,43 @@ Public Class PrintingJobTests
         Dim paid As DataTable = Query("SELECT INVOICE_NUMBER, PAYMENT_BASE_AMOUNT, PAYMENT_CASH FROM tbl_PAYMENTS_TRANSPORT ORDER BY INVOICE_NUMBER")
         Assert.Equal({inv & "A", inv & "B"}, paid.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
         Assert.Equal({60D, 95D}, paid.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(1))))
+        w.MdiParent.Close()
+    End Sub
+
+    ''' <summary>J29: the billing statement of an account printed; in the collections manager its unpaid invoice
+    ''' listed, marked ready for collections with the amount due and exported to CSV.</summary>
+    <Fact>
+    Public Sub BillingStatementAndCollections()
+        Dim w As TowAdmin.MainWindow = Start()
+        Dim inv As String = "S" & Now.ToString("HHmmssfff")
+        NewTow(inv, 120)
+        Query("INSERT INTO tbl_RC_DATA (RC_DATA_STD_INVOICE) VALUES (?)", inv)
+        Dim listed As New List(Of String)
+        ' The database (in the current folder) named as another folder than DBLocation, so that the load skips the
+        ' database checks that other forms run.
+        TowAdmin.TowAdminGlobal.DBLocation &= "/"
+        WhenShown("BillingSoA", Sub(f)
+                                    Dim customers As Windows.Forms.ListView = Ctl(f, "lvwCustomerList")
+                                    customers.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = "ACME").Selected = True
+                                    CType(Ctl(f, "dtpStartingDate"), Windows.Forms.DateTimePicker).Value = Today.AddDays(-60)
+                                    Run(f, "mnuPrintSelectedTransport_Click")
+                                    Ctl(f, "COLcboReportType").Text = "Balance Due, Not Marked Ready"
+                                    Run(f, "COLbtnRunReport_Click")
+                                    Dim list As Windows.Forms.ListView = Ctl(f, "COLlvwInvoiceList")
+                                    listed.AddRange(list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(3).Text))
+                                    list.Items(0).Checked = True
+                                    Ctl(f, "COLcboActionType").Text = "Mark as Ready + Set Date + Amount + Export"
+                                    Run(f, "COLbtnExecute_Click")
+                                    f.Close()
+                                End Sub)
+        Run(w.mnuCollections, "PerformClick")
+        TowAdmin.TowAdminGlobal.DBLocation = CurDir()
+        Assert.True(Printed("Report CR_XI_BILLING_STATEMENT_TRANSPORT", inv))
+        Assert.Equal({inv & " $120.00"}, listed)
+        Dim rc As DataRow = Query("SELECT RC_DATA_COLLECTION_READY, RC_DATA_COLLECTION_AMOUNT FROM tbl_RC_DATA WHERE RC_DATA_STD_INVOICE = ?", inv).Rows(0)
+        Assert.True(CBool(rc(0)))
+        Assert.Equal(120D, CDec(rc(1)))
+        Assert.Contains(inv, IO.File.ReadAllText(IO.Path.Combine(CurDir(), "ExportCollectionsCSV.csv")))
         w.MdiParent.Close()
     End Sub
 

@@ -177,4 +177,19 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
+    ''' <summary>J30: the 30-60 days overdue report prints the unpaid standard tow of 40 days ago.</summary>
+    <Fact>
+    Public Sub OverdueReportPrintsTheUnpaidTow()
+        Dim w As TowAdmin.MainWindow = Start()
+        Dim inv As String = "O" & Now.ToString("HHmmssfff")
+        NewTow(inv, 75)
+        WhenShown("TRN3060Over", Sub(f)
+                                     Run(f, "btn3060Over_Click")
+                                     f.Close()
+                                 End Sub)
+        Run(w.mnu306090Over, "PerformClick")
+        Assert.True(Printed("Report CR_XI_3060", inv))
+        w.MdiParent.Close()
+    End Sub
+
 End Class

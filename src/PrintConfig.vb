@@ -543,7 +543,8 @@ Public Partial Class PrintConfig
         If FillCBO Then
             cboPaperTray.Enabled = True
             Dim i As Integer
-            dp.PrinterSettings.PrinterName = parPrinterName
+            ' An empty name (the picker cleared) keeps the default printer, as .NET does; Mono would refuse it.
+            If parPrinterName <> "" Then dp.PrinterSettings.PrinterName = parPrinterName
             If dp.PrinterSettings.PaperSources.Count > 0 Then
                 cboPaperTray.Items.Clear()
                 cboPaperTray.Items.Add("IDENTIFIED SOURCES:")
@@ -849,6 +850,10 @@ Public Partial Class PrintConfig
                 Try
                     ' Pulls pending values from the bound labels into the row; without this,
                     ' GetChanges would miss them.
+                    ' The labels' text into the row first, as .NET's EndCurrentEdit does (Mono's writes none).
+                    For Each b As Binding In Me.BindingContext(DS_Print_Config1, "tbl_PRINT_CONFIG").Bindings
+                        b.WriteValue()
+                    Next
                     Me.BindingContext(DS_Print_Config1, "tbl_PRINT_CONFIG").EndCurrentEdit()
 
                     Dim DS_Print_Config2 As New DS_Print_Config

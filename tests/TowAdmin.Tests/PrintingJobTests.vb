@@ -91,9 +91,9 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' A control of a form by name.
+    ' A control of a form by its field's name.
     Private Shared Function Ctl(ByVal f As Windows.Forms.Form, ByVal name As String) As Object
-        Return f.Controls.Find(name, True)(0)
+        Return f.GetType.GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(f)
     End Function
 
     ' A standard tow by the company TOWCO for the billing account ACME, towed 40 days ago, with a base rate and no tax.
@@ -104,9 +104,13 @@ Public Class PrintingJobTests
         End If
         Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME, COMPANY_NAME, BILLING_NAME, BASE_RATE, TAX_RATE, EXTRA_MILES, EXTRA_MILES_RATE, PICKUP_DISTANCE, PICKUP_RATE, DROP_DISTANCE, DROP_RATE, COLLECTIONS, TOW_START, TOW_END) VALUES (?, ?, 'TOWCO', 'ACME', ?, 0, 0, 0, 0, 0, 0, 0, 0, ?, ?)",
               inv, "OWNER " & inv, rate, Today.AddDays(-40), Today.AddDays(-40))
-        ' As the program keeps them: "." in each text field left empty.
-        For Each c As DataColumn In Query("SELECT * FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = ?", inv).Columns
-            If c.DataType Is GetType(String) Then Query("UPDATE tbl_TRANSPORTS SET " & c.ColumnName & " = '.' WHERE " & c.ColumnName & " IS NULL")
+        Dots("tbl_TRANSPORTS")
+    End Sub
+
+    ' As the program keeps its records: "." in each text field left empty.
+    Private Shared Sub Dots(ByVal table As String)
+        For Each c As DataColumn In Query("SELECT * FROM " & table & " WHERE 1 = 0").Columns
+            If c.DataType Is GetType(String) Then Query("UPDATE " & table & " SET " & c.ColumnName & " = '.' WHERE " & c.ColumnName & " IS NULL")
         Next
     End Sub
 
@@ -189,6 +193,73 @@ Public Class PrintingJobTests
                                  End Sub)
         Run(w.mnu306090Over, "PerformClick")
         Assert.True(Printed("Report CR_XI_3060", inv))
+        w.MdiParent.Close()
+    End Sub
+
+    ' Keeps the program's windows working (as the user waits) until done, for at most a minute.
+    Private Class Waiter
+        Public Done As Func(Of Boolean)
+        Public Sub Wait()
+            Dim until As Date = Now.AddMinutes(1)
+            While Not Done() AndAlso Now < until
+                Windows.Forms.Application.DoEvents()
+                Threading.Thread.Sleep(100)
+            End While
+        End Sub
+    End Class
+
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+        Run(New Waiter With {.Done = done}, "Wait")
+    End Sub
+
+    ''' <summary>J31: the PDF printer chosen for reports, a print set made, the set queued in the print manager for an
+    ''' impound and printed by it; an envelope printed from the menu listed and certified in the certificate of mailing.</summary>
+    <Fact>
+    Public Sub PrintManagerPrintsTheQueueAndTheCertificateOfMailing()
+        Dim w As TowAdmin.MainWindow = Start()
+        Dim inv As String = "M" & Now.ToString("HHmmssfff")
+        Query("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, RO_NAME, RO_ADDRESS, RO_CITY, RO_STATE, RO_ZIP) VALUES (?, ?, '12 ELM ST', 'SALEM', 'OR', '97301')", inv, "RO " & inv)
+        Dots("tbl_IMPOUNDS")
+        WhenShown("PrintConfig", Sub(f)
+                                     Run(f, "mnuChangeReports_Click")
+                                     CType(Ctl(f, "cboPrintersInstalled"), Windows.Forms.ComboBox).SelectedItem = "PDF"
+                                     Run(f, "btnSave_Click")
+                                     f.Close()
+                                 End Sub)
+        Run(w.mnuPrintConfiguration, "PerformClick")
+        Assert.Equal("PDF", Query("SELECT PRINT_DEFAULT_PRINTER FROM tbl_PRINT_CONFIG").Rows(0)(0))
+        Preview(w.mnuEnvelopeRO, inv)
+        Run(w.mnuPrintManager, "PerformClick")
+        Dim pm As Windows.Forms.Form = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.PrintManager).First
+        WaitFor(Function() pm.Visible)
+        WhenShown("PrintSetManager", Sub(f)
+                                         Run(f, "SUMbtnCreateNew_Click")
+                                         Ctl(f, "txtSetName").Text = "SET " & inv
+                                         Run(f, "btnSaveName_Click")
+                                         Ctl(f, "DETcboReportType").Text = "RECEIPT IMPOUND (RO)"
+                                         Ctl(f, "DETtxtQTY").Text = "1"
+                                         Run(f, "DETbtnAdd_Click")
+                                         f.Close()
+                                     End Sub)
+        Run(pm, "btnPrintSet_Click")
+        Ctl(pm, "txtInvoiceNumber").Text = inv
+        CType(Ctl(pm, "cboReportType"), Windows.Forms.ComboBox).SelectedItem = "SET " & inv
+        Ctl(pm, "txtQTY").Text = "1"
+        Run(pm, "btnAddToPrint_Click")
+        Run(pm, "btnPrintAll_Click")
+        Ctl(pm, "chkActivatePM").Checked = True
+        WaitFor(Function() Query("SELECT COUNT(*) FROM tbl_PRINT_MGR WHERE PRINT_MGR_INVOICE = ? AND PRINT_MGR_STATUS = 2", inv).Rows(0)(0) > 0)
+        Assert.True(Printed("Report CR_XI_RECEIPT_IMPOUND_RO", "RO " & inv))
+        Run(w.mnuPrintCertificateofMailing, "PerformClick")
+        WaitFor(Function() CType(Ctl(pm, "TC_Main"), Windows.Forms.TabControl).SelectedIndex = 1)
+        Run(pm, "COMbtnLoad_Click")
+        Dim list As Windows.Forms.ListView = Ctl(pm, "COMlvwPrintList")
+        Assert.Equal({inv}, list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
+        list.Items(0).Checked = True
+        Ctl(pm, "COMtxt1stClass").Text = "0.73"
+        Ctl(pm, "COMtxtCertified").Text = "4.85"
+        Run(pm, "COMbtnPrintCertofMail_Click")
+        Assert.True(Printed("Report CR_XI_CERT_OF_MAIL", "RO " & inv))
         w.MdiParent.Close()
     End Sub
 

@@ -230,7 +230,7 @@ Public Class PrintingJobTests
         Assert.Equal("PDF", Query("SELECT PRINT_DEFAULT_PRINTER FROM tbl_PRINT_CONFIG").Rows(0)(0))
         Preview(w.mnuEnvelopeRO, inv)
         Run(w.mnuPrintManager, "PerformClick")
-        Dim pm As Windows.Forms.Form = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.PrintManager).First
+        Dim pm As Windows.Forms.Form = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.PrintManager).Last
         WaitFor(Function() pm.Visible)
         WhenShown("PrintSetManager", Sub(f)
                                          Run(f, "SUMbtnCreateNew_Click")

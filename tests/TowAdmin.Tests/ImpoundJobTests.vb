@@ -1,0 +1,261 @@
+' Impounds (J01-J07, J12), each run from the main window on a new database as its user does it.
+Public Class ImpoundJobTests
+
+    Private Shared Function Scalar(ByVal sql As String) As Object
+        Dim a As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
+        Using c As Common.DbConnection = Activator.CreateInstance(a.GetType("System.Data.OleDb.OleDbConnection"), Connection())
+            c.Open()
+            Return CType(Activator.CreateInstance(a.GetType("System.Data.OleDb.OleDbCommand"), sql, c), Common.DbCommand).ExecuteScalar()
+        End Using
+    End Function
+
+    ' StartProgram as in a new process, where the main window's designer code finds MainWindowLoading set;
+    ' the impound Delete button that the lockdown turned off is on, as StartProgram does for the New buttons.
+    Private Shared Function Start() As TowAdmin.MainWindow
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        w.IMPbtnDelete.Enabled = True
+        Return w
+    End Function
+
+    ' Types text into a control as its user does: opens its tab, enters it, types, and leaves it.
+    Private Shared Sub Type(ByVal c As Windows.Forms.Control, ByVal text As String)
+        Seen(c)
+        c.Focus()
+        c.Text = text
+        c.FindForm().SelectNextControl(c, True, True, True, True)
+    End Sub
+
+    ' Opens the tab that shows a control and returns its text.
+    Private Shared Function Seen(ByVal c As Windows.Forms.Control) As String
+        Dim p As Windows.Forms.Control = c
+        While p IsNot Nothing
+            If TypeOf p Is Windows.Forms.TabPage Then CType(p.Parent, Windows.Forms.TabControl).SelectedTab = CType(p, Windows.Forms.TabPage)
+            p = p.Parent
+        End While
+        Windows.Forms.Application.DoEvents()
+        Return c.Text
+    End Function
+
+    ' J01: New Impound Invoice, the wizard's first page, then IMPInformation; the invoice is stored.
+    Private Shared Sub NewImpound(ByVal w As TowAdmin.MainWindow, ByVal invoice As String)
+        WhenShown("IMPNewImpound1", Sub(f)
+                                        WhenShown("IMPInformation", Sub(i)
+                                                                        Type(CType(i, TowAdmin.IMPInformation).VEHtxtMake, "FORD")
+                                                                        Run(CType(i, TowAdmin.IMPInformation).IMPbtnApply, "PerformClick")
+                                                                    End Sub)
+                                        CType(f, TowAdmin.IMPNewImpound1).txtInvoiceNumber.Text = invoice
+                                        Run(CType(f, TowAdmin.IMPNewImpound1).btnAddNew, "PerformClick")
+                                    End Sub)
+        Run(w, "MAINlblNewImpound_Click")
+    End Sub
+
+    <Fact>
+    Public Sub NewImpoundInvoice()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T100")
+        Assert.Equal("FORD", Scalar("SELECT VEHICLE_MAKE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T100'"))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J02: the Impound Details links open IMPInformation on their tabs; edits on the tow, vehicle, owner and
+    ' misc tabs and a new interested party are saved and shown again when the invoice is reopened.
+    <Fact>
+    Public Sub EditImpoundTabs()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T200")
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        Assert.Equal(1, i.IMPtbcMain.SelectedIndex)
+                                        Type(i.TOWtxtOfficerName, "SMITH")
+                                        Type(i.VEHtxtLicensePlateNumber, "ABC123")
+                                        Type(i.OWNtxtROName, "JANE ROE")
+                                        WhenShown("IPAdd", Sub(a)
+                                                               Type(CType(a, TowAdmin.IPAdd).IPtxtName, "LIEN BANK")
+                                                               Run(CType(a, TowAdmin.IPAdd).IPbtnApply, "PerformClick")
+                                                           End Sub)
+                                        Run(i.OWNbtnAdd, "PerformClick")
+                                        Run(i.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPVehicleInformation_LinkClicked", w, Nothing)
+        Dim got As String = ""
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        got = i.IMPtbcMain.SelectedIndex & " " & i.OWNtxtROName.Text & " " & i.OWNlvwIP.Items.Count & " " & i.OWNlvwIP.Items(0).SubItems(1).Text & " " & Seen(i.TOWtxtOfficerName) & " " & Seen(i.VEHtxtLicensePlateNumber)
+                                        Run(i.IMPbtnCancel, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPOwnerInformation_LinkClicked", w, Nothing)
+        Assert.Equal("2 JANE ROE 1 LIEN BANK SMITH ABC123", got)
+        Assert.Equal("ABC123", Scalar("SELECT VEHICLE_LICENSE_NUMBER FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T200'"))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J03: the Misc charges link opens the billing tab; a charge is added, edited and deleted there, and the
+    ' charge list follows.
+    <Fact>
+    Public Sub AddEditDeleteCharge()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T300")
+        Dim got As New List(Of String)
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        WhenShown("IMPChargesAdd", Sub(a)
+                                                                       Dim c As TowAdmin.IMPChargesAdd = CType(a, TowAdmin.IMPChargesAdd)
+                                                                       Type(c.txtDescription, "WINCH")
+                                                                       Type(c.txtBaseCharge, "25")
+                                                                       Type(c.txtQTY, "2")
+                                                                       Run(c.btnUpdate, "PerformClick")
+                                                                   End Sub)
+                                        Run(i.BILbtnChargeAdd, "PerformClick")
+                                        got.Add(i.IMPtbcMain.SelectedIndex & " " & i.BILlvwCharges.Items.Count & " " & i.BILlvwCharges.Items(0).SubItems(1).Text & " " & i.BILlvwCharges.Items(0).SubItems(7).Text)
+                                        i.BILlvwCharges.Items(0).Selected = True
+                                        WhenShown("IMPChargeEdit", Sub(a)
+                                                                       Dim c As TowAdmin.IMPChargeEdit = CType(a, TowAdmin.IMPChargeEdit)
+                                                                       Type(c.txtQTY, "3")
+                                                                       Run(c.btnUpdate, "PerformClick")
+                                                                   End Sub)
+                                        Run(i.BILbtnChargeEdit, "PerformClick")
+                                        got.Add(i.BILlvwCharges.Items(0).SubItems(7).Text & " " & Scalar("SELECT CHARGE_QTY FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'").ToString)
+                                        i.BILlvwCharges.Items(0).Selected = True
+                                        WhenShown("IMPChargesDelete", Sub(a) Run(CType(a, TowAdmin.IMPChargesDelete).btnYes, "PerformClick"))
+                                        Run(i.BILbtnChargeDelete, "PerformClick")
+                                        got.Add(i.BILlvwCharges.Items.Count.ToString)
+                                        Run(i.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPCharges_LinkClicked", w, Nothing)
+        Assert.Equal({"4 1 WINCH $50.00", "$75.00 3", "0"}, got.ToArray)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'")))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J04: the Total Payments link opens the billing tab; a cash payment is recorded, edited and deleted, and
+    ' the payment total and the balance follow.
+    <Fact>
+    Public Sub RecordEditDeletePayment()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T400")
+        Dim got As New List(Of String)
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        WhenShown("IMPPaymentsAdd", Sub(a)
+                                                                        Dim p As TowAdmin.IMPPaymentsAdd = CType(a, TowAdmin.IMPPaymentsAdd)
+                                                                        p.chkCash.Checked = True
+                                                                        Type(p.txtAmountPaid, "40")
+                                                                        Run(p.btnUpdate, "PerformClick")
+                                                                    End Sub)
+                                        Run(i.BILbtnPaymentAdd, "PerformClick")
+                                        got.Add(i.IMPtbcMain.SelectedIndex & " " & i.BILlvwPayments.Items.Count & " " & i.BILlblPaymentNet.Text & " " & i.IMPlblBalanceDue.Text)
+                                        i.BILlvwPayments.Items(0).Selected = True
+                                        WhenShown("IMPPaymentsEdit", Sub(a)
+                                                                         Type(CType(a, TowAdmin.IMPPaymentsEdit).txtAmountPaid, "30")
+                                                                         Run(CType(a, TowAdmin.IMPPaymentsEdit).btnUpdate, "PerformClick")
+                                                                     End Sub)
+                                        Run(i.BILbtnPaymentEdit, "PerformClick")
+                                        got.Add(i.BILlblPaymentNet.Text & " " & i.IMPlblBalanceDue.Text & " " & CDec(Scalar("SELECT PAYMENT_BASE_AMOUNT FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = 'T400'")))
+                                        i.BILlvwPayments.Items(0).Selected = True
+                                        WhenShown("IMPPaymentsDelete", Sub(a) Run(CType(a, TowAdmin.IMPPaymentsDelete).btnYes, "PerformClick"))
+                                        Run(i.BILbtnPaymentDelete, "PerformClick")
+                                        got.Add(i.BILlvwPayments.Items.Count & " " & i.IMPlblBalanceDue.Text)
+                                        Run(i.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPPayments_LinkClicked", w, Nothing)
+        Assert.Equal({"4 1 $40.00 ($40.00)", "$30.00 ($30.00) 30", "0 $0.00"}, got.ToArray)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = 'T400'")))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J05: Release to Owner opens the storage tab; removing the vehicle from inventory records the release
+    ' (date, name); on a second impound Sold at Auction records the auction sale.
+    <Fact>
+    Public Sub ReleaseToOwnerAndAuctionSale()
+        Dim w As TowAdmin.MainWindow = Start()
+        For Each inv As String In {"T500", "T501"}
+            NewImpound(w, inv)
+            WhenShown("IMPInformation", Sub(f)
+                                            Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                            Run(i.STOchkRemoveStorage, "OnClick", EventArgs.Empty)
+                                            Type(If(inv = "T500", i.STOtxtReleaseName, i.STOtxtAuctionName), "JANE ROE")
+                                            Run(i.IMPbtnApply, "PerformClick")
+                                        End Sub)
+            Run(w, If(inv = "T500", "IMPRelease_LinkClicked", "IMPAuction_LinkClicked"), w, Nothing)
+        Next
+        Assert.Equal("1 JANE ROE", Scalar("SELECT REMOVE_INVENTORY & ' ' & RELEASE_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T500'"))
+        Assert.Equal(Today, CDate(Scalar("SELECT RELEASE_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T500'")).Date)
+        Assert.Equal("1 JANE ROE", Scalar("SELECT REMOVE_INVENTORY & ' ' & AUCTION_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T501'"))
+        Assert.Equal(Today, CDate(Scalar("SELECT AUCTION_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T501'")).Date)
+        w.MdiParent.Close()
+    End Sub
+
+    ' J06: Delete on Impound Details, confirmed, removes the impound and its charges.
+    <Fact>
+    Public Sub DeleteImpound()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T600")
+        WhenShown("IMPDelete", Sub(f) Run(CType(f, TowAdmin.IMPDelete).btnYes, "PerformClick"))
+        Run(w.IMPbtnDelete, "PerformClick")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T600'")))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J07: Add Note on Impound Details stores the note, and the details show it.
+    <Fact>
+    Public Sub AddNote()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T700")
+        WhenShown("NotesAddEdit", Sub(f)
+                                      Type(CType(f, TowAdmin.NotesAddEdit).txtNotes, "KEYS IN OFFICE")
+                                      Run(CType(f, TowAdmin.NotesAddEdit).btnSave, "PerformClick")
+                                  End Sub)
+        Run(w, "IMPlnkAddNote_LinkClicked", w, Nothing)
+        Assert.Equal("KEYS IN OFFICE", Scalar("SELECT NOTES_COMMENTS FROM tbl_NOTES WHERE NOTES_INVOICE = 'T700'"))
+        Assert.Contains("KEYS IN OFFICE", w.IMPlblNotes.Text)
+        w.MdiParent.Close()
+    End Sub
+
+    ' J12: the Main Menu's inventory link shows the Inventory tab listing the impounds in storage; Details
+    ' opens the selected one on Impound Details.
+    <Fact>
+    Public Sub InventoryListsImpounds()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewImpound(w, "T120")
+        NewImpound(w, "T121")
+        w.MasterTab.SelectedIndex = 0
+        Run(w, "MAINlblInventoryCountText_LinkClicked", w, Nothing)
+        Windows.Forms.Application.DoEvents()
+        Assert.Equal({"T120", "T121"}, w.INVlvwInventory.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(x) x.Text).OrderBy(Function(x) x).ToArray)
+        w.INVlvwInventory.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(x) x.Text = "T120").Selected = True
+        Run(w.INVbtnDetails, "PerformClick")
+        Assert.Equal("T120", w.IMPlblInvoiceNumberData.Text)
+        w.MdiParent.Close()
+    End Sub
+
+    ' The rules the jobs rest on: the wizard refuses an empty invoice number, and a charge refuses an amount
+    ' that is not a number; neither stores anything.
+    <Fact>
+    Public Sub RefusesEmptyInvoiceAndUnparsableAmount()
+        Dim w As TowAdmin.MainWindow = Start()
+        Messages.Clear()
+        WhenShown("IMPNewImpound1", Sub(f)
+                                        Run(CType(f, TowAdmin.IMPNewImpound1).btnAddNew, "PerformClick")
+                                        Run(CType(f, TowAdmin.IMPNewImpound1).btnCancel, "PerformClick")
+                                    End Sub)
+        Run(w, "MAINlblNewImpound_Click")
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_IMPOUNDS")))
+        NewImpound(w, "T130")
+        WhenShown("IMPInformation", Sub(f)
+                                        Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
+                                        WhenShown("IMPChargesAdd", Sub(a)
+                                                                       Type(CType(a, TowAdmin.IMPChargesAdd).txtBaseCharge, "abc")
+                                                                       Run(CType(a, TowAdmin.IMPChargesAdd).btnCancelAll, "PerformClick")
+                                                                   End Sub)
+                                        Run(i.BILbtnChargeAdd, "PerformClick")
+                                        Run(i.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Run(w, "IMPCharges_LinkClicked", w, Nothing)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND")))
+        ' The last box is the untitled "Non numeric data entered!" (its text is drawn, not a control's).
+        Assert.Equal({"Missing Invoice Number: OK", "No Charges Defined: OK", "TowAdmin: OK"}, Messages.ToArray)
+        w.MdiParent.Close()
+    End Sub
+
+End Class

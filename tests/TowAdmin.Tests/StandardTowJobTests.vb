@@ -1,13 +1,10 @@
 ' Standard tows (J08-J10), each run from the main window as its user does it.
 Public Class StandardTowJobTests
 
-    ' A value as saved (the program's OleDb stand-in: System.Data.OleDb is ambiguous here).
+    ' The first value that a SELECT reads from the test's database, or the SQL run.
     Private Shared Function Saved(ByVal sql As String) As Object
-        Dim a As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
-        Using c As Common.DbConnection = CType(Activator.CreateInstance(a.GetType("System.Data.OleDb.OleDbConnection"), Connection()), Common.DbConnection)
-            c.Open()
-            Return CType(Activator.CreateInstance(a.GetType("System.Data.OleDb.OleDbCommand"), sql, c), Common.DbCommand).ExecuteScalar()
-        End Using
+        Dim t As DataTable = Query(sql)
+        Return If(t.Rows.Count > 0, t.Rows(0)(0), Nothing)
     End Function
 
     ' WhenShown, once the form has loaded (the busy dialog that a Load shows lets the timer in before its end).
@@ -17,10 +14,9 @@ Public Class StandardTowJobTests
                             End Sub)
     End Sub
 
-    ' StartProgram, a second time in the process too (MainWindowLoading is True at the program's start), with
-    ' the details tab's Delete enabled as a licensed start leaves it (MainWindow.44.vb).
+    ' StartProgram, with the message boxes of the test only and the details tab's Delete enabled as a licensed
+    ' start leaves it (MainWindow.44.vb; StartProgram leaves it off).
     Private Shared Function Start() As TowAdmin.MainWindow
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
         Messages.Clear()
         Dim w As TowAdmin.MainWindow = StartProgram()
         w.TRNbtnDelete.Enabled = True
@@ -44,6 +40,12 @@ Public Class StandardTowJobTests
                                           Run(n.btnAddNew, "PerformClick")
                                       End Sub)
         Run(w.MAINlblNewTransport, "PerformClick")
+    End Sub
+
+    ' Invoices of a configured company (the charge and payment dialogs list the invoice's company).
+    Private Shared Sub OfCompany()
+        Saved("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, TAX_RATE) VALUES ('ACME', 0)")
+        Saved("UPDATE tbl_TRANSPORTS SET COMPANY_NAME = 'ACME'")
     End Sub
 
     ' Clicks a link of the Standard Tow Details tab.
@@ -71,12 +73,31 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' J08's rule: a number in use is refused (the wizard stays open) and no second invoice is made.
+    <Fact>
+    Public Sub InvoiceNumberInUseIsRefused()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewInvoice(w, "T-600")
+        WhenReady("TRNNewTransport1", Sub(f)
+                                          Dim n As TowAdmin.TRNNewTransport1 = CType(f, TowAdmin.TRNNewTransport1)
+                                          n.txtInvoiceNumber.Text = "T-600"
+                                          Run(n.btnAddNew, "PerformClick")
+                                          Run(n.btnCancel, "PerformClick")
+                                      End Sub)
+        w.MasterTab.SelectedTab = w.TPMainMenu
+        Run(w.MAINlblNewTransport, "PerformClick")
+        Assert.Equal({"Create New Invoice: OK"}, Messages)
+        Assert.Equal(1, CInt(Saved("SELECT COUNT(*) FROM tbl_TRANSPORTS")))
+        w.MdiParent.Close()
+    End Sub
+
     ' J09: charges added, edited and deleted from the billing tab; the totals and balance follow them.
     <Fact>
     Public Sub ChargesAddEditDelete()
         Dim w As TowAdmin.MainWindow = Start()
         Saved("INSERT INTO tbl_CHARGES (CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_BASE, CHARGE_TAX) VALUES ('WINCH', 'WINCHING', 25, 0)")
         NewInvoice(w, "T-200")
+        OfCompany()
         Dim seen As New List(Of String)
         WhenReady("TRNInformation", Sub(f)
                                         Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
@@ -89,6 +110,7 @@ Public Class StandardTowJobTests
                                                                    End Sub)
                                         Run(t.BILbtnChargeAdd, "PerformClick")
                                         seen.Add(t.BILlvwCharges.Items.Count & " " & t.BILlblChargeNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        seen.Add(Saved("SELECT CHARGE_CODE FROM tbl_CHARGES_TRANSPORT") & " " & t.BILlvwCharges.Items(0).SubItems(1).Text)
                                         t.BILlvwCharges.Items(0).Selected = True
                                         WhenReady("TRNChargesEdit", Sub(c)
                                                                         Dim d As TowAdmin.TRNChargesEdit = CType(c, TowAdmin.TRNChargesEdit)
@@ -104,7 +126,7 @@ Public Class StandardTowJobTests
                                         Run(t.IMPbtnApply, "PerformClick")
                                     End Sub)
         Click(w, w.TRNCharges)
-        Assert.Equal({"1 " & FormatCurrency(50) & " " & FormatCurrency(50), "1 " & FormatCurrency(75) & " " & FormatCurrency(75), "0 " & FormatCurrency(0) & " " & FormatCurrency(0)}, seen)
+        Assert.Equal({"1 " & FormatCurrency(50) & " " & FormatCurrency(50), "WINCH WINCHING", "1 " & FormatCurrency(75) & " " & FormatCurrency(75), "0 " & FormatCurrency(0) & " " & FormatCurrency(0)}, seen)
         Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_CHARGES_TRANSPORT WHERE INVOICE_NUMBER = 'T-200'")))
         Assert.Empty(Messages)
         w.MdiParent.Close()
@@ -115,6 +137,7 @@ Public Class StandardTowJobTests
     Public Sub PaymentsAddEditDelete()
         Dim w As TowAdmin.MainWindow = Start()
         NewInvoice(w, "T-300")
+        OfCompany()
         Saved("INSERT INTO tbl_CHARGES_TRANSPORT (CHARGE_BASE_RATE, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_QTY, CHARGE_TAX_RATE, INVOICE_NUMBER) VALUES (25, 'WINCH', 'WINCHING', 2, 0, 'T-300')")
         Dim seen As New List(Of String)
         WhenReady("TRNInformation", Sub(f)
@@ -143,6 +166,47 @@ Public Class StandardTowJobTests
         Click(w, w.TRNPayments)
         Assert.Equal({"1 " & FormatCurrency(30) & " " & FormatCurrency(20), "1 " & FormatCurrency(40) & " " & FormatCurrency(10), "0 " & FormatCurrency(0) & " " & FormatCurrency(50)}, seen)
         Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = 'T-300'")))
+        Assert.Empty(Messages)
+        w.MdiParent.Close()
+    End Sub
+
+    ' J09: the tow, vehicle, billing and misc tabs edited, a discount applied and collections set; all read back
+    ' on reopening.
+    <Fact>
+    Public Sub EditTabsDiscountAndCollections()
+        Dim w As TowAdmin.MainWindow = Start()
+        NewInvoice(w, "T-500")
+        Saved("INSERT INTO tbl_CHARGES_TRANSPORT (CHARGE_BASE_RATE, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_QTY, CHARGE_TAX_RATE, INVOICE_NUMBER) VALUES (25, 'WINCH', 'WINCHING', 2, 0, 'T-500')")
+        Saved("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, EMPLOYEE_NAME, INACTIVE) VALUES ('DRV1', 'DRIVER ONE', 0)")
+        WhenReady("TRNInformation", Sub(f)
+                                        Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
+                                        Type(t.TOWtxtContactName, "JANE")
+                                        t.TOWcboDriver.SelectedIndex = t.TOWcboDriver.FindStringExact("DRV1")
+                                        Run(t, "TOWcboDriver_SelectionChangeCommitted")
+                                        Type(t.TOWcboCondition, "RUNS")
+                                        t.IMPtbcMain.SelectedIndex = 1
+                                        Type(t.VEHtxtMake, "FORD")
+                                        t.IMPtbcMain.SelectedIndex = 2
+                                        Type(t.BILtxtPONumber, "PO-7")
+                                        Type(t.BILtxtCustDiscount, "10")
+                                        Run(t.BILbtnApplyDiscount, "PerformClick")
+                                        t.BILchkCollections.Checked = True
+                                        Run(t.BILbtnCollectionsDate, "PerformClick")
+                                        t.IMPtbcMain.SelectedIndex = 3
+                                        Run(t.MSCbtnEditComments, "PerformClick")
+                                        Type(t.MSCtxtComments, "CALLED OWNER")
+                                        Run(t.IMPbtnApply, "PerformClick")
+                                    End Sub)
+        Click(w, w.TRNTowInformation)
+        Dim seen As String = ""
+        WhenReady("TRNInformation", Sub(f)
+                                        Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
+                                        seen = String.Join(" ", t.TOWtxtContactName.Text, t.TOWcboDriver.Text, t.TOWcboCondition.Text, t.VEHtxtMake.Text, t.BILtxtPONumber.Text, Val(t.BILtxtCollections.Text), t.TRNlblBalanceDue.Text, t.BILchkCollections.Checked, t.BILlblCollectionsDate.Text <> "", t.MSCtxtComments.Text)
+                                        Run(t.IMPbtnCancel, "PerformClick")
+                                    End Sub)
+        Click(w, w.TRNVehicleInformation)
+        Assert.Equal("JANE DRV1 RUNS FORD PO-7 5 " & FormatCurrency(45) & " True True CALLED OWNER", seen)
+        Assert.Equal("DRV1", Saved("SELECT EMPLOYEE_CODE FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-500'"))
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub

@@ -21,6 +21,13 @@ Public Class PrintingJobTests
         End Using
     End Function
 
+    ' StartProgram as at the program's first start, when MainWindowLoading is still True (a test before left it
+    ' False, and MainWindow's InitializeComponent then fills the inventory before its adapters exist).
+    Private Shared Function Start() As TowAdmin.MainWindow
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        Return StartProgram()
+    End Function
+
     ' Answers the next InputBox with text.
     Private Shared Sub Answer(ByVal text As String)
         WhenShown("Form", Sub(f)
@@ -66,7 +73,7 @@ Public Class PrintingJobTests
     ''' from the view); an envelope and an address label printed straight to the printer and logged.</summary>
     <Fact>
     Public Sub InvoicesReceiptsEnvelopesAndLabelsPrint()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         Dim inv As String = "P" & Now.ToString("HHmmssfff")
         Query("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, RO_NAME, RO_ADDRESS, RO_CITY) VALUES (?, ?, ?, ?)", inv, "RO " & inv, "12 ELM ST", "SALEM")
         Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME) VALUES (?, ?)", inv, "OWNER " & inv)
@@ -84,26 +91,34 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' A control of a form by name.
+    ' A control of a form by its field's name.
     Private Shared Function Ctl(ByVal f As Windows.Forms.Form, ByVal name As String) As Object
-        Return f.Controls.Find(name, True)(0)
+        Return f.GetType.GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(f)
     End Function
 
     ' A standard tow by the company TOWCO for the billing account ACME, towed 40 days ago, with a base rate and no tax.
     Private Shared Sub NewTow(ByVal inv As String, ByVal rate As Decimal)
         If Query("SELECT COUNT(*) FROM tbl_COMPANY_INFO").Rows(0)(0) = 0 Then
             Query("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('TOWCO', 0, 0, 0)")
-            Query("INSERT INTO tbl_BILLING (BILLING_CODE, BILLING_NAME, INACTIVE) VALUES ('ACME', 'ACME', FALSE)")
+            Query("INSERT INTO tbl_BILLING (BILLING_CODE, BILLING_NAME, BILLING_ADDRESS, BILLING_CITY, BILLING_STATE, BILLING_ZIP, BILLING_PHONE, BILLING_BASE, BILLING_RATE, BILLING_COMPANY) VALUES ('ACME', 'ACME', '1 MAIN ST', 'SALEM', 'OR', '97301', '555-0100', 0, 0, 'TOWCO')")
         End If
         Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME, COMPANY_NAME, BILLING_NAME, BASE_RATE, TAX_RATE, EXTRA_MILES, EXTRA_MILES_RATE, PICKUP_DISTANCE, PICKUP_RATE, DROP_DISTANCE, DROP_RATE, COLLECTIONS, TOW_START, TOW_END) VALUES (?, ?, 'TOWCO', 'ACME', ?, 0, 0, 0, 0, 0, 0, 0, 0, ?, ?)",
               inv, "OWNER " & inv, rate, Today.AddDays(-40), Today.AddDays(-40))
+        Dots("tbl_TRANSPORTS")
+    End Sub
+
+    ' As the program keeps its records: "." in each text field left empty.
+    Private Shared Sub Dots(ByVal table As String)
+        For Each c As DataColumn In Query("SELECT * FROM " & table & " WHERE 1 = 0").Columns
+            If c.DataType Is GetType(String) Then Query("UPDATE " & table & " SET " & c.ColumnName & " = '.' WHERE " & c.ColumnName & " IS NULL")
+        Next
     End Sub
 
     ''' <summary>J28: payments received from one billing account against two of its standard tow invoices, the second
     ''' larger than owed (saved in full as the code does; the invoice leaves the list of balances due).</summary>
     <Fact>
     Public Sub PaymentsReceivedAgainstTheInvoicesOfAnAccount()
-        Dim w As TowAdmin.MainWindow = StartProgram()
+        Dim w As TowAdmin.MainWindow = Start()
         Dim inv As String = "R" & Now.ToString("HHmmssfff")
         NewTow(inv & "A", 100) : NewTow(inv & "B", 80)
         Dim listed As New List(Of String)
@@ -126,6 +141,125 @@ Public Class PrintingJobTests
         Dim paid As DataTable = Query("SELECT INVOICE_NUMBER, PAYMENT_BASE_AMOUNT, PAYMENT_CASH FROM tbl_PAYMENTS_TRANSPORT ORDER BY INVOICE_NUMBER")
         Assert.Equal({inv & "A", inv & "B"}, paid.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
         Assert.Equal({60D, 95D}, paid.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(1))))
+        w.MdiParent.Close()
+    End Sub
+
+    ''' <summary>J29: the billing statement of an account printed; in the collections manager its unpaid invoice
+    ''' listed, marked ready for collections with the amount due and exported to CSV.</summary>
+    <Fact>
+    Public Sub BillingStatementAndCollections()
+        Dim w As TowAdmin.MainWindow = Start()
+        Dim inv As String = "S" & Now.ToString("HHmmssfff")
+        NewTow(inv, 120)
+        Query("INSERT INTO tbl_RC_DATA (RC_DATA_STD_INVOICE) VALUES (?)", inv)
+        Dim listed As New List(Of String)
+        ' The database (in the current folder) named as another folder than DBLocation, so that the load skips the
+        ' database checks that other forms run.
+        TowAdmin.TowAdminGlobal.DBLocation &= "/"
+        WhenShown("BillingSoA", Sub(f)
+                                    Dim customers As Windows.Forms.ListView = Ctl(f, "lvwCustomerList")
+                                    customers.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = "ACME").Selected = True
+                                    CType(Ctl(f, "dtpStartingDate"), Windows.Forms.DateTimePicker).Value = Today.AddDays(-60)
+                                    Run(f, "mnuPrintSelectedTransport_Click")
+                                    Ctl(f, "COLcboReportType").Text = "Balance Due, Not Marked Ready"
+                                    Run(f, "COLbtnRunReport_Click")
+                                    Dim list As Windows.Forms.ListView = Ctl(f, "COLlvwInvoiceList")
+                                    listed.AddRange(list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(3).Text))
+                                    list.Items(0).Checked = True
+                                    Ctl(f, "COLcboActionType").Text = "Mark as Ready + Set Date + Amount + Export"
+                                    Run(f, "COLbtnExecute_Click")
+                                    f.Close()
+                                End Sub)
+        Run(w.mnuCollections, "PerformClick")
+        TowAdmin.TowAdminGlobal.DBLocation = CurDir()
+        Assert.True(Printed("Report CR_XI_BILLING_STATEMENT_TRANSPORT", inv))
+        Assert.Equal({inv & " $120.00"}, listed)
+        Dim rc As DataRow = Query("SELECT RC_DATA_COLLECTION_READY, RC_DATA_COLLECTION_AMOUNT FROM tbl_RC_DATA WHERE RC_DATA_STD_INVOICE = ?", inv).Rows(0)
+        Assert.True(CBool(rc(0)))
+        Assert.Equal(120D, CDec(rc(1)))
+        Assert.Contains(inv, IO.File.ReadAllText(IO.Path.Combine(CurDir(), "ExportCollectionsCSV.csv")))
+        w.MdiParent.Close()
+    End Sub
+
+    ''' <summary>J30: the 30-60 days overdue report prints the unpaid standard tow of 40 days ago.</summary>
+    <Fact>
+    Public Sub OverdueReportPrintsTheUnpaidTow()
+        Dim w As TowAdmin.MainWindow = Start()
+        Dim inv As String = "O" & Now.ToString("HHmmssfff")
+        NewTow(inv, 75)
+        WhenShown("TRN3060Over", Sub(f)
+                                     Run(f, "btn3060Over_Click")
+                                     f.Close()
+                                 End Sub)
+        Run(w.mnu306090Over, "PerformClick")
+        Assert.True(Printed("Report CR_XI_3060", inv))
+        w.MdiParent.Close()
+    End Sub
+
+    ' Keeps the program's windows working (as the user waits) until done, for at most a minute.
+    Private Class Waiter
+        Public Done As Func(Of Boolean)
+        Public Sub Wait()
+            Dim until As Date = Now.AddMinutes(1)
+            While Not Done() AndAlso Now < until
+                Windows.Forms.Application.DoEvents()
+                Threading.Thread.Sleep(100)
+            End While
+        End Sub
+    End Class
+
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+        Run(New Waiter With {.Done = done}, "Wait")
+    End Sub
+
+    ''' <summary>J31: the PDF printer chosen for reports, a print set made, the set queued in the print manager for an
+    ''' impound and printed by it; an envelope printed from the menu listed and certified in the certificate of mailing.</summary>
+    <Fact>
+    Public Sub PrintManagerPrintsTheQueueAndTheCertificateOfMailing()
+        Dim w As TowAdmin.MainWindow = Start()
+        Dim inv As String = "M" & Now.ToString("HHmmssfff")
+        Query("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, RO_NAME, RO_ADDRESS, RO_CITY, RO_STATE, RO_ZIP) VALUES (?, ?, '12 ELM ST', 'SALEM', 'OR', '97301')", inv, "RO " & inv)
+        Dots("tbl_IMPOUNDS")
+        WhenShown("PrintConfig", Sub(f)
+                                     Run(f, "mnuChangeReports_Click")
+                                     CType(Ctl(f, "cboPrintersInstalled"), Windows.Forms.ComboBox).SelectedItem = "PDF"
+                                     Run(f, "btnSave_Click")
+                                     f.Close()
+                                 End Sub)
+        Run(w.mnuPrintConfiguration, "PerformClick")
+        Assert.Equal("PDF", Query("SELECT PRINT_DEFAULT_PRINTER FROM tbl_PRINT_CONFIG").Rows(0)(0))
+        Preview(w.mnuEnvelopeRO, inv)
+        Run(w.mnuPrintManager, "PerformClick")
+        Dim pm As Windows.Forms.Form = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.PrintManager).Last
+        WaitFor(Function() pm.Visible)
+        WhenShown("PrintSetManager", Sub(f)
+                                         Run(f, "SUMbtnCreateNew_Click")
+                                         Ctl(f, "txtSetName").Text = "SET " & inv
+                                         Run(f, "btnSaveName_Click")
+                                         Ctl(f, "DETcboReportType").Text = "RECEIPT IMPOUND (RO)"
+                                         Ctl(f, "DETtxtQTY").Text = "1"
+                                         Run(f, "DETbtnAdd_Click")
+                                         f.Close()
+                                     End Sub)
+        Run(pm, "btnPrintSet_Click")
+        Ctl(pm, "txtInvoiceNumber").Text = inv
+        CType(Ctl(pm, "cboReportType"), Windows.Forms.ComboBox).SelectedItem = "SET " & inv
+        Ctl(pm, "txtQTY").Text = "1"
+        Run(pm, "btnAddToPrint_Click")
+        Run(pm, "btnPrintAll_Click")
+        Ctl(pm, "chkActivatePM").Checked = True
+        WaitFor(Function() Query("SELECT COUNT(*) FROM tbl_PRINT_MGR WHERE PRINT_MGR_INVOICE = ? AND PRINT_MGR_STATUS = 2", inv).Rows(0)(0) > 0)
+        Assert.True(Printed("Report CR_XI_RECEIPT_IMPOUND_RO", "RO " & inv))
+        Run(w.mnuPrintCertificateofMailing, "PerformClick")
+        WaitFor(Function() CType(Ctl(pm, "TC_Main"), Windows.Forms.TabControl).SelectedIndex = 1)
+        Run(pm, "COMbtnLoad_Click")
+        Dim list As Windows.Forms.ListView = Ctl(pm, "COMlvwPrintList")
+        Assert.Equal({inv}, list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text))
+        list.Items(0).Checked = True
+        Ctl(pm, "COMtxt1stClass").Text = "0.73"
+        Ctl(pm, "COMtxtCertified").Text = "4.85"
+        Run(pm, "COMbtnPrintCertofMail_Click")
+        Assert.True(Printed("Report CR_XI_CERT_OF_MAIL", "RO " & inv))
         w.MdiParent.Close()
     End Sub
 

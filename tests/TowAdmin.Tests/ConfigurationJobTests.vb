@@ -121,14 +121,6 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' Answers the next InputBox with text.
-    Private Shared Sub Answer(ByVal text As String)
-        WhenShown("Form", Sub(f)
-                                   f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
-                                   CType(f.AcceptButton, Windows.Forms.Button).PerformClick()
-                               End Sub)
-    End Sub
-
     ' Picks file in the next open-file dialog (again until the dialog takes it).
     Private Shared Sub PickFile(ByVal file As String)
         WhenShown("DialogForm", Sub(f)

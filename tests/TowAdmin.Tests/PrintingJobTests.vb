@@ -21,21 +21,6 @@ Public Class PrintingJobTests
         End Using
     End Function
 
-    ' StartProgram as at the program's first start, when MainWindowLoading is still True (a test before left it
-    ' False, and MainWindow's InitializeComponent then fills the inventory before its adapters exist).
-    Private Shared Function Start() As TowAdmin.MainWindow
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
-        Return StartProgram()
-    End Function
-
-    ' Answers the next InputBox with text.
-    Private Shared Sub Answer(ByVal text As String)
-        WhenShown("Form", Sub(f)
-                              f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
-                              CType(f.AcceptButton, Windows.Forms.Button).PerformClick()
-                          End Sub)
-    End Sub
-
     ' Whether the PDF printer wrote, in the last minutes, a file that holds each text (waits for CUPS to write it).
     Private Shared Function Printed(ParamArray texts() As String) As Boolean
         Dim dir As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
@@ -73,7 +58,7 @@ Public Class PrintingJobTests
     ''' from the view); an envelope and an address label printed straight to the printer and logged.</summary>
     <Fact>
     Public Sub InvoicesReceiptsEnvelopesAndLabelsPrint()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Dim inv As String = "P" & Now.ToString("HHmmssfff")
         Query("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, RO_NAME, RO_ADDRESS, RO_CITY) VALUES (?, ?, ?, ?)", inv, "RO " & inv, "12 ELM ST", "SALEM")
         Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME) VALUES (?, ?)", inv, "OWNER " & inv)
@@ -118,7 +103,7 @@ Public Class PrintingJobTests
     ''' larger than owed (saved in full as the code does; the invoice leaves the list of balances due).</summary>
     <Fact>
     Public Sub PaymentsReceivedAgainstTheInvoicesOfAnAccount()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Dim inv As String = "R" & Now.ToString("HHmmssfff")
         NewTow(inv & "A", 100) : NewTow(inv & "B", 80)
         Dim listed As New List(Of String)
@@ -148,7 +133,7 @@ Public Class PrintingJobTests
     ''' listed, marked ready for collections with the amount due and exported to CSV.</summary>
     <Fact>
     Public Sub BillingStatementAndCollections()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Dim inv As String = "S" & Now.ToString("HHmmssfff")
         NewTow(inv, 120)
         Query("INSERT INTO tbl_RC_DATA (RC_DATA_STD_INVOICE) VALUES (?)", inv)
@@ -184,7 +169,7 @@ Public Class PrintingJobTests
     ''' <summary>J30: the 30-60 days overdue report prints the unpaid standard tow of 40 days ago.</summary>
     <Fact>
     Public Sub OverdueReportPrintsTheUnpaidTow()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Dim inv As String = "O" & Now.ToString("HHmmssfff")
         NewTow(inv, 75)
         WhenShown("TRN3060Over", Sub(f)
@@ -216,7 +201,7 @@ Public Class PrintingJobTests
     ''' impound and printed by it; an envelope printed from the menu listed and certified in the certificate of mailing.</summary>
     <Fact>
     Public Sub PrintManagerPrintsTheQueueAndTheCertificateOfMailing()
-        Dim w As TowAdmin.MainWindow = Start()
+        Dim w As TowAdmin.MainWindow = StartProgram()
         Dim inv As String = "M" & Now.ToString("HHmmssfff")
         Query("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, RO_NAME, RO_ADDRESS, RO_CITY, RO_STATE, RO_ZIP) VALUES (?, ?, '12 ELM ST', 'SALEM', 'OR', '97301')", inv, "RO " & inv)
         Dots("tbl_IMPOUNDS")

@@ -118,6 +118,14 @@ Public Module TestDatabase
         Query("INSERT INTO " & table & " (" & String.Join(", ", values.Keys) & ") VALUES (" & String.Join(", ", values.Keys.Select(Function(k) "?")) & ")", values.Values.ToArray)
     End Sub
 
+    ' Answers the next InputBox (a plain Form under Mono) with the text given.
+    Public Sub Answer(ByVal text As String)
+        WhenShown("Form", Sub(f)
+                              f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
+                              CType(f.AcceptButton, Windows.Forms.Button).PerformClick()
+                          End Sub)
+    End Sub
+
     Public Function Connection() As String
         Return TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", False)
     End Function

@@ -17,15 +17,17 @@ Public Partial Class XProcessing
         While Not IsDisposed
             System.Threading.Thread.Sleep(Timer1.Interval)
             xOwner.Invoke(New EventHandler(AddressOf Timer1_Tick), Me, EventArgs.Empty)
+            ' Mono does not close a form that a modal dialog has disabled, so the tick's Close is finished here.
+            If Not WorkingBit Then xOwner.Invoke(New MethodInvoker(AddressOf Dispose))
         End While
         Return DialogResult.Cancel
     End Function
 
     ''' <summary>
-    ''' From another thread: an open form whose window the program's window thread made, if any.
+    ''' From another thread: the main window, whose thread pumps the program's windows, once it has a window.
     ''' </summary>
     Friend Shared Function WindowThreadForm() As Form
-        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.InvokeRequired)
+        Return Application.OpenForms.OfType(Of MDIRoot).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.InvokeRequired)
     End Function
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -31,7 +31,9 @@ Partial Public Class MainWindow
         DBLocation = CurDir()
         LinkedFileLoc = DBLocation
         oConnTowAdmin.ConnectionString = SetConnectionString("MDE", "USELOCAL", "USELOCAL", False)
-        Load_tbl_DB_PARAMETERS_tbl_VERSIONS()
+        ' A new database (no file yet) is made from the core tables when first opened: nothing to read before its upgrade.
+        Dim xNewDatabase As Boolean = Not System.IO.File.Exists(CurDir() & "\TowAdmin.mde")
+        If xNewDatabase Then oConnTowAdmin.Open() : oConnTowAdmin.Close() Else Load_tbl_DB_PARAMETERS_tbl_VERSIONS()
         If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS.Count > 0 Then
             Dim rowParam As DataRow = DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0)
             If rowParam("USE_SQL").ToString = "True" Then SQL_DatabaseType = "SQL"
@@ -83,7 +85,7 @@ Partial Public Class MainWindow
             End If
         End If
         oConnTowAdmin.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
-        Load_CompanyNames()
+        If Not xNewDatabase Then Load_CompanyNames()
         TAClosing = False
         SplashProgressMax = 100
         SplashProgress = 1
@@ -116,6 +118,9 @@ Partial Public Class MainWindow
             AppendSB("Message: " & ex.Message)
         End Try
         Load_CompanyNames()
+        ' The hidden print manager reads its queue once the globals are set and the database upgraded.
+        XPM.Show()
+        XPM.Visible = False
         SplashProgress = 60
 
         '--- Licence: as the program calls it (no key is made; failures lock the client down)

@@ -38,10 +38,6 @@ Partial Public Class MainWindow
         ' that start sees True.
         TowAdminGlobal.ShowPrintManager = True
         XPM = New PrintManager()
-        ' Show runs the window's load step and creates its handle, and hiding it straight after
-        ' keeps it alive but off screen. Skipping Show would leave it unloaded until first shown.
-        XPM.Show()
-        XPM.Visible = False
         ' Set to False before the reminder window is built and shown, so its start sees the
         ' reminder as not to be displayed.
         TowAdminGlobal.ShowReminder = False

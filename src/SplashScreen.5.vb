@@ -61,9 +61,6 @@ Partial Public Class SplashScreen
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Last method in the chain. It calls no further update and does not advance the progress bar.
-    ''' </summary>
     Private Sub Update_4_170_43()
         TowAdminGlobal.AppendSB("Updating Database: 4.170.43 to 4.171.44")
         LocalLogGSB()
@@ -107,6 +104,8 @@ Partial Public Class SplashScreen
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
+        MyUpdateProgressBar("Update_4_171_44")
+        Update_4_171_44()
     End Sub
 
     ''' <summary>
@@ -286,10 +285,6 @@ Partial Public Class SplashScreen
             'Remove Column
             TowAdminGlobal.AppendSB("Create Additions...")
             LocalLogGSB()
-            ' Dropping a column that is already gone throws. The error is logged and the upgrade
-            ' continues with Step 5.
-            DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_WS_TOWWEB DROP COLUMN WS_TOWWEB_SYNC_ACTIVE"
-            DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
 
         Catch ex As Exception
             TowAdminGlobal.AppendSB("DBUEx: 4.167.40 (4)")

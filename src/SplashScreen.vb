@@ -340,13 +340,13 @@
             Try
                 ' An existing copy is never refreshed; the check also keeps File.Copy from failing
                 ' on a file that already exists.
-                If System.IO.File.Exists("C:\XTemp\TowAdmin.mde") Then
+                If System.IO.File.Exists("C:/XTemp/TowAdmin.mde") Then
                     'do nothing
                 Else
-                    If Not System.IO.Directory.Exists("C:\XTemp\") Then
-                        System.IO.Directory.CreateDirectory("C:\XTemp\")
+                    If Not System.IO.Directory.Exists("C:/XTemp/") Then
+                        System.IO.Directory.CreateDirectory("C:/XTemp/")
                     End If
-                    System.IO.File.Copy(CurDir() & "\TowAdmin.mde", "C:\XTemp\TowAdmin.mde")
+                    System.IO.File.Copy(CurDir() & "\TowAdmin.mde", "C:/XTemp/TowAdmin.mde")
                 End If
             Catch ex As Exception
                 ' A failed copy is only logged; startup goes on and the timer still starts.

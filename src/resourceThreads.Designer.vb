@@ -456,7 +456,6 @@ Partial Public Class ResourceThreads
         Me.Name = "ResourceThreads"
         Me.ShowInTaskbar = False
         Me.Text = "Tow Admin Resource Thread"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
         CType(Me.DS_DSP_Find1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Tasks1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_COUNT_qry_IMPOUND_INFO1, System.ComponentModel.ISupportInitialize).EndInit()

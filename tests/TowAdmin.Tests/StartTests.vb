@@ -1,7 +1,8 @@
 Public Class StartTests
 
     ' The program's own start on a machine with no database: MDIRoot shows the main window, whose Load
-    ' creates and upgrades TowAdmin.mde, fills the Main Menu counters and clears MainWindowLoading.
+    ' creates and upgrades TowAdmin.mde, fills the Main Menu counters and clears MainWindowLoading. The
+    ' start's log (to "End Loading") holds no error but the licence check's: a new database holds no key.
     <Fact>
     Public Sub StartCreatesTheDatabaseAndFillsTheMainMenu()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "start" & Guid.NewGuid().ToString("N"))
@@ -18,6 +19,8 @@ Public Class StartTests
             Assert.Equal("0", w.MAINlblSTDActive.Text)
             root.Close()
         End Using
+        Dim log() As String = IO.File.ReadAllText(IO.Path.Combine(dir, "EventLog.txt")).Split({"End Loading"}, StringSplitOptions.None)(0).Split(ControlChars.Lf)
+        Assert.Equal({"MainWindow: Load Expiration", "MainWindow: Load Integrity"}, Enumerable.Range(1, log.Length - 1).Where(Function(i) log(i).StartsWith("Message:")).Select(Function(i) log(i - 1).Trim()))
     End Sub
 
 End Class

@@ -1,8 +1,9 @@
 Public Class StartTests
 
     ' The program's own start on a machine with no database: MDIRoot shows the main window, whose Load
-    ' creates and upgrades TowAdmin.mde, fills the Main Menu counters and clears MainWindowLoading. The
-    ' start's log (to "End Loading") holds no error but the licence check's: a new database holds no key.
+    ' creates and upgrades TowAdmin.mde (to 4.172.45), fills the Main Menu counters and clears
+    ' MainWindowLoading. The start's log (to "End Loading") holds no error but the licence check's: a new
+    ' database holds no key.
     <Fact>
     Public Sub StartCreatesTheDatabaseAndFillsTheMainMenu()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "start" & Guid.NewGuid().ToString("N"))
@@ -15,6 +16,7 @@ Public Class StartTests
             Assert.False(TowAdmin.TowAdminGlobal.MainWindowLoading)
             Assert.True(IO.File.Exists(IO.Path.Combine(dir, "TowAdmin.mde")))
             Assert.Equal(4, TowAdmin.TowAdminGlobal.V1)
+            Assert.Equal(172, TowAdmin.TowAdminGlobal.DBVersion)
             Assert.Equal("0", w.MAINlblInventoryCount.Text)
             Assert.Equal("0", w.MAINlblSTDActive.Text)
             root.Close()

@@ -198,6 +198,7 @@ Public Class ConfigurationJobTests
     Public Sub ChargeReportCodeAndCommissionRateAreSaved()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Dim charges As Integer
+        Dim typed As String = ""
         Messages.Clear()
         WhenShown("ChargesInfo", Sub(f)
                                      Dim c As TowAdmin.ChargesInfo = CType(f, TowAdmin.ChargesInfo)
@@ -234,6 +235,8 @@ Public Class ConfigurationJobTests
                                                                          End Sub)
                                           r.TC_Main.SelectedTab = r.TP_Commission
                                           Run(r.CCRbtnCommissionAdd, "PerformClick")
+                                          ' The form's own adapters refill its typed DataSets after each add.
+                                          typed = r.DS_tbl_REPORT_CODES1.tbl_REPORT_CODES(0).REPORT_CODES_CODE & " " & r.DS_tbl_COMMISSION_RATE1.tbl_COMMISSION_RATE(0).COMMISSION_RATE_RATE
                                           r.Close()
                                       End Sub)
         Run(w.mnuReportingCodes, "PerformClick")
@@ -244,6 +247,7 @@ Public Class ConfigurationJobTests
         Assert.Equal(1, charges)
         Assert.Equal("Fleet account", Scalar("SELECT REPORT_CODES_DESCRIPTION FROM tbl_REPORT_CODES WHERE REPORT_CODES_CODE = 'FLEET' AND REPORT_CODES_TYPE = 1"))
         Assert.Equal(0.3, CDbl(Scalar("SELECT COMMISSION_RATE_RATE FROM tbl_COMMISSION_RATE WHERE COMMISSION_RATE_DESCRIPTION = 'Senior driver'")))
+        Assert.Equal("FLEET 0.3", typed)
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub

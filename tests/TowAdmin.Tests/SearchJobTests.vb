@@ -39,6 +39,8 @@ Public Class SearchJobTests
         w.FNDIMPcboDBSelect1.Text = "BILLING NAME" : w.FNDIMPcboOperand1.Text = "EQUALS" : w.FNDIMPtxtCriteria1.Text = "ACME"
         Run(w.FNDIMPbtnExecuteSearch, "PerformClick")
         Assert.Equal("101 103", Listed(w))
+        Assert.Equal("ACME", w.DS_IMP_Find_Results1.qry_IMPOUND_INFO(1).BILLING_NAME)
+        Assert.Equal(#4/1/2024#, w.DS_IMP_Find_Results1.qry_IMPOUND_INFO(1).IMPOUND_START)
 
         IO.File.Delete("ExportIMP.csv")
         w.FNDIMPcboPrintReport.SelectedItem = "Export to CSV"

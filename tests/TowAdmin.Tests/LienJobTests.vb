@@ -169,6 +169,7 @@ Public Class LienJobTests
                              End Sub)
         Run(w.mnuDMVServices, "PerformClick")
         Assert.Equal("DOE JOHN Q", Scalar("SELECT RO_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L25"))
+        Assert.Equal(3, CInt(Scalar("SELECT DLSDATA_STATUS FROM tbl_DLSDATA WHERE DLSDATA_INVOICE = ?", "L25")))
         w.MdiParent.Close()
         End Sub)
     End Sub

@@ -285,6 +285,10 @@ Partial Public Class SplashScreen
             'Remove Column
             TowAdminGlobal.AppendSB("Create Additions...")
             LocalLogGSB()
+            ' Dropping a column that is already gone throws. The error is logged and the upgrade
+            ' continues with Step 5.
+            DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_WS_TOWWEB DROP COLUMN WS_TOWWEB_SYNC_ACTIVE"
+            DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
 
         Catch ex As Exception
             TowAdminGlobal.AppendSB("DBUEx: 4.167.40 (4)")

@@ -60,7 +60,6 @@ Public Class DispatchJobTests
     End Sub
 
     ' The messages in the relay's outbox (stubs/services.sh starts the services stand-in) that hold text.
-    ' The program's address of the services is its App.config value (the test host reads another config).
     Private Shared Function Relayed(ByVal text As String) As Integer
         Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
         Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
@@ -69,7 +68,6 @@ Public Class DispatchJobTests
         Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
-        TowAdmin.TowAdminGlobal_NoObfuscate.restUriAddress = "127.0.0.1:51972"
         Return IO.Directory.GetFiles("/tmp/towadmin-services/outbox").Count(Function(f) IO.File.ReadAllText(f).Contains(text))
     End Function
 

@@ -133,8 +133,6 @@ Public Class LienJobTests
         Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
-        TowAdmin.TowAdminGlobal_NoObfuscate.restUriAddress = "127.0.0.1:51972"
-        TowAdmin.My.MySettings.Default("TowAdmin_com_ellatro_AlletixOrderService_AlletixOrderServices") = "http://127.0.0.1:51972/DLOrderService/AlletixOrderService.asmx"
     End Sub
 
     ' J25: the DMV services queue the impound's vehicle, send the order to the DMV stand-in and write the

@@ -15,6 +15,7 @@ Public Module TestDatabase
     ' Points the program (MDE in DBLocation, or USELOCAL in the current folder) at a new folder holding a copy
     ' of the upgraded database; returns the folder.
     Public Function NewDatabase() As String
+        LocalServices()
         TowAdmin.TowAdminGlobal.SQL_DatabaseType = "MDE"
         TowAdmin.TowAdminGlobal.gvUseArchive = False
         TowAdmin.TowAdminData.GlobalInitialize_tbl_SECLOG()
@@ -124,6 +125,12 @@ Public Module TestDatabase
                               f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
                               CType(f.AcceptButton, Windows.Forms.Button).PerformClick()
                           End Sub)
+    End Sub
+
+    ' The test host reads no TowAdmin.exe.config: the service settings that src/App.config points at this machine.
+    Public Sub LocalServices()
+        TowAdmin.TowAdminGlobal_NoObfuscate.restUriAddress = "127.0.0.1:51972"
+        TowAdmin.My.MySettings.Default("TowAdmin_com_ellatro_AlletixOrderService_AlletixOrderServices") = "http://127.0.0.1:51972/DLOrderService/AlletixOrderService.asmx"
     End Sub
 
     Public Function Connection() As String

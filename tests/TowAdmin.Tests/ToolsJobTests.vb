@@ -80,8 +80,6 @@ Public Class ToolsJobTests
             p.WaitForExit()
         End Using
         Dim w As TowAdmin.MainWindow = Start()
-        ' The program's config points the address at the stand-in; the test host reads another config.
-        GetType(TowAdmin.MainWindow).Assembly.GetType("TowAdmin.TowAdminGlobal_NoObfuscate").GetField("restUriAddress", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).SetValue(Nothing, "127.0.0.1:51972")
         Dim shown As String = ""
         WhenOpen("VINDecoder", Sub(f)
                                     CType(f, TowAdmin.VINDecoder).txtVIN.Text = "1HGCM82633A004352"

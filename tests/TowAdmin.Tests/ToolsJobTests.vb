@@ -388,39 +388,39 @@ Public Class ToolsJobTests
         Dim enc As Func(Of String, String) = Function(s) TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(s)))
         Assert.Equal(True, CBool(Execute("SELECT SECURITY_ACTIVATE FROM tbl_SECURITY WHERE SECURITY_ALIAS = '" & enc("ADMIN") & "'")))
 
-        ' A wrong password is refused; a new user's password has expired, and is changed at the first logon by
-        ' the rules set above (a weak one is refused).
+        ' At the next start the logon is asked for: a wrong password is refused; a new user's password has expired,
+        ' and is changed at the first logon by the rules set above (a weak one is refused).
+        w.MdiParent.Close()
         Dim verified As New List(Of Boolean)
-        For Each pwd As String In {"wrong", "clerkpw"}
-            TowAdmin.TowAdminGlobal.LogonAlias = ""
-            If pwd = "clerkpw" Then WhenOpen("SecurityPasswordReset", Sub(r)
-                                                                          For Each pwdNew As String In {"clerkpw2", "Clerk#22"}
-                                                                              With CType(r, TowAdmin.SecurityPasswordReset)
-                                                                                  .txtOldPassword.Text = pwd : .txtNewPassword.Text = pwdNew : .txtConfirmPassword.Text = pwdNew
-                                                                              End With
-                                                                              If r.Visible Then Answer(r, "btnApply_Click")
-                                                                          Next
-                                                                      End Sub)
-            WhenOpen("SecurityLogonScreen", Sub(f)
+        WhenOpen("SecurityPasswordReset", Sub(r)
+                                              For Each pwdNew As String In {"clerkpw2", "Clerk#22"}
+                                                  With CType(r, TowAdmin.SecurityPasswordReset)
+                                                      .txtOldPassword.Text = "clerkpw" : .txtNewPassword.Text = pwdNew : .txtConfirmPassword.Text = pwdNew
+                                                  End With
+                                                  If r.Visible Then Answer(r, "btnApply_Click")
+                                              Next
+                                          End Sub)
+        WhenOpen("SecurityLogonScreen", Sub(f)
+                                            For Each pwd As String In {"wrong", "clerkpw"}
                                                 With CType(f, TowAdmin.SecurityLogonScreen)
                                                     .txtAlias.Text = "CLERK" : .txtPassword.Text = pwd
                                                 End With
                                                 Answer(f, "btnLogin_Click")
-                                                If f.Visible Then f.Close()
-                                            End Sub)
-            Using logon As New TowAdmin.SecurityLogonScreen
-                logon.ShowDialog()
-            End Using
-            verified.Add(TowAdmin.TowAdminGlobal.SecCredVerified)
-        Next
-        Assert.Equal({False, True}, verified.ToArray)
+                                                verified.Add(TowAdmin.TowAdminGlobal.SecCredVerified)
+                                            Next
+                                            ' The rights before the licence check of the start (a new database holds no key) takes them.
+                                            verified.AddRange({TowAdmin.TowAdminGlobal.Security_Print, TowAdmin.TowAdminGlobal.Security_Impound_Add, TowAdmin.TowAdminGlobal.Security_Impound_Delete, TowAdmin.TowAdminGlobal.Security_Configuration_Delete})
+                                        End Sub)
+        ' A new database holds no key: the start's integrity check finds the company "added"; the repair is left.
+        WhenOpen("CompanyInfo", Sub(c) c.Close())
+        TowAdmin.TowAdminGlobal.LogonAlias = ""
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        Dim root As New TowAdmin.MDIRoot
+        Answer(root, "Show")
+        Assert.Equal({False, True, True, True, True, False}, verified.ToArray)
         Assert.Contains(Shown, Function(m) m.Contains("Capital Letter Required"))
         Assert.Equal(1, CInt(Execute("SELECT COUNT(*) FROM tbl_PWD_HISTORY")))
-        Assert.True(TowAdmin.TowAdminGlobal.Security_Print)
-        Assert.True(TowAdmin.TowAdminGlobal.Security_Impound_Add)
-        Assert.True(TowAdmin.TowAdminGlobal.Security_Impound_Delete)
-        Assert.False(TowAdmin.TowAdminGlobal.Security_Configuration_Delete)
-        w.MdiParent.Close()
+        root.Close()
     End Sub
 
 End Class

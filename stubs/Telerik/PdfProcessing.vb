@@ -130,6 +130,7 @@ Namespace Global.Telerik.Windows.Documents.Fixed.Model.InteractiveForms
         End Property
 
         Friend Overrides Sub Read(fields As iTextSharp.text.pdf.AcroFields)
+            _value = fields.GetField(Name)
             For i = 1 To fields.Fields(Name).Size
                 Widgets.Add(New Telerik.Windows.Documents.Fixed.Model.Annotations.VariableContentWidget)
             Next

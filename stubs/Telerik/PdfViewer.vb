@@ -1,6 +1,6 @@
 ' Stands in for Telerik's PDF viewer (Telerik.WinControls.UI: RadPdfViewer, RadPdfViewerNavigator,
-' RadPrintDocument): the viewer shows a PDF's pages as pictures that poppler-utils' pdftoppm renders, and the
-' print document prints those pictures.
+' RadPrintDocument): the viewer shows a PDF's pages as pictures that poppler-utils' pdftoppm renders and keeps
+' the document, and the print document prints those pictures.
 
 Namespace Global.Telerik.WinControls.UI
 
@@ -17,6 +17,7 @@ Namespace Global.Telerik.WinControls.UI
         Public Property EnableThumbnails As Boolean
         Public Property ThumbnailsScaleFactor As Single
         Public Property ReadingMode As ReadingMode
+        Public Property Document As Telerik.Windows.Documents.Fixed.Model.RadFixedDocument
         ' The pages at 150 dpi, shown at two thirds of that.
         Friend ReadOnly Pages As New System.Collections.Generic.List(Of System.Drawing.Image)
 
@@ -37,6 +38,7 @@ Namespace Global.Telerik.WinControls.UI
             info.WorkingDirectory = folder
             info.UseShellExecute = False
             System.Diagnostics.Process.Start(info).WaitForExit()
+            Document = New Telerik.Windows.Documents.Fixed.Model.RadFixedDocument(System.IO.File.ReadAllBytes(System.IO.Path.Combine(folder, "d.pdf")))
             Controls.Clear()
             Pages.Clear()
             For Each png In System.IO.Directory.GetFiles(folder, "p*.png").OrderBy(Function(f) f)

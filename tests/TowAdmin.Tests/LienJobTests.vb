@@ -125,7 +125,7 @@ Public Class LienJobTests
     End Sub
 
     ' Starts the service stand-ins (stubs/services.sh) and points the program's service settings at them.
-    Private Shared Sub StartServices()
+    Friend Shared Sub StartServices()
         Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
         Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
             dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))

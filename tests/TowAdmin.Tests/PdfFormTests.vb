@@ -1,14 +1,12 @@
 Public Class PdfFormTests
 
-    ' A one-page fillable form like the state forms: two text fields, a check box, a radio group and a combo box.
+    ' A one-page fillable form with the other kinds of field of the state forms: a check box, a radio group and a combo box.
     Private Shared Function MakeForm() As Byte()
         Dim ms As New System.IO.MemoryStream
         Dim doc As New iTextSharp.text.Document
         Dim writer = iTextSharp.text.pdf.PdfWriter.GetInstance(doc, ms)
         doc.Open()
         doc.Add(New iTextSharp.text.Paragraph("REG"))
-        writer.AddAnnotation(New iTextSharp.text.pdf.TextField(writer, New iTextSharp.text.Rectangle(50, 700, 300, 720), "license").GetTextField())
-        writer.AddAnnotation(New iTextSharp.text.pdf.TextField(writer, New iTextSharp.text.Rectangle(50, 670, 300, 690), "vin").GetTextField())
         writer.AddAnnotation(New iTextSharp.text.pdf.RadioCheckField(writer, New iTextSharp.text.Rectangle(50, 640, 65, 655), "towed", "Yes").CheckField)
         Dim group = iTextSharp.text.pdf.PdfFormField.CreateRadioButton(writer, True)
         group.FieldName = "ampm"
@@ -22,15 +20,12 @@ Public Class PdfFormTests
         Return ms.ToArray()
     End Function
 
-    ' Fills the form the way GeneratePDFStream does: each field by its type, then exports to a stream.
+    ' Fills the form the way GeneratePDFStream does (its text fields: Reg168ViewedHoldsTheImpoundsPlateAndVin): each
+    ' field by its type, then exports to a stream.
     Private Shared Function FillForm() As System.IO.MemoryStream
         Dim document = New Telerik.Windows.Documents.Fixed.FormatProviders.Pdf.PdfFormatProvider().Import(New System.IO.MemoryStream(MakeForm()))
         For Each ff As Telerik.Windows.Documents.Fixed.Model.InteractiveForms.FormField In document.AcroForm.FormFields
             Select Case ff.FieldType
-                Case Telerik.Windows.Documents.Fixed.Model.InteractiveForms.FormFieldType.TextBox
-                    Dim text As Telerik.Windows.Documents.Fixed.Model.InteractiveForms.TextBoxField = ff
-                    text.Value = If(text.Name = "license", "7ABC123", "1HGCM82633A004352")
-                    text.Widgets(0).TextProperties.Font = Telerik.Windows.Documents.Fixed.Model.Fonts.FontsRepository.Helvetica
                 Case Telerik.Windows.Documents.Fixed.Model.InteractiveForms.FormFieldType.CheckBox
                     CType(ff, Telerik.Windows.Documents.Fixed.Model.InteractiveForms.CheckBoxField).IsChecked = True
                 Case Telerik.Windows.Documents.Fixed.Model.InteractiveForms.FormFieldType.RadioButton
@@ -48,24 +43,36 @@ Public Class PdfFormTests
         Return result
     End Function
 
+    ' J23 in CA: the REG 168 of an impound, viewed from the Print menu, is the state form filled by the program's
+    ' GeneratePDFStream with the impound's plate and VIN. The form list fetches WA forms only: the CA template is
+    ' put in TAFiles as an install does, from the services stand-in.
     <Fact>
-    Public Sub FilledFormHoldsTheValuesSet()
-        Dim fields = New iTextSharp.text.pdf.PdfReader(FillForm().ToArray()).AcroFields
-        Assert.Equal("7ABC123", fields.GetField("license"))
-        Assert.Equal("1HGCM82633A004352", fields.GetField("vin"))
-        Assert.Equal("Yes", fields.GetField("towed"))
-        Assert.Equal("p.m.", fields.GetField("ampm"))
-        Assert.Equal("Truck", fields.GetField("type"))
+    Public Sub Reg168ViewedHoldsTheImpoundsPlateAndVin()
+        LienJobTests.StartServices()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        TowAdmin.TowAdminWA.StateName = "CA"
+        IO.Directory.CreateDirectory("TAFiles")
+        Call New Net.WebClient().DownloadFile("http://127.0.0.1:51972/forms/PDF_CA_REG168_R0119.pdf", "TAFiles/PDF_CA_REG168_R0119.pdf")
+        AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", "F168", "IMPOUND_START", Today.AddDays(-30), "VEHICLE_LICENSE_NUMBER", "7REG168", "VEHICLE_VIN", "1FTRX18W1XKA12345")
+        Dim doc As Telerik.Windows.Documents.Fixed.Model.RadFixedDocument = Nothing
+        Answer("F168")
+        WhenShown("PRINT_VIEW", Sub(f)
+                                    doc = CType(f, TowAdmin.PRINT_VIEW).RadPdfViewer1.Document
+                                    f.Close()
+                                End Sub)
+        Run(w.mnuREG168, "PerformClick")
+        Dim fields = doc.AcroForm.FormFields.OfType(Of Telerik.Windows.Documents.Fixed.Model.InteractiveForms.TextBoxField).ToDictionary(Function(x) x.Name, Function(x) x.Value)
+        Assert.Equal("7REG168", fields("VEHICLE_LICENSE_NUMBER"))
+        Assert.Equal("1FTRX18W1XKA12345", fields("VEHICLE_VIN"))
+        w.MdiParent.Close()
     End Sub
 
     <Fact>
-    Public Sub ViewerShowsTheFilledPages()
-        Dim viewer As New Telerik.WinControls.UI.RadPdfViewer
-        Dim loaded As Boolean = False
-        AddHandler viewer.DocumentLoaded, Sub(s, e) loaded = True
-        viewer.LoadDocument(FillForm())
-        Assert.True(loaded)
-        Assert.Equal(1, viewer.Controls.Count)
+    Public Sub FilledFormHoldsTheValuesSet()
+        Dim fields = New iTextSharp.text.pdf.PdfReader(FillForm().ToArray()).AcroFields
+        Assert.Equal("Yes", fields.GetField("towed"))
+        Assert.Equal("p.m.", fields.GetField("ampm"))
+        Assert.Equal("Truck", fields.GetField("type"))
     End Sub
 
 End Class

@@ -234,7 +234,7 @@ Public Class PrintingJobTests
         Run(pm, "btnPrintAll_Click")
         Ctl(pm, "chkActivatePM").Checked = True
         WaitFor(Function() Query("SELECT COUNT(*) FROM tbl_PRINT_MGR WHERE PRINT_MGR_INVOICE = ? AND PRINT_MGR_STATUS = 2", inv).Rows(0)(0) > 0)
-        Assert.True(Printed("Report CR_XI_RECEIPT_IMPOUND_RO", "RO " & inv))
+        Assert.True(Printed("Report CR_XI_RECEIPT_IMPOUND_RO", "| " & inv, "RO " & inv))
         Run(w.mnuPrintCertificateofMailing, "PerformClick")
         WaitFor(Function() CType(Ctl(pm, "TC_Main"), Windows.Forms.TabControl).SelectedIndex = 1)
         Run(pm, "COMbtnLoad_Click")

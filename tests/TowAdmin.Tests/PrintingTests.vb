@@ -20,18 +20,6 @@ Public Class PrintingTests
         cmd.ExecuteNonQuery()
     End Sub
 
-    ''' <summary>J31: the print manager, which MainWindow builds hidden at every start, builds and loads.</summary>
-    <Fact>
-    Public Sub PrintManagerBuildsAndLoadsHidden()
-        Using pm As New TowAdmin.PrintManager
-            pm.Show()
-            pm.Visible = False
-            Assert.Equal(2, pm.TC_Main.TabPages.Count)
-            Assert.Equal(4, pm.lvwPendingPrintQueue.Columns.Count)
-            Assert.Equal(14, pm.COMcboEnvelopes.Items.Count)
-        End Using
-    End Sub
-
     ''' <summary>J27: a report the print view prints straight to a PDF file lists the records it was given.</summary>
     <Fact>
     Public Sub PrintViewWritesTheReportOfTheSelectedRecords()

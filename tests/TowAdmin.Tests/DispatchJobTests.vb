@@ -61,13 +61,7 @@ Public Class DispatchJobTests
 
     ' The messages in the relay's outbox (stubs/services.sh starts the services stand-in) that hold text.
     Private Shared Function Relayed(ByVal text As String) As Integer
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
-            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
-        Loop
-        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        StartServices()
         Return IO.Directory.GetFiles("/tmp/towadmin-services/outbox").Count(Function(f) IO.File.ReadAllText(f).Contains(text))
     End Function
 

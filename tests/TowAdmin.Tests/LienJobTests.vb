@@ -124,17 +124,6 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' Starts the service stand-ins (stubs/services.sh) and points the program's service settings at them.
-    Friend Shared Sub StartServices()
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
-            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
-        Loop
-        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-    End Sub
-
     ' J25: the DMV services queue the impound's vehicle, send the order to the DMV stand-in and write the
     ' registered owner it returns into the impound.
     <Fact>

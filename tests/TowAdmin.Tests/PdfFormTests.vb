@@ -48,7 +48,7 @@ Public Class PdfFormTests
     ' put in TAFiles as an install does, from the services stand-in.
     <Fact>
     Public Sub Reg168ViewedHoldsTheImpoundsPlateAndVin()
-        LienJobTests.StartServices()
+        StartServices()
         Dim w As TowAdmin.MainWindow = StartProgram()
         TowAdmin.TowAdminWA.StateName = "CA"
         IO.Directory.CreateDirectory("TAFiles")

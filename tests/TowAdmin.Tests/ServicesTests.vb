@@ -1,18 +1,5 @@
 Public Class ServicesTests
 
-    ' Starts the service stand-ins (stubs/services.sh) when they are not running yet.
-    Private Shared Sub StartServices()
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
-            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
-        Loop
-        Dim start As New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False}
-        Using p As Diagnostics.Process = Diagnostics.Process.Start(start)
-            p.WaitForExit()
-            Assert.Equal(0, p.ExitCode)
-        End Using
-    End Sub
-
     <Fact>
     Public Sub DmvOrderForAPlateOnRecordBringsBackItsOwnerWhereCaDmvReadsIt()
         StartServices()

@@ -127,6 +127,18 @@ Public Module TestDatabase
                           End Sub)
     End Sub
 
+    ' Starts the service stand-ins (stubs/services.sh) when they are not running yet.
+    Public Sub StartServices()
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
+            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
+            p.WaitForExit()
+            Assert.Equal(0, p.ExitCode)
+        End Using
+    End Sub
+
     ' The test host reads no TowAdmin.exe.config: the service settings that src/App.config points at this machine.
     Public Sub LocalServices()
         TowAdmin.TowAdminGlobal_NoObfuscate.restUriAddress = "127.0.0.1:51972"

@@ -72,13 +72,7 @@ Public Class ToolsJobTests
     ' J44: Tools > VIN Decoder asks the services stand-in and shows the make and year.
     <Fact>
     Public Sub VinDecoderShowsMakeAndYear()
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(IO.Path.Combine(dir, "stubs", "services.sh"))
-            dir = IO.Path.GetDirectoryName(dir.TrimEnd(IO.Path.DirectorySeparatorChar))
-        Loop
-        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", IO.Path.Combine(dir, "stubs", "services.sh")) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        StartServices()
         Dim w As TowAdmin.MainWindow = Start()
         Dim shown As String = ""
         WhenOpen("VINDecoder", Sub(f)

@@ -58,10 +58,14 @@ Public Module TestDatabase
         TowAdmin.TowAdminGlobal.Security_Level = 9
         Run(w, "AdvSecurityDisable")
         ' The splash closes on its next tick once the main window has loaded.
-        While Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.SplashScreen).Any
+        Do
+            Try
+                If Not Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.SplashScreen).Any Then Exit Do
+            Catch ex As InvalidOperationException ' a form of another thread came or went meanwhile
+            End Try
             Windows.Forms.Application.DoEvents()
             Threading.Thread.Sleep(50)
-        End While
+        Loop
         Dim items As New Stack(Of Windows.Forms.MenuItem)(w.Menu.MenuItems.Cast(Of Windows.Forms.MenuItem))
         While items.Count > 0
             Dim i As Windows.Forms.MenuItem = items.Pop()

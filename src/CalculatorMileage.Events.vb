@@ -26,6 +26,7 @@ Partial Public Class CalculatorMileage
             DA_tbl_COMPANY_INFO.SelectCommand.CommandText = "SELECT " & TowAdminGlobal.FieldList_tbl_COMPANY_INFO & " FROM tbl_COMPANY_INFO"
             DS_tbl_COMPANY_INFO1.Clear()
             DA_tbl_COMPANY_INFO.Fill(DS_tbl_COMPANY_INFO1)
+            BindLists(Me)
             If cboCompany.FindStringExact(TowAdminCo.CompanyName1) > -1 Then cboCompany.SelectedIndex = cboCompany.FindStringExact(TowAdminCo.CompanyName1)
         Catch ex As Exception
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": Load")

@@ -44,6 +44,7 @@ Partial Public Class FINIMPSales
 
         Try
             OleDbDataAdapter3.Fill(Me.DS_Company_Info1)
+            BindLists(Me)
         Catch ex As Exception
             AppendSB(Name.ToString & ": Load")
             AppendSB("Message: " & ex.Message)

@@ -31,6 +31,7 @@ Partial Public Class ROIReports
         Load_tbl_EMPLOYEE()
         Load_tbl_COMMISSION_RATE()
         Load_tbl_AGENCY()
+        BindLists(Me)
         COMcboEmployee.SelectedIndex = -1
         COMlblEmployeeName.Visible = False
         'Check User Permissions

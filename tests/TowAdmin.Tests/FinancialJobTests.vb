@@ -125,13 +125,13 @@ Public Class FinancialJobTests
                                     r.COMdtpStart.Value = #3/1/2024#
                                     r.COMdtpEnd.Value = #3/31/2024#
                                     Run(r.COMbtnView, "PerformClick")
-                                    total = r.COMlblTotal.Text & " " & r.COMlvwROI.Items.Count
+                                    total = r.COMcboEmployee.GetItemText(r.COMcboEmployee.Items(0)) & " " & r.COMlblTotal.Text & " " & r.COMlvwROI.Items.Count
                                     r.btnClose.PerformClick()
                                 End Sub)
         Run(w.mnuROI, "PerformClick")
         Assert.Equal(1, items.Count)
         Assert.Equal("12,2,2.00 Hours,1.00 Hours,$270.00,$135.00,$70.00,$35.00,$200.00,$100.00", items(0))
-        Assert.Equal("Total: $10.00 1", total)
+        Assert.Equal("D1 Total: $10.00 1", total)
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub

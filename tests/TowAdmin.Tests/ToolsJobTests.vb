@@ -92,9 +92,11 @@ Public Class ToolsJobTests
     <Fact>
     Public Sub MileageCalculatorShowsTotalAndCharge()
         Dim w As TowAdmin.MainWindow = Start()
-                Dim total As String = ""
+        Execute("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES ('TOWCO')")
+                Dim total As String = "", co As String = ""
         WhenOpen("CalculatorMileage", Sub(f)
                                            With CType(f, TowAdmin.CalculatorMileage)
+                                               co = .cboCompany.GetItemText(.cboCompany.Items(0))
                                                .txtPickupDist.Text = "10" : .txtPickupRate.Text = "2"
                                                .txtDropDist.Text = "5" : .txtDropRate.Text = "3"
                                                Answer(f, "btnCalculateAll_Click")
@@ -104,6 +106,7 @@ Public Class ToolsJobTests
                                        End Sub)
         Answer(w.mnuMileageCalculator, "PerformClick")
         Assert.Equal("15", total)
+        Assert.Equal("TOWCO", co)
         Assert.Contains(Shown, Function(m) m.Contains("Total Distance: 15") And m.Contains("$35.00"))
         w.MdiParent.Close()
     End Sub

@@ -388,7 +388,7 @@ Partial Public Class DSPInformation
         If System.IO.File.Exists(Location) Then
             Try
                 ' Opens the file with the program Windows associates with its type.
-                System.Diagnostics.Process.Start(Location)
+                OpenFileForViewing(Location)
             Catch ex As Exception
                 AppendSB(Me.Name.ToString + ": MSC Open")
                 AppendSB("Message: " & ex.Message)

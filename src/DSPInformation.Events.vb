@@ -414,7 +414,7 @@ Partial Public Class DSPInformation
             End If
             Dim FileName As String = CurDir().ToString & "\directions.txt"
             System.IO.File.WriteAllText(FileName, "Service Unavailable")
-            Process.Start(FileName)
+            OpenFileForViewing(FileName)
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": DrivingDirections")
             AppendSB("Message: " & ex.Message)

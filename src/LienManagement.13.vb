@@ -443,7 +443,7 @@ Partial Public Class LienManagement
                 BidUpFile.Close()
 
                 '= end the code.
-                Process.Start(xFile)
+                OpenFileForViewing(xFile)
             Else
                 TowAdminGlobal.ProcessingPause = True
                 MsgBox("The Tow Administrator was unable to connect to the cloud. Please check your Internet connection and try again later.", MsgBoxStyle.OkOnly, "Get Bid Data from the Cloud")
@@ -526,7 +526,7 @@ Partial Public Class LienManagement
                 BidUpFile.Close()
 
                 '= end the code.
-                Process.Start(xFile)
+                OpenFileForViewing(xFile)
             Else
                 TowAdminGlobal.ProcessingPause = True
                 MsgBox("The Tow Administrator was unable to connect to the cloud. Please check your Internet connection and try again later.", MsgBoxStyle.OkOnly, "Get Bid Data from the Cloud")
@@ -606,7 +606,7 @@ Partial Public Class LienManagement
                 BidUpFile.Close()
 
                 '= end the code.
-                Process.Start(xFile)
+                OpenFileForViewing(xFile)
             Else
                 TowAdminGlobal.ProcessingPause = True
                 MsgBox("The Tow Administrator was unable to connect to the cloud. Please check your Internet connection and try again later.", MsgBoxStyle.OkOnly, "Get Bid Data from the Cloud")

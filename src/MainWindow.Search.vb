@@ -176,18 +176,6 @@ Partial Public Class MainWindow
         AppendSB("End FillDSPFindView")
     End Sub
 
-    ''' <summary>
-    ''' Opens a file (an export, the event log) with the program that the desktop gives its type. Mono starts only
-    ''' programs, so there the file goes to xdg-open (package xdg-utils).
-    ''' </summary>
-    Private Sub OpenFileForViewing(ByVal parPath As String)
-        Try
-            Process.Start(parPath)
-        Catch ex As System.ComponentModel.Win32Exception
-            Process.Start("xdg-open", """" & parPath.Replace("\", "/") & """")
-        End Try
-    End Sub
-
     Private Sub FindNoMatch(ByVal parCount As Integer)
         If parCount = 0 Then
             ProcessingPause = True

@@ -452,7 +452,7 @@ Partial Public Class PropertyManager
             TowAdminGlobal.AppendSB("File saved, opening file for viewing.")
             ' Opened through the shell, so the program associated with .csv on this machine shows
             ' it.
-            System.Diagnostics.Process.Start(CurDir.ToString & "\" & "ExportPropertyAccounts.csv")
+            OpenFileForViewing(CurDir.ToString & "\" & "ExportPropertyAccounts.csv")
         Else
             TowAdminGlobal.ProcessingPause = True
             ' With no accounts, no file is written or opened.

@@ -273,7 +273,7 @@ Partial Public Class ROIReports
         If File.Exists(CurDir() & "\VerifyCommission.txt") Then
             Try
                 ' The shell opens the text file with its default program.
-                OpenExportFile(CurDir() & "\VerifyCommission.txt")
+                OpenFileForViewing(CurDir() & "\VerifyCommission.txt")
             Catch ex As Exception
                 AppendSB(Me.Name.ToString & ": Open Verification Report")
                 AppendSB("Message: " & ex.Message)

@@ -11,18 +11,6 @@ Imports System.Text.RegularExpressions
 Partial Public Class ROIReports
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Opens an exported file with the program that the desktop gives its type. Mono starts only
-    ''' programs, so there the file goes to xdg-open (package xdg-utils).
-    ''' </summary>
-    Private Sub OpenExportFile(ByVal parPath As String)
-        Try
-            Process.Start(parPath)
-        Catch ex As System.ComponentModel.Win32Exception
-            Process.Start("xdg-open", """" & parPath.Replace("\", "/") & """")
-        End Try
-    End Sub
-
     Private Sub VEHbtnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VEHbtnExport.Click
         WorkingBit = True
         ' Counts nested runs. Only the first run starts the progress display, and the matching
@@ -548,7 +536,7 @@ Partial Public Class ROIReports
                 mySW.Write(mySB.ToString)
                 mySW.Close()
                 ' Opens the CSV with whatever program Windows associates with .csv files.
-                OpenExportFile(CurDir.ToString & "\ExportROIVEH.csv")
+                OpenFileForViewing(CurDir.ToString & "\ExportROIVEH.csv")
             Else
                 ProcessingPause = True
                 MsgBox("There were no records to export, please execute your search again.", MsgBoxStyle.OkOnly, "Export to CSV")

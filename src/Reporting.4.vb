@@ -9,18 +9,6 @@ Partial Public Class Reporting
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Opens an exported file with the program that the desktop gives its type. Mono starts only
-    ''' programs, so there the file goes to xdg-open (package xdg-utils).
-    ''' </summary>
-    Private Sub OpenExportFile(ByVal parPath As String)
-        Try
-            Process.Start(parPath)
-        Catch ex As System.ComponentModel.Win32Exception
-            Process.Start("xdg-open", """" & parPath.Replace("\", "/") & """")
-        End Try
-    End Sub
-
-    ''' <summary>
     ''' Prints the detailed sales report from DS_cds_INCOME1. Printer settings come from row 0 of
     ''' tbl_PRINT_CONFIG, where "." in a column means nothing is set. Only the default printer and
     ''' tray are applied to this report.
@@ -356,7 +344,7 @@ Partial Public Class Reporting
                     outs.Write(strExport.ToString())
                     outs.Close()
                     ' Opens the CSV with whatever program Windows associates with .csv files.
-                    OpenExportFile(CurDir().ToString & "\ExportDIR.csv")
+                    OpenFileForViewing(CurDir().ToString & "\ExportDIR.csv")
                 Else
                     ' With no rows, the header-only text is discarded and no file is written or
                     ' opened.
@@ -433,7 +421,7 @@ Partial Public Class Reporting
                     Dim outs As New System.IO.StreamWriter(CurDir().ToString & "\ExportASR.csv")
                     outs.Write(strExport.ToString())
                     outs.Close()
-                    OpenExportFile(CurDir().ToString & "\ExportASR.csv")
+                    OpenFileForViewing(CurDir().ToString & "\ExportASR.csv")
                 Else
                     ProcessingPause = True
                     MsgBox("There were no records to export, please execute your search again.",, "Export to CSV")
@@ -519,7 +507,7 @@ Partial Public Class Reporting
                     Dim outs As New System.IO.StreamWriter(CurDir().ToString & "\ExportACR.csv")
                     outs.Write(strExport.ToString())
                     outs.Close()
-                    OpenExportFile(CurDir().ToString & "\ExportACR.csv")
+                    OpenFileForViewing(CurDir().ToString & "\ExportACR.csv")
                 Else
                     ProcessingPause = True
                     MsgBox("There were no records to export, please execute your search again.",, "Export to CSV")

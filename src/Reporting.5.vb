@@ -233,7 +233,7 @@ Partial Public Class Reporting
                     sw.Close()
 
                     ' This opens the file with whatever program Windows associates with .csv.
-                    OpenExportFile(CurDir.ToString & "\ExportDSP.csv")
+                    OpenFileForViewing(CurDir.ToString & "\ExportDSP.csv")
                 Else
                     ' ProcessingPause is True only while the modal box is open.
                     ProcessingPause = True
@@ -342,7 +342,7 @@ Partial Public Class Reporting
                     sw.Write(sb.ToString())
                     sw.Close()
 
-                    OpenExportFile(CurDir.ToString & "\ExportDSR.csv")
+                    OpenFileForViewing(CurDir.ToString & "\ExportDSR.csv")
                 Else
                     ProcessingPause = True
                     MsgBox("There were no records to export, please execute your search again.", MsgBoxStyle.OkOnly, "Export to CSV")
@@ -418,7 +418,7 @@ Partial Public Class Reporting
                     sw.Write(sb.ToString())
                     sw.Close()
 
-                    OpenExportFile(CurDir.ToString & "\ExportLWO.csv")
+                    OpenFileForViewing(CurDir.ToString & "\ExportLWO.csv")
                 Else
                     ProcessingPause = True
                     MsgBox("There were no records to export, please execute your search again.", MsgBoxStyle.OkOnly, "Export to CSV")

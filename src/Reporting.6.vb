@@ -457,7 +457,7 @@ Partial Public Class Reporting
                     outfile.Close()
                     AppendSB("File saved, opening file for viewing.")
                     ' Opens the CSV with whatever program Windows associates with .csv files.
-                    OpenExportFile(CurDir.ToString & "\" & "ExportIMP.csv")
+                    OpenFileForViewing(CurDir.ToString & "\" & "ExportIMP.csv")
                 Else
                     ' ProcessingPause is set only while the modal message is shown and is cleared
                     ' once it closes.

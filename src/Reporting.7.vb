@@ -315,7 +315,7 @@ Partial Public Class Reporting
                     swexport.Close()
                     TowAdminGlobal.AppendSB("File saved, opening file for viewing.")
                     ' Opens the saved file with whatever program Windows associates with .csv.
-                    OpenExportFile(CurDir().ToString & "\" & "ExportIMP.csv")
+                    OpenFileForViewing(CurDir().ToString & "\" & "ExportIMP.csv")
                 Else
                     ' ProcessingPause is held for as long as the message box is open.
                     TowAdminGlobal.ProcessingPause = True

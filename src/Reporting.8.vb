@@ -263,7 +263,7 @@ Partial Public Class Reporting
                     sw = New StreamWriter(CurDir().ToString & "\ExportDSP.csv")
                     sw.Write(sb.ToString)
                     sw.Close()
-                    OpenExportFile(CurDir().ToString & "\ExportDSP.csv")
+                    OpenFileForViewing(CurDir().ToString & "\ExportDSP.csv")
                 Else
                     ' ProcessingPause stays set while the modal box is open and is reset after it,
                     ' on every path.

@@ -740,6 +740,18 @@ Partial Module TowAdminGlobal
     End Function
 #End Region
 
+    ''' <summary>
+    ''' Opens a file with the program that the desktop gives its type. Mono starts only programs, so there the
+    ''' file goes to xdg-open (package xdg-utils).
+    ''' </summary>
+    Friend Sub OpenFileForViewing(ByVal parPath As String)
+        Try
+            Process.Start(parPath)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", """" & parPath.Replace("\", "/") & """")
+        End Try
+    End Sub
+
     ' Mono's lists read no "table.column" DisplayMember of a DataSet (they list the DataSet itself): each such
     ' list of the form shows its table, and its selection moves the table's position, as .NET's does.
     Friend Sub BindLists(ByVal c As System.Windows.Forms.Control)

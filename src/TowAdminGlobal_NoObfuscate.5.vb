@@ -100,7 +100,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                 If boolReportGenerated Then
                     ' The file is opened through the shell's association for .pdf files. The
                     ' relative name resolves against the working directory.
-                    Process.Start("TempPrintForm.pdf")
+                    OpenFileForViewing("TempPrintForm.pdf")
                     TowAdminGlobal.SplashPause = True
                     TowAdminGlobal.ProcessingPause = True
                     ' This blocks until the user dismisses it, holding both pause flags while the

@@ -29,6 +29,7 @@ Partial Public Class DSPInformation
             Load_tbl_REPORT_CODES()
             Load_tbl_DISPATCH()
             Load_tbl_LINKED_FILES()
+            BindLists(Me)
 
             ' The lists of the autocomplete boxes.
             FillCombo(TOWcboTruck, DS_tbl_TRUCK2.tbl_TRUCK, "TRUCK_NUMBER")

@@ -30,6 +30,7 @@ Partial Public Class MailMessaging
             OleDbConnection1.Open()
             DS_Employee_Info1.Clear()
             OleDbDataAdapter7.Fill(DS_Employee_Info1)
+            BindLists(Me)
         Catch ex As Exception
             ' ProcessingPause and SplashPause are raised only while the modal error box is shown,
             ' and are lowered once it is dismissed.

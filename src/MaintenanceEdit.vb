@@ -11,6 +11,7 @@ Partial Public Class MaintenanceEdit
         Try
             OleDbConnection1.Open()
             OleDbDataAdapter2.Fill(DS_Truck_Info1)
+            BindLists(Me)
             If Not AddMode Then
                 OleDbSelectCommand1.Parameters.Clear()
                 OleDbSelectCommand1.Parameters.AddWithValue("MAINTENANCE_ID", RowID)

@@ -33,6 +33,7 @@ Partial Public Class TRNNewTransport1
         Load_tbl_TRANSPORTS_max()
 
         Load_tbl_TEMPLATE_TRANSPORTS("")
+        BindLists(Me)
         ' Leaves no template preselected after loading.
         cboTemplates.SelectedIndex = -1
 

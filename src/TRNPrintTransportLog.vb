@@ -49,6 +49,7 @@ Public Partial Class TRNPrintTransportLog
         Try
             DS_tbl_COMPANY_INFO1.Clear()
             DS_tbl_COMPANY_INFO1.Merge(myDSTemp)
+            BindLists(Me)
 
         Catch myException As Exception
             AppendSB(Me.Name.ToString & ": Load (2)")

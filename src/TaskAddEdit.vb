@@ -20,6 +20,7 @@ Public Partial Class TaskAddEdit
             OleDbConnection1.Open()
             DA_Tasks.Fill(DS_Tasks1)
             DA_Employee.Fill(DS_Employee_Info1)
+            BindLists(Me)
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": Load")
             AppendSB("Message: " & ex.Message)

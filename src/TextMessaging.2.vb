@@ -48,6 +48,7 @@ Partial Public Class TextMessaging
             ' Clearing first keeps rows from an earlier fill from staying in the list.
             DS_Employee_Info1.Clear()
             OleDbDataAdapter7.Fill(DS_Employee_Info1)
+            BindLists(Me)
         Catch ex As Exception
             ' Failures are logged and shown to the user, and Load carries on with whatever rows
             ' were filled.

@@ -90,15 +90,19 @@ Public Class DispatchJobTests
         Try
             Query("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
             Query("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE) VALUES ('JOE', 0)")
+            Query("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES ('ACME')")
             NewCall(w, "C200")
             Relayed("")
+            Dim company As String = ""
             ' The VIN decoded by the services: its results are used for the vehicle.
             Assign(w, "C200", Sub(d)
+                                  company = d.cboCompany.GetItemText(d.cboCompany.Items(0))
                                   d.tbcMain.SelectedTab = d.TPVehicleInfo
                                   d.VEHradUseVIN.Checked = True
                                   d.VEHtxtVINDecode.Text = "1HGCM82633A004352"
                                   Run(d.VEHbtnDecodeVIN, "PerformClick")
                               End Sub)
+            Assert.Equal("ACME", company)
             Assert.Equal("Honda", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             Assert.Equal("1HGCM82633A004352", Sql("SELECT VEHICLE_VIN FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             Assert.Equal("T7", Sql("SELECT TRUCK_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
@@ -133,7 +137,7 @@ Public Class DispatchJobTests
             SelectCall(w, callNumber)
             WhenShown("TextMessaging", Sub(f)
                                            Dim t As TowAdmin.TextMessaging = f
-                                           recipient = t.txtRecipient.Text
+                                           recipient = t.cboRecipient.GetItemText(t.cboRecipient.Items(0)) & " " & t.txtRecipient.Text
                                            Run(t.btnSendTxt, "PerformClick")
                                            t.radSendLater.Checked = True
                                            t.dtpSendDateTime.Value = Now.AddHours(1)
@@ -150,7 +154,7 @@ Public Class DispatchJobTests
                                            t.Close()
                                        End Sub)
             Run(w.mnuDSPSendTXTMSG_lvw, "PerformClick")
-            Assert.Equal("5551234567@sms.example", recipient)
+            Assert.Equal("JOE 5551234567@sms.example", recipient)
             Assert.Equal(2, Relayed(subject))
             Assert.Equal(3, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_SUBJECT = '" & subject & "'")))
             Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tbl_TXTMSGS WHERE TXTMSG_STATUS = 3")))

@@ -524,7 +524,7 @@ Partial Public Class DSPInformation
 
     Private Sub Save_tbl_RC_DATA()
         Try
-            BindingContext(DS_tbl_RC_DATA1, "tbl_RC_DATA").EndCurrentEdit()
+            EndEdit(BindingContext(DS_tbl_RC_DATA1, "tbl_RC_DATA"))
             Dim Changes As DS_tbl_RC_DATA = DS_tbl_RC_DATA1.GetChanges
             If Changes Is Nothing Then Exit Sub
             If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()

@@ -29,6 +29,7 @@ Partial Public Class DSPInformation
             Load_tbl_REPORT_CODES()
             Load_tbl_DISPATCH()
             Load_tbl_LINKED_FILES()
+            BindLists(Me)
 
             ' The lists of the autocomplete boxes.
             FillCombo(TOWcboTruck, DS_tbl_TRUCK2.tbl_TRUCK, "TRUCK_NUMBER")
@@ -523,7 +524,7 @@ Partial Public Class DSPInformation
 
     Private Sub Save_tbl_RC_DATA()
         Try
-            BindingContext(DS_tbl_RC_DATA1, "tbl_RC_DATA").EndCurrentEdit()
+            EndEdit(BindingContext(DS_tbl_RC_DATA1, "tbl_RC_DATA"))
             Dim Changes As DS_tbl_RC_DATA = DS_tbl_RC_DATA1.GetChanges
             If Changes Is Nothing Then Exit Sub
             If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()

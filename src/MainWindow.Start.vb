@@ -173,6 +173,7 @@ Partial Public Class MainWindow
                 LogGSB()
                 Environment.Exit(0)
             End If
+            MAINlblSecurityStatus.Text = "Security is Active - User: " & Security_Alias
             SecurityDisable()
             AdvSecurityDisable()
         Else
@@ -370,7 +371,6 @@ Partial Public Class MainWindow
     ''' </summary>
     Private Sub SecurityDisable()
         If Not Security_Activate Then Exit Sub
-        MAINlblSecurityStatus.Text = "Security is Active - User: " & Security_Alias
         mnuPrint.Enabled = Security_Print
         IMPbtnPrint.Enabled = Security_Print
         TRNbtnPrint.Enabled = Security_Print

@@ -257,6 +257,7 @@ Public Partial Class IMPChargeEdit
                 ' The rates must be loaded before SetCommission, which searches MSCcboRateSelect
                 ' for the stored rate ID.
                 Load_tbl_COMMISSION_RATE()
+                BindLists(Me)
 
                 'load up combos
                 DataStringBuilder()
@@ -474,12 +475,12 @@ Public Partial Class IMPChargeEdit
 
         ' temp starts at 1 and the loop stops when it reaches Items.Count, so at most Count - 1
         ' steps are taken. With three items and no match, the last item stays selected. Setting
-        ' SelectedIndex to 0 throws if the list is empty, so both lists need at least one item.
+        ' SelectedIndex to 0 throws if the list is empty, so the charge list needs at least one item.
         Dim temp As Integer = 1
 
         'Search cboCO for company name
-        cboCompanyName.SelectedIndex = 0
-        While cboCompanyName.Text <> CurrentCo And temp <> cboCompanyName.Items.Count
+        If cboCompanyName.Items.Count > 0 Then cboCompanyName.SelectedIndex = 0
+        While cboCompanyName.Text <> CurrentCo And temp < cboCompanyName.Items.Count
             cboCompanyName.SelectedIndex += 1
             temp += 1
         End While

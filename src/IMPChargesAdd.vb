@@ -159,6 +159,7 @@ Public Partial Class IMPChargesAdd
         End Try
 
         If DBLockedProceed Then
+            BindLists(Me)
 
             ' With no charge rows there is nothing for the bound labels to copy. Setup is skipped
             ' and Apply stays disabled.
@@ -244,6 +245,7 @@ Public Partial Class IMPChargesAdd
     Private Sub ComboSelect()
 
         Dim tmpINT As Integer = 1
+        If cboCompanyName.Items.Count = 0 Then Exit Sub
         cboCompanyName.SelectedIndex = 0
         While Not (cboCompanyName.Text = CurrentCo Or tmpINT = cboCompanyName.Items.Count)
             cboCompanyName.SelectedIndex += 1

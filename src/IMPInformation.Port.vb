@@ -41,6 +41,7 @@ Partial Public Class IMPInformation
                 Load_tbl_LIEN_SALE(False, False, False)
                 Load_tbl_COMMISSION()
                 Load_StateDS()
+                BindLists(Me)
                 ComboSelect()
                 DataFill()
                 FieldPrep()
@@ -243,6 +244,7 @@ Partial Public Class IMPInformation
         If Not t.Columns.Contains(parColumn) Then Exit Sub
         For i As Integer = 0 To t.Rows.Count - 1
             If String.Compare(t.Rows(i)(parColumn).ToString, parValue, True) = 0 Then
+                Me.BindingContext(t).Position = i
                 Me.BindingContext(parDS, parTable).Position = i
                 Exit Sub
             End If

@@ -30,6 +30,7 @@ Partial Public Class IMPNewImpound1
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
         Load_tbl_IMPOUNDS_max()
         Load_tbl_TEMPLATE_IMPOUNDS("")
+        BindLists(Me)
 
         ' No template is selected at start.
         cboTemplates.SelectedIndex = -1

@@ -413,8 +413,8 @@ Partial Public Class IMPPaymentsAdd
 
     Private Sub ComboSelect()
         Dim n As Integer = 1
-        ' Requires at least one item in the list. Setting SelectedIndex to 0 on an empty list
-        ' throws.
+        ' An empty list (no company) selects nothing.
+        If cboCompanyName.Items.Count = 0 Then Exit Sub
         cboCompanyName.SelectedIndex = 0 ' Reset selected item to first in the list
         ' Steps through the list until CurrentCo is found. If it is not found, the search stops
         ' with the last item selected.

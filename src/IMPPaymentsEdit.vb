@@ -158,6 +158,7 @@ Partial Public Class IMPPaymentsEdit
             If DBLockedProceed = True Then
 
                 'Selections
+                BindLists(Me)
                 ComboSelect()
 
                 'fill vars from database
@@ -423,10 +424,10 @@ Partial Public Class IMPPaymentsEdit
         Dim CIndex As Integer = 1
 
         'Combos
+        If cboCompanyName.Items.Count = 0 Then Exit Sub
         cboCompanyName.SelectedIndex = 0
         ' Steps from index 0 until the text matches CurrentCo. When there is no match, it stops on
-        ' the last item, since CIndex reaches Count at index Count - 1. An empty combo throws on
-        ' the first assignment.
+        ' the last item, since CIndex reaches Count at index Count - 1.
         Do Until cboCompanyName.Text = CurrentCo Or CIndex = cboCompanyName.Items.Count
             cboCompanyName.SelectedIndex += 1
             CIndex += 1

@@ -102,6 +102,7 @@ Partial Public Class IMPPaymentsAdd
         ' DBLockedProceed is false after a refusal or an error, so the controls are then left
         ' unset.
         If DBLockedProceed Then
+            BindLists(Me)
             ComboSelect()
             ' For this client, payment values come from tbl_PAYMENTS_EXTERNAL below, not from
             ' NewPayment.

@@ -38,6 +38,7 @@ Public Partial Class IMPPrintRTTOML
         End Try
         ' An empty clause loads every agency, inactive ones included, sorted by name.
         Load_tbl_AGENCY("")
+        BindLists(Me)
         ' Clears the selection so the combo text starts empty and no agency filter applies until
         ' one is picked or typed.
         cboAgency.SelectedIndex = -1 : cboAgency.SelectedText = ""

@@ -24,6 +24,7 @@ Public Partial Class IMPWSPRelease
             ProcessingPause = False
         End Try
 
+        BindLists(Me)
         ' Printing is blocked only when security is active and print rights are absent.
         If Security_Activate = True Then
             If Security_Print = False Then

@@ -18,6 +18,7 @@ Partial Public Class LienManagement
 
         Load_tbl_BILLING()
         Load_tbl_WS_TOWWEB("")
+        BindLists(Me)
 
         If LoadFromInvoice = True Then
         End If

@@ -34,6 +34,7 @@ Partial Public Class ReceivePayments
         Load_tbl_AGENCY()
         Load_qry_PAYMENTS_RECEIVED_TOTAL()
         Load_tbl_COMPANY_INFO("")
+        BindLists(Me)
         SplashProgress = 70
 
         ' The pickers are only prepared when the database load went ahead.

@@ -104,6 +104,7 @@ Public Class ImpoundJobTests
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
                                         WhenLoaded("IMPChargesAdd", Sub(a)
                                                                        Dim c As TowAdmin.IMPChargesAdd = CType(a, TowAdmin.IMPChargesAdd)
+                                                                       got.Add(c.cboChargeList.GetItemText(c.cboChargeList.Items(0)))
                                                                        Type(c.txtQTY, "2")
                                                                        Run(c.btnUpdate, "PerformClick")
                                                                    End Sub)
@@ -116,7 +117,7 @@ Public Class ImpoundJobTests
                                                                        Run(c.btnUpdate, "PerformClick")
                                                                    End Sub)
                                         Run(i.BILbtnChargeEdit, "PerformClick")
-                                        got.Add(i.BILlvwCharges.Items(0).SubItems(7).Text & " " & Scalar("SELECT CHARGE_QTY FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'").ToString)
+                                        got.Add(i.BILlvwCharges.Items(0).SubItems(7).Text & " " & Scalar("SELECT CHARGE_CODE FROM tbl_CHARGES_IMPOUND").ToString & " " & Scalar("SELECT CHARGE_QTY FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'").ToString)
                                         i.BILlvwCharges.Items(0).Selected = True
                                         WhenLoaded("IMPChargesDelete", Sub(a) Run(CType(a, TowAdmin.IMPChargesDelete).btnYes, "PerformClick"))
                                         Run(i.BILbtnChargeDelete, "PerformClick")
@@ -124,7 +125,7 @@ Public Class ImpoundJobTests
                                         Run(i.IMPbtnApply, "PerformClick")
                                     End Sub)
         Run(w, "IMPCharges_LinkClicked", w, Nothing)
-        Assert.Equal({"4 1 WINCHING $50.00", "$75.00 3", "0"}, got.ToArray)
+        Assert.Equal({"WINCH", "4 1 WINCHING $50.00", "$75.00 WINCH 3", "0"}, got.ToArray)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND WHERE INVOICE_NUMBER = 'T300'")))
         w.MdiParent.Close()
     End Sub

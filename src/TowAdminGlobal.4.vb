@@ -762,6 +762,7 @@ Partial Module TowAdminGlobal
                 Dim p() As String = l.DisplayMember.Split("."c)
                 l.DataSource = ds.Tables(p(0))
                 l.DisplayMember = p(1)
+                If l.SelectedIndex < 0 Then l.Text = "" ' an empty table leaves the DataSet's name
                 AddHandler l.SelectedValueChanged, Sub() If l.SelectedIndex >= 0 Then c.FindForm.BindingContext(ds, p(0)).Position = l.SelectedIndex
             End If
             BindLists(d)

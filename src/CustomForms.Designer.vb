@@ -114,7 +114,7 @@ Partial Class CustomForms
         'CustomForms
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(170, 3)
+        Me.ClientSize = New System.Drawing.Size(170, 20)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

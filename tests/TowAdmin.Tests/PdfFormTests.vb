@@ -43,27 +43,47 @@ Public Class PdfFormTests
         Return result
     End Function
 
-    ' J23 in CA: the REG 168 of an impound, viewed from the Print menu, is the state form filled by the program's
-    ' GeneratePDFStream with the impound's plate and VIN. The form list fetches WA forms only: the CA template is
-    ' put in TAFiles as an install does, from the services stand-in.
-    <Fact>
-    Public Sub Reg168ViewedHoldsTheImpoundsPlateAndVin()
+    ' Views the state form of a new impound as the program shows it (PRINT_VIEW through GeneratePDFStream) once
+    ' click has asked for it, and returns its text fields. The form list fetches the WA forms after a registration
+    ' that the licence stand-in refuses: the template is put in TAFiles as an install does, from the services stand-in.
+    Private Shared Function Viewed(ByVal template As String, ByVal inv As String, ByVal click As Action) As Dictionary(Of String, String)
         StartServices()
-        Dim w As TowAdmin.MainWindow = StartProgram()
-        TowAdmin.TowAdminWA.StateName = "CA"
         IO.Directory.CreateDirectory("TAFiles")
-        Call New Net.WebClient().DownloadFile("http://127.0.0.1:51972/forms/PDF_CA_REG168_R0119.pdf", "TAFiles/PDF_CA_REG168_R0119.pdf")
-        AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", "F168", "IMPOUND_START", Today.AddDays(-30), "VEHICLE_LICENSE_NUMBER", "7REG168", "VEHICLE_VIN", "1FTRX18W1XKA12345")
+        Call New Net.WebClient().DownloadFile("http://127.0.0.1:51972/forms/" & template, "TAFiles/" & template)
+        AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", inv, "IMPOUND_START", Today.AddDays(-30), "VEHICLE_LICENSE_NUMBER", "7" & inv, "VEHICLE_VIN", "1FTRX18W1XKA12345")
         Dim doc As Telerik.Windows.Documents.Fixed.Model.RadFixedDocument = Nothing
-        Answer("F168")
+        Answer(inv)
         WhenShown("PRINT_VIEW", Sub(f)
                                     doc = CType(f, TowAdmin.PRINT_VIEW).RadPdfViewer1.Document
                                     f.Close()
                                 End Sub)
-        Run(w.mnuREG168, "PerformClick")
-        Dim fields = doc.AcroForm.FormFields.OfType(Of Telerik.Windows.Documents.Fixed.Model.InteractiveForms.TextBoxField).ToDictionary(Function(x) x.Name, Function(x) x.Value)
-        Assert.Equal("7REG168", fields("VEHICLE_LICENSE_NUMBER"))
+        click()
+        Return doc.AcroForm.FormFields.OfType(Of Telerik.Windows.Documents.Fixed.Model.InteractiveForms.TextBoxField).ToDictionary(Function(x) x.Name, Function(x) x.Value)
+    End Function
+
+    ' J23 in CA: the REG 168 of an impound, viewed from the Print menu, holds the impound's plate and VIN.
+    <Fact>
+    Public Sub Reg168ViewedHoldsTheImpoundsPlateAndVin()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        TowAdmin.TowAdminWA.StateName = "CA"
+        Dim fields = Viewed("PDF_CA_REG168_R0119.pdf", "F168", Sub() Run(w.mnuREG168, "PerformClick"))
+        Assert.Equal("7F168", fields("VEHICLE_LICENSE_NUMBER"))
         Assert.Equal("1FTRX18W1XKA12345", fields("VEHICLE_VIN"))
+        w.MdiParent.Close()
+    End Sub
+
+    ' J24 in King County, WA: Print > Additional Forms offers the county's hearing request, which holds the plate.
+    <Fact>
+    Public Sub AdditionalFormsViewTheKingCountyHearingRequest()
+        Dim w As TowAdmin.MainWindow = StartProgram()
+        TowAdmin.TowAdminWA.StateName = "WA"
+        TowAdmin.TowAdminWA.CountyName = "KING"
+        WhenShown("CustomForms", Sub(c)
+                                     Run(CType(c, TowAdmin.CustomForms).mnuKCIVHR, "PerformClick")
+                                     c.Close()
+                                 End Sub)
+        Dim fields = Viewed("PDF_WA_CO_KING_IVHR_R0326.pdf", "F24", Sub() Run(w.mnuAdditionalForms, "PerformClick"))
+        Assert.Equal("7F24", fields("License number"))
         w.MdiParent.Close()
     End Sub
 

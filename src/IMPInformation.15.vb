@@ -300,7 +300,7 @@ Partial Public Class IMPInformation
 
             While DBLocked = True
                 Try
-                    Me.BindingContext(DS_tbl_RC_DATA1, "tbl_RC_DATA").EndCurrentEdit() 'flush current edit
+                    EndEdit(Me.BindingContext(DS_tbl_RC_DATA1, "tbl_RC_DATA")) 'flush current edit
                     Dim SaveD1 As New DS_tbl_RC_DATA
 
                     'get any changes made to the dataset in this form during runtime

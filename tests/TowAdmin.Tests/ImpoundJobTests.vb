@@ -72,6 +72,7 @@ Public Class ImpoundJobTests
                                         Type(i.TOWtxtOfficerName, "SMITH")
                                         Type(i.VEHtxtLicensePlateNumber, "ABC123")
                                         Type(i.OWNtxtROName, "JANE ROE")
+                                        i.TOWcboCondition.Text = "Poor"
                                         WhenLoaded("IPAdd", Sub(a)
                                                                Type(CType(a, TowAdmin.IPAdd).IPtxtName, "LIEN BANK")
                                                                Run(CType(a, TowAdmin.IPAdd).IPbtnApply, "PerformClick")
@@ -89,6 +90,7 @@ Public Class ImpoundJobTests
         Run(w, "IMPOwnerInformation_LinkClicked", w, Nothing)
         Assert.Equal("2 JANE ROE 1 LIEN BANK SMITH ABC123", got)
         Assert.Equal("ABC123", Scalar("SELECT VEHICLE_LICENSE_NUMBER FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = 'T200'"))
+        Assert.Equal("Poor", Scalar("SELECT RC_DATA_CONDITION FROM tbl_RC_DATA WHERE RC_DATA_IMP_INVOICE = 'T200'"))
         w.MdiParent.Close()
     End Sub
 

@@ -550,8 +550,8 @@ Partial Public Class MainWindow
         Me.INVbtnFilter.Name = "INVbtnFilter"
         Me.INVbtnFilter.Size = New System.Drawing.Size(32, 23)
         Me.INVbtnFilter.TabIndex = 169
-        Me.INVcboFilterListLot.DataSource = Me.DS_tbl_IMPOUNDS_storage_lot1.Tables("tbl_IMPOUNDS")
-        Me.INVcboFilterListLot.DisplayMember = "IMPOUND_LOT"
+        Me.INVcboFilterListLot.DataSource = Me.DS_tbl_IMPOUNDS_storage_lot1
+        Me.INVcboFilterListLot.DisplayMember = "tbl_IMPOUNDS.IMPOUND_LOT"
         Me.INVcboFilterListLot.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.INVcboFilterListLot.Location = New System.Drawing.Point(232, 24)
         Me.INVcboFilterListLot.Name = "INVcboFilterListLot"

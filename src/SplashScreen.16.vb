@@ -98,6 +98,10 @@ Partial Public Class SplashScreen
             TowAdminGlobal.AppendSB("Step 2 of 3")
             TowAdminGlobal.AppendSB("Create Additions...")
             LocalLogGSB()
+            ' Update_4_138_7 adds the same column. When both run in one chain, this ADD fails, the
+            ' catch logs it, and the default is not applied a second time.
+            Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COURT ADD COLUMN INACTIVE YESNO NOT NULL"
+            Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             TowAdminGlobal.AppendSB("Create Attributes...")
             LocalLogGSB()
             Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COURT ALTER COLUMN INACTIVE YESNO DEFAULT FALSE"

@@ -237,8 +237,7 @@ Module Services
 
     ' Decodes the VIN from its structure: the check digit (position 9, required for North American
     ' makers), the world manufacturer identifier (make and kind of vehicle) and the model year
-    ' character (position 10; a letter at position 7 means 2010 onwards). The model is the maker's own
-    ' code, so it is UNKNOWN.
+    ' character (position 10; a letter at position 7 means 2010 onwards).
     Private Function DecodeVin(ByVal vin As String) As String
         vin = vin.Trim.ToUpper
         Dim make As String = Nothing
@@ -252,7 +251,7 @@ Module Services
         Dim year As Integer = 1980 + YearCodes.IndexOf(vin(9))
         If Char.IsLetter(vin(6)) Then year += 30
         If year > Now.Year + 1 Then year -= 30
-        Return Json.Serialize(New Dictionary(Of String, String) From {{"Make", make.Split("/"c)(0)}, {"Model", "UNKNOWN"}, {"Year", year.ToString}, {"VehicleStyle", make.Split("/"c)(1)}})
+        Return Json.Serialize(New Dictionary(Of String, String) From {{"Make", make.Split("/"c)(0)}, {"Year", year.ToString}, {"VehicleStyle", make.Split("/"c)(1)}})
     End Function
 
     ' "?" when the VIN holds a character that VINs do not use (I, O, Q or other).

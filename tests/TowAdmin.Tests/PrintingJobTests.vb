@@ -2,25 +2,6 @@
 ' printed reports end as PDFs of the PDF printer (stubs/printer.sh) in ~/PDF.
 Public Class PrintingJobTests
 
-    ' The rows of a query, or of nothing after a statement, on the program's database through its OleDb
-    ' stand-in; values as parameters.
-    Private Shared Function Query(ByVal sql As String, ParamArray values() As Object) As DataTable
-        Dim asm As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
-        Using cn = CType(Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbConnection"), Connection()), Common.DbConnection)
-            cn.Open()
-            Dim cmd As Common.DbCommand = cn.CreateCommand()
-            cmd.CommandText = sql
-            For Each v As Object In values
-                Dim p As Common.DbParameter = cmd.CreateParameter()
-                p.Value = v
-                cmd.Parameters.Add(p)
-            Next
-            Dim t As New DataTable
-            t.Load(cmd.ExecuteReader())
-            Return t
-        End Using
-    End Function
-
     ' Whether the PDF printer wrote, in the last minutes, a file that holds each text (waits for CUPS to write it).
     Private Shared Function Printed(ParamArray texts() As String) As Boolean
         Dim dir As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")

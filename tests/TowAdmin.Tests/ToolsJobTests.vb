@@ -79,12 +79,12 @@ Public Class ToolsJobTests
                                     CType(f, TowAdmin.VINDecoder).txtVIN.Text = "1HGCM82633A004352"
                                     Answer(f, "btnDecode_Click")
                                     With CType(f, TowAdmin.VINDecoder)
-                                        shown = .lblMakeInfo.Text.ToUpper & " " & .lblModelInfo.Text & " " & .lblYearInfo.Text & " " & .lblBodyInfo.Text & " " & .lblValidVIN.Text
+                                        shown = .lblMakeInfo.Text.ToUpper & " " & .lblYearInfo.Text & " " & .lblBodyInfo.Text & " " & .lblValidVIN.Text
                                     End With
                                     f.Close()
                                 End Sub)
         Answer(w.mnuVINDecoder, "PerformClick")
-        Assert.Equal("HONDA UNKNOWN 2003 Car VIN Passed Validation", shown)
+        Assert.Equal("HONDA 2003 Car VIN Passed Validation", shown)
         w.MdiParent.Close()
     End Sub
 

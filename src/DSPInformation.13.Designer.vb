@@ -46,7 +46,6 @@ Partial Class DSPInformation
 		'
 		Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
 		Me.ClientSize = New System.Drawing.Size(742, 565)
-		Me.ControlBox = False
 		Me.Controls.Add(Me.DSPpnlBase2)
 		Me.Controls.Add(Me.DSPpnlBase1)
 		Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -56,6 +55,8 @@ Partial Class DSPInformation
 		Me.Name = "DSPInformation"
 		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
 		Me.Text = "Dispatch Information"
+		' After the caption's text: Mono keeps the client size only for a caption that the form has when its border is set.
+		Me.ControlBox = False
 		Me.DSPpnlBase1.ResumeLayout(False)
 		Me.tbcMain.ResumeLayout(False)
 		Me.TPTowInfo.ResumeLayout(False)

@@ -195,7 +195,6 @@ Partial Public Class IMPInformation
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(742, 493)
-        Me.ControlBox = False
         Me.Controls.Add(Me.IMPpnlBase2)
         Me.Controls.Add(Me.IMPpnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -205,6 +204,8 @@ Partial Public Class IMPInformation
         Me.Name = "IMPInformation"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Impound Invoice - Detailed Information"
+        ' After the caption's text: Mono keeps the client size only for a caption that the form has when its border is set.
+        Me.ControlBox = False
         Me.IMPpnlBase1.ResumeLayout(False)
         Me.IMPtbcMain.ResumeLayout(False)
         Me.TPTowInfo.ResumeLayout(False)

@@ -1899,7 +1899,6 @@ Partial Class ROIReports
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(590, 374)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblEMPAgencyFlat)
         Me.Controls.Add(Me.pnlBase2)
         Me.Controls.Add(Me.pnlBase1)
@@ -1926,6 +1925,8 @@ Partial Class ROIReports
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Return on Investment Reports"
+        ' After the caption's text: Mono keeps the client size only for a caption that the form has when its border is set.
+        Me.ControlBox = False
         Me.VEHgbx1.ResumeLayout(False)
         CType(Me.DS_ROI_Truck_Impound1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_ROI_Truck_Transport1, System.ComponentModel.ISupportInitialize).EndInit()

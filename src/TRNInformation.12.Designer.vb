@@ -198,7 +198,6 @@ Partial Class TRNInformation
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(744, 496)
-        Me.ControlBox = False
         Me.Controls.Add(Me.IMPpnlBase2)
         Me.Controls.Add(Me.IMPpnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -208,6 +207,8 @@ Partial Class TRNInformation
         Me.Name = "TRNInformation"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Standard Tow Invoice - Detailed Information"
+        ' After the caption's text: Mono keeps the client size only for a caption that the form has when its border is set.
+        Me.ControlBox = False
         CType(Me.DS_IMP_Court_Info1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Linked_Files1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_IMP_Agency_Info1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -41,7 +41,8 @@ Namespace Global.System.Data.OleDb
             Catch ex As Global.Mono.Data.Sqlite.SqliteException
                 Throw JetError(ex, conn.DataSource)
             Finally
-                If what < 2 Then c.Dispose()
+                ' A command with an open reader is disposed by Mono.Data.Sqlite when the reader closes.
+                c.Dispose()
             End Try
         End Function
 

@@ -111,6 +111,7 @@ Public Class FinancialJobTests
         Exec("INSERT INTO tbl_TRUCK_MAINTENANCE (MAINTENANCE_TRUCK_NUMBER, MAINTENANCE_EXPENSE_DATE, MAINTENANCE_COST) VALUES (?, ?, ?)", "99", #3/11/2024#, 30.0)
         Dim items As New List(Of String)
         Dim total As String = ""
+        Dim whole As Boolean
         WhenShown("ROIReports", Sub(f)
                                     Dim r As TowAdmin.ROIReports = CType(f, TowAdmin.ROIReports)
                                     r.TabControl1.SelectedTab = r.TPVehicle
@@ -126,12 +127,14 @@ Public Class FinancialJobTests
                                     r.COMdtpEnd.Value = #3/31/2024#
                                     Run(r.COMbtnView, "PerformClick")
                                     total = r.COMcboEmployee.GetItemText(r.COMcboEmployee.Items(0)) & " " & r.COMlblTotal.Text & " " & r.COMlvwROI.Items.Count
+                                    whole = r.btnClose.Bottom <= r.btnClose.Parent.ClientSize.Height ' the Close button is not cut off
                                     r.btnClose.PerformClick()
                                 End Sub)
         Run(w.mnuROI, "PerformClick")
         Assert.Equal(1, items.Count)
         Assert.Equal("12,2,2.00 Hours,1.00 Hours,$270.00,$135.00,$70.00,$35.00,$200.00,$100.00", items(0))
         Assert.Equal("D1 Total: $10.00 1", total)
+        Assert.True(whole)
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub

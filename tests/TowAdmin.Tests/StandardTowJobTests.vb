@@ -57,16 +57,19 @@ Public Class StandardTowJobTests
     <Fact>
     Public Sub NewStandardTowInvoice()
         Dim w As TowAdmin.MainWindow = Start()
+        Dim whole As Boolean
         WhenReady("TRNNewTransport1", Sub(f)
                                           CType(f, TowAdmin.TRNNewTransport1).txtInvoiceNumber.Text = "T-100"
                                           WhenReady("TRNInformation", Sub(i)
                                                                           Dim t As TowAdmin.TRNInformation = CType(i, TowAdmin.TRNInformation)
+                                                                          whole = t.IMPbtnApply.Bottom <= t.IMPbtnApply.Parent.ClientSize.Height ' the bottom row is not cut off
                                                                           Type(t.TOWtxtContactName, "JANE")
                                                                           Run(t.IMPbtnApply, "PerformClick")
                                                                       End Sub)
                                           Run(CType(f, TowAdmin.TRNNewTransport1).btnAddNew, "PerformClick")
                                       End Sub)
         Run(w.MAINlblNewTransport, "PerformClick")
+        Assert.True(whole)
         Assert.Equal("T-100", w.TRNlblInvoiceNumberData.Text)
         Assert.Equal("JANE", Saved("SELECT CONTACT_NAME FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-100'"))
         Assert.Empty(Messages)

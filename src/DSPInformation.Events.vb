@@ -289,17 +289,17 @@ Partial Public Class DSPInformation
         TOWcboAccountRef.Enabled = TOWchkAccountRef.Checked
     End Sub
 
-    Private Sub TOWcboPDCode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TOWcboPDCode.SelectedIndexChanged, TOWlblDataPDCode.TextChanged
+    Private Sub TOWcboPDCode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TOWcboPDCode.SelectedIndexChanged, TOWlblDataPDCode.TextChanged, TOWchkPDCode.CheckedChanged
         If SubFormLoading Or Not TOWchkPDCode.Checked Then Exit Sub
         TOWtxtPDCode.Text = TOWlblDataPDCode.Text
     End Sub
 
-    Private Sub TOWcboReasonCode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TOWcboReasonCode.SelectedIndexChanged, TOWlblDataReasonCode.TextChanged
+    Private Sub TOWcboReasonCode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TOWcboReasonCode.SelectedIndexChanged, TOWlblDataReasonCode.TextChanged, TOWchkReasonCode.CheckedChanged
         If SubFormLoading Or Not TOWchkReasonCode.Checked Then Exit Sub
         TOWtxtReasonCode.Text = TOWlblDataReasonCode.Text
     End Sub
 
-    Private Sub TOWcboAccountRef_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TOWcboAccountRef.SelectedIndexChanged, TOWlblDataAccountRef.TextChanged
+    Private Sub TOWcboAccountRef_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TOWcboAccountRef.SelectedIndexChanged, TOWlblDataAccountRef.TextChanged, TOWchkAccountRef.CheckedChanged
         If SubFormLoading Or Not TOWchkAccountRef.Checked Then Exit Sub
         TOWtxtAccountRef.Text = TOWlblDataAccountRef.Text
     End Sub

@@ -487,7 +487,7 @@ Partial Public Class MainWindow
                 FileHold.Close()
 
                 'Open the file with the associated program
-                Process.Start(FileSystem.CurDir.ToString & "\" & "directions.txt")
+                OpenFileForViewing(FileSystem.CurDir.ToString & "\" & "directions.txt")
 
             Catch ex As Exception
                 AppendSB(Me.Name.ToString & ": DSPDrivingDirections")

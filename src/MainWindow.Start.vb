@@ -649,6 +649,14 @@ Partial Public Class MainWindow
             For Each xColumn As String In xColumns
                 xItem.SubItems.Add(rowCall(xColumn).ToString)
             Next
+            ' The status colours of the legend (DSPLegend).
+            Select Case rowCall("CURRENT_STATUS").ToString
+                Case "UNASSIGNED" : xItem.BackColor = Color.OrangeRed
+                Case "NOT DISPATCHED" : xItem.BackColor = Color.Violet
+                Case "DISPATCHED", "RESPONDING" : xItem.BackColor = Color.Goldenrod
+                Case "LOADING", "LOADED", "OFFLOADING" : xItem.BackColor = Color.LimeGreen
+                Case "COMPLETE" : xItem.BackColor = Color.CornflowerBlue
+            End Select
             DSPlvwQueueSum.Items.Add(xItem)
             If xItem.Text = CStr(DSPlvwSelectedInvoice) Then xItem.Selected = True
         Next

@@ -83,7 +83,8 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J14: Take Action > Assign To opens the call; a truck and a driver are chosen, the VIN decoded, and saved.
+    ' J14: Take Action > Assign To opens the call; a truck, a driver and the reporting codes are chosen, the VIN
+    ' decoded, and saved.
     <Fact>
     Public Sub J14_AssignTruckAndDriver()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -91,6 +92,9 @@ Public Class DispatchJobTests
             Query("INSERT INTO tbl_TRUCK (TRUCK_NUMBER, INACTIVE) VALUES ('T7', 0)")
             Query("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, INACTIVE) VALUES ('JOE', 0)")
             Query("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES ('ACME')")
+            For Each c As String In {"1ACC-1", "1ACC-2", "2RSN-1", "2RSN-2", "3PD-1", "3PD-2"}
+                Query("INSERT INTO tbl_REPORT_CODES (REPORT_CODES_CODE, REPORT_CODES_DESCRIPTION, REPORT_CODES_INACTIVE, REPORT_CODES_TYPE) VALUES (?, '.', 0, ?)", c.Substring(1), CInt(c.Substring(0, 1)))
+            Next
             NewCall(w, "C200")
             Relayed("")
             Dim company As String = ""
@@ -101,8 +105,11 @@ Public Class DispatchJobTests
                                   d.VEHradUseVIN.Checked = True
                                   d.VEHtxtVINDecode.Text = "1HGCM82633A004352"
                                   Run(d.VEHbtnDecodeVIN, "PerformClick")
+                                  ' The reporting codes ticked, each list showing its first code.
+                                  d.TOWchkAccountRef.Checked = True : d.TOWchkPDCode.Checked = True : d.TOWchkReasonCode.Checked = True
                               End Sub)
             Assert.Equal("ACME", company)
+            Assert.Equal("ACC-1|PD-1|RSN-1", Sql("SELECT RC_DATA_ACCT_REFERENCE & '|' & RC_DATA_PD_CODE & '|' & RC_DATA_REASON_CODE FROM tbl_RC_DATA WHERE RC_DATA_DSP_CALL = 'C200'"))
             Assert.Equal("Honda", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             Assert.Equal("1HGCM82633A004352", Sql("SELECT VEHICLE_VIN FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
             Assert.Equal("T7", Sql("SELECT TRUCK_NUMBER FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C200'"))
@@ -179,7 +186,7 @@ Public Class DispatchJobTests
     End Sub
 
     ' J19: Generate Map sends the route of the call to the embedded browser on the Mapping page; Driving Directions on the
-    ' call's details writes the directions text the code has.
+    ' call's details writes the directions text the code has and opens it, with no error box.
     <Fact>
     Public Sub J19_MapAndDirections()
         Relayed("")
@@ -202,6 +209,7 @@ Public Class DispatchJobTests
             Run(w.MAINbtnDSPQuickFind, "PerformClick")
             Run(w.DSPDrivingDirections, "OnLinkClicked", New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
             Assert.Equal("Service Unavailable", IO.File.ReadAllText(IO.Path.Combine(CurDir(), "directions.txt")))
+            Assert.Equal(before, Messages.Count)
         Finally
             w.MdiParent.Close()
         End Try
@@ -275,6 +283,16 @@ Public Class DispatchJobTests
         Dim w As TowAdmin.MainWindow = StartProgram()
         Try
             NewCall(w, "C300")
+            ' Each status shows in the list in the colour that the legend gives it.
+            Dim colours As New Dictionary(Of String, Drawing.Color)
+            WhenShown("DSPLegend", Sub(f)
+                                       For Each i As Windows.Forms.ListViewItem In CType(f, TowAdmin.DSPLegend).lvwStatusCodes.Items
+                                           colours(i.SubItems(1).Text) = i.SubItems(1).BackColor
+                                       Next
+                                       f.Close()
+                                   End Sub)
+            Run(w.DSPbtnShowLegend, "PerformClick")
+            Assert.Equal(colours("UNASSIGNED"), w.DSPlvwQueueSum.Items(0).BackColor)
             For Each s As KeyValuePair(Of Windows.Forms.MenuItem, String) In {
                     New KeyValuePair(Of Windows.Forms.MenuItem, String)(w.mnuDSPStatusNotDispatched_lvw, "NOT DISPATCHED"),
                     New KeyValuePair(Of Windows.Forms.MenuItem, String)(w.mnuDSPStatusDispatchedTime_lvw, "DISPATCHED"),
@@ -286,6 +304,7 @@ Public Class DispatchJobTests
                 SelectCall(w, "C300")
                 Run(s.Key, "PerformClick")
                 Assert.Equal(s.Value, Sql("SELECT CURRENT_STATUS FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C300'"))
+                Assert.Equal(colours(s.Value), w.DSPlvwQueueSum.Items(0).BackColor)
             Next
             NewCall(w, "C301")
             SelectCall(w, "C301")

@@ -70,7 +70,9 @@ Public Class DispatchJobTests
     Public Sub J13_NewDispatchCall()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Try
-            NewCall(w, "C100")
+            Dim whole As Boolean
+            NewCall(w, "C100", , Sub(d) whole = d.btnApply.Bottom <= d.btnApply.Parent.ClientSize.Height) ' the bottom row is not cut off
+            Assert.True(whole)
             Assert.Equal("FORD", Sql("SELECT VEHICLE_MAKE FROM tbl_DISPATCH WHERE CALL_NUMBER = 'C100'"))
             Assert.Equal(w.TPDispatchSummary.TabIndex, w.DispatchTab.SelectedIndex)
             ' File > New Dispatch Call, and Create New on the Dispatch Summary.

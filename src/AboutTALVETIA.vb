@@ -575,16 +575,16 @@ Public Partial Class AboutTALVETIA
 
     Private Sub lnkSupport_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSupport.LinkClicked
         ' A mailto: target is passed to the shell, which opens the default mail client.
-        System.Diagnostics.Process.Start("mailto:support@talvetia.example")
+        OpenFileForViewing("mailto:support@talvetia.example")
     End Sub
 
     Private Sub lnkTalvetiaCom_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        System.Diagnostics.Process.Start("http://www.talvetia.example")
+        OpenFileForViewing("http://www.talvetia.example")
     End Sub
 
     Private Sub lnkTowAdminCom_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkTowAdminCom.LinkClicked
         ' An http: target is passed to the shell, which opens the default browser.
-        System.Diagnostics.Process.Start("http://www.towadmin.example")
+        OpenFileForViewing("http://www.towadmin.example")
     End Sub
 
     Private Sub AboutTALVETIA_Closed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Closed

@@ -133,9 +133,7 @@ Partial Public Class ConfigManager
             COMbtn16235.Enabled = True
             COMbtn16235.Text = "Edit"
             COMdtp16235.Visible = True
-            COMdtp16235.Text = DS_tbl_VERSIONS1.tbl_VERSIONS(0).VERSION_4_162_35.ToString
-            ' Value is set after Text, so Value decides what the picker shows. The picker then
-            ' stays locked until Edit is pressed.
+            ' The picker is set through Value, and then stays locked until Edit is pressed.
             COMdtp16235.Value = DS_tbl_VERSIONS1.tbl_VERSIONS(0).VERSION_4_162_35
             COMdtp16235.Enabled = False
         End If

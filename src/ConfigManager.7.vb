@@ -131,7 +131,7 @@ Partial Public Class ConfigManager
             If url = "" Then
                 MsgBox("The Tow Administrator was unable to connect to the cloud. Please check your Internet connection and try again later.", MsgBoxStyle.OkOnly, CType(sender, System.Windows.Forms.LinkLabel).Text)
             Else
-                System.Diagnostics.Process.Start(url)
+                OpenFileForViewing(url)
             End If
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": Policy Link")

@@ -198,7 +198,7 @@ Partial Public Class CustomerAccountManager
         If System.IO.File.Exists(filePath) Then
             Try
                 ' Opens the file with the program Windows associates with its extension.
-                System.Diagnostics.Process.Start(filePath)
+                OpenFileForViewing(filePath)
                 Exit Sub
 
             Catch ex As Exception

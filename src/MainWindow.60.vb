@@ -47,11 +47,11 @@ Partial Public Class MainWindow
             Try
                 ' c:\XTemp must already exist. If it does not, the copy throws and the outer
                 ' handler reports it.
-                If System.IO.File.Exists("c:\XTemp\.UPLOAD_DB") = True Then
-                    System.IO.File.Delete("c:\XTemp\.UPLOAD_DB")
+                If System.IO.File.Exists("C:/XTemp/.UPLOAD_DB") = True Then
+                    System.IO.File.Delete("C:/XTemp/.UPLOAD_DB")
                 End If
-                If System.IO.File.Exists("c:\XTemp\.UPLOAD_LOG") = True Then
-                    System.IO.File.Delete("c:\XTemp\.UPLOAD_LOG")
+                If System.IO.File.Exists("C:/XTemp/.UPLOAD_LOG") = True Then
+                    System.IO.File.Delete("C:/XTemp/.UPLOAD_LOG")
                 End If
                 bStatus = True
             Catch ex As Exception
@@ -71,8 +71,8 @@ Partial Public Class MainWindow
                     ' The database comes from DBLocation, but the event log comes from the current
                     ' directory. A change of working directory points this at a different
                     ' EventLog.txt.
-                    System.IO.File.Copy(DBLocation & "\TowAdmin.mde", "c:\XTemp\.UPLOAD_DB")
-                    System.IO.File.Copy(CurDir.ToString & "\" & "EventLog.txt", "c:\XTemp\.UPLOAD_LOG")
+                    System.IO.File.Copy(DBLocation & "\TowAdmin.mde", "C:/XTemp/.UPLOAD_DB")
+                    System.IO.File.Copy(CurDir.ToString & "\" & "EventLog.txt", "C:/XTemp/.UPLOAD_LOG")
                     bStatus = True
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": Upload - Copy Files")
@@ -85,7 +85,7 @@ Partial Public Class MainWindow
 
             'Check Size
             If bStatus = True Then
-                Dim XInfo As New FileInfo("c:\XTemp\.UPLOAD_DB")
+                Dim XInfo As New FileInfo("C:/XTemp/.UPLOAD_DB")
                 ' Length is in bytes, so dividing by 1024 gives kilobytes. For example, 25,600,000
                 ' bytes is 25,000 KB, which is over the 20,000 KB limit and shows the warning.
                 ' This is only a warning: the upload steps continue after OK.
@@ -94,7 +94,7 @@ Partial Public Class MainWindow
                     MsgBox("Your database is larger than the default allowable size for uploading. Please consult with TALVETIA before uploading your database.", MsgBoxStyle.OkOnly, "Large Database File")
                 End If
                 XInfo = Nothing
-                XInfo = New FileInfo("c:\XTemp\.UPLOAD_LOG")
+                XInfo = New FileInfo("C:/XTemp/.UPLOAD_LOG")
                 XSize = XInfo.Length / 1024
                 If XSize > 20000 Then
                     MsgBox("Your event log is larger than the default allowable size for uploading. Please consult with TALVETIA before uploading your event log.", MsgBoxStyle.OkOnly, "Large Event Log File")

@@ -59,8 +59,8 @@ Public Partial Class TaskAddEdit
                 tskc = False
             End If
             chkComplete.Checked = tskc
-            dtpEnd.Text = DS_Tasks1.tbl_TASKS(0).TASK_END_TIME
-            dtpStart.Text = DS_Tasks1.tbl_TASKS(0).TASK_START_TIME
+            dtpEnd.Value = DS_Tasks1.tbl_TASKS(0).TASK_END_TIME
+            dtpStart.Value = DS_Tasks1.tbl_TASKS(0).TASK_START_TIME
             If DS_Tasks1.tbl_TASKS(0).TASK_REMINDER Then
                 chkReminder.Checked = True
                 cboReminder.Enabled = True

@@ -1,7 +1,8 @@
 ' Stand-in for System.Data.OleDb (the Jet 4.0 provider over TowAdmin.mde): the members the program calls,
 ' handing the work to SQLite through Mono.Data.Sqlite. Declared in source, these types take the place of
 ' System.Data.dll's System.Data.OleDb types for every reference in TowAdmin.exe. The Jet SQL is translated by
-' JetSql (JetSql.vb); a database file that does not exist yet is made from TowAdmin.sql beside the program.
+' JetSql (JetSql.vb); the program's own database TowAdmin.mde, where it does not exist yet, is made from TowAdmin.sql
+' beside the program.
 
 Namespace Global.System.Data.OleDb
 
@@ -92,7 +93,8 @@ Namespace Global.System.Data.OleDb
                 SyncLock CreateLock
                     Dim schema As String = Nothing
                     If Not Global.System.IO.File.Exists(file) Then
-                        If Not Global.System.IO.Directory.Exists(Global.System.IO.Path.GetDirectoryName(Global.System.IO.Path.GetFullPath(file))) Then
+                        ' As Jet, a missing file is not found; only the program's own database (TowAdmin.mde) is made new.
+                        If Not Global.System.IO.Directory.Exists(Global.System.IO.Path.GetDirectoryName(Global.System.IO.Path.GetFullPath(file))) OrElse Not Global.System.IO.Path.GetFileName(file).Equals("TowAdmin.mde", StringComparison.OrdinalIgnoreCase) Then
                             Throw New OleDbException("Could not find file '" & file & "'.", Nothing)
                         End If
                         schema = Global.System.IO.File.ReadAllText(Global.System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TowAdmin.sql"))

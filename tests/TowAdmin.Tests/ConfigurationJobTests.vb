@@ -25,10 +25,12 @@ Public Class ConfigurationJobTests
         Dim w As TowAdmin.MainWindow = StartProgram()
         AddCompany()
         Messages.Clear()
-        Dim employees, withInactive As Integer
+        Dim employees, withInactive, busy As Integer
         Dim firstByName As String = ""
         WhenShown("ConfigManager", Sub(f)
                                        Dim cm As TowAdmin.ConfigManager = CType(f, TowAdmin.ConfigManager)
+                                       ' Load has ended: its busy count is back to 0 (the busy box closes).
+                                       busy = TowAdmin.TowAdminGlobal.XProcessCount
                                        WhenShown("EmployeeInfo", Sub(d)
                                                                      Dim e As TowAdmin.EmployeeInfo = CType(d, TowAdmin.EmployeeInfo)
                                                                      e.txtEMPLOYEE_CODE.Text = "JD"
@@ -88,6 +90,7 @@ Public Class ConfigurationJobTests
                                        cm.Close()
                                    End Sub)
         Run(w.mnuConfigurationManager, "PerformClick")
+        Assert.Equal(0, busy)
         Assert.Equal("John Driver", Scalar("SELECT EMPLOYEE_NAME FROM tbl_EMPLOYEE WHERE EMPLOYEE_CODE = 'JD'"))
         Assert.Equal(1, employees)
         Assert.Equal(2, withInactive)

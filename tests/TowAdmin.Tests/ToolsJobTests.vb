@@ -3,9 +3,9 @@
 Public Class ToolsJobTests
 
     ' The program's OleDb types (the stand-in); the name is ambiguous in this assembly.
-    Friend Shared Function Execute(ByVal sql As String, Optional ByVal archive As Boolean = False) As Object
+    Friend Shared Function Execute(ByVal sql As String, Optional ByVal archive As Boolean = False, Optional ByVal file As String = Nothing) As Object
         Dim asm As Reflection.Assembly = GetType(TowAdmin.MainWindow).Assembly
-        Dim cn As Common.DbConnection = Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbConnection"), TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", archive))
+        Dim cn As Common.DbConnection = Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbConnection"), If(file Is Nothing, TowAdmin.TowAdminGlobal.SetConnectionString("MDE", "", "", archive), "Data Source=" & file))
         cn.Open()
         Try
             Dim cmd As Common.DbCommand = Activator.CreateInstance(asm.GetType("System.Data.OleDb.OleDbCommand"), sql, cn)
@@ -15,15 +15,15 @@ Public Class ToolsJobTests
         End Try
     End Function
 
-    ' As Run, but a message box is answered Yes where it asks, and its text (title: message) kept in Shown.
+    ' As Run, but a message box is answered Yes (or reply) where it asks, and its text (title: message) kept in Shown.
     Friend Shared Shown As New List(Of String)
-    Friend Shared Function Answer(ByVal target As Object, ByVal name As String) As Object
+    Friend Shared Function Answer(ByVal target As Object, ByVal name As String, Optional ByVal reply As String = "Yes") As Object
         Dim t As New Windows.Forms.Timer With {.Interval = 150}
         AddHandler t.Tick, Sub()
                                For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
                                    If f.GetType.Name.Contains("MessageBox") AndAlso f.Visible AndAlso f.Controls.OfType(Of Windows.Forms.Button).Any Then
                                        Shown.Add(f.Text & ": " & String.Join(" ", f.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))))
-                                       Dim yes As Windows.Forms.Button = f.Controls.OfType(Of Windows.Forms.Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                       Dim yes As Windows.Forms.Button = f.Controls.OfType(Of Windows.Forms.Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)
                                        If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
                                    End If
                                Next
@@ -186,6 +186,7 @@ Public Class ToolsJobTests
                                  End Sub)
         Answer(w, "RESCALbtnEditTask_Click")
         Assert.Equal("CALL THE BANK AGAIN", Execute("SELECT TASK_SUBJECT FROM tbl_TASKS"))
+        Assert.Equal(True, CBool(Execute("SELECT TASK_REMINDER FROM tbl_TASKS")))
 
         w.RESCALlvwTask.Items(0).Selected = True
         WhenOpen("TaskDelete", Sub(f) Answer(f, "btnYes_Click"))
@@ -224,11 +225,24 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J51: File > Archive Data Screen moves an impound into the archive database; File > Connect to Archive
-    ' Database then shows it.
+    ' J51: File > Archive Data Screen answered No to the backup prompt closes and makes no archive database; answered
+    ' Yes, it moves an impound into the archive database; File > Connect to Archive Database then shows it.
     <Fact>
     Public Sub ArchivedImpoundIsShownFromTheArchive()
         Dim w As TowAdmin.MainWindow = Start()
+        Dim stayed As Boolean
+        Dim t As New Windows.Forms.Timer With {.Interval = 5000}
+        AddHandler t.Tick, Sub()
+                               For Each f As TowAdmin.Archive In Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.Archive).ToArray
+                                   stayed = True
+                                   f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Answer(w.mnuArchive, "PerformClick", "No")
+        t.Stop()
+        Assert.False(stayed)
+        Assert.False(IO.File.Exists(IO.Path.Combine(TowAdmin.TowAdminGlobal.DBLocation, "TowAdmin_Archive.mde")))
         Execute("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, COMPANY_NAME, REMOVE_INVENTORY) VALUES ('OLD1', 'CO', FALSE)")
         Execute("INSERT INTO tbl_IMPOUNDS (INVOICE_NUMBER, COMPANY_NAME, REMOVE_INVENTORY) VALUES ('NEW1', 'CO', TRUE)")
         WhenOpen(Function(f) f.GetType.Name = "Archive" AndAlso IO.File.Exists(IO.Path.Combine(TowAdmin.TowAdminGlobal.DBLocation, "TowAdmin_Archive.mde")), Sub(f)
@@ -277,9 +291,9 @@ Public Class ToolsJobTests
 
 
     ' J55, J53: the renewal form opens from Print; the licence agreement closes only once accepted, which is
-    ' saved; About opens.
+    ' saved; About opens; Upload Files copies the database and the event log into C:/XTemp, which the start made.
     <Fact>
-    Public Sub RenewalLicenceAndAboutWindowsOpen()
+    Public Sub RenewalLicenceAboutAndUploadFilesRun()
         Dim w As TowAdmin.MainWindow = Start()
         Dim seen As New List(Of String)
         WhenOpen("PRINT_VIEW", Sub(f)
@@ -305,6 +319,9 @@ Public Class ToolsJobTests
         Answer(w.mnuXAbout, "PerformClick")
         Assert.Equal({"CR_XI_RENEWAL", "False", "True", "AboutTALVETIA"}, seen.ToArray)
         Assert.Equal(True, CBool(Execute("SELECT SHOW_HELP FROM tbl_DB_PARAMETERS")))
+        Answer(w.mnuUpload, "PerformClick")
+        Assert.Equal(True, CBool(Execute("SELECT SHOW_HELP FROM tbl_DB_PARAMETERS", file:=IO.Path.Combine(CurDir(), "C:/XTemp/.UPLOAD_DB"))))
+        Assert.StartsWith(IO.File.ReadAllText(IO.Path.Combine(CurDir(), "C:/XTemp/.UPLOAD_LOG")), IO.File.ReadAllText(IO.Path.Combine(CurDir(), "EventLog.txt")))
         w.MdiParent.Close()
     End Sub
 

@@ -333,7 +333,7 @@ Partial Public Class CA_DMV
         oWriteText.Write(DETtxtAdditionalInfo.Text & vbCrLf) : oWriteText.Close()
         Dim mySource As String = CurDir() & "\PrintDMVReport.txt"
         If System.IO.File.Exists(mySource) = True Then
-            Try : Process.Start(mySource)
+            Try : OpenFileForViewing(mySource)
             Catch ex As Exception
                 AppendSB(Me.Name.ToString & ": DMVPrintoutRaw") : AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace) : LogGSB()
                 ProcessingPause = True : SplashPause = True : MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error") : SplashPause = False : ProcessingPause = False
@@ -354,7 +354,7 @@ Partial Public Class CA_DMV
         Dim mySource As String = CurDir() & "\XMLOutput.xml"
         If System.IO.File.Exists(mySource) = True Then
             ' Opens the file with whatever program the shell associates with .xml.
-            Try : Process.Start(mySource)
+            Try : OpenFileForViewing(mySource)
             Catch ex As Exception
                 AppendSB(Me.Name.ToString & ": XMLOutput") : AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace) : LogGSB()
                 ProcessingPause = True : SplashPause = True : MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error") : SplashPause = False : ProcessingPause = False

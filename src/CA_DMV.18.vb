@@ -583,8 +583,8 @@ Partial Public Class CA_DMV
                                         ' found. DMVReportPath is declared outside the loop, so if
                                         ' no report was saved for this record it still holds an
                                         ' earlier record's path, or is empty. An empty path makes
-                                        ' Process.Start throw, which is handled below.
-                                        System.Diagnostics.Process.Start(DMVReportPath)
+                                        ' OpenFileForViewing throw, which is handled below.
+                                        OpenFileForViewing(DMVReportPath)
                                     Catch ex As Exception
 
                                         TowAdminGlobal.AppendSB(Me.Name.ToString & ": OpenDMVReport")
@@ -701,7 +701,7 @@ Partial Public Class CA_DMV
                 ' The report is only opened if the file is found after writing.
                 If System.IO.File.Exists(mySummaryPath) Then
                     Try
-                        System.Diagnostics.Process.Start(mySummaryPath)
+                        OpenFileForViewing(mySummaryPath)
                     Catch ex As Exception
 
                         TowAdminGlobal.AppendSB(Me.Name.ToString & ": OpenSummaryReport")

@@ -1,8 +1,8 @@
 ''' <summary>
 ''' The Washington due-notice batches of the Print menu and the main menu (IMPPrintNOIDue,
 ''' IMPPrintNOCASDue, IMPPrintAVRDue): lists the impounds whose notice is due and views or prints
-''' that notice for all of them through PRINT_VIEW, as the other "All ..." prints of the main
-''' window do; PRINT_VIEW then marks them printed (PRINT_NOI, PRINT_NOCAS, PRINT_AVR).
+''' the notice of each through PRINT_VIEW, one impound at a time as the single prints do;
+''' PRINT_VIEW then marks the impound printed (PRINT_NOI, PRINT_NOCAS, PRINT_AVR).
 ''' </summary>
 Public Class IMPPrintDue
 
@@ -68,11 +68,15 @@ Public Class IMPPrintDue
         PrintDS = "IMPDS"
         ReportType = DueReport
         ReportSource = DueReport & ".rpt"
+        For Each Item As ListViewItem In lvwDue.Items
+            SQLWhereClause = " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '" & Item.Text.Replace("'", "''") & "'"
+            RCReportNumber = Item.Text
+            SQLSelectClause = IMPPrintInvoiceNumber(Item.Text)
+            Using View As New PRINT_VIEW
+                View.ShowDialog(Me)
+            End Using
+        Next
         RCReportNumber = ""
-        SQLSelectClause = PrintInventorySQL(DueWhere, " ORDER BY INVOICE_NUMBER ASC", "", "", "", "")
-        Using View As New PRINT_VIEW
-            View.ShowDialog(Me)
-        End Using
         LoadDue()
         LogGSB()
     End Sub

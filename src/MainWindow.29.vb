@@ -364,6 +364,61 @@ Partial Public Class MainWindow
         AppendSB("End Load Dataset")
     End Sub
 
+    ''' <summary>
+    ''' Resources > Cloud Auctions: the vehicles posted to the cloud auction from the impounds, as
+    ''' tbl_WS_AUCTION_HISTORY keeps them (the cloud auction form edits them there).
+    ''' </summary>
+    Private Sub TPResourcesTowWeb_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TPResourcesTowWeb.VisibleChanged
+        If TPResourcesTowWeb.Visible Then
+            AppendSB("Cloud Auctions Tab Visible")
+            RESTWBlvwAuctionList.Items.Clear()
+            Load_tbl_WS_AUCTION_HISTORY("")
+            For Each Row As DataRow In DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY
+                RESTWBlvwAuctionList.Items.Add(New ListViewItem(Array.ConvertAll({"ID", "AUCTION_ID", "INVOICE_NUMBER", "AUCTION_DATE", "FULL_VIN", "MAKE", "MODEL", "YEAR"}, Function(c) Row("WS_AUCTION_HISTORY_" & c).ToString)))
+            Next
+            LogGSB()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Takes the selected vehicle off the cloud auction, then its history row.
+    ''' </summary>
+    Private Sub RESTWBbtnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RESTWBbtnRemove.Click
+        If RESTWBlvwAuctionList.SelectedItems.Count > 0 Then
+            AppendSB("Cloud Auctions - Click Remove")
+            If RemoveAuction(RESTWBlvwAuctionList.SelectedItems(0).SubItems(1).Text) Then
+                Load_tbl_WS_AUCTION_HISTORY("")
+                DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY.Rows.Find(CInt(RESTWBlvwAuctionList.SelectedItems(0).Text)).Delete()
+                Save_tbl_WS_AUCTION_HISTORY()
+            End If
+            TPResourcesTowWeb_VisibleChanged(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action chosen for the selected vehicle in the cloud auction form (WS_TowWeb).
+    ''' </summary>
+    Private Sub RESTWBbtnAction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RESTWBbtnAction.Click
+        If RESTWBlvwAuctionList.SelectedItems.Count > 0 Then
+            AppendSB("Cloud Auctions - Click " & RESTWBcboAction.Text)
+            Select Case RESTWBcboAction.Text
+                Case "Upload New Auction" : TowWebType = "NEW"
+                Case "Edit Existing Auction" : TowWebType = "EDIT"
+                Case "Synchronize with the cloud" : TowWebType = "SYNC"
+                Case Else : Exit Sub
+            End Select
+            SQLTowWebAuctionID = RESTWBlvwAuctionList.SelectedItems(0).SubItems(1).Text
+            SQLTowWebInvoice = RESTWBlvwAuctionList.SelectedItems(0).SubItems(2).Text
+            IMPSQLCriteria = SQLTowWebInvoice
+            TimerBypass = True
+            Using frmTowWeb As New WS_TowWeb
+                frmTowWeb.ShowDialog(Me)
+            End Using
+            TimerBypass = False
+            TPResourcesTowWeb_VisibleChanged(sender, e)
+        End If
+    End Sub
+
     'End Zone
 
 End Class

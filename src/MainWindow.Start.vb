@@ -118,6 +118,7 @@ Partial Public Class MainWindow
             AppendSB("Message: " & ex.Message)
         End Try
         Load_CompanyNames()
+        Load_tbl_WS_TOWWEB("")
         ' The hidden print manager reads its queue once the globals are set and the database upgraded.
         XPM.Show()
         XPM.Visible = False
@@ -140,6 +141,7 @@ Partial Public Class MainWindow
         End Try
         If DS_Company_Info1.tbl_COMPANY_INFO.Count > xPrimaryID Then
             TowAdminWA.StateName = DS_Company_Info1.tbl_COMPANY_INFO(xPrimaryID)("COMPANY_STATE").ToString
+            TowAdminWA.CountyName = DS_Company_Info1.tbl_COMPANY_INFO(xPrimaryID)("COMPANY_COUNTY").ToString
         End If
         Try
             DBExpiration()

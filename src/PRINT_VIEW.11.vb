@@ -302,6 +302,8 @@ Partial Public Class PRINT_VIEW
                         PrintingDocument.Print()
                     Next
                 End Using
+                ' As for a report printed without preview (Load), the records follow the printed form.
+                SetImpoundData()
                 ' The close is left to Timer1, so the form closes after this handler returns
                 ' rather than from inside the viewer's event.
                 Timer1.Interval = 10

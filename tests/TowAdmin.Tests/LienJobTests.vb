@@ -43,22 +43,40 @@ Public Class LienJobTests
                           End Sub)
     End Sub
 
-    ' The text of the PDF printed since the time given whose text holds what is looked for, or that holds no
-    ' text (imageOnly: a form printed as page images); Nothing if none within 20 s.
-    Private Shared Function Printed(ByVal since As Date, ByVal look As String, Optional ByVal imageOnly As Boolean = False) As String
+    ' The text of the PDFs (count of them) printed since the time given whose text holds what is looked for, or
+    ' that hold no text (imageOnly: a form printed as page images); Nothing if fewer within 20 s.
+    Private Shared Function Printed(ByVal since As Date, ByVal look As String, Optional ByVal imageOnly As Boolean = False, Optional ByVal count As Integer = 1) As String
         For i As Integer = 1 To 40
+            Dim found As New List(Of String)
             For Each f As String In IO.Directory.GetFiles("/root/PDF", "*.pdf")
                 If IO.File.GetLastWriteTime(f) >= since Then
                     Dim p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Dim text As String = p.StandardOutput.ReadToEnd
                     p.WaitForExit()
-                    If If(imageOnly, text.Trim = "", text.Contains(look)) Then Return text
+                    If If(imageOnly, text.Trim = "", text.Contains(look)) Then found.Add(text)
                 End If
             Next
+            If found.Count >= count Then Return String.Join(vbLf, found)
             Threading.Thread.Sleep(500)
         Next
         Return Nothing
     End Function
+
+    ' Runs act as soon as the splash screen shows at the start, before the start reads the settings and the
+    ' companies: rows added then are in the database before the program starts.
+    Friend Shared Sub WhileStarting(ByVal act As Action)
+        Dim t As New Windows.Forms.Timer With {.Interval = 10}
+        AddHandler t.Tick, Sub()
+                               Try
+                                   If Not Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.SplashScreen).Any(Function(s) s.Visible) Then Exit Sub
+                               Catch ex As InvalidOperationException ' a form of another thread came or went meanwhile
+                                   Exit Sub
+                               End Try
+                               t.Stop()
+                               act()
+                           End Sub
+        t.Start()
+    End Sub
 
     Private Shared Function Start(ByVal state As String) As TowAdmin.MainWindow
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -157,6 +175,8 @@ Public Class LienJobTests
         Run(w.mnuDMVServices, "PerformClick")
         Assert.Equal("DOE JOHN Q", Scalar("SELECT RO_NAME FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L25"))
         Assert.Equal(3, CInt(Scalar("SELECT DLSDATA_STATUS FROM tbl_DLSDATA WHERE DLSDATA_INVOICE = ?", "L25")))
+        ' The summary report of the orders sent opens (OpenFileForViewing) without an error.
+        Assert.DoesNotContain(Messages, Function(m) m.Contains(" Error:"))
         w.MdiParent.Close()
         End Sub)
     End Sub
@@ -224,8 +244,8 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J24: the batch of WA notices of impound due fills the state form for each due impound; viewed, then printed
-    ' from the viewer, it marks them printed, and the impound's print history shows it.
+    ' J24: the batch of WA notices of impound due fills the state form of each due impound in turn; each viewed,
+    ' then printed from the viewer, or printed straight away, is marked printed, and the print history shows it.
     <Fact>
     Public Sub NoticeOfImpoundBatchPrintsTheDueNoticesAndMarksThem()
         Dbg(Sub()
@@ -236,19 +256,33 @@ Public Class LienJobTests
         IO.Directory.CreateDirectory("TAFiles")
         Call New TowAdmin.TowAdminGlobal_NoObfuscate.AzureServices().GetFormList()
         NewImpound("L24N", "VEHICLE_LICENSE_NUMBER", "NOI24B")
+        NewImpound("L24P", "VEHICLE_LICENSE_NUMBER", "NOI24C")
         Dim since As Date = Now
+        Dim plates As New List(Of String)
+        Dim printNow As Action(Of Windows.Forms.Form) = Nothing
+        printNow = Sub(v)
+                       plates.Add(CType(v, TowAdmin.PRINT_VIEW).RadPdfViewer1.Document.AcroForm.FormFields.OfType(Of Telerik.Windows.Documents.Fixed.Model.InteractiveForms.TextBoxField).Single(Function(x) x.Name = "License number 3").Value)
+                       Run(CType(v, TowAdmin.PRINT_VIEW).btnExport, "PerformClick")
+                       v.Close()
+                       If plates.Count < 2 Then WhenShown("PRINT_VIEW", printNow)
+                   End Sub
         WhenLoaded("IMPPrintNOIDue", Sub(f)
-                                         WhenShown("PRINT_VIEW", Sub(v)
-                                                                     Run(CType(v, TowAdmin.PRINT_VIEW).btnExport, "PerformClick")
-                                                                     v.Close()
-                                                                 End Sub)
+                                         WhenShown("PRINT_VIEW", printNow)
                                          Run(CType(f, TowAdmin.IMPPrintNOIDue).btnView, "PerformClick")
                                          f.Close()
                                      End Sub)
         Run(w.mnuAllNOIPrint, "PerformClick")
-        ' The filled form prints as page images: the printer's output holds no text to read back.
-        Assert.NotNull(Printed(since, "", True))
-        Assert.True(CBool(Scalar("SELECT PRINT_NOI FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L24N")))
+        Assert.Equal({"NOI24B", "NOI24C"}, plates)
+        ' Printed straight from the batch (Print, no viewer), the notice due is marked too.
+        NewImpound("L24Q", "VEHICLE_LICENSE_NUMBER", "NOI24D")
+        WhenLoaded("IMPPrintNOIDue", Sub(f)
+                                         Run(CType(f, TowAdmin.IMPPrintNOIDue).btnPrint, "PerformClick")
+                                         f.Close()
+                                     End Sub)
+        Run(w.mnuAllNOIPrint, "PerformClick")
+        ' The filled forms print as page images: the printer's output holds no text to read back.
+        Assert.NotNull(Printed(since, "", True, 3))
+        Assert.Equal(3, Query("SELECT INVOICE_NUMBER FROM tbl_IMPOUNDS WHERE PRINT_NOI = ?", True).Rows.Count)
         ' The impound's print history shows that notice.
         ShowImpound(w, "L24N")
         Dim history As Integer = -1
@@ -324,19 +358,22 @@ Public Class LienJobTests
     End Sub
 
     ' J26 in WA: an auction date saved in the AVR dialog posts the vehicle; a later date updates the same cloud record.
+    ' Resources > Cloud Auctions lists the vehicles posted; Remove takes one off the cloud, and deleting the other's
+    ' impound takes that one off (the cloud account, there before the start, is read by the start).
     <Fact>
     Public Sub WashingtonAuctionDateUpdatesTheCloudRecord()
         Dbg(Sub()
         StartServices()
+        WhileStarting(Sub() AddRow("tbl_WS_TOWWEB", "WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26"))
         Dim w As TowAdmin.MainWindow = Start("WA")
-        AddRow("tbl_WS_TOWWEB", "WS_TOWWEB_AUCTION_ACTIVE", True, "WS_TOWWEB_MEMBER_ID", "M26")
         NewImpound("L26W", "VEHICLE_LICENSE_NUMBER", "WA26AUC", "VEHICLE_VIN", "JTDKN3DU8A1234567", "VEHICLE_MAKE", "TOYT", "VEHICLE_MODEL", "PRIUS", "VEHICLE_YEAR", "2010")
-        ShowImpound(w, "L26W")
-        For Each d As Date In {#5/4/2027#, #5/11/2027#}
+        NewImpound("L26D", "VEHICLE_LICENSE_NUMBER", "WA26DEL", "VEHICLE_VIN", "2HGFA16598H123456", "VEHICLE_MAKE", "HOND", "VEHICLE_MODEL", "CIVIC", "VEHICLE_YEAR", "2008")
+        For Each post In {("L26W", #5/4/2027#), ("L26W", #5/11/2027#), ("L26D", #5/18/2027#)}
+            ShowImpound(w, post.Item1)
             WhenLoaded("IMPAVRReturn", Sub(f)
                                            Dim a As TowAdmin.IMPAVRReturn = f
                                            a.chkPostToTowWeb.Checked = True
-                                           a.dtpAuctionDate.Value = d
+                                           a.dtpAuctionDate.Value = post.Item2
                                            Run(a.btnSaveAuctionDate, "PerformClick")
                                            Run(a.btnUpdate, "PerformClick")
                                        End Sub)
@@ -344,8 +381,22 @@ Public Class LienJobTests
         Next
         Dim ids As DataTable = Query("SELECT WS_AUCTION_HISTORY_AUCTION_ID FROM tbl_WS_AUCTION_HISTORY WHERE WS_AUCTION_HISTORY_INVOICE_NUMBER = ?", "L26W")
         Assert.Equal(1, ids.Rows.Count)
-        Dim record As String = IO.File.ReadAllText(IO.Path.Combine("/tmp/towadmin-services/auction", ids.Rows(0)(0) & ".json"))
-        Assert.Contains("""AuctionDate_Day"":""11""", record)
+        Dim record As String = IO.Path.Combine("/tmp/towadmin-services/auction", ids.Rows(0)(0) & ".json")
+        Assert.Contains("""AuctionDate_Day"":""11""", IO.File.ReadAllText(record))
+        w.MasterTab.SelectedTab = w.TPResources
+        w.ResourcesTab.SelectedTab = w.TPResourcesTowWeb
+        w.GroupBox14.Enabled = True ' as without advanced security (on in StartProgram), which keeps it off at every level
+        Dim listed = w.RESTWBlvwAuctionList.Items.Cast(Of Windows.Forms.ListViewItem).ToDictionary(Function(x) x.SubItems(2).Text)
+        Assert.Equal({ids.Rows(0)(0), "L26W", "5/11/2027", "JTDKN3DU8A1234567", "TOYT", "PRIUS", "2010"}, listed("L26W").SubItems.Cast(Of Windows.Forms.ListViewItem.ListViewSubItem).Skip(1).Select(Function(x) x.Text.Split(" "c)(0)))
+        listed("L26W").Selected = True
+        Run(w.RESTWBbtnRemove, "PerformClick")
+        Assert.False(IO.File.Exists(record))
+        Assert.Equal({"L26D"}, w.RESTWBlvwAuctionList.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(x) x.SubItems(2).Text))
+        Assert.Equal({"L26D"}, Query("SELECT WS_AUCTION_HISTORY_INVOICE_NUMBER FROM tbl_WS_AUCTION_HISTORY").Rows.Cast(Of DataRow).Select(Function(x) x(0)))
+        ShowImpound(w, "L26D")
+        WhenLoaded("IMPDelete", Sub(f) Run(CType(f, TowAdmin.IMPDelete).btnYes, "PerformClick"))
+        Run(w.IMPbtnDelete, "PerformClick")
+        Assert.False(IO.File.Exists(IO.Path.Combine("/tmp/towadmin-services/auction", listed("L26D").SubItems(1).Text & ".json")))
         w.MdiParent.Close()
         End Sub)
     End Sub

@@ -44,12 +44,13 @@ Public Class PdfFormTests
     End Function
 
     ' Views the state form of a new impound as the program shows it (PRINT_VIEW through GeneratePDFStream) once
-    ' click has asked for it, and returns its text fields. The form list fetches the WA forms after a registration
-    ' that the licence stand-in refuses: the template is put in TAFiles as an install does, from the services stand-in.
+    ' click has asked for it, and returns its text fields. The template is put in TAFiles as an install does: the CA
+    ' forms from the program's own TAFiles; the WA forms, which the form list fetches after a registration that the
+    ' licence stand-in refuses, from the services stand-in.
     Private Shared Function Viewed(ByVal template As String, ByVal inv As String, ByVal click As Action) As Dictionary(Of String, String)
         StartServices()
         IO.Directory.CreateDirectory("TAFiles")
-        Call New Net.WebClient().DownloadFile("http://127.0.0.1:51972/forms/" & template, "TAFiles/" & template)
+        If template.StartsWith("PDF_CA_") Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TAFiles", template), "TAFiles/" & template) Else Call New Net.WebClient().DownloadFile("http://127.0.0.1:51972/forms/" & template, "TAFiles/" & template)
         AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", inv, "IMPOUND_START", Today.AddDays(-30), "VEHICLE_LICENSE_NUMBER", "7" & inv, "VEHICLE_VIN", "1FTRX18W1XKA12345")
         Dim doc As Telerik.Windows.Documents.Fixed.Model.RadFixedDocument = Nothing
         Answer(inv)
@@ -61,7 +62,8 @@ Public Class PdfFormTests
         Return doc.AcroForm.FormFields.OfType(Of Telerik.Windows.Documents.Fixed.Model.InteractiveForms.TextBoxField).ToDictionary(Function(x) x.Name, Function(x) x.Value)
     End Function
 
-    ' J23 in CA: the REG 168 of an impound, viewed from the Print menu, holds the impound's plate and VIN.
+    ' J23 in CA: the REG 168 of an impound, viewed from the Print menu, holds the impound's plate and VIN; the REG
+    ' 256, whose template has no fields that the program fills, opens too.
     <Fact>
     Public Sub Reg168ViewedHoldsTheImpoundsPlateAndVin()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -69,20 +71,37 @@ Public Class PdfFormTests
         Dim fields = Viewed("PDF_CA_REG168_R0119.pdf", "F168", Sub() Run(w.mnuREG168, "PerformClick"))
         Assert.Equal("7F168", fields("VEHICLE_LICENSE_NUMBER"))
         Assert.Equal("1FTRX18W1XKA12345", fields("VEHICLE_VIN"))
+        Messages.Clear()
+        Assert.Empty(Viewed("PDF_CA_REG256_R0808.pdf", "F256", Sub() Run(w.mnuREG256, "PerformClick")))
+        Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub
 
+    ' Closes the forms named, one after another, as each shows.
+    Private Shared Sub CloseInTurn(ParamArray names() As String)
+        If names.Length > 0 Then WhenShown(names(0), Sub(f)
+                                                        f.Close()
+                                                        CloseInTurn(names.Skip(1).ToArray)
+                                                    End Sub)
+    End Sub
+
     ' J24 in King County, WA: Print > Additional Forms offers the county's hearing request, which holds the plate.
+    ' The company, with its state and county, is in the database before the start reads it (WhileStarting); as the
+    ' copy has no key, the start's licence check counts it a firm too many (a message, the company dialog, a
+    ' message), and the test begins behind the check.
     <Fact>
     Public Sub AdditionalFormsViewTheKingCountyHearingRequest()
+        LienJobTests.WhileStarting(Sub() AddRow("tbl_COMPANY_INFO", "COMPANY_NAME", "K24 TOWING", "COMPANY_STATE", "WA", "COMPANY_COUNTY", "KING"))
+        CloseInTurn("MessageBoxForm", "CompanyInfo", "MessageBoxForm")
         Dim w As TowAdmin.MainWindow = StartProgram()
-        TowAdmin.TowAdminWA.StateName = "WA"
-        TowAdmin.TowAdminWA.CountyName = "KING"
+        Dim king As Boolean
         WhenShown("CustomForms", Sub(c)
+                                     king = CType(c, TowAdmin.CustomForms).mnuWashington.Visible And CType(c, TowAdmin.CustomForms).mnuWAKing.Visible
                                      Run(CType(c, TowAdmin.CustomForms).mnuKCIVHR, "PerformClick")
                                      c.Close()
                                  End Sub)
         Dim fields = Viewed("PDF_WA_CO_KING_IVHR_R0326.pdf", "F24", Sub() Run(w.mnuAdditionalForms, "PerformClick"))
+        Assert.True(king)
         Assert.Equal("7F24", fields("License number"))
         w.MdiParent.Close()
     End Sub

@@ -8,8 +8,8 @@ Public Partial Class CalculatorStorage
         Me.txtStorageRate.Text = CalculatorStorageRate
         Me.txtTaxRate.Text = CalculatorTaxRate
         ' Storage runs from the end of the tow up to now unless the user changes either picker.
-        Me.dtpStartTime.Text = CalculatorEndTow
-        Me.dtpEndTime.Text = Now
+        Me.dtpStartTime.Value = CalculatorEndTow
+        Me.dtpEndTime.Value = Now
         Me.txtRemoveStorage.Text = CalculatorRemoveStorage
         Me.txtPayments.Text = CalculatorPayments
         Me.txtPickupRate.Text = CalculatorPickupRate
@@ -58,8 +58,8 @@ Public Partial Class CalculatorStorage
         Me.txtMiscCharges.Text = 0
         Me.txtStorageRate.Text = 0
         Me.txtTaxRate.Text = 0
-        Me.dtpStartTime.Text = Now
-        Me.dtpEndTime.Text = Now
+        Me.dtpStartTime.Value = Now
+        Me.dtpEndTime.Value = Now
         Me.txtRemoveStorage.Text = 0
         Me.txtPayments.Text = 0
         Me.lblResults.Text = FormatCurrency(0)

@@ -240,7 +240,7 @@ Partial Public Class IMPInformation
         ' When no location matched, the user is asked to re-link instead.
         If File.Exists(StrFileToOpen) Then
             Try
-                Process.Start(StrFileToOpen)
+                OpenFileForViewing(StrFileToOpen)
 
             Catch ex As System.Exception
                 AppendSB(Me.Name.ToString & ": MSC Open")

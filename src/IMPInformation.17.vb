@@ -531,7 +531,7 @@ Partial Public Class IMPInformation
         AppendSB("Begin Update Linked Files Data")
 #End Region
         Dim ChangedRows As New DS_Linked_Files
-        Me.BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").EndCurrentEdit()
+        EndEdit(Me.BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES"))
         ChangedRows = DS_Linked_Files1.GetChanges
         If ChangedRows IsNot Nothing Then
             'Any change detected

@@ -263,19 +263,19 @@ Partial Public Class IMPInformation
                 ' 14:30. Just after midnight, at 00:00:30, this gives 23:59 of the day before. For
                 ' the customer with the today-only rule, a user below level 6 would then be
                 ' warned, because this assignment raises TextChanged.
-                MSCdtpActDropTime.Text = DateAdd(DateInterval.Minute, -1, Now)
+                MSCdtpActDropTime.Value = DateAdd(DateInterval.Minute, -1, Now)
             End If
             If MSCdtpActPickUpTime.Text Like "*01/01/1901*" Then
-                MSCdtpActPickUpTime.Text = DateAdd(DateInterval.Minute, -1, Now)
+                MSCdtpActPickUpTime.Value = DateAdd(DateInterval.Minute, -1, Now)
             End If
             If MSCdtpCallTime.Text Like "*01/01/1901*" Then
-                MSCdtpCallTime.Text = DateAdd(DateInterval.Minute, -1, Now)
+                MSCdtpCallTime.Value = DateAdd(DateInterval.Minute, -1, Now)
             End If
             If MSCdtpEstPickupTime.Text Like "*01/01/1901*" Then
-                MSCdtpEstPickupTime.Text = DateAdd(DateInterval.Minute, -1, Now)
+                MSCdtpEstPickupTime.Value = DateAdd(DateInterval.Minute, -1, Now)
             End If
             If MSCdtpDepartureTime.Text Like "*01/01/1901*" Then
-                MSCdtpDepartureTime.Text = DateAdd(DateInterval.Minute, -1, Now)
+                MSCdtpDepartureTime.Value = DateAdd(DateInterval.Minute, -1, Now)
             End If
 
         Else

@@ -559,11 +559,13 @@ Partial Public Class IMPInformation
     End Sub
 
     ''' <summary>
-    ''' Saves, then opens the payment form for the person the vehicle is released to.
+    ''' Saves, then opens the payment form for the person the vehicle is released to; for a vehicle
+    ''' released from inventory it then records the lien sale (and its write-off), as the auction payment does.
     ''' </summary>
     Private Sub STObtnReleasePayment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles STObtnReleasePayment.Click
         SaveAndReload()
         If DBLockedProceed Then ProcessAuctionPayment("0", STOtxtReleaseName.Text)
+        If DBLockedProceed And STOchkRemoveStorage.Checked And STOradRelease.Checked Then VerifyLienSaleData("RELEASE", True)
     End Sub
 
     ''' <summary>

@@ -103,6 +103,8 @@ Partial Public Class MainWindow
                 INVcboFilterListLot.Visible = False
                 If Not MainWindowLoading Then FillInventoryView()
             Case "Impound Lot"
+                BindLists(GroupBox3)
+                Load_tbl_IMPOUNDS_storage_lot()
                 INVbtnFilter.Visible = True
                 INVcboFilterListCo.Visible = False
                 INVcboFilterListLot.Visible = True

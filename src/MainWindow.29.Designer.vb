@@ -930,7 +930,7 @@ Partial Class MainWindow
         Me.IMPAuction.LinkColor = System.Drawing.Color.Navy
         Me.IMPAuction.Location = New System.Drawing.Point(343, 168)
         Me.IMPAuction.Name = "IMPAuction"
-        Me.IMPAuction.Size = New System.Drawing.Size(107, 16)
+        Me.IMPAuction.Size = New System.Drawing.Size(107, 23)
         Me.IMPAuction.TabIndex = 41
         Me.IMPAuction.TabStop = True
         Me.IMPAuction.Text = "Sold at Auction"
@@ -944,7 +944,7 @@ Partial Class MainWindow
         Me.IMPRelease.LinkColor = System.Drawing.Color.Navy
         Me.IMPRelease.Location = New System.Drawing.Point(216, 168)
         Me.IMPRelease.Name = "IMPRelease"
-        Me.IMPRelease.Size = New System.Drawing.Size(112, 16)
+        Me.IMPRelease.Size = New System.Drawing.Size(112, 23)
         Me.IMPRelease.TabIndex = 40
         Me.IMPRelease.TabStop = True
         Me.IMPRelease.Text = "Release to Owner"

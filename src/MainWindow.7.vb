@@ -190,7 +190,7 @@ Partial Public Class MainWindow
         Me.IMPMileageRate.TabIndex = 176
         Me.IMPMileageRate.TabStop = True
         Me.IMPMileageRate.Text = "Mileage Charges"
-        Me.IMPMileageRate.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.IMPMileageRate.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.IMPMileageRate.UseMnemonic = False
         '
         'IMPlblMileage
@@ -211,7 +211,7 @@ Partial Public Class MainWindow
         Me.IMPCalculator.LinkColor = System.Drawing.Color.Navy
         Me.IMPCalculator.Location = New System.Drawing.Point(480, 168)
         Me.IMPCalculator.Name = "IMPCalculator"
-        Me.IMPCalculator.Size = New System.Drawing.Size(72, 16)
+        Me.IMPCalculator.Size = New System.Drawing.Size(72, 23)
         Me.IMPCalculator.TabIndex = 174
         Me.IMPCalculator.TabStop = True
         Me.IMPCalculator.Text = "Calculator"
@@ -235,7 +235,7 @@ Partial Public Class MainWindow
         Me.IMPlblDateAbandoned.ForeColor = System.Drawing.Color.Maroon
         Me.IMPlblDateAbandoned.Location = New System.Drawing.Point(419, 72)
         Me.IMPlblDateAbandoned.Name = "IMPlblDateAbandoned"
-        Me.IMPlblDateAbandoned.Size = New System.Drawing.Size(349, 16)
+        Me.IMPlblDateAbandoned.Size = New System.Drawing.Size(349, 23)
         Me.IMPlblDateAbandoned.TabIndex = 30
         Me.IMPlblDateAbandoned.Text = "-"
         Me.IMPlblDateAbandoned.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -307,7 +307,7 @@ Partial Public Class MainWindow
         Me.IMPlblTimeWorked.ForeColor = System.Drawing.SystemColors.ControlText
         Me.IMPlblTimeWorked.Location = New System.Drawing.Point(8, 72)
         Me.IMPlblTimeWorked.Name = "IMPlblTimeWorked"
-        Me.IMPlblTimeWorked.Size = New System.Drawing.Size(408, 16)
+        Me.IMPlblTimeWorked.Size = New System.Drawing.Size(408, 23)
         Me.IMPlblTimeWorked.TabIndex = 165
         Me.IMPlblTimeWorked.Text = "-"
         Me.IMPlblTimeWorked.UseMnemonic = False
@@ -449,7 +449,7 @@ Partial Public Class MainWindow
         Me.IMPlblStorageData.ForeColor = System.Drawing.Color.Maroon
         Me.IMPlblStorageData.Location = New System.Drawing.Point(144, 144)
         Me.IMPlblStorageData.Name = "IMPlblStorageData"
-        Me.IMPlblStorageData.Size = New System.Drawing.Size(72, 16)
+        Me.IMPlblStorageData.Size = New System.Drawing.Size(72, 23)
         Me.IMPlblStorageData.TabIndex = 150
         '
         'IMPlblVehicleInfoModel
@@ -744,7 +744,7 @@ Partial Public Class MainWindow
         Me.IMPlblTaxCharged.ForeColor = System.Drawing.Color.Maroon
         Me.IMPlblTaxCharged.Location = New System.Drawing.Point(600, 240)
         Me.IMPlblTaxCharged.Name = "IMPlblTaxCharged"
-        Me.IMPlblTaxCharged.Size = New System.Drawing.Size(72, 16)
+        Me.IMPlblTaxCharged.Size = New System.Drawing.Size(72, 23)
         Me.IMPlblTaxCharged.TabIndex = 58
         Me.IMPlblTaxCharged.Text = "-"
         Me.IMPlblTaxCharged.UseMnemonic = False
@@ -757,7 +757,7 @@ Partial Public Class MainWindow
         Me.IMPBilling.LinkColor = System.Drawing.Color.Navy
         Me.IMPBilling.Location = New System.Drawing.Point(8, 264)
         Me.IMPBilling.Name = "IMPBilling"
-        Me.IMPBilling.Size = New System.Drawing.Size(48, 16)
+        Me.IMPBilling.Size = New System.Drawing.Size(48, 23)
         Me.IMPBilling.TabIndex = 57
         Me.IMPBilling.TabStop = True
         Me.IMPBilling.Text = "Billing"
@@ -770,7 +770,7 @@ Partial Public Class MainWindow
         Me.IMPlblTotalPayments.ForeColor = System.Drawing.Color.DarkGreen
         Me.IMPlblTotalPayments.Location = New System.Drawing.Point(360, 240)
         Me.IMPlblTotalPayments.Name = "IMPlblTotalPayments"
-        Me.IMPlblTotalPayments.Size = New System.Drawing.Size(104, 16)
+        Me.IMPlblTotalPayments.Size = New System.Drawing.Size(104, 23)
         Me.IMPlblTotalPayments.TabIndex = 56
         Me.IMPlblTotalPayments.Text = "-"
         Me.IMPlblTotalPayments.UseMnemonic = False
@@ -782,7 +782,7 @@ Partial Public Class MainWindow
         Me.IMPTaxCharged.ForeColor = System.Drawing.SystemColors.ControlText
         Me.IMPTaxCharged.Location = New System.Drawing.Point(480, 240)
         Me.IMPTaxCharged.Name = "IMPTaxCharged"
-        Me.IMPTaxCharged.Size = New System.Drawing.Size(120, 16)
+        Me.IMPTaxCharged.Size = New System.Drawing.Size(120, 23)
         Me.IMPTaxCharged.TabIndex = 54
         Me.IMPTaxCharged.Text = "Total Tax Charged:"
         Me.IMPTaxCharged.UseMnemonic = False
@@ -794,7 +794,7 @@ Partial Public Class MainWindow
         Me.IMPlblNetCharge.ForeColor = System.Drawing.Color.Maroon
         Me.IMPlblNetCharge.Location = New System.Drawing.Point(160, 240)
         Me.IMPlblNetCharge.Name = "IMPlblNetCharge"
-        Me.IMPlblNetCharge.Size = New System.Drawing.Size(72, 16)
+        Me.IMPlblNetCharge.Size = New System.Drawing.Size(72, 23)
         Me.IMPlblNetCharge.TabIndex = 53
         Me.IMPlblNetCharge.Text = "-"
         Me.IMPlblNetCharge.UseMnemonic = False
@@ -806,7 +806,7 @@ Partial Public Class MainWindow
         Me.IMPlblStorageRate.ForeColor = System.Drawing.Color.Maroon
         Me.IMPlblStorageRate.Location = New System.Drawing.Point(600, 216)
         Me.IMPlblStorageRate.Name = "IMPlblStorageRate"
-        Me.IMPlblStorageRate.Size = New System.Drawing.Size(96, 16)
+        Me.IMPlblStorageRate.Size = New System.Drawing.Size(96, 23)
         Me.IMPlblStorageRate.TabIndex = 51
         Me.IMPlblStorageRate.Text = "-"
         Me.IMPlblStorageRate.UseMnemonic = False
@@ -819,7 +819,7 @@ Partial Public Class MainWindow
         Me.IMPStorageRate1.LinkColor = System.Drawing.Color.Navy
         Me.IMPStorageRate1.Location = New System.Drawing.Point(480, 216)
         Me.IMPStorageRate1.Name = "IMPStorageRate1"
-        Me.IMPStorageRate1.Size = New System.Drawing.Size(112, 16)
+        Me.IMPStorageRate1.Size = New System.Drawing.Size(112, 23)
         Me.IMPStorageRate1.TabIndex = 50
         Me.IMPStorageRate1.TabStop = True
         Me.IMPStorageRate1.Text = "Storage Charges"
@@ -832,7 +832,7 @@ Partial Public Class MainWindow
         Me.IMPlblBaseCharge.ForeColor = System.Drawing.Color.Maroon
         Me.IMPlblBaseCharge.Location = New System.Drawing.Point(160, 216)
         Me.IMPlblBaseCharge.Name = "IMPlblBaseCharge"
-        Me.IMPlblBaseCharge.Size = New System.Drawing.Size(72, 16)
+        Me.IMPlblBaseCharge.Size = New System.Drawing.Size(72, 23)
         Me.IMPlblBaseCharge.TabIndex = 49
         Me.IMPlblBaseCharge.Text = "-"
         Me.IMPlblBaseCharge.UseMnemonic = False
@@ -845,7 +845,7 @@ Partial Public Class MainWindow
         Me.IMPBaseCharge1.LinkColor = System.Drawing.Color.Navy
         Me.IMPBaseCharge1.Location = New System.Drawing.Point(8, 216)
         Me.IMPBaseCharge1.Name = "IMPBaseCharge1"
-        Me.IMPBaseCharge1.Size = New System.Drawing.Size(144, 16)
+        Me.IMPBaseCharge1.Size = New System.Drawing.Size(144, 23)
         Me.IMPBaseCharge1.TabIndex = 48
         Me.IMPBaseCharge1.TabStop = True
         Me.IMPBaseCharge1.Text = "Base Towing Charges"
@@ -859,11 +859,11 @@ Partial Public Class MainWindow
         Me.IMPPayments.LinkColor = System.Drawing.Color.Navy
         Me.IMPPayments.Location = New System.Drawing.Point(248, 240)
         Me.IMPPayments.Name = "IMPPayments"
-        Me.IMPPayments.Size = New System.Drawing.Size(104, 16)
+        Me.IMPPayments.Size = New System.Drawing.Size(104, 23)
         Me.IMPPayments.TabIndex = 47
         Me.IMPPayments.TabStop = True
         Me.IMPPayments.Text = "Total Payments"
-        Me.IMPPayments.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.IMPPayments.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.IMPPayments.UseMnemonic = False
         '
         'IMPlblStorage
@@ -873,7 +873,7 @@ Partial Public Class MainWindow
         Me.IMPlblStorage.ForeColor = System.Drawing.SystemColors.ControlText
         Me.IMPlblStorage.Location = New System.Drawing.Point(216, 144)
         Me.IMPlblStorage.Name = "IMPlblStorage"
-        Me.IMPlblStorage.Size = New System.Drawing.Size(552, 16)
+        Me.IMPlblStorage.Size = New System.Drawing.Size(552, 23)
         Me.IMPlblStorage.TabIndex = 45
         Me.IMPlblStorage.Text = "-"
         Me.IMPlblStorage.UseMnemonic = False
@@ -886,7 +886,7 @@ Partial Public Class MainWindow
         Me.IMPCharges.LinkColor = System.Drawing.Color.Navy
         Me.IMPCharges.Location = New System.Drawing.Point(8, 240)
         Me.IMPCharges.Name = "IMPCharges"
-        Me.IMPCharges.Size = New System.Drawing.Size(152, 16)
+        Me.IMPCharges.Size = New System.Drawing.Size(152, 23)
         Me.IMPCharges.TabIndex = 44
         Me.IMPCharges.TabStop = True
         Me.IMPCharges.Text = "Miscellaneous Charges"
@@ -913,7 +913,7 @@ Partial Public Class MainWindow
         Me.IMPStorageInformation.LinkColor = System.Drawing.Color.Navy
         Me.IMPStorageInformation.Location = New System.Drawing.Point(8, 144)
         Me.IMPStorageInformation.Name = "IMPStorageInformation"
-        Me.IMPStorageInformation.Size = New System.Drawing.Size(128, 16)
+        Me.IMPStorageInformation.Size = New System.Drawing.Size(128, 23)
         Me.IMPStorageInformation.TabIndex = 39
         Me.IMPStorageInformation.TabStop = True
         Me.IMPStorageInformation.Text = "Storage Information"
@@ -926,7 +926,7 @@ Partial Public Class MainWindow
         Me.IMPlblVehicleInfo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.IMPlblVehicleInfo.Location = New System.Drawing.Point(144, 120)
         Me.IMPlblVehicleInfo.Name = "IMPlblVehicleInfo"
-        Me.IMPlblVehicleInfo.Size = New System.Drawing.Size(624, 16)
+        Me.IMPlblVehicleInfo.Size = New System.Drawing.Size(624, 23)
         Me.IMPlblVehicleInfo.TabIndex = 38
         Me.IMPlblVehicleInfo.Text = "-"
         Me.IMPlblVehicleInfo.UseMnemonic = False
@@ -939,7 +939,7 @@ Partial Public Class MainWindow
         Me.IMPVehicleInformation.LinkColor = System.Drawing.Color.Navy
         Me.IMPVehicleInformation.Location = New System.Drawing.Point(8, 120)
         Me.IMPVehicleInformation.Name = "IMPVehicleInformation"
-        Me.IMPVehicleInformation.Size = New System.Drawing.Size(128, 16)
+        Me.IMPVehicleInformation.Size = New System.Drawing.Size(128, 23)
         Me.IMPVehicleInformation.TabIndex = 37
         Me.IMPVehicleInformation.TabStop = True
         Me.IMPVehicleInformation.Text = "Vehicle Information"

@@ -22,7 +22,7 @@ Partial Public Class MainWindow
         Me.IMPlblAgencyName.ForeColor = System.Drawing.SystemColors.ControlText
         Me.IMPlblAgencyName.Location = New System.Drawing.Point(8, 96)
         Me.IMPlblAgencyName.Name = "IMPlblAgencyName"
-        Me.IMPlblAgencyName.Size = New System.Drawing.Size(760, 16)
+        Me.IMPlblAgencyName.Size = New System.Drawing.Size(760, 23)
         Me.IMPlblAgencyName.TabIndex = 34
         Me.IMPlblAgencyName.Text = "-"
         Me.IMPlblAgencyName.UseMnemonic = False
@@ -35,7 +35,7 @@ Partial Public Class MainWindow
         Me.IMPTowInformation.LinkColor = System.Drawing.Color.Navy
         Me.IMPTowInformation.Location = New System.Drawing.Point(8, 48)
         Me.IMPTowInformation.Name = "IMPTowInformation"
-        Me.IMPTowInformation.Size = New System.Drawing.Size(160, 16)
+        Me.IMPTowInformation.Size = New System.Drawing.Size(160, 23)
         Me.IMPTowInformation.TabIndex = 31
         Me.IMPTowInformation.TabStop = True
         Me.IMPTowInformation.Text = "Tow Information"

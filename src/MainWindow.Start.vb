@@ -520,15 +520,19 @@ Partial Public Class MainWindow
 #Region "Inventory"
 
     ''' <summary>
-    ''' Fills INVlvwInventory with the vehicles still in inventory, each row through the search
-    ''' list's own GetIMPFindData (which reads DS_IMP_Find_Results1: the search results are kept
-    ''' aside and put back).
+    ''' Fills INVlvwInventory with the vehicles still in inventory (of the impound lot or company
+    ''' that the filter names), each row through the search list's own GetIMPFindData (which reads
+    ''' DS_IMP_Find_Results1: the search results are kept aside and put back).
     ''' </summary>
     Private Sub FillInventoryView()
         AppendSB("Begin FillInventoryView")
         Dim xHoldSQL As String = DA_Impound_Info.SelectCommand.CommandText
         Dim xHoldResults As DataSet = DS_IMP_Find_Results1.Copy()
-        DA_Impound_Info.SelectCommand.CommandText = "SELECT " & FieldList_qry_IMPOUND_INFO() & " FROM qry_IMPOUND_INFO WHERE (REMOVE_INVENTORY = " & SQLFalse() & ") ORDER BY INVOICE_NUMBER ASC"
+        Dim xFilter As String = ""
+        If INVcboFilterType.Text = "Impound Lot" Then xFilter = " AND (STORAGE_LOT = ?)"
+        If INVcboFilterType.Text = "Company" Then xFilter = " AND (COMPANY_NAME = ?)"
+        If xFilter <> "" Then DA_Impound_Info.SelectCommand.Parameters.AddWithValue("FILTER", If(INVcboFilterType.Text = "Company", INVcboFilterListCo.Text, INVcboFilterListLot.Text))
+        DA_Impound_Info.SelectCommand.CommandText = "SELECT " & FieldList_qry_IMPOUND_INFO() & " FROM qry_IMPOUND_INFO WHERE (REMOVE_INVENTORY = " & SQLFalse() & ")" & xFilter & " ORDER BY INVOICE_NUMBER ASC"
         DS_IMP_Find_Results1.Clear()
         If StartFill("FillInventoryView", Sub()
                                                   DA_Impound_Info.Fill(DS_IMP_Find_Results1)
@@ -578,6 +582,7 @@ Partial Public Class MainWindow
         DS_IMP_Find_Results1.Clear()
         DS_IMP_Find_Results1.Merge(xHoldResults)
         DA_Impound_Info.SelectCommand.CommandText = xHoldSQL
+        DA_Impound_Info.SelectCommand.Parameters.Clear()
         AppendSB("End FillInventoryView")
     End Sub
 

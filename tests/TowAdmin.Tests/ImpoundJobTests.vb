@@ -91,9 +91,11 @@ Public Class ImpoundJobTests
         NewImpound(w, "T200")
         Dim file As String = IO.Path.Combine(TowAdmin.TowAdminGlobal.DBLocation, "scan.txt")
         IO.File.WriteAllText(file, "photo")
+        Dim whole As Boolean
         WhenLoaded("IMPInformation", Sub(f)
                                         Dim i As TowAdmin.IMPInformation = CType(f, TowAdmin.IMPInformation)
                                         Assert.Equal(1, i.IMPtbcMain.SelectedIndex)
+                                        whole = i.IMPbtnApply.Bottom <= i.IMPbtnApply.Parent.ClientSize.Height ' the bottom row is not cut off
                                         Type(i.TOWtxtOfficerName, "SMITH")
                                         Type(i.VEHtxtLicensePlateNumber, "ABC123")
                                         Type(i.OWNtxtROName, "JANE ROE")
@@ -109,6 +111,7 @@ Public Class ImpoundJobTests
                                         Run(i.IMPbtnApply, "PerformClick")
                                     End Sub)
         Run(w, "IMPVehicleInformation_LinkClicked", w, Nothing)
+        Assert.True(whole)
         Dim got As String = ""
         Messages.Clear()
         WhenLoaded("IMPInformation", Sub(f)

@@ -17,20 +17,20 @@ Public Class ClassLaunchScreen
     Dim Thread As Thread
 
     ''' <summary>
-    ''' Nothing runs until Start; a second Start throws ThreadStateException.
+    ''' Nothing runs until Start.
     ''' </summary>
     Public Sub New(ByVal ThreadID As Integer)
         ID = ThreadID
         Thread = New Thread(AddressOf Run)
     End Sub
 
+    ' Shown by the calling (main) thread: Mono's windows are not safe on a second thread.
     Public Sub Start()
-        Thread.Start()
+        Run()
     End Sub
 
     ''' <summary>
-    ''' Blocks its own foreground thread until the launch window closes, so the process does not
-    ''' exit before that.
+    ''' Start returns once the launch window is closed.
     ''' </summary>
     Private Sub Run()
         Dim LaunchWindow As New LaunchWindow
@@ -42,7 +42,7 @@ Public Class ClassLaunchScreen
         'At this point, LaunchWindow has finished its job so we may
         'dispose of it.
 
-        LaunchWindow = Nothing
+        LaunchWindow.Dispose()
 
     End Sub
 

@@ -17,20 +17,20 @@ Public Class ClassTalvetiaHelpSystem
     Dim Thread As Thread
 
     ''' <summary>
-    ''' Nothing runs until Start; a second Start throws ThreadStateException.
+    ''' Nothing runs until Start.
     ''' </summary>
     Public Sub New(ByVal ThreadID As Integer)
         ID = ThreadID
         Thread = New Thread(AddressOf Run)
     End Sub
 
+    ' Shown by the calling (main) thread: Mono's windows are not safe on a second thread.
     Public Sub Start()
-        Thread.Start()
+        Run()
     End Sub
 
     ''' <summary>
-    ''' Blocks its own foreground thread until the help window closes, so the process does not exit
-    ''' before that.
+    ''' Start returns once the help window is closed.
     ''' </summary>
     Private Sub Run()
         Dim TalvetiaHelpSystem As New TalvetiaHelpSystem
@@ -39,7 +39,7 @@ Public Class ClassTalvetiaHelpSystem
         'At this point, MyThread has finished its job so we may
         'dispose of it.
 
-        TalvetiaHelpSystem = Nothing
+        TalvetiaHelpSystem.Dispose()
 
     End Sub
 

@@ -64,7 +64,6 @@ Public Partial Class ConfigWizFinal
 
     Private Sub ConfigWizFinal_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         SubFormLoading = True
-        Me.Dispose()
         GC.Collect()
     End Sub
 

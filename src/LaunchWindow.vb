@@ -62,9 +62,6 @@ Public Partial Class LaunchWindow
     Private Sub LaunchWindow_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         'Turn on the loading switch
         TowAdminGlobal.SubFormLoading = True
-
-        'Dispose of form's resources.
-        MyBase.Dispose()
         GC.Collect()
     End Sub
 

@@ -446,13 +446,13 @@ Partial Public Class MainWindow
     End Sub
 
     Private Sub mnuTowAdminHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTowAdminHelp.Click
-        ' The portal address comes from GetPortal and is opened with Process.Start. Any failure is
+        ' The portal address comes from GetPortal and is opened with OpenFileForViewing. Any failure is
         ' logged and then rethrown to the caller.
         Dim cAz As New TowAdminGlobal_NoObfuscate.AzureServices
         Try
             'Browse to the cloud
             Dim url As String = cAz.GetPortal()
-            System.Diagnostics.Process.Start(url)
+            OpenFileForViewing(url)
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": Upload - Browse to the cloud")
             AppendSB("Message: " & ex.Message)

@@ -16,9 +16,9 @@ Partial Public Class MainWindow
 
     ''' <summary>
     ''' Sets the database globals from tbl_DB_PARAMETERS and LocParam.txt, lets the splash screen
-    ''' upgrade the database, loads the defaults and company names, runs the licence checks and the
-    ''' logon, then clears MainWindowLoading: the splash screen closes and the Main Menu tab fills
-    ''' itself (TPMainMenu_VisibleChanged) when it is shown.
+    ''' upgrade the database, loads the defaults and company names, runs the licence checks, the
+    ''' logon, the licence agreement and the configuration wizard, then clears MainWindowLoading:
+    ''' the splash screen closes and the Main Menu tab fills itself (TPMainMenu_VisibleChanged) when it is shown.
     ''' </summary>
     Private Sub MainWindow_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Loading = True
@@ -182,6 +182,21 @@ Partial Public Class MainWindow
             SecCredVerified = True
         End If
         If Not DBIntegrityOK Then KillAccess()
+
+        '--- The licence agreement until it is accepted (SHOW_HELP), then the configuration wizard while
+        '    SHOW_CONFIG_WIZ is on (its last page clears it); shown on this thread, as the splash screen
+        If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS.Count > 0 Then
+            SplashPause = True
+            If Not DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0).SHOW_HELP Then
+                Dim xHelp As New ClassTalvetiaHelpSystem(13)
+                xHelp.Start()
+            End If
+            If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0).SHOW_CONFIG_WIZ Then
+                Dim xLaunch As New ClassLaunchScreen(14)
+                xLaunch.Start()
+            End If
+            SplashPause = False
+        End If
 
         '--- Main window: title, dispatch queue; the Main Menu tab fills itself when shown
         Text = TowAdminWA.DisplayTitleName()

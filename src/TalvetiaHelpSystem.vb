@@ -253,14 +253,13 @@ Public Partial Class TalvetiaHelpSystem
     ''' The window cannot close while the agreement is unaccepted. This covers the title-bar close
     ''' as well as the button.
     ''' </summary>
-    Private Sub TalvetiaHelpSystem_Closing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.Closing
+    Private Sub TalvetiaHelpSystem_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If DS_tbl_DB_PARAMETERS1.tbl_DB_PARAMETERS(0).SHOW_HELP = False Then
             e.Cancel = True
         End If
     End Sub
 
     Private Sub TalvetiaHelpSystem_Closed(sender As Object, e As System.EventArgs) Handles Me.Closed
-        Me.Dispose()
         System.GC.Collect()
     End Sub
 

@@ -107,6 +107,9 @@ CREATE TABLE tbl_DB_PARAMETERS (
   SHOW_HELP YESNO DEFAULT 0,
   USE_NETWORK YESNO DEFAULT 0
 );
+-- The one row of a new install: no key (the licence check refuses it), SHOW_HELP and SHOW_CONFIG_WIZ on (the upgrade to
+-- 4.170.43 clears SHOW_HELP, which accepting the licence agreement sets), network, SQL and linked files off.
+INSERT INTO tbl_DB_PARAMETERS (EXPIRATION_CODE1, EXPIRATION_CODE2, EXPIRATION_CODE3, EXPIRATION_CODE4, EXPIRATION_CODE5, SHOW_CONFIG_WIZ, SHOW_HELP, USE_NETWORK) VALUES ('', '', '', '', '', 1, 1, 0);
 CREATE TABLE tbl_DISPATCH (
   BASE_RATE CURRENCY,
   BILLING_NAME TEXT COLLATE NOCASE,

@@ -278,7 +278,7 @@ Partial Public Class MainWindow
 
     ' MenuMain - Resources - Internet
     Private Sub mnuInternet_Click(sender As Object, e As EventArgs) Handles mnuInternet.Click
-        Process.Start("https://www.vendor.example")
+        OpenFileForViewing("https://www.vendor.example")
     End Sub
 
 #End Region

@@ -1,9 +1,12 @@
 ' The main window's own jobs: File > Test Mode keeps its choice in LocParam.txt for the next start, and the log
-' file opens with no error (J53); File > Exit closes the program and logs it (J54).
+' file opens with no error (J53); Administration > Tow Administrator Help and View > Resources > Internet open
+' their addresses (OpenFileForViewing) and the program goes on; the configuration wizard that Configuration >
+' Launch Configuration Wizard opens ends (J43); File > Exit closes the program and logs it (J54).
 Public Class MainWindowJobTests
 
     <Fact>
     Public Sub TestModeIsKeptAndExitClosesTheProgram()
+        StartServices()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Dim root As Windows.Forms.Form = w.MdiParent
         Run(w.mnuTestMode, "PerformClick")
@@ -14,7 +17,13 @@ Public Class MainWindowJobTests
 
         Messages.Clear()
         Run(w.mnuViewLogFile, "PerformClick")
+        Run(w.mnuTowAdminHelp, "PerformClick")
+        Run(w.mnuInternet, "PerformClick")
+        WhenShown("LaunchWindow", Sub(f) CType(f, TowAdmin.LaunchWindow).btnLaunchWizard.PerformClick())
+        WhenShown("ConfigWizIntro", Sub(f) CType(f, TowAdmin.ConfigWizIntro).btnCancelAll.PerformClick())
+        Run(w.mnuConfigurationWizard, "PerformClick")
         Assert.Empty(Messages)
+        Assert.False(Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.LaunchWindow).Any)
 
         Run(w.mnuExit, "PerformClick")
         Assert.True(root.IsDisposed)

@@ -1,29 +1,71 @@
 Public Class StartTests
 
     ' The program's own start on a machine with no database: MDIRoot shows the main window, whose Load
-    ' creates and upgrades TowAdmin.mde (to 4.172.45), fills the Main Menu counters and clears
-    ' MainWindowLoading. The start's log (to "End Loading") holds no error but the licence check's (a new
-    ' database holds no key), the drop of a column that older databases had and an addition already present.
+    ' creates and upgrades TowAdmin.mde (to 4.172.45), shows the licence agreement, then the configuration
+    ' wizard (an employee given, Next on each page), fills the Main Menu counters and clears MainWindowLoading.
+    ' The agreement's download from the vendor fails here (no stand-in serves it): the program says so and
+    ' closes the agreement unaccepted. The copy has no key: the licence check refuses it (NotExpired stays off).
+    ' The start's log (to "End Loading") holds no error but the licence check's, the drop of a column that older
+    ' databases had and an addition already present. The next start, with the agreement as its download leaves
+    ' it, shows the agreement (accepted) and not the wizard; the one after shows neither.
     <Fact>
     Public Sub StartCreatesTheDatabaseAndFillsTheMainMenu()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "start" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
         ChDir(dir)
         LocalServices()
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
-        Using root As New TowAdmin.MDIRoot
-            root.Show()
-            Dim w As TowAdmin.MainWindow = CType(root.MdiChildren(0), TowAdmin.MainWindow)
-            Assert.False(TowAdmin.TowAdminGlobal.MainWindowLoading)
-            Assert.True(IO.File.Exists(IO.Path.Combine(dir, "TowAdmin.mde")))
-            Assert.Equal(4, TowAdmin.TowAdminGlobal.V1)
-            Assert.Equal(172, TowAdmin.TowAdminGlobal.DBVersion)
-            Assert.Equal("0", w.MAINlblInventoryCount.Text)
-            Assert.Equal("0", w.MAINlblSTDActive.Text)
-            root.Close()
-        End Using
+        Dim seen As New List(Of String)
+        Dim start As Action = Sub()
+                                  TowAdmin.TowAdminGlobal.MainWindowLoading = True
+                                  Using root As New TowAdmin.MDIRoot
+                                      Run(root, "Show")
+                                      Dim w As TowAdmin.MainWindow = CType(root.MdiChildren(0), TowAdmin.MainWindow)
+                                      Assert.False(TowAdmin.TowAdminGlobal.MainWindowLoading)
+                                      Assert.Equal("0", w.MAINlblInventoryCount.Text)
+                                      Assert.False(TowAdmin.TowAdminGlobal.NotExpired)
+                                      root.Close()
+                                  End Using
+                              End Sub
+        Dim accept As Action(Of Windows.Forms.Form) = Sub(f)
+                                                          seen.Add(f.GetType.Name)
+                                                          CType(f, TowAdmin.TalvetiaHelpSystem).chkShowHelp.Checked = True
+                                                          CType(f, TowAdmin.TalvetiaHelpSystem).btnClose.PerformClick()
+                                                      End Sub
+        WhenShown("LaunchWindow", Sub(f)
+                                      seen.Add(f.GetType.Name)
+                                      CType(f, TowAdmin.LaunchWindow).btnLaunchWizard.PerformClick()
+                                  End Sub)
+        WhenShown("ConfigWiz3", Sub(f)
+                                    Dim s As TowAdmin.ConfigWiz3 = CType(f, TowAdmin.ConfigWiz3)
+                                    s.btnAdd.PerformClick()
+                                    s.txtEMPLOYEE_CODE.Text = "WZ"
+                                    s.txtEMPLOYEE_NAME.Text = "Wiz Driver"
+                                    s.btnUpdate.PerformClick()
+                                End Sub)
+        For Each page As String In {"ConfigWizIntro", "ConfigWiz4", "ConfigWiz6", "ConfigWiz8", "ConfigWiz9", "ConfigWizFinal"}
+            WhenShown(page, Sub(f) CType(f.AcceptButton, Windows.Forms.Button).PerformClick())
+        Next
+        Messages.Clear()
+        start()
+        Assert.Equal(4, TowAdmin.TowAdminGlobal.V1)
+        Assert.Equal(172, TowAdmin.TowAdminGlobal.DBVersion)
+        Assert.Equal({"Load EULA: OK"}, Messages)
+        Assert.Equal({"LaunchWindow"}, seen)
+        Assert.Equal("Wiz Driver", Query("SELECT EMPLOYEE_NAME FROM tbl_EMPLOYEE WHERE EMPLOYEE_CODE = 'WZ'").Rows(0)(0))
         Dim log() As String = IO.File.ReadAllText(IO.Path.Combine(dir, "EventLog.txt")).Split({"End Loading"}, StringSplitOptions.None)(0).Split(ControlChars.Lf)
-        Assert.Equal({"DBUEx: 4.139.8 (CRT Additions Already Present)", "DBUEx: 4.167.40 (4)", "MainWindow: Load Expiration", "MainWindow: Load Integrity"}, Enumerable.Range(1, log.Length - 1).Where(Function(i) log(i).StartsWith("Message:")).Select(Function(i) log(i - 1).Trim()))
+        Assert.Equal({"DBUEx: 4.139.8 (CRT Additions Already Present)", "DBUEx: 4.167.40 (4)", "MainWindow: Load Expiration"}, Enumerable.Range(1, log.Length - 1).Where(Function(i) log(i).StartsWith("Message:")).Select(Function(i) log(i - 1).Trim()))
+
+        Agreement()
+        WhenShown("TalvetiaHelpSystem", accept)
+        WhenShown("LaunchWindow", Sub(f)
+                                      seen.Add(f.GetType.Name)
+                                      f.Close()
+                                  End Sub)
+        start()
+        Assert.Equal({True, False}, Query("SELECT SHOW_HELP, SHOW_CONFIG_WIZ FROM tbl_DB_PARAMETERS").Rows(0).ItemArray.Select(Function(x) CBool(x)))
+        WhenShown("TalvetiaHelpSystem", accept)
+        start()
+        Assert.Equal({"LaunchWindow", "TalvetiaHelpSystem"}, seen)
     End Sub
 
 End Class

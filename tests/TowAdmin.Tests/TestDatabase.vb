@@ -31,6 +31,9 @@ Public Module TestDatabase
                 Run(s, "UpdateTables", False, False, "0")
                 TowAdmin.TowAdminGlobal.TAClosing = False
             End Using
+            ' Without the new install's parameters row (a test adds the row it needs), so the start shows neither the
+            ' licence agreement nor the configuration wizard (StartTests goes through both).
+            Query("DELETE FROM tbl_DB_PARAMETERS")
             Template = dir
         End If
         Dim copy As String = NewFolder()
@@ -129,6 +132,19 @@ Public Module TestDatabase
                               f.Controls.OfType(Of Windows.Forms.TextBox).First.Text = text
                               CType(f.AcceptButton, Windows.Forms.Button).PerformClick()
                           End Sub)
+    End Sub
+
+    ' Puts the licence agreement in the current folder's TAFiles as its download from the vendor leaves it (no
+    ' stand-in serves it; without it the agreement says so and closes unaccepted).
+    Public Sub Agreement()
+        IO.Directory.CreateDirectory("TAFiles")
+        Using s As New IO.FileStream("TAFiles/TALVETIA_End_User_License_Agreement_1909.pdf", IO.FileMode.Create)
+            Dim doc As New iTextSharp.text.Document
+            iTextSharp.text.pdf.PdfWriter.GetInstance(doc, s)
+            doc.Open()
+            doc.Add(New iTextSharp.text.Paragraph("EULA"))
+            doc.Close()
+        End Using
     End Sub
 
     ' Starts the service stand-ins (stubs/services.sh) when they are not running yet.

@@ -303,6 +303,7 @@ Public Class ToolsJobTests
         Answer(w.mnuXRenew, "PerformClick")
         ' The parameters row that the configuration (J42) made, the agreement not yet accepted.
         Execute("INSERT INTO tbl_DB_PARAMETERS (SHOW_HELP, SHOW_CONFIG_WIZ) VALUES (FALSE, FALSE)")
+        Agreement()
         WhenOpen("TalvetiaHelpSystem", Sub(f)
                                            With CType(f, TowAdmin.TalvetiaHelpSystem)
                                                seen.Add(.btnClose.Enabled.ToString)

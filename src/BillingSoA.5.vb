@@ -363,8 +363,8 @@ Partial Public Class BillingSoA
             fileWriter.Write(myString.ToString)
             fileWriter.Close()
             TowAdminGlobal.AppendSB("File saved, opening file for viewing.")
-            ' Process.Start with a file path opens the file in the program registered for .csv.
-            Process.Start(CurDir().ToString + "\ExportCollectionsCSV.csv")
+            ' OpenFileForViewing opens the file in the program registered for .csv.
+            TowAdminGlobal.OpenFileForViewing(CurDir().ToString + "\ExportCollectionsCSV.csv")
         Catch myException As Exception
             ' This outer handler also catches errors raised before or after the inner load,
             ' including the file write and open.

@@ -95,8 +95,9 @@ Partial Public Class BillingSoA
                             ' TAClosing is on only while Import40 is shown and is turned off again
                             ' afterwards.
                             TAClosing = True
-                            Dim frmValidateData As New Import40()
-                            frmValidateData.ShowDialog(Me)
+                            Using frmValidateData As New Import40()
+                                frmValidateData.ShowDialog(Me)
+                            End Using
                         Catch ex As Exception
                             AppendSB("Error Validating DB - Step 4")
                         Finally

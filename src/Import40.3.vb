@@ -472,7 +472,6 @@ Partial Public Class Import40
     Private Sub Import40_Closed(sender As Object, e As EventArgs) Handles Me.Closed
 
         SubFormLoading = True
-        Dispose()
         GC.Collect()
 
     End Sub

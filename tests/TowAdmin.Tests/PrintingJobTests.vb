@@ -57,6 +57,14 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
+    ' WhenShown once the form's Load has ended: under Mono a dialog is visible during its Load, and the dialogs that
+    ' its Load shows run the timers inside the Load.
+    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+        WhenShown(typeName, Sub(f)
+                                If New Diagnostics.StackTrace().GetFrames().Any(Function(x) x.GetMethod.Name = "OnLoad") Then WhenLoaded(typeName, act) Else act(f)
+                            End Sub)
+    End Sub
+
     ' A control of a form by its field's name.
     Private Shared Function Ctl(ByVal f As Windows.Forms.Form, ByVal name As String) As Object
         Return f.GetType.GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(f)
@@ -110,8 +118,9 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
-    ''' <summary>J29: the billing statement of an account printed; in the collections manager its unpaid invoice
-    ''' listed, marked ready for collections with the amount due and exported to CSV.</summary>
+    ''' <summary>J29: the window opened from the Billing menu, past the database checks that its load runs; the billing
+    ''' statement of an account printed; in the collections manager its unpaid invoice listed, marked ready for
+    ''' collections with the amount due and exported to CSV (opened for viewing), with no error box.</summary>
     <Fact>
     Public Sub BillingStatementAndCollections()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -119,10 +128,7 @@ Public Class PrintingJobTests
         NewTow(inv, 120)
         Query("INSERT INTO tbl_RC_DATA (RC_DATA_STD_INVOICE) VALUES (?)", inv)
         Dim listed As New List(Of String)
-        ' The database (in the current folder) named as another folder than DBLocation, so that the load skips the
-        ' database checks that other forms run.
-        TowAdmin.TowAdminGlobal.DBLocation &= "/"
-        WhenShown("BillingSoA", Sub(f)
+        WhenLoaded("BillingSoA", Sub(f)
                                     Dim customers As Windows.Forms.ListView = Ctl(f, "lvwCustomerList")
                                     customers.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = "ACME").Selected = True
                                     CType(Ctl(f, "dtpStartingDate"), Windows.Forms.DateTimePicker).Value = Today.AddDays(-60)
@@ -136,8 +142,9 @@ Public Class PrintingJobTests
                                     Run(f, "COLbtnExecute_Click")
                                     f.Close()
                                 End Sub)
+        Messages.Clear()
         Run(w.mnuCollections, "PerformClick")
-        TowAdmin.TowAdminGlobal.DBLocation = CurDir()
+        Assert.Empty(Messages)
         Assert.True(Printed("Report CR_XI_BILLING_STATEMENT_TRANSPORT", inv))
         Assert.Equal({inv & " $120.00"}, listed)
         Dim rc As DataRow = Query("SELECT RC_DATA_COLLECTION_READY, RC_DATA_COLLECTION_AMOUNT FROM tbl_RC_DATA WHERE RC_DATA_STD_INVOICE = ?", inv).Rows(0)

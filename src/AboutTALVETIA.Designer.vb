@@ -544,7 +544,6 @@ Partial Class AboutTALVETIA
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(592, 421)
-        Me.ControlBox = False
         Me.Controls.Add(Me.txtDiag)
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.GroupBox2)
@@ -558,6 +557,7 @@ Partial Class AboutTALVETIA
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "About TALVETIA Tow Administrator"
+        Me.ControlBox = False
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)

@@ -208,7 +208,6 @@ Partial Class BulkUpdates
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(434, 262)
-        Me.ControlBox = False
         Me.Controls.Add(Me.pnlBase2)
         Me.Controls.Add(Me.pnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -219,6 +218,7 @@ Partial Class BulkUpdates
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Bulk Update Tool"
+        Me.ControlBox = False
         Me.pnlBase1.ResumeLayout(False)
         Me.TabControl_Main.ResumeLayout(False)
         Me.TPImpound.ResumeLayout(False)

@@ -1127,7 +1127,6 @@ Partial Class CalculatorMileage
         Me.AcceptButton = Me.btnCalculateAll
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(585, 372)
-        Me.ControlBox = False
         Me.Controls.Add(Me.pnlBase)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
@@ -1136,6 +1135,7 @@ Partial Class CalculatorMileage
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Mileage Calculator"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_BILLING3, System.ComponentModel.ISupportInitialize).EndInit()

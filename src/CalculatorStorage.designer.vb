@@ -414,7 +414,6 @@ Partial Class CalculatorStorage
         Me.AcceptButton = Me.btnCalculate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(634, 189)
-        Me.ControlBox = False
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.lblMiscChargeDiclaimer)
         Me.Controls.Add(Me.btnClose)
@@ -425,6 +424,7 @@ Partial Class CalculatorStorage
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Impound Calculator"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.Panel1.ResumeLayout(False)

@@ -167,7 +167,6 @@ Partial Class ChargesDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblDescription)
         Me.Controls.Add(Me.lblChargeCode)
         Me.Controls.Add(Me.lblChargeDescription)
@@ -182,6 +181,7 @@ Partial Class ChargesDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Existing Charge"
+        Me.ControlBox = False
         CType(Me.DS_Charges_Delete1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 

@@ -567,7 +567,6 @@ Partial Class ConfigWiz4
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(329, 388)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblInactiveData)
         Me.Controls.Add(Me.chkInactivate)
         Me.Controls.Add(Me.btnAdd)
@@ -588,6 +587,7 @@ Partial Class ConfigWiz4
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Configuration Wizard - Step 4: Truck Information"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_TRUCK1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -711,7 +711,6 @@ Partial Class ConfigWiz6
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(374, 292)
-        Me.ControlBox = False
         Me.Controls.Add(Me.NULLlblCompany)
         Me.Controls.Add(Me.NULLlblDataCourtID)
         Me.Controls.Add(Me.lblPAMNotice)
@@ -732,6 +731,7 @@ Partial Class ConfigWiz6
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Configuration Wizard - Step 6: Private Property Information"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_PROPERTY1, System.ComponentModel.ISupportInitialize).EndInit()

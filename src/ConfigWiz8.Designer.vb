@@ -551,7 +551,6 @@ Partial Class ConfigWiz8
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(368, 278)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblPAMNotice)
         Me.Controls.Add(Me.lblInactiveData)
         Me.Controls.Add(Me.GroupBox1)
@@ -571,6 +570,7 @@ Partial Class ConfigWiz8
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Configuration Wizard - Step 8: Customer Billing Information"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_BILLING1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -375,7 +375,6 @@ Partial Class ConfigWiz9
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(368, 194)
-        Me.ControlBox = False
         Me.Controls.Add(Me.chkInactive)
         Me.Controls.Add(Me.lblInactiveData)
         Me.Controls.Add(Me.GroupBox1)
@@ -393,6 +392,7 @@ Partial Class ConfigWiz9
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Configuration Wizard - Step 9: Court Information"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_COURT1, System.ComponentModel.ISupportInitialize).EndInit()

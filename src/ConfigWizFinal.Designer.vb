@@ -166,7 +166,6 @@ Partial Class ConfigWizFinal
         Me.AcceptButton = Me.btnClose
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(584, 165)
-        Me.ControlBox = False
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.Label2)
@@ -180,6 +179,7 @@ Partial Class ConfigWizFinal
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "TALVETIA Tow Administrator Configuration Wizard - Congratulations!"
+        Me.ControlBox = False
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_DB_Parameters1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

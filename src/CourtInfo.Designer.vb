@@ -363,7 +363,6 @@ Partial Class CourtInfo
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(368, 165)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblInactiveData)
         Me.Controls.Add(Me.chkInactive)
         Me.Controls.Add(Me.GroupBox1)
@@ -377,6 +376,7 @@ Partial Class CourtInfo
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Court Information"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_COURT1, System.ComponentModel.ISupportInitialize).EndInit()

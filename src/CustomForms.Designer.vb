@@ -115,7 +115,6 @@ Partial Class CustomForms
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(170, 20)
-        Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -124,6 +123,7 @@ Partial Class CustomForms
         Me.Name = "CustomForms"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Additional Forms"
+        Me.ControlBox = False
         Me.ResumeLayout(False)
 
     End Sub

@@ -1064,7 +1064,6 @@ Partial Class DB_Parameters
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(456, 485)
-        Me.ControlBox = False
         Me.Controls.Add(Me.TCMaster)
         Me.Controls.Add(Me.btnCancelAll)
         Me.Controls.Add(Me.btnUpdate)
@@ -1076,6 +1075,7 @@ Partial Class DB_Parameters
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Program Parameters"
+        Me.ControlBox = False
         CType(Me.DS_tbl_DB_PARAMETERS1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TCMaster.ResumeLayout(False)
         Me.TPKeyCode.ResumeLayout(False)

@@ -205,7 +205,6 @@ Partial Class DSPDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblWarning)
         Me.Controls.Add(Me.lblCallNumberData)
         Me.Controls.Add(Me.btnNo)
@@ -219,6 +218,7 @@ Partial Class DSPDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Dispatch Call"
+        Me.ControlBox = False
         CType(Me.DS_DSP_Delete1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_SECLOG1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -55,7 +55,6 @@ Partial Class DSPInformation
 		Me.Name = "DSPInformation"
 		Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
 		Me.Text = "Dispatch Information"
-		' After the caption's text: Mono keeps the client size only for a caption that the form has when its border is set.
 		Me.ControlBox = False
 		Me.DSPpnlBase1.ResumeLayout(False)
 		Me.tbcMain.ResumeLayout(False)

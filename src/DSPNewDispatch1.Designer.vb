@@ -318,7 +318,6 @@ Partial Class DSPNewDispatch1
         Me.AcceptButton = Me.btnAddNew
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(266, 216)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnAddNew)
         Me.Controls.Add(Me.txtCopyInvoice)
         Me.Controls.Add(Me.btnCancel)
@@ -334,6 +333,7 @@ Partial Class DSPNewDispatch1
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Create New Dispatch Call"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_TEMPLATE_DISPATCH1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -1221,7 +1221,6 @@ Partial Public Class DSPNewTransport1
         Me.AcceptButton = Me.btnAddNew
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(266, 126)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblTRAPickupDist)
         Me.Controls.Add(Me.lblTRAPickupRate)
         Me.Controls.Add(Me.lblTRADropDist)
@@ -1321,6 +1320,7 @@ Partial Public Class DSPNewTransport1
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Create New Standard Tow Invoice"
+        Me.ControlBox = False
         CType(Me.DS_TRN_Invoice1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

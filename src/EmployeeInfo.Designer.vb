@@ -685,7 +685,6 @@ Partial Class EmployeeInfo
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(736, 285)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblTDcomIDData)
         Me.Controls.Add(Me.lblSelectID)
         Me.Controls.Add(Me.cboSelectID)
@@ -711,6 +710,7 @@ Partial Class EmployeeInfo
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Employee Information"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_EMPLOYEE1, System.ComponentModel.ISupportInitialize).EndInit()

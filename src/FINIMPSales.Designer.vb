@@ -793,7 +793,6 @@ Partial Class FINIMPSales
     	'
     	Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
     	Me.ClientSize = New System.Drawing.Size(672, 397)
-    	Me.ControlBox = False
     	Me.Controls.Add(Me.pnlBase1)
     	Me.Controls.Add(Me.btnClose)
     	Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -803,6 +802,7 @@ Partial Class FINIMPSales
     	Me.ShowInTaskbar = False
     	Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
     	Me.Text = "Impound Sales Journal"
+    	Me.ControlBox = False
     	Me.GroupBox1.ResumeLayout(False)
     	CType(Me.DS_IMP_Print_Data1, System.ComponentModel.ISupportInitialize).EndInit()
     	CType(Me.DS_Company_Info1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -721,7 +721,6 @@ Partial Class IMPChargesAdd
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(378, 241)
-        Me.ControlBox = False
         Me.Controls.Add(Me.MSCgbxCommission)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.btnUpdate)
@@ -735,6 +734,7 @@ Partial Class IMPChargesAdd
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Add New Charge"
+        Me.ControlBox = False
         CType(Me.DS_tbl_CHARGES_IMPOUND1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Charge_List1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Tax_Rate1, System.ComponentModel.ISupportInitialize).EndInit()

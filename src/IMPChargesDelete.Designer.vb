@@ -279,7 +279,6 @@ Partial Class IMPChargesDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnNo)
         Me.Controls.Add(Me.btnYes)
         Me.Controls.Add(Me.lblProceed)
@@ -294,6 +293,7 @@ Partial Class IMPChargesDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Existing Charge"
+        Me.ControlBox = False
         CType(Me.DS_IMP_Charge_Delete1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_COMMISSION1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_SECLOG1, System.ComponentModel.ISupportInitialize).EndInit()

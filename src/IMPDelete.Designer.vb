@@ -466,7 +466,6 @@ Partial Class IMPDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblWarning)
         Me.Controls.Add(Me.CAlblData_ID)
         Me.Controls.Add(Me.lblInvoiceNumberData)
@@ -481,6 +480,7 @@ Partial Class IMPDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Impound Invoice"
+        Me.ControlBox = False
         CType(Me.DS_IMP_Invoice1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Lien_CA1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_LIEN_IN1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -204,7 +204,6 @@ Partial Public Class IMPInformation
         Me.Name = "IMPInformation"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Impound Invoice - Detailed Information"
-        ' After the caption's text: Mono keeps the client size only for a caption that the form has when its border is set.
         Me.ControlBox = False
         Me.IMPpnlBase1.ResumeLayout(False)
         Me.IMPtbcMain.ResumeLayout(False)

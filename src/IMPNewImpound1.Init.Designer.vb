@@ -414,7 +414,6 @@ Partial Class IMPNewImpound1
         Me.AcceptButton = Me.btnAddNew
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(266, 216)
-        Me.ControlBox = False
         Me.Controls.Add(Me.txtCopyInvoice)
         Me.Controls.Add(Me.cboTemplates)
         Me.Controls.Add(Me.btnAddNew)
@@ -431,6 +430,7 @@ Partial Class IMPNewImpound1
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Create New Impound Invoice"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_IMPOUNDS1, System.ComponentModel.ISupportInitialize).EndInit()

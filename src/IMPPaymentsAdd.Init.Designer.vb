@@ -810,7 +810,6 @@ Partial Class IMPPaymentsAdd
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(448, 245)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblPaymentID)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.btnUpdate)
@@ -826,6 +825,7 @@ Partial Class IMPPaymentsAdd
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Add New Payment"
+        Me.ControlBox = False
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)

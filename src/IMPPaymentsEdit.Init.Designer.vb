@@ -743,7 +743,6 @@ Partial Class IMPPaymentsEdit
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(448, 245)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblPaymentID)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.btnUpdate)
@@ -758,6 +757,7 @@ Partial Class IMPPaymentsEdit
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Edit Payment"
+        Me.ControlBox = False
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)

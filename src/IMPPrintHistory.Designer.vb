@@ -551,7 +551,6 @@ Partial Class IMPPrintHistory
         Me.AcceptButton = Me.btnClose
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 329)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnRepair)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Splitter2)
@@ -566,6 +565,7 @@ Partial Class IMPPrintHistory
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Print History"
+        Me.ControlBox = False
         CType(Me.DS_Print_NOI1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Print_NOCAS1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Print_AVR1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -310,7 +310,6 @@ Partial Class IMPPrintInventoryDispatch
         Me.AcceptButton = Me.btnClose
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(418, 205)
-        Me.ControlBox = False
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.btnPrintInventory)
         Me.Controls.Add(Me.btnClose)
@@ -321,6 +320,7 @@ Partial Class IMPPrintInventoryDispatch
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Print Criteria for Inventory and Impound Reports"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox6.ResumeLayout(False)
         Me.GroupBox8.ResumeLayout(False)

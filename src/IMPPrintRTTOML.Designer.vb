@@ -404,7 +404,6 @@ Partial Class IMPPrintRTTOML
         Me.AcceptButton = Me.btnClose
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(340, 241)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.GroupBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -414,6 +413,7 @@ Partial Class IMPPrintRTTOML
         Me.Name = "IMPPrintRTTOML"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Print RTTO Master Log"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.DS_Company_Info1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_IMP_Print_Data1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -174,7 +174,6 @@ Partial Class IMPWSPRelease
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(262, 174)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.btnPrint)
@@ -186,6 +185,7 @@ Partial Class IMPWSPRelease
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Print WSP Release Forms"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.DS_Agency_Info1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox2.ResumeLayout(False)

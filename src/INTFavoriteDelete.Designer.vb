@@ -170,7 +170,6 @@ Partial Class INTFavoriteDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblURL)
         Me.Controls.Add(Me.lblFavoriteID)
         Me.Controls.Add(Me.lblName)
@@ -186,6 +185,7 @@ Partial Class INTFavoriteDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Favorite URL"
+        Me.ControlBox = False
         CType(Me.DS_INT_Favorite1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 

@@ -412,7 +412,6 @@ Partial Class IPAdd
         Me.AcceptButton = Me.IPbtnApply
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(372, 254)
-        Me.ControlBox = False
         Me.Controls.Add(Me.IPlblType)
         Me.Controls.Add(Me.IPbtnCancel)
         Me.Controls.Add(Me.IPbtnApply)
@@ -426,6 +425,7 @@ Partial Class IPAdd
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Add New Interested Party"
+        Me.ControlBox = False
         CType(Me.DS_IP1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

@@ -231,7 +231,6 @@ Partial Class IPDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(344, 147)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnNo)
         Me.Controls.Add(Me.btnYes)
         Me.Controls.Add(Me.lblProceed)
@@ -246,6 +245,7 @@ Partial Class IPDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Interested Party"
+        Me.ControlBox = False
         CType(Me.DS_IP1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_SECLOG1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

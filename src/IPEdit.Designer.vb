@@ -424,7 +424,6 @@ Partial Class IPEdit
         Me.AcceptButton = Me.IPbtnApply
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(372, 254)
-        Me.ControlBox = False
         Me.Controls.Add(Me.IPlblType)
         Me.Controls.Add(Me.IPbtnCancel)
         Me.Controls.Add(Me.IPbtnApply)
@@ -438,6 +437,7 @@ Partial Class IPEdit
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Edit Interested Party Information"
+        Me.ControlBox = False
         CType(Me.DS_IP1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.IPpnlNotes.ResumeLayout(False)
         Me.IPgbxNotes.ResumeLayout(False)

@@ -997,7 +997,6 @@ Partial Public Class Import40
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(600, 341)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblN1Ver)
         Me.Controls.Add(Me.chkMultiCo)
         Me.Controls.Add(Me.chkDemo)
@@ -1017,6 +1016,7 @@ Partial Public Class Import40
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "TALVETIA Tow Administrator - Import Data from Version 4.0"
+        Me.ControlBox = False
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_DB_Parameters1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_DEFAULT_SETTINGS1, System.ComponentModel.ISupportInitialize).EndInit()

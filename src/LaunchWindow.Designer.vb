@@ -106,7 +106,6 @@ Partial Class LaunchWindow
         Me.AcceptButton = Me.btnClose
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(560, 213)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.lblOption2)
@@ -120,6 +119,7 @@ Partial Class LaunchWindow
         Me.Name = "LaunchWindow"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "TALVETIA Tow Administrator - Launch Configuration Wizard"
+        Me.ControlBox = False
         Me.TopMost = True
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -339,7 +339,6 @@ Partial Class LienFormPrinting
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(392, 229)
-        Me.ControlBox = False
         Me.Controls.Add(Me.pnlBase2)
         Me.Controls.Add(Me.pnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -348,6 +347,7 @@ Partial Class LienFormPrinting
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Print Lien Forms"
+        Me.ControlBox = False
         Me.pnlBase1.ResumeLayout(False)
         Me.gbxPrintQueue.ResumeLayout(False)
         Me.pnlBase2.ResumeLayout(False)

@@ -170,7 +170,6 @@ Partial Class LinkedFileDelete
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblFileNameData)
         Me.Controls.Add(Me.lblFileLocationData)
         Me.Controls.Add(Me.btnNo)
@@ -185,6 +184,7 @@ Partial Class LinkedFileDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Remove Linked File"
+        Me.ControlBox = False
         CType(Me.DS_tbl_LINKED_FILES1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 

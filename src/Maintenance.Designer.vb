@@ -425,7 +425,6 @@ Partial Class Maintenance
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(592, 376)
-        Me.ControlBox = False
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.lblRecordsReturned)
         Me.Controls.Add(Me.lblMAITruckNumber)
@@ -454,6 +453,7 @@ Partial Class Maintenance
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Vehicle Maintenance"
+        Me.ControlBox = False
         CType(Me.DS_Maintenance1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.DS_Truck_Info1, System.ComponentModel.ISupportInitialize).EndInit()

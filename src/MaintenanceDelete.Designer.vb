@@ -246,7 +246,6 @@ Partial Class MaintenanceDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblChargeDescription)
         Me.Controls.Add(Me.btnNo)
         Me.Controls.Add(Me.btnYes)
@@ -266,6 +265,7 @@ Partial Class MaintenanceDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Maintenance Expense"
+        Me.ControlBox = False
         CType(Me.DS_Truck_Info1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Maintenance1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -213,7 +213,6 @@ Partial Class NotesAddEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(434, 311)
-        Me.ControlBox = False
         Me.Controls.Add(Me.gbxComments)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
@@ -223,6 +222,7 @@ Partial Class NotesAddEdit
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Note Details"
+        Me.ControlBox = False
         Me.gbxComments.ResumeLayout(False)
         Me.gbxComments.PerformLayout()
         CType(Me.DS_tbl_NOTES1, System.ComponentModel.ISupportInitialize).EndInit()

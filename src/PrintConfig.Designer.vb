@@ -534,7 +534,6 @@ Partial Class PrintConfig
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(448, 197)
-        Me.ControlBox = False
         Me.Controls.Add(Me.pnlChangeSettings)
         Me.Controls.Add(Me.pnlPrintSettings)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -545,6 +544,7 @@ Partial Class PrintConfig
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Printer Configuration"
+        Me.ControlBox = False
         Me.pnlPrintSettings.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.DS_Print_Config1, System.ComponentModel.ISupportInitialize).EndInit()

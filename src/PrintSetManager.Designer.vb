@@ -459,7 +459,6 @@ Partial Class PrintSetManager
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(504, 253)
-        Me.ControlBox = False
         Me.Controls.Add(Me.pnlBase2)
         Me.Controls.Add(Me.pnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -469,6 +468,7 @@ Partial Class PrintSetManager
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Print Set Manager"
+        Me.ControlBox = False
         Me.pnlBase1.ResumeLayout(False)
         Me.TCMain.ResumeLayout(False)
         Me.TPSetView.ResumeLayout(False)

@@ -1925,7 +1925,6 @@ Partial Class ROIReports
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Return on Investment Reports"
-        ' After the caption's text: Mono keeps the client size only for a caption that the form has when its border is set.
         Me.ControlBox = False
         Me.VEHgbx1.ResumeLayout(False)
         CType(Me.DS_ROI_Truck_Impound1, System.ComponentModel.ISupportInitialize).EndInit()

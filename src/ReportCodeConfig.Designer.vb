@@ -701,7 +701,6 @@ Partial Class ReportCodeConfig
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(642, 323)
-        Me.ControlBox = False
         Me.Controls.Add(Me.chkShowInactive)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.TC_Main)
@@ -712,6 +711,7 @@ Partial Class ReportCodeConfig
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Report Code Configuration and Custom Commission Rates"
+        Me.ControlBox = False
         CType(Me.DS_tbl_REPORT_CODES1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_REPORT_CODES2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_REPORT_CODES3, System.ComponentModel.ISupportInitialize).EndInit()

@@ -217,7 +217,6 @@ Partial Class RestoreDB
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(552, 317)
-        Me.ControlBox = False
         Me.Controls.Add(Me.RESpnlBase2)
         Me.Controls.Add(Me.RESpnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -227,6 +226,7 @@ Partial Class RestoreDB
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Tow Administrator Restore"
+        Me.ControlBox = False
         Me.RESpnlBase1.ResumeLayout(False)
         Me.RESgbxBase1.ResumeLayout(False)
         Me.RESgbxBase1.PerformLayout()

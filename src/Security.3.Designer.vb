@@ -952,7 +952,6 @@ Partial Class Security
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(778, 479)
-        Me.ControlBox = False
         Me.Controls.Add(Me.tcMain)
         Me.Controls.Add(Me.lnkViewSecLog)
         Me.Controls.Add(Me.btnResetAdmin)
@@ -984,6 +983,7 @@ Partial Class Security
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Tow Administrator Security"
+        Me.ControlBox = False
         CType(Me.DS_tbl_SECURITY1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         CType(Me.DS_tbl_COMPANY_INFO1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -823,7 +823,6 @@ Partial Class SecurityAdd
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(460, 358)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnResetPassword)
         Me.Controls.Add(Me.lblPasswordExpiration)
         Me.Controls.Add(Me.lblSECSecurity)
@@ -855,6 +854,7 @@ Partial Class SecurityAdd
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Add New User"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         Me.pnlAccessLevels.ResumeLayout(False)

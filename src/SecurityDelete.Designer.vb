@@ -421,7 +421,6 @@ Partial Class SecurityDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblSECSecurity)
         Me.Controls.Add(Me.lblChargeDescription)
         Me.Controls.Add(Me.btnNo)
@@ -454,6 +453,7 @@ Partial Class SecurityDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete User Account"
+        Me.ControlBox = False
         CType(Me.DS_tbl_SECURITY1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_SECLOG1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -865,7 +865,6 @@ Partial Class SecurityEdit
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(460, 358)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblPasswordExpiration)
         Me.Controls.Add(Me.btnResetPassword)
         Me.Controls.Add(Me.lblSECSecurity)
@@ -898,6 +897,7 @@ Partial Class SecurityEdit
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Edit User Security Settings"
+        Me.ControlBox = False
         CType(Me.DS_tbl_SECURITY1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

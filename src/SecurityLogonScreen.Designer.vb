@@ -130,7 +130,6 @@ Partial Class SecurityLogonScreen
         Me.AcceptButton = Me.btnLogin
         Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(252, 138)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnLogin)
         Me.Controls.Add(Me.GroupBox1)
@@ -139,6 +138,7 @@ Partial Class SecurityLogonScreen
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Tow Administrator Logon"
+        Me.ControlBox = False
         Me.TopMost = True
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()

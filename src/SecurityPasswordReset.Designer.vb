@@ -590,7 +590,6 @@ Partial Class SecurityPasswordReset
         Me.AcceptButton = Me.btnApply
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(192, 169)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnApply)
         Me.Controls.Add(Me.GroupBox1)
@@ -601,6 +600,7 @@ Partial Class SecurityPasswordReset
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Change Password"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_SECURITY1, System.ComponentModel.ISupportInitialize).EndInit()

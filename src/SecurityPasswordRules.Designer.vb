@@ -436,7 +436,6 @@ Partial Class SecurityPasswordRules
         Me.AcceptButton = Me.btnApply
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(540, 289)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnApply)
         Me.Controls.Add(Me.GroupBox1)
@@ -447,6 +446,7 @@ Partial Class SecurityPasswordRules
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Password Business Rules"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_SECURITY1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -719,7 +719,6 @@ Partial Class TRNChargesAdd
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(378, 241)
-        Me.ControlBox = false
         Me.Controls.Add(Me.MSCgbxCommission)
         Me.Controls.Add(Me.btnUpdate)
         Me.Controls.Add(Me.btnCancelAll)
@@ -733,6 +732,7 @@ Partial Class TRNChargesAdd
         Me.ShowInTaskbar = false
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Add New Charge"
+        Me.ControlBox = false
         CType(Me.DS_Tax_Rate1, System.ComponentModel.ISupportInitialize).EndInit
         CType(Me.DS_Charge_List1, System.ComponentModel.ISupportInitialize).EndInit
         Me.GroupBox1.ResumeLayout(false)

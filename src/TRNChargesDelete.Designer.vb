@@ -278,7 +278,6 @@ Partial Class TRNChargesDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.btnNo)
         Me.Controls.Add(Me.btnYes)
         Me.Controls.Add(Me.lblProceed)
@@ -293,6 +292,7 @@ Partial Class TRNChargesDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Existing Charge"
+        Me.ControlBox = False
         CType(Me.DS_TRN_Charges_Delete1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_COMMISSION1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_SECLOG1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -686,7 +686,6 @@ Partial Class TRNChargesEdit
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(378, 265)
-        Me.ControlBox = False
         Me.Controls.Add(Me.MSCgbxCommission)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.btnUpdate)
@@ -700,6 +699,7 @@ Partial Class TRNChargesEdit
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Edit Existing Charge"
+        Me.ControlBox = False
         CType(Me.DS_Tax_Rate1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Charge_List1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)

@@ -355,7 +355,6 @@ Partial Class TRNDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblWarning)
         Me.Controls.Add(Me.lblInvoiceNumberData)
         Me.Controls.Add(Me.btnNo)
@@ -369,6 +368,7 @@ Partial Class TRNDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Standard Tow Invoice"
+        Me.ControlBox = False
         CType(Me.DS_TRN_Invoice1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_CHARGES_TRANSPORT1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_PAYMENTS_TRANSPORT1, System.ComponentModel.ISupportInitialize).EndInit()

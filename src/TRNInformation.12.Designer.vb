@@ -207,7 +207,6 @@ Partial Class TRNInformation
         Me.Name = "TRNInformation"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Standard Tow Invoice - Detailed Information"
-        ' After the caption's text: Mono keeps the client size only for a caption that the form has when its border is set.
         Me.ControlBox = False
         CType(Me.DS_IMP_Court_Info1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Linked_Files1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -432,7 +432,6 @@ Partial Class TRNNewTransport1
         Me.AcceptButton = Me.btnAddNew
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(266, 216)
-        Me.ControlBox = False
         Me.Controls.Add(Me.txtCopyInvoice)
         Me.Controls.Add(Me.cboTemplates)
         Me.Controls.Add(Me.btnAddNew)
@@ -448,6 +447,7 @@ Partial Class TRNNewTransport1
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Create New Standard Tow Invoice"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_TRANSPORTS1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -301,7 +301,6 @@ Partial Class TRNPaymentsDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblTaxData)
         Me.Controls.Add(Me.lblBaseData)
         Me.Controls.Add(Me.btnNo)
@@ -318,6 +317,7 @@ Partial Class TRNPaymentsDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Existing Payment"
+        Me.ControlBox = False
         CType(Me.DS_TRN_Payments_Delete1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_QB_PPE1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_SECLOG1, System.ComponentModel.ISupportInitialize).EndInit()

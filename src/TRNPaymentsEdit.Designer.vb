@@ -738,7 +738,6 @@ Partial Class TRNPaymentsEdit
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(448, 245)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblPaymentID)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.btnUpdate)
@@ -753,6 +752,7 @@ Partial Class TRNPaymentsEdit
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Edit Existing Payment"
+        Me.ControlBox = False
         CType(Me.DS_TRN_Payments_Edit1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Tax_Rate1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox2.ResumeLayout(False)

@@ -367,7 +367,6 @@ Partial Class TRNPrintTransportLog
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(334, 236)
-        Me.ControlBox = False
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.btnClose)
@@ -378,6 +377,7 @@ Partial Class TRNPrintTransportLog
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Print Tow Log"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_COMPANY_INFO1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -519,7 +519,6 @@ Partial Class TaskAddEdit
         Me.AcceptButton = Me.btnApply
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(354, 372)
-        Me.ControlBox = False
         Me.Controls.Add(Me.pnlBase2)
         Me.Controls.Add(Me.pnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -529,6 +528,7 @@ Partial Class TaskAddEdit
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Add New"
+        Me.ControlBox = False
         CType(Me.DS_Tasks1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlBase1.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)

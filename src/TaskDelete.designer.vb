@@ -149,7 +149,6 @@ Partial Class TaskDelete
         Me.AcceptButton = Me.btnNo
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(328, 155)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblChargeDescription)
         Me.Controls.Add(Me.btnNo)
         Me.Controls.Add(Me.btnYes)
@@ -162,6 +161,7 @@ Partial Class TaskDelete
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Delete Existing Task"
+        Me.ControlBox = False
         CType(Me.DS_Tasks1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 

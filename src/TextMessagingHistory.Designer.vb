@@ -216,7 +216,6 @@ Partial Class TextMessagingHistory
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(692, 323)
-        Me.ControlBox = false
         Me.Controls.Add(Me.pnlBase2)
         Me.Controls.Add(Me.pnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -226,6 +225,7 @@ Partial Class TextMessagingHistory
         Me.ShowInTaskbar = false
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Text Messaging History"
+        Me.ControlBox = false
         Me.pnlBase1.ResumeLayout(false)
         Me.pnlBase2.ResumeLayout(false)
         CType(Me.DS_TXTMSG1,System.ComponentModel.ISupportInitialize).EndInit

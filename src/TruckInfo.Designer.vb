@@ -580,7 +580,6 @@ Partial Class TruckInfo
         Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(329, 379)
-        Me.ControlBox = False
         Me.Controls.Add(Me.lblInactiveData)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox2)
@@ -595,6 +594,7 @@ Partial Class TruckInfo
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Truck Information"
+        Me.ControlBox = False
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.DS_tbl_TRUCK1, System.ComponentModel.ISupportInitialize).EndInit()

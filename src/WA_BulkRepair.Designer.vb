@@ -453,7 +453,6 @@ Partial Class WA_BulkRepair
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(742, 518)
-        Me.ControlBox = False
         Me.Controls.Add(Me.pnlBase2)
         Me.Controls.Add(Me.pnlBase1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -463,6 +462,7 @@ Partial Class WA_BulkRepair
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Bulk Data Repair"
+        Me.ControlBox = False
         Me.pnlBase1.ResumeLayout(False)
         Me.MasterTab.ResumeLayout(False)
         Me.TP_NOI.ResumeLayout(False)

@@ -708,7 +708,6 @@ Partial Class WS_TowWeb
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(312, 61)
-        Me.ControlBox = False
         Me.Controls.Add(Me.dtpValue)
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.lblAuctionID)
@@ -726,6 +725,7 @@ Partial Class WS_TowWeb
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Update Cloud Auctions"
+        Me.ControlBox = False
         CType(Me.DS_tbl_WS_TOWWEB1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_WS_AUCTION_HISTORY1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_tbl_IMPOUNDS1, System.ComponentModel.ISupportInitialize).EndInit()

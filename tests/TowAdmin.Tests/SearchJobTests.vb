@@ -22,7 +22,7 @@ Public Class SearchJobTests
         Dim answers As New Queue(Of String)({"102", "103"})
         Dim t As New Windows.Forms.Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
-                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+                               For Each f As Windows.Forms.Form In OpenForms()
                                    Dim box As Windows.Forms.TextBox = f.Controls.OfType(Of Windows.Forms.TextBox).FirstOrDefault
                                    If f.Visible AndAlso box IsNot Nothing AndAlso answers.Count > 0 AndAlso f.GetType.Assembly IsNot GetType(TowAdmin.MainWindow).Assembly Then
                                        box.Text = answers.Dequeue()

@@ -86,7 +86,7 @@ Public Module TestDatabase
     Public Sub WhenShown(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
         Dim t As New Windows.Forms.Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
-                               Dim f As Windows.Forms.Form = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).FirstOrDefault(Function(x) x.GetType.Name = typeName AndAlso x.Visible)
+                               Dim f As Windows.Forms.Form = OpenForms().FirstOrDefault(Function(x) x.GetType.Name = typeName AndAlso x.Visible)
                                If f IsNot Nothing Then
                                    t.Stop()
                                    act(f)
@@ -94,6 +94,16 @@ Public Module TestDatabase
                            End Sub
         t.Start()
     End Sub
+
+    ' The open forms, taken again when a form of another thread came or went meanwhile.
+    Public Function OpenForms() As Windows.Forms.Form()
+        Do
+            Try
+                Return Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
+    End Function
 
     ' Runs SQL on the test's database through the program's own OleDb (the stand-in in TowAdmin.exe, whose
     ' names clash with System.Data's); a SELECT returns its rows.
@@ -177,7 +187,7 @@ Public Module TestDatabase
         If args.Length = 0 AndAlso m.GetParameters.Length = 2 Then args = {target, EventArgs.Empty}
         Dim t As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+                               For Each f As Windows.Forms.Form In OpenForms()
                                    If f.GetType.Name.Contains("MessageBox") Then
                                        Messages.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control).Select(Function(c) c.Text)))
                                        f.Close()

@@ -20,7 +20,7 @@ Public Class ToolsJobTests
     Friend Shared Function Answer(ByVal target As Object, ByVal name As String, Optional ByVal reply As String = "Yes") As Object
         Dim t As New Windows.Forms.Timer With {.Interval = 150}
         AddHandler t.Tick, Sub()
-                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+                               For Each f As Windows.Forms.Form In OpenForms()
                                    If f.GetType.Name.Contains("MessageBox") AndAlso f.Visible AndAlso f.Controls.OfType(Of Windows.Forms.Button).Any Then
                                        Shown.Add(f.Text & ": " & String.Join(" ", f.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))))
                                        Dim yes As Windows.Forms.Button = f.Controls.OfType(Of Windows.Forms.Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)
@@ -44,7 +44,7 @@ Public Class ToolsJobTests
         AddHandler t.Tick, Sub()
                                Dim f As Windows.Forms.Form = Nothing
                                Try
-                                   Dim open As Windows.Forms.Form() = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToArray
+                                   Dim open As Windows.Forms.Form() = OpenForms()
                                    ' Not while a message box of the form's Load still asks.
                                    If Not open.Any(Function(x) x.GetType.Name.Contains("MessageBox")) Then f = open.FirstOrDefault(Function(x) x.Visible AndAlso match(x))
                                Catch ex As InvalidOperationException

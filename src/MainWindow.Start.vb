@@ -122,6 +122,7 @@ Partial Public Class MainWindow
         ' The hidden print manager reads its queue once the globals are set and the database upgraded.
         XPM.Show()
         XPM.Visible = False
+        ShowPrintManager = False ' it stays hidden (its timer shows it) until the Print menu asks for it
         SplashProgress = 60
 
         '--- Licence: as the program calls it (no key is made; failures lock the client down)

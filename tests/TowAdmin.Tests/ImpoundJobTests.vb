@@ -9,14 +9,6 @@ Public Class ImpoundJobTests
         End Using
     End Function
 
-    ' WhenShown once the form's Load has ended: under Mono a dialog is visible during its Load, and a message
-    ' box there runs the timers inside the Load.
-    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
-        WhenShown(typeName, Sub(f)
-                                If New Diagnostics.StackTrace().GetFrames().Any(Function(x) x.GetMethod.Name = "OnLoad") Then WhenLoaded(typeName, act) Else act(f)
-                            End Sub)
-    End Sub
-
     ' Picks file in the next open-file dialog (again until the dialog takes it); Mono's dialog opens on the
     ' desktop folder ("c:\" is not found) and stops at a missing one.
     Private Shared Sub PickFile(ByVal file As String)

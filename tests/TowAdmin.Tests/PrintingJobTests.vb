@@ -57,14 +57,6 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' WhenShown once the form's Load has ended: under Mono a dialog is visible during its Load, and the dialogs that
-    ' its Load shows run the timers inside the Load.
-    Private Shared Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
-        WhenShown(typeName, Sub(f)
-                                If New Diagnostics.StackTrace().GetFrames().Any(Function(x) x.GetMethod.Name = "OnLoad") Then WhenLoaded(typeName, act) Else act(f)
-                            End Sub)
-    End Sub
-
     ' A control of a form by its field's name.
     Private Shared Function Ctl(ByVal f As Windows.Forms.Form, ByVal name As String) As Object
         Return f.GetType.GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(f)

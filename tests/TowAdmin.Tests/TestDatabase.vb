@@ -95,6 +95,14 @@ Public Module TestDatabase
         t.Start()
     End Sub
 
+    ' WhenShown once the form's Load has ended: under Mono a dialog is visible during its Load, and a message
+    ' box or dialog there runs the timers inside the Load.
+    Public Sub WhenLoaded(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))
+        WhenShown(typeName, Sub(f)
+                                If New Diagnostics.StackTrace().GetFrames().Any(Function(x) x.GetMethod.Name = "OnLoad") Then WhenLoaded(typeName, act) Else act(f)
+                            End Sub)
+    End Sub
+
     ' The open forms, taken again when a form of another thread came or went meanwhile.
     Public Function OpenForms() As Windows.Forms.Form()
         Do

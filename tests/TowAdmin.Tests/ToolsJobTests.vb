@@ -38,17 +38,14 @@ Public Class ToolsJobTests
         End Try
     End Function
 
-    ' As WhenShown, for a form that match picks (a form of another thread may change the list of open forms).
+    ' As WhenShown, for a form that match picks.
     Friend Shared Sub WhenOpen(ByVal match As Func(Of Windows.Forms.Form, Boolean), ByVal act As Action(Of Windows.Forms.Form))
         Dim t As New Windows.Forms.Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                Dim f As Windows.Forms.Form = Nothing
-                               Try
-                                   Dim open As Windows.Forms.Form() = OpenForms()
-                                   ' Not while a message box of the form's Load still asks.
-                                   If Not open.Any(Function(x) x.GetType.Name.Contains("MessageBox")) Then f = open.FirstOrDefault(Function(x) x.Visible AndAlso match(x))
-                               Catch ex As InvalidOperationException
-                               End Try
+                               Dim open As Windows.Forms.Form() = OpenForms()
+                               ' Not while a message box of the form's Load still asks.
+                               If Not open.Any(Function(x) x.GetType.Name.Contains("MessageBox")) Then f = open.FirstOrDefault(Function(x) x.Visible AndAlso match(x))
                                If f IsNot Nothing Then
                                    t.Stop()
                                    act(f)

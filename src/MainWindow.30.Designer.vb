@@ -47,11 +47,11 @@ Partial Class MainWindow
         Me.TRNMileageRate.LinkColor = System.Drawing.Color.Navy
         Me.TRNMileageRate.Location = New System.Drawing.Point(240, 216)
         Me.TRNMileageRate.Name = "TRNMileageRate"
-        Me.TRNMileageRate.Size = New System.Drawing.Size(112, 16)
+        Me.TRNMileageRate.Size = New System.Drawing.Size(112, 23)
         Me.TRNMileageRate.TabIndex = 11
         Me.TRNMileageRate.TabStop = True
         Me.TRNMileageRate.Text = "Mileage Charges"
-        Me.TRNMileageRate.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.TRNMileageRate.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.TRNMileageRate.UseMnemonic = False
         '
         'TRNlblBase

@@ -105,9 +105,9 @@ Partial Public Class MainWindow
             If bStatus = True Then
                 bStatus = False
                 Try
-                    ' Process.Start with a web address opens the default browser. No file is sent
+                    ' Opens the upload page in the default browser. No file is sent
                     ' by this code; the copies stay in c:\XTemp.
-                    System.Diagnostics.Process.Start("https://upload-portal.example")
+                    OpenFileForViewing("https://upload-portal.example")
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": Upload - Browse to upload-portal.example")
                     AppendSB("Message: " & ex.Message)

@@ -954,7 +954,7 @@ Partial Public Class MainWindow
         Me.TRNPayments.TabIndex = 17
         Me.TRNPayments.TabStop = True
         Me.TRNPayments.Text = "Total Payments"
-        Me.TRNPayments.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.TRNPayments.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.TRNPayments.UseMnemonic = False
         '
         'TRNlblTax

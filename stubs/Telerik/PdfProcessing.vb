@@ -136,14 +136,14 @@ Namespace Global.Telerik.Windows.Documents.Fixed.Model.InteractiveForms
             Next
         End Sub
 
-        ' A widget's font is set before the value, so that the value's appearance is drawn in it.
+        ' A widget's font is set before the value, so that the value's appearance is drawn in it. Nothing is no text.
         Friend Overrides Sub Apply(fields As iTextSharp.text.pdf.AcroFields)
             For i = 0 To Widgets.Count - 1
                 If Widgets(i).TextProperties.Font IsNot Nothing Then
                     fields.SetFieldProperty(Name, "textfont", Widgets(i).TextProperties.Font.Font, {i})
                 End If
             Next
-            fields.SetField(Name, _value)
+            fields.SetField(Name, If(_value, ""))
         End Sub
 
     End Class

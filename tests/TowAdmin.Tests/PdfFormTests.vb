@@ -85,12 +85,14 @@ Public Class PdfFormTests
                                                     End Sub)
     End Sub
 
-    ' J24 in King County, WA: Print > Additional Forms offers the county's hearing request, which holds the plate.
+    ' J24 in King County, WA: Print > Additional Forms offers the county's hearing request, which holds the plate;
+    ' the UVIR with address, viewed from the Print menu, holds the plate and VIN, its time of call (which the
+    ' program leaves empty) no text.
     ' The company, with its state and county, is in the database before the start reads it (WhileStarting); as the
     ' copy has no key, the start's licence check counts it a firm too many (a message, the company dialog, a
     ' message), and the test begins behind the check.
     <Fact>
-    Public Sub AdditionalFormsViewTheKingCountyHearingRequest()
+    Public Sub KingCountyHearingRequestAndUvirHoldThePlate()
         LienJobTests.WhileStarting(Sub() AddRow("tbl_COMPANY_INFO", "COMPANY_NAME", "K24 TOWING", "COMPANY_STATE", "WA", "COMPANY_COUNTY", "KING"))
         CloseInTurn("MessageBoxForm", "CompanyInfo", "MessageBoxForm")
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -103,6 +105,8 @@ Public Class PdfFormTests
         Dim fields = Viewed("PDF_WA_CO_KING_IVHR_R0326.pdf", "F24", Sub() Run(w.mnuAdditionalForms, "PerformClick"))
         Assert.True(king)
         Assert.Equal("7F24", fields("License number"))
+        fields = Viewed("PDF_WA_DLR430503_R1114.pdf", "U24", Sub() Run(w.mnuUVIR, "PerformClick"))
+        Assert.Equal({"7U24", "1FTRX18W1XKA12345", ""}, {fields("license"), fields("vin"), fields("Time of call")})
         w.MdiParent.Close()
     End Sub
 

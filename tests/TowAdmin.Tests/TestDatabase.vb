@@ -152,17 +152,11 @@ Public Module TestDatabase
                           End Sub)
     End Sub
 
-    ' Puts the licence agreement in the current folder's TAFiles as its download from the vendor leaves it (no
-    ' stand-in serves it; without it the agreement says so and closes unaccepted).
+    ' Puts the licence agreement that the build ships (stubs/LicenceAgreement.pdf) in the current folder's TAFiles,
+    ' as beside the program.
     Public Sub Agreement()
         IO.Directory.CreateDirectory("TAFiles")
-        Using s As New IO.FileStream("TAFiles/TALVETIA_End_User_License_Agreement_1909.pdf", IO.FileMode.Create)
-            Dim doc As New iTextSharp.text.Document
-            iTextSharp.text.pdf.PdfWriter.GetInstance(doc, s)
-            doc.Open()
-            doc.Add(New iTextSharp.text.Paragraph("EULA"))
-            doc.Close()
-        End Using
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TAFiles", "TALVETIA_End_User_License_Agreement_1909.pdf"), "TAFiles/TALVETIA_End_User_License_Agreement_1909.pdf", True)
     End Sub
 
     ' Starts the service stand-ins (stubs/services.sh) when they are not running yet.

@@ -288,7 +288,8 @@ Public Class ToolsJobTests
 
 
     ' J55, J53: the renewal form opens from Print; the licence agreement closes only once accepted, which is
-    ' saved; About opens; Upload Files copies the database and the event log into C:/XTemp, which the start made.
+    ' saved; About opens; Upload Files copies the database and the event log into C:/XTemp, which the start made,
+    ' and opens the upload page with no error.
     <Fact>
     Public Sub RenewalLicenceAboutAndUploadFilesRun()
         Dim w As TowAdmin.MainWindow = Start()
@@ -303,7 +304,7 @@ Public Class ToolsJobTests
         Agreement()
         WhenOpen("TalvetiaHelpSystem", Sub(f)
                                            With CType(f, TowAdmin.TalvetiaHelpSystem)
-                                               seen.Add(.btnClose.Enabled.ToString)
+                                               seen.Add(.btnClose.Enabled.ToString & " " & (.RadPdfViewer1.Document IsNot Nothing))
                                                .chkShowHelp.Checked = True
                                                seen.Add(.btnClose.Enabled.ToString)
                                            End With
@@ -315,9 +316,11 @@ Public Class ToolsJobTests
                                       f.Close()
                                   End Sub)
         Answer(w.mnuXAbout, "PerformClick")
-        Assert.Equal({"CR_XI_RENEWAL", "False", "True", "AboutTALVETIA"}, seen.ToArray)
+        Assert.Equal({"CR_XI_RENEWAL", "False True", "True", "AboutTALVETIA"}, seen.ToArray)
         Assert.Equal(True, CBool(Execute("SELECT SHOW_HELP FROM tbl_DB_PARAMETERS")))
+        Shown.Clear()
         Answer(w.mnuUpload, "PerformClick")
+        Assert.Empty(Shown)
         Assert.Equal(True, CBool(Execute("SELECT SHOW_HELP FROM tbl_DB_PARAMETERS", file:=IO.Path.Combine(CurDir(), "C:/XTemp/.UPLOAD_DB"))))
         Assert.StartsWith(IO.File.ReadAllText(IO.Path.Combine(CurDir(), "C:/XTemp/.UPLOAD_LOG")), IO.File.ReadAllText(IO.Path.Combine(CurDir(), "EventLog.txt")))
         w.MdiParent.Close()

@@ -664,6 +664,7 @@ Partial Public Class MainWindow
             Load_DS_Transport_Info()
 
             If DBLockedProceed Then
+                DS_Transport_Info1_PositionChanged()
             Else
                 ProcessingPause = True
                 MsgBox("Unable to Load Transport Information (MainWindow). Exception Code:" & vbCrLf & vbCrLf & OopsMessage, , "Load Transport Information Failed")

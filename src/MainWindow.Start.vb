@@ -201,11 +201,15 @@ Partial Public Class MainWindow
             SplashPause = False
         End If
 
-        '--- Main window: title, dispatch queue; the Main Menu tab fills itself when shown
+        '--- Main window: title, dispatch queue, the details tabs' first queries; the Main Menu tab fills itself when shown
         Text = TowAdminWA.DisplayTitleName()
         If TowAdminCo.CompanyName1 <> "" Then MAINlblCompanyName.Text = TowAdminWA.DisplayName()
         DSPFillQueueTreeView()
         DSPFillQueueListView()
+        DA_Impound_Info_CommandText = DA_Impound_Info.SelectCommand.CommandText
+        DA_Transport_Info_CommandText = DA_Transport_Info.SelectCommand.CommandText
+        IMPFirstLoad = True
+        TRNFirstLoad = True
         SplashProgress = 100
         Loading = False
         MainWindowLoading = False

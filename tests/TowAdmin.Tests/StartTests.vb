@@ -2,11 +2,13 @@ Public Class StartTests
 
     ' The program's own start on a machine with no database: MDIRoot shows the main window, whose Load
     ' creates and upgrades TowAdmin.mde (to 4.172.45), shows the licence agreement, then the configuration
-    ' wizard (an employee given, Next on each page), fills the Main Menu counters and clears MainWindowLoading.
+    ' wizard (an employee given, Next on each page), fills the Main Menu counters and clears MainWindowLoading;
+    ' the Impounds and Standard Tows tabs then load with no message box.
     ' The folder holds the program's TAFiles as the build leaves them: the agreement shows the shipped document
     ' and is accepted. The copy has no key: the licence check refuses it (NotExpired stays off).
     ' The start's log (to "End Loading") holds no error but the licence check's, the drop of a column that older
-    ' databases had and an addition already present. The next start shows neither the agreement nor the wizard.
+    ' databases had and an addition already present. The next start shows neither the agreement nor the wizard,
+    ' and its tabs show the impound and the standard tow added meanwhile.
     <Fact>
     Public Sub StartCreatesTheDatabaseAndFillsTheMainMenu()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "start" & Guid.NewGuid().ToString("N"))
@@ -15,14 +17,18 @@ Public Class StartTests
         Agreement()
         LocalServices()
         Dim seen As New List(Of String)
-        Dim start As Action = Sub()
-                                  TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        Dim start As Action(Of Integer) = Sub(shown)
+                                  NewProcess()
                                   Using root As New TowAdmin.MDIRoot
                                       Run(root, "Show")
                                       Dim w As TowAdmin.MainWindow = CType(root.MdiChildren(0), TowAdmin.MainWindow)
                                       Assert.False(TowAdmin.TowAdminGlobal.MainWindowLoading)
-                                      Assert.Equal("0", w.MAINlblInventoryCount.Text)
+                                      Assert.Equal(CStr(shown), w.MAINlblInventoryCount.Text)
                                       Assert.False(TowAdmin.TowAdminGlobal.NotExpired)
+                                      Run(w.MasterTab, "set_SelectedTab", w.TPImpound)
+                                      Run(w.MasterTab, "set_SelectedTab", w.TPTransport)
+                                      Assert.Empty(Messages)
+                                      Assert.Equal({shown & " of  " & shown, shown & " of  " & shown}, {w.IMPlblNavLocation.Text, w.TRNlblNavLocation.Text})
                                       root.Close()
                                   End Using
                               End Sub
@@ -47,10 +53,9 @@ Public Class StartTests
         Next
         WhenShown("TalvetiaHelpSystem", accept)
         Messages.Clear()
-        start()
+        start(0)
         Assert.Equal(4, TowAdmin.TowAdminGlobal.V1)
         Assert.Equal(172, TowAdmin.TowAdminGlobal.DBVersion)
-        Assert.Empty(Messages)
         Assert.Equal({"TalvetiaHelpSystem True", "LaunchWindow"}, seen)
         Assert.Equal({True, False}, Query("SELECT SHOW_HELP, SHOW_CONFIG_WIZ FROM tbl_DB_PARAMETERS").Rows(0).ItemArray.Select(Function(x) CBool(x)))
         Assert.Equal("Wiz Driver", Query("SELECT EMPLOYEE_NAME FROM tbl_EMPLOYEE WHERE EMPLOYEE_CODE = 'WZ'").Rows(0)(0))
@@ -61,7 +66,9 @@ Public Class StartTests
                                       seen.Add(f.GetType.Name)
                                       f.Close()
                                   End Sub)
-        start()
+        AddRow("tbl_IMPOUNDS", "INVOICE_NUMBER", "S1", "IMPOUND_START", Today)
+        AddRow("tbl_TRANSPORTS", "INVOICE_NUMBER", "S2")
+        start(1)
         Assert.Equal(2, seen.Count)
     End Sub
 

@@ -49,7 +49,7 @@ Public Module TestDatabase
     ' that the lockdown turned off by the highest security level, and enables the menus.
     Public Function StartProgram() As TowAdmin.MainWindow
         NewDatabase()
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True ' as when the program starts, should a test start it twice
+        NewProcess()
         Dim root As New TowAdmin.MDIRoot
         root.Show()
         Dim w As TowAdmin.MainWindow = CType(root.MdiChildren(0), TowAdmin.MainWindow)
@@ -81,6 +81,12 @@ Public Module TestDatabase
         w.IMPbtnDelete.Enabled = True : w.TRNbtnDelete.Enabled = True : w.DSPbtnDelete.Enabled = True
         Return w
     End Function
+
+    ' The main window's flags as a new process has them, should a test start the program twice.
+    Public Sub NewProcess()
+        TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        TowAdmin.TowAdminGlobal.IMPFirstLoad = False : TowAdmin.TowAdminGlobal.TRNFirstLoad = False
+    End Sub
 
     ' Once a form of that type shows (a dialog that a click opens), runs act on it, once.
     Public Sub WhenShown(ByVal typeName As String, ByVal act As Action(Of Windows.Forms.Form))

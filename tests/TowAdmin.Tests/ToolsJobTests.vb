@@ -429,7 +429,7 @@ Public Class ToolsJobTests
         ' A new database holds no key: the start's integrity check finds the company "added"; the repair is left.
         WhenOpen("CompanyInfo", Sub(c) c.Close())
         TowAdmin.TowAdminGlobal.LogonAlias = ""
-        TowAdmin.TowAdminGlobal.MainWindowLoading = True
+        NewProcess()
         Dim root As New TowAdmin.MDIRoot
         Answer(root, "Show")
         Assert.Equal({False, True, True, True, True, False}, verified.ToArray)

@@ -83,6 +83,7 @@ Public Partial Class AboutTALVETIA
         Catch ex As Exception
             MsgBox(ex.Message)
             Try
+                If tcpClient IsNot Nothing Then tcpClient.Close()
                 nwreader.Close()
                 nwStream.Close()
             Catch exX As Exception
@@ -537,6 +538,9 @@ Public Partial Class AboutTALVETIA
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            nwreader.Close()
+            tcpClient.Close()
         End Try
 
         TowAdminGlobal.AppendSB(returndata)
@@ -806,11 +810,11 @@ Public Partial Class AboutTALVETIA
                         PRINT_VIEW1.ShowDialog(Me)
 
                         TowAdminGlobal.ReportType = "CR_CA_REG668_LB"
-                        TowAdminGlobal.ReportSource = "CR_CA_REG_LB.rpt"
+                        TowAdminGlobal.ReportSource = "CR_CA_REG668_LB.rpt"
                         PRINT_VIEW1.ShowDialog(Me)
 
                         TowAdminGlobal.ReportType = "CR_CA_REG668_LIEN"
-                        TowAdminGlobal.ReportSource = "CR_CA_REG_LIEN.rpt"
+                        TowAdminGlobal.ReportSource = "CR_CA_REG668_LIEN.rpt"
                         PRINT_VIEW1.ShowDialog(Me)
 
                         TowAdminGlobal.ReportType = "CR_CA_REG684"

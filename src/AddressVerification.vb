@@ -690,6 +690,7 @@ Public Partial Class AddressVerification
             DBLockedPause = True
             DBLockedRetry = 0
         Catch exx1 As Exception
+            Me.DS_tbl_INTERESTED_PARTIES1.Clear()
             AppendSB(Me.Name.ToString & ": Load_tbl_INTERESTED_PARTIES")
             AppendSB("Message: " & exx1.Message)
             AppendSB("Stack: " & exx1.StackTrace)

@@ -296,7 +296,12 @@ Partial Public Class Archive
                         DBLockedProceed = False
                         DBLocked = False
                         ShowNext = False
-                        Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").CancelCurrentEdit()
+                        Select Case parDSID
+                            Case 1
+                                Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").CancelCurrentEdit()
+                            Case 2
+                                Me.BindingContext(DS_tbl_IMPOUNDS2, "tbl_IMPOUNDS").CancelCurrentEdit()
+                        End Select
 
                     ElseIf DBException(ex.Message.ToString()) = True Then
 

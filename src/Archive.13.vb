@@ -11,6 +11,7 @@ Partial Public Class Archive
     ''' </summary>
     Private Function Save_tbl_NOTES(ByVal parDSID As Integer) As Boolean
         Try
+            Dim PendingChanges As DS_tbl_NOTES = Nothing
             ' The lock flags are shared state, so each save starts them from known values.
             ' DBLocked True keeps the loop running until a pass completes or the user gives up.
             DBLockedRetry = 0
@@ -27,7 +28,10 @@ Partial Public Class Archive
                             Dim TempTableTyped As New DS_tbl_NOTES
                             ' GetChanges returns Nothing when no row changed. In that case no
                             ' connection is opened and the pass still counts as success.
-                            TempTableTyped = DS_tbl_NOTES1.GetChanges
+                            ' A retry after a lock reuses the change copy of the failed pass, in
+                            ' which rows already written are no longer marked as changed.
+                            If PendingChanges Is Nothing Then PendingChanges = DS_tbl_NOTES1.GetChanges
+                            TempTableTyped = PendingChanges
                             If Not TempTableTyped Is Nothing Then
                                 Try
                                     ' Opens only when closed, so a connection kept open under
@@ -56,7 +60,8 @@ Partial Public Class Archive
                         Case 2
                             Me.BindingContext(DS_tbl_NOTES2, "tbl_NOTES").EndCurrentEdit()
                             Dim TempTableTyped As New DS_tbl_NOTES
-                            TempTableTyped = DS_tbl_NOTES2.GetChanges
+                            If PendingChanges Is Nothing Then PendingChanges = DS_tbl_NOTES2.GetChanges
+                            TempTableTyped = PendingChanges
                             If Not TempTableTyped Is Nothing Then
                                 Try
                                     If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
@@ -160,6 +165,7 @@ Partial Public Class Archive
     ''' </summary>
     Private Function Save_tbl_PAYMENTS_IMPOUND(ByVal parDSID As Integer) As Boolean
         Try
+            Dim PendingChanges As DS_tbl_PAYMENTS_IMPOUND = Nothing
             DBLockedRetry = 0
             DBLockedProceed = True
             DBLocked = True
@@ -172,7 +178,8 @@ Partial Public Class Archive
                             ' GetChanges.
                             Me.BindingContext(DS_tbl_PAYMENTS_IMPOUND1, "tbl_PAYMENTS_IMPOUND").EndCurrentEdit()
                             Dim TempTableTyped As New DS_tbl_PAYMENTS_IMPOUND
-                            TempTableTyped = DS_tbl_PAYMENTS_IMPOUND1.GetChanges
+                            If PendingChanges Is Nothing Then PendingChanges = DS_tbl_PAYMENTS_IMPOUND1.GetChanges
+                            TempTableTyped = PendingChanges
                             If Not TempTableTyped Is Nothing Then
                                 Try
                                     If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
@@ -194,7 +201,8 @@ Partial Public Class Archive
                         Case 2
                             Me.BindingContext(DS_tbl_PAYMENTS_IMPOUND2, "tbl_PAYMENTS_IMPOUND").EndCurrentEdit()
                             Dim TempTableTyped As New DS_tbl_PAYMENTS_IMPOUND
-                            TempTableTyped = DS_tbl_PAYMENTS_IMPOUND2.GetChanges
+                            If PendingChanges Is Nothing Then PendingChanges = DS_tbl_PAYMENTS_IMPOUND2.GetChanges
+                            TempTableTyped = PendingChanges
                             If Not TempTableTyped Is Nothing Then
                                 Try
                                     If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
@@ -286,6 +294,7 @@ Partial Public Class Archive
     ''' </summary>
     Private Function Save_tbl_PAYMENTS_TRANSPORT(ByVal parDSID As Integer) As Boolean
         Try
+            Dim PendingChanges As DS_tbl_PAYMENTS_TRANSPORT = Nothing
             DBLockedRetry = 0
             DBLockedProceed = True
             DBLocked = True
@@ -298,7 +307,8 @@ Partial Public Class Archive
                             ' GetChanges.
                             Me.BindingContext(DS_tbl_PAYMENTS_TRANSPORT1, "tbl_PAYMENTS_TRANSPORT").EndCurrentEdit()
                             Dim TempTableTyped As New DS_tbl_PAYMENTS_TRANSPORT
-                            TempTableTyped = DS_tbl_PAYMENTS_TRANSPORT1.GetChanges
+                            If PendingChanges Is Nothing Then PendingChanges = DS_tbl_PAYMENTS_TRANSPORT1.GetChanges
+                            TempTableTyped = PendingChanges
                             If Not TempTableTyped Is Nothing Then
                                 Try
                                     If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
@@ -320,7 +330,8 @@ Partial Public Class Archive
                         Case 2
                             Me.BindingContext(DS_tbl_PAYMENTS_TRANSPORT2, "tbl_PAYMENTS_TRANSPORT").EndCurrentEdit()
                             Dim TempTableTyped As New DS_tbl_PAYMENTS_TRANSPORT
-                            TempTableTyped = DS_tbl_PAYMENTS_TRANSPORT2.GetChanges
+                            If PendingChanges Is Nothing Then PendingChanges = DS_tbl_PAYMENTS_TRANSPORT2.GetChanges
+                            TempTableTyped = PendingChanges
                             If Not TempTableTyped Is Nothing Then
                                 Try
                                     If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()

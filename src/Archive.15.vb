@@ -127,6 +127,7 @@ Partial Public Class Archive
             DBLockedProceed = False
             DBLocked = False
             DBLockedFail = True
+            NoEvents = saveNoEvents
             Throw ex
           End If
         Finally

@@ -117,7 +117,7 @@ Partial Public Class Archive
         ' DBLockedProceed is False after a user cancel or a non-lock error, and both of these
         ' yield 0.
         If DBLockedProceed Then
-            Return BindingContext(DS_tbl_LIEN_CA1, "tbl_LIEN_CA").Count
+            Return BindingContext(If(parDSID = 2, DS_tbl_LIEN_CA2, DS_tbl_LIEN_CA1), "tbl_LIEN_CA").Count
         Else
             Return 0
         End If
@@ -331,7 +331,7 @@ Partial Public Class Archive
             If Not KeepDBConnectionOpen Then OleDbConnection1.Close()
         End Try
         If DBLockedProceed Then
-            Return BindingContext(DS_tbl_LIEN_IN1, "tbl_LIEN_IN").Count
+            Return BindingContext(If(parDSID = 2, DS_tbl_LIEN_IN2, DS_tbl_LIEN_IN1), "tbl_LIEN_IN").Count
         Else
             Return 0
         End If

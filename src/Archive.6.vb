@@ -146,57 +146,57 @@ Partial Public Class Archive
             ' Only these fifteen tables are read back; the other tables deleted above are not
             ' checked. Each load fills DS_tbl_IMPOUNDS2 and its sibling second datasets, so the
             ' working first datasets keep their rows.
-            If Load_tbl_IMPOUNDS("", 2) > 0 Then
+            If Load_tbl_IMPOUNDS("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
 
-            If Load_tbl_TRANSPORTS("", 2) > 0 Then
+            If Load_tbl_TRANSPORTS("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
 
-            If Load_tbl_DISPATCH("", 2) > 0 Then
+            If Load_tbl_DISPATCH("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
-            If Load_tbl_CHARGES_IMPOUND("", 2) > 0 Then
-                Return False
-            End If
-
-            If Load_tbl_CHARGES_TRANSPORT("", 2) > 0 Then
+            If Load_tbl_CHARGES_IMPOUND("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
 
-            If Load_tbl_COMMISSION("", "*", 2) > 0 Then
-                Return False
-            End If
-            If Load_tbl_INTERESTED_PARTIES("", 2) > 0 Then
+            If Load_tbl_CHARGES_TRANSPORT("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
 
-            If Load_tbl_LIEN_CA("", 2) > 0 Then
+            If Load_tbl_COMMISSION("", "*", 2) > 0 OrElse DBLockedFail Then
+                Return False
+            End If
+            If Load_tbl_INTERESTED_PARTIES("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
 
-            If Load_tbl_LIEN_IN("", 2) > 0 Then
+            If Load_tbl_LIEN_CA("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
 
-            If Load_tbl_LIEN_SALE("", 2) > 0 Then
-                Return False
-            End If
-            If Load_tbl_LINKED_FILES("", 2) > 0 Then
-                Return False
-            End If
-            If Load_tbl_NOTES("", 2) > 0 Then
-                Return False
-            End If
-            If Load_tbl_PAYMENTS_IMPOUND("", 2) > 0 Then
+            If Load_tbl_LIEN_IN("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
 
-            If Load_tbl_PAYMENTS_TRANSPORT("", 2) > 0 Then
+            If Load_tbl_LIEN_SALE("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
-            If Load_tbl_RC_DATA("", 2) > 0 Then
+            If Load_tbl_LINKED_FILES("", 2) > 0 OrElse DBLockedFail Then
+                Return False
+            End If
+            If Load_tbl_NOTES("", 2) > 0 OrElse DBLockedFail Then
+                Return False
+            End If
+            If Load_tbl_PAYMENTS_IMPOUND("", 2) > 0 OrElse DBLockedFail Then
+                Return False
+            End If
+
+            If Load_tbl_PAYMENTS_TRANSPORT("", 2) > 0 OrElse DBLockedFail Then
+                Return False
+            End If
+            If Load_tbl_RC_DATA("", 2) > 0 OrElse DBLockedFail Then
                 Return False
             End If
             Return True
@@ -497,8 +497,8 @@ Partial Public Class Archive
             End Select
         Else
             ' Nothing is 0 for an Integer result, so a declined wait, a failure or a parDSID other
-            ' than 1 or 2 all return 0, the same as an empty table; ClearInitialData reads that 0
-            ' as cleared.
+            ' than 1 or 2 all return 0, the same as an empty table; ClearInitialData also checks
+            ' DBLockedFail so a failed load is not read as cleared.
             Return Nothing
         End If
     End Function

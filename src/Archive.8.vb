@@ -122,6 +122,7 @@ Partial Public Class Archive
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        NoEvents = PrevNoEvents
                         ' A non-lock error leaves the loop through the outer Catch, which logs it
                         ' a second time and shows it. DBLockedProceed is already False, so the
                         ' function returns 0.
@@ -253,6 +254,7 @@ Partial Public Class Archive
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        NoEvents = PrevNoEvents
                         Throw ex
                     End If
                 Finally
@@ -369,6 +371,7 @@ Partial Public Class Archive
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        NoEvents = PrevNoEvents
                         Throw ex
                     End If
                 Finally
@@ -485,6 +488,7 @@ Partial Public Class Archive
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        NoEvents = PrevNoEvents
                         Throw ex
                     End If
                 Finally

@@ -93,6 +93,7 @@ Partial Public Class Archive
                         DBLockedFail = True
                         ' The rethrow leaves the retry loop at once, and the outer Catch below
                         ' shows the message to the user.
+                        NoEvents = bNoEvents
                         Throw ex
                     End If
                 Finally
@@ -211,6 +212,7 @@ Partial Public Class Archive
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        NoEvents = bNoEvents
                         Throw ex
                     End If
                 Finally
@@ -414,6 +416,7 @@ Partial Public Class Archive
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        NoEvents = bNoEvents
                         Throw ex
                     End If
                 Finally

@@ -27,7 +27,7 @@ Partial Public Class Archive
             DBLocked = True
             DBLockedFail = False
             ' NoEvents is saved and forced True for the duration of the load, then restored after
-            ' the loop. If the load throws, the restore is skipped.
+            ' the loop. A non-lock error restores it before rethrowing.
             Dim noev As Boolean = NoEvents
             NoEvents = True
             While DBLocked
@@ -89,6 +89,7 @@ Partial Public Class Archive
                             DBLockedPause = True
                         End If
                     Else
+                        NoEvents = noev
                         AppendSB(Me.Name.ToString & ": Load_tbl_COURT")
                         AppendSB("Message: " & ex.Message)
                         AppendSB("Stack: " & ex.StackTrace)
@@ -198,6 +199,7 @@ Partial Public Class Archive
                             DBLockedPause = True
                         End If
                     Else
+                        NoEvents = noev
                         AppendSB(Me.Name.ToString & ": Load_tbl_DB_PARAMETERS")
                         AppendSB("Message: " & ex.Message)
                         AppendSB("Stack: " & ex.StackTrace)
@@ -487,6 +489,7 @@ Partial Public Class Archive
                             DBLockedPause = True
                         End If
                     Else
+                        NoEvents = noev
                         AppendSB(Me.Name.ToString & ": Load_tbl_REPORT_CODES")
                         AppendSB("Message: " & ex.Message)
                         AppendSB("Stack: " & ex.StackTrace)

@@ -78,6 +78,7 @@ Partial Public Class BillingSoA
         I = 0
         C = BindingContext(DS_TRN_Print_Data2, "qry_TRANSPORT_PRINT_DATA").Count
         SplashProgressMax = C + 2
+        SplashProgress = 1
         ' The builder is reused, so it is emptied before the transport list is built.
         MyStringBuilder.Remove(0, MyStringBuilder.Length)
         MyStringBuilder.Insert(0, "(")
@@ -191,6 +192,7 @@ Partial Public Class BillingSoA
             MyXProcessing.Start()
         End If
 
+        Try
         Dim MyStringBuilder As New StringBuilder
         Dim MyStringBuilder_TRN As New StringBuilder
 
@@ -294,7 +296,7 @@ Partial Public Class BillingSoA
                     Do While I < C
                         DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_READY = True
                         DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_DATE = COLdtpDate.Value
-                        DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_AMOUNT = CDbl(COLlvwInvoiceList.CheckedItems.Item(I).SubItems(3).Text)
+                        Me.SetCheckedAmount(I)
 
                         SplashProgress += 1
                         I += 1
@@ -309,7 +311,7 @@ Partial Public Class BillingSoA
                     Do While I < C
                         DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_READY = True
                         DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_DATE = COLdtpDate.Value
-                        DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_AMOUNT = CDbl(COLlvwInvoiceList.CheckedItems.Item(I).SubItems(3).Text)
+                        Me.SetCheckedAmount(I)
 
                         SplashProgress += 1
                         I += 1
@@ -326,7 +328,7 @@ Partial Public Class BillingSoA
                     I = 0
                     Do While I < C
                         DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_DATE = COLdtpDate.Value
-                        DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_AMOUNT = CDbl(COLlvwInvoiceList.CheckedItems.Item(I).SubItems(3).Text)
+                        Me.SetCheckedAmount(I)
 
                         SplashProgress += 1
                         I += 1
@@ -340,7 +342,7 @@ Partial Public Class BillingSoA
                     I = 0
                     Do While I < C
                         DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_DATE = COLdtpDate.Value
-                        DS_tbl_RC_DATA1.tbl_RC_DATA.Item(I).RC_DATA_COLLECTION_AMOUNT = CDbl(COLlvwInvoiceList.CheckedItems.Item(I).SubItems(3).Text)
+                        Me.SetCheckedAmount(I)
 
                         SplashProgress += 1
                         I += 1
@@ -359,6 +361,7 @@ Partial Public Class BillingSoA
         AppendSB("Scan Complete")
         LogGSB()
 
+        Finally
         XProcessCount -= 1
         If XProcessCount <= 0 Then
             XProcessCount = 0
@@ -367,6 +370,7 @@ Partial Public Class BillingSoA
             GC.Collect()
 
         End If
+        End Try
         Exit Sub
 
     End Sub
@@ -675,6 +679,7 @@ Partial Public Class BillingSoA
             DBLockedRetry = 0
 
         Catch ex As Exception
+            NoEvents = MySavedNoEvents
             AppendSB(Me.Name.ToString & ": Load_tbl_RC_DATA")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -699,5 +704,26 @@ Partial Public Class BillingSoA
         End If
 
     End Function
+
+    ''' <summary>
+    ''' Sets the collection amount of the loaded row at parRowIndex from the checked list item with
+    ''' the same invoice number and type. A row with no matching item keeps its amount.
+    ''' </summary>
+    Private Sub SetCheckedAmount(parRowIndex As Integer)
+        Dim MyRow As System.Data.DataRow = DS_tbl_RC_DATA1.tbl_RC_DATA.Item(parRowIndex)
+        Dim MyInvoice As String
+
+        For Each MyItem As System.Windows.Forms.ListViewItem In COLlvwInvoiceList.CheckedItems
+            If MyItem.SubItems(4).Text = "IMPOUND" Then
+                MyInvoice = MyRow.Item("RC_DATA_IMP_INVOICE").ToString
+            Else
+                MyInvoice = MyRow.Item("RC_DATA_STD_INVOICE").ToString
+            End If
+            If String.Compare(MyInvoice.Trim, MyItem.SubItems(0).Text.Trim, True) = 0 Then
+                DS_tbl_RC_DATA1.tbl_RC_DATA.Item(parRowIndex).RC_DATA_COLLECTION_AMOUNT = CDbl(MyItem.SubItems(3).Text)
+                Exit Sub
+            End If
+        Next
+    End Sub
 
 End Class

@@ -138,8 +138,9 @@ Partial Public Class BillingSoA
                         TowAdminGlobal.DBLocked = False
                         TowAdminGlobal.DBLockedFail = True
                         ' The rethrow lands in the outer Catch, which logs again and shows the
-                        ' error box. The steps after the loop are then skipped, so NoEvents is not
-                        ' put back.
+                        ' error box. The steps after the loop are then skipped, so NoEvents is
+                        ' put back here first.
+                        TowAdminGlobal.NoEvents = _FormDBNoEvents
                         Throw ex
                     End If
                     ' Only a lock error the user has not given up on leads to a wait and another
@@ -266,6 +267,7 @@ Partial Public Class BillingSoA
                         TowAdminGlobal.DBLockedProceed = False
                         TowAdminGlobal.DBLocked = False
                         TowAdminGlobal.DBLockedFail = True
+                        TowAdminGlobal.NoEvents = _FormDBNoEvents
                         Throw ex
                     End If
                     If TowAdminGlobal.DBLockedProceed = True Then
@@ -406,6 +408,7 @@ Partial Public Class BillingSoA
                         TowAdminGlobal.DBLockedProceed = False
                         TowAdminGlobal.DBLocked = False
                         TowAdminGlobal.DBLockedFail = True
+                        TowAdminGlobal.NoEvents = _FormDBNoEvents
                         Throw ex
                     End If
                     If TowAdminGlobal.DBLockedProceed = True Then
@@ -576,14 +579,16 @@ Partial Public Class BillingSoA
                     ' With nothing pending, no connection is opened and the save counts as a
                     ' success.
                     If Not dsChanges Is Nothing Then
-                        ' The connection must be closed when this block starts, because Open below
-                        ' has no state check and throws on an open connection. The Finally blocks
-                        ' close it after every attempt.
+                        ' Open below is skipped when the connection is already open, since Open
+                        ' throws on an open connection. The Finally blocks close it after every
+                        ' attempt.
                         Try
                             '************************************************
                             'START SAVE
                             '************************************************
-                            OleDbConnection1.Open()
+                            If OleDbConnection1.State = ConnectionState.Closed Then
+                                OleDbConnection1.Open()
+                            End If
                             DA_tbl_LIEN_IN.Update(dsChanges)
                             ' Merge then AcceptChanges keeps the bound dataset in step with what
                             ' was written, so the next save sends only newer edits.

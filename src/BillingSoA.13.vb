@@ -106,6 +106,7 @@ Partial Public Class BillingSoA
             SQLWhereClause = SQLSB.ToString
             Dim IMPOUND_VIEW As New PRINT_VIEW
             IMPOUND_VIEW.ShowDialog(Me)
+            IMPOUND_VIEW.Dispose()
             CustomerCounter += 1
             SplashProgress += 1
             SQLSB.Remove(0, SQLSB.Length)

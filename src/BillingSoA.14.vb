@@ -107,6 +107,7 @@ Partial Public Class BillingSoA
 
             Dim printView = New PRINT_VIEW
             printView.ShowDialog(Me)
+            printView.Dispose()
 
         ElseIf lvwCustomerList.SelectedItems.Count > 1 Then
             Dim xProcessing As ClassXProcessing
@@ -197,6 +198,7 @@ Partial Public Class BillingSoA
 
                 Dim printView As New PRINT_VIEW
                 printView.ShowDialog(Me)
+                printView.Dispose()
 
                 q += 1
                 TowAdminGlobal.SplashProgress += 1

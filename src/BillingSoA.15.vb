@@ -128,6 +128,7 @@ Partial Public Class BillingSoA
             ' ShowDialog blocks until the viewer closes, so statements print one at a time and
             ' progress only moves after each one.
             ShowPrintView.ShowDialog(Me)
+            ShowPrintView.Dispose()
             ItemNum += 1
             TowAdminGlobal.SplashProgress += 1
             TempSqlBuilder.Remove(0, TempSqlBuilder.Length)

@@ -86,6 +86,7 @@ Partial Public Class BillingSoA
             Dim callReport As New PRINT_VIEW
             ' This call is modal, so it does not return until the preview is closed.
             callReport.ShowDialog(Me)
+            callReport.Dispose()
         ElseIf lvwCustomerList.SelectedItems.Count > 1 Then
 
             WorkingBit = True
@@ -124,6 +125,7 @@ Partial Public Class BillingSoA
                 Case Else
                     StateSQL = ""
             End Select
+            Try
             ' Each account in the selection gets its own report run, in selection order.
             Do While mySelectCount < mySelectMax
                 myCustomer = SQLStringPrepSQL(lvwCustomerList.SelectedItems.Item(mySelectCount).Text)
@@ -163,6 +165,7 @@ Partial Public Class BillingSoA
                 ' This call is modal, so each statement finishes before the next account's clauses
                 ' overwrite the shared values.
                 callReport.ShowDialog(Me)
+                callReport.Dispose()
                 mySelectCount += 1
                 SplashProgress += 1
                 mySB.Remove(0, mySB.Length)
@@ -170,6 +173,7 @@ Partial Public Class BillingSoA
             AppendSB("Print Complete")
             LogGSB()
 
+            Finally
             ' Undoes the increment made above. Only when no outer work is still running does it
             ' clear WorkingBit and release the splash.
             XProcessCount -= 1
@@ -179,6 +183,7 @@ Partial Public Class BillingSoA
                 splash = Nothing
                 GC.Collect()
             End If
+            End Try
 
         Else
             MsgBox(

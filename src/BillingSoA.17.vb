@@ -136,6 +136,7 @@ Partial Public Class BillingSoA
             ' The window is modal, so the next customer's filter is not built until this window
             ' closes. The customer's invoices print after the statement.
             frmPrintWindow.ShowDialog(Me)
+            frmPrintWindow.Dispose()
             PrintTransportInvoicesForCustomer(sName)
 
             iRow = iRow + 1
@@ -264,6 +265,7 @@ Partial Public Class BillingSoA
 
             Dim frmPrintWindow As New PRINT_VIEW
             frmPrintWindow.ShowDialog(Me)
+            frmPrintWindow.Dispose()
             PrintTransportInvoicesForCustomer(sName)
 
             iRow = iRow + 1

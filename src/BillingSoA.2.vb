@@ -89,6 +89,8 @@ Partial Public Class BillingSoA
 
         Catch ex As Exception
 
+            DS_TRN_Print_Data3.Clear()
+
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": FilterBalanceDue_TRN (1)")
 
             TowAdminGlobal.AppendSB("Message: " & ex.Message)

@@ -21,8 +21,7 @@ Partial Public Class BillingSoA
             '----------- load file -------------
             DA_Print_Data.SelectCommand.CommandText = "SELECT " + TowAdminGlobal.FieldList_qry_IMPOUND_PRINT_DATA() + " FROM qry_IMPOUND_PRINT_DATA WHERE INVOICE_NUMBER IN " + parIMPINList
             DA_TRN_Print_Data.SelectCommand.CommandText = "SELECT " + TowAdminGlobal.FieldList_qry_TRANSPORT_PRINT_DATA() + " FROM qry_TRANSPORT_PRINT_DATA WHERE INVOICE_NUMBER IN " + parSTDINList
-            ' A failed load is logged and shown, but the export below still runs on whatever rows
-            ' the datasets hold after Clear and Fill.
+            ' A failed load is logged and shown, and the export below is then skipped.
             Try
                 OleDbConnection1.Open()
                 DS_IMP_Print_Data3.Clear()
@@ -43,6 +42,7 @@ Partial Public Class BillingSoA
                 MsgBox("An error has been detected: " + vbCrLf + vbCrLf + myException.Message + vbCrLf + myException.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString() + " Error")
                 TowAdminGlobal.SplashPause = False
                 TowAdminGlobal.ProcessingPause = False
+                Exit Sub
             Finally
                 ' This runs in Finally, so it is logged and the connection is closed even when the
                 ' load failed.
@@ -182,7 +182,7 @@ Partial Public Class BillingSoA
                 ' date format.
                 myString.Append(IMPOUND_DATE_current)
                 myString.Append(",")
-                myString.Append(DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(count).AGENCY_NAME.ToString)
+                myString.Append(CsvField(DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(count).AGENCY_NAME.ToString))
                 myString.Append(",")
                 myString.Append(LIEN_STORAGE_LOT_current)
                 myString.Append(",")
@@ -205,9 +205,9 @@ Partial Public Class BillingSoA
                 myString.Append(",")
                 myString.Append(VEHICLE_COLOR_current)
                 myString.Append(",")
-                myString.Append(RO_NAME_current)
+                myString.Append(CsvField(RO_NAME_current))
                 myString.Append(",")
-                myString.Append(RO_ADDR_STREET_current)
+                myString.Append(CsvField(RO_ADDR_STREET_current))
                 myString.Append(",")
                 myString.Append(RO_ADDR_CITY_current)
                 myString.Append(",")
@@ -215,9 +215,9 @@ Partial Public Class BillingSoA
                 myString.Append(",")
                 myString.Append(RO_ADDR_ZIP_current)
                 myString.Append(",")
-                myString.Append(LO_NAME_current)
+                myString.Append(CsvField(LO_NAME_current))
                 myString.Append(",")
-                myString.Append(LO_ADDR_STREET_current)
+                myString.Append(CsvField(LO_ADDR_STREET_current))
                 myString.Append(",")
                 myString.Append(LO_ADDR_CITY_current)
                 myString.Append(",")
@@ -280,7 +280,7 @@ Partial Public Class BillingSoA
                 myString.Append(IMPOUND_DATE_current)
                 myString.Append(",")
                 ' CONTACT_NAME goes into the AUTHORIZED BY column for transports.
-                myString.Append(DS_TRN_Print_Data3.qry_TRANSPORT_PRINT_DATA(count_STD).CONTACT_NAME.ToString)
+                myString.Append(CsvField(DS_TRN_Print_Data3.qry_TRANSPORT_PRINT_DATA(count_STD).CONTACT_NAME.ToString))
                 myString.Append(",")
                 myString.Append(LIEN_STORAGE_LOT_current)
                 myString.Append(",")
@@ -304,9 +304,9 @@ Partial Public Class BillingSoA
                 myString.Append(VEHICLE_COLOR_current)
                 myString.Append(",")
 
-                myString.Append(RO_NAME_current)
+                myString.Append(CsvField(RO_NAME_current))
                 myString.Append(",")
-                myString.Append(RO_ADDR_STREET_current)
+                myString.Append(CsvField(RO_ADDR_STREET_current))
                 myString.Append(",")
                 myString.Append(RO_ADDR_CITY_current)
                 myString.Append(",")
@@ -386,5 +386,11 @@ Partial Public Class BillingSoA
             TowAdminGlobal.ProcessingPause = False
         End Try
     End Sub
+
+    Private Function CsvField(ByVal value As String) As String
+        If value Is Nothing Then value = ""
+        If value.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return value
+        Return """" + value.Replace("""", """""") + """"
+    End Function
 
 End Class

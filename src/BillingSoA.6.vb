@@ -19,8 +19,7 @@ Partial Public Class BillingSoA
 
         Dim StorageTime As Double
         ' barNum is the grid's current position, not parRowCount. The Indiana branch reads
-        ' IMPOUND_END, AUCTION_DATE, AUCTION_ADVERTISED and JUNK from that row, which can differ
-        ' from the row being filled.
+        ' IMPOUND_END, AUCTION_DATE, AUCTION_ADVERTISED and JUNK from the row being filled.
         Dim barNum As Integer = Me.BindingContext(DS_IMP_Print_Data3, "qry_IMPOUND_PRINT_DATA").Position
 
         parInvoiceNumber = DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).INVOICE_NUMBER.ToString
@@ -93,7 +92,7 @@ Partial Public Class BillingSoA
                 parInvStatus = "LOST"
             ElseIf releaseDate <> #1/1/1901# And DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).RELEASE_NAME <> "." Then
                 parInvStatus = "RELEASED"
-            ElseIf auctionDate < Now And DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).AUCTION_NAME <> "." Then
+            ElseIf auctionDate <> #1/1/1901# And auctionDate < Now And DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).AUCTION_NAME <> "." Then
                 parInvStatus = "AUCTIONED"
             Else
                 parInvStatus = "UNKNOWN"
@@ -353,9 +352,8 @@ Partial Public Class BillingSoA
                                 CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_REQUEST_LS")),
                                 CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_REQUEST_LS_DATE")), auctionDate)
                         ' The status text takes CA_REG6xx_PRINT, CA_DMV_RECORD and
-                        ' CA_OPP_CLEAR_DATE from the first row of tbl_LIEN_CA. That row is not
-                        ' necessarily the one matched by invoice number above.
-                        parLienStatus = CA_LienStatusText(CInt(lienStatus), 1, auctionDate, DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT, DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_DMV_RECORD, DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_OPP_CLEAR_DATE)
+                        ' CA_OPP_CLEAR_DATE from the row matched by invoice number above.
+                        parLienStatus = CA_LienStatusText(CInt(lienStatus), 1, auctionDate, CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_REG6xx_PRINT")), CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_DMV_RECORD")), CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_CLEAR_DATE")))
                     Else
                         If CountyName = "SANTA CRUZ" Then
                             ' Without a California lien row, the missing-date value stands in for
@@ -376,7 +374,7 @@ Partial Public Class BillingSoA
 
                     If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'").GetLength(0) > 0 Then
                         StorageTime = IN_StorageTime(parInvoiceNumber, impoundStart, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, removeFee, releaseDate, auctionDate, vLicState, True, parEffectiveReleaseDate)
-                        lienStatus = IN_LienStatus(DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(barNum).IMPOUND_END, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(barNum).AUCTION_DATE, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(barNum).AUCTION_ADVERTISED, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(barNum).JUNK,
+                        lienStatus = IN_LienStatus(DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).IMPOUND_END, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).AUCTION_DATE, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).AUCTION_ADVERTISED, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).JUNK,
                               CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_BMV_OWNER_INFO_DATE")),
                               CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_BMV_RESPONSE_DATE")),
                               CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_OWNER_NOTIFY_DATE")),
@@ -384,12 +382,12 @@ Partial Public Class BillingSoA
                               CBool(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_NO_IN_RECORD")),
                               CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_SEARCH_OTHER_DATE")),
                               CBool(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_NO_OTHER_RECORD")))
-                        ' The BMV owner info date and owner notify date come from the first row of
-                        ' tbl_LIEN_IN, not from the row matched by invoice number.
+                        ' The BMV owner info date and owner notify date come from the row matched
+                        ' by invoice number.
                         parLienStatus = IN_LienStatusText(CInt(lienStatus), 1, parImpoundEnd,
                                                              auctionDate,
-                                                             DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_BMV_OWNER_INFO_DATE,
-                                                             DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_OWNER_NOTIFY_DATE)
+                                                             CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_BMV_OWNER_INFO_DATE")),
+                                                             CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_OWNER_NOTIFY_DATE")))
                     Else
                         StorageTime = IN_StorageTime(parInvoiceNumber, impoundStart, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, removeFee, releaseDate, auctionDate, vLicState, True, parEffectiveReleaseDate)
                         parLienStatus = "*Unknown"

@@ -143,6 +143,7 @@ Partial Public Class BillingSoA
             ' ShowDialog is modal, so the loop waits for each customer's print view to close
             ' before building the next filter.
             newTRN_SOA.ShowDialog(Me)
+            newTRN_SOA.Dispose()
             I = I + 1
             SplashProgress = SplashProgress + 1
 
@@ -259,6 +260,7 @@ Partial Public Class BillingSoA
             SQLWhereClause = tSB.ToString
             Dim newTRN_SOA As New PRINT_VIEW()
             newTRN_SOA.ShowDialog(Me)
+            newTRN_SOA.Dispose()
 
         ElseIf lvwCustomerList.SelectedItems.Count > 1 Then
             ' These counter rules are the same as in the full-list print, so a nested run does not
@@ -336,6 +338,7 @@ Partial Public Class BillingSoA
                 SQLWhereClause = tSB.ToString
                 Dim newTRN_SOA As New PRINT_VIEW()
                 newTRN_SOA.ShowDialog(Me)
+                newTRN_SOA.Dispose()
                 I = I + 1
                 SplashProgress = SplashProgress + 1
 

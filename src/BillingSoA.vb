@@ -209,7 +209,7 @@ Partial Public Class BillingSoA
                     ' Style 112 of CONVERT formats TOW_START as yyyymmdd, which matches the padded
                     ' cutoff string.
                     Me.DA_TRN_Print_Data.SelectCommand.CommandText = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA" & " WHERE (IS_PAID = 0)" & " AND (CONVERT(VARCHAR, TOW_START, 112)) > '" & OldInvYear & OldInvMonth & OldInvDate & "'"
-                    Me.Load_tbl_RC_DATA(" WHERE RC_DATA_STD_INVOICE IN (SELECT INVOICE_NUMBER FROM qry_TRANSPORT_PRINT_DATA WHERE (IS_PAID = 1) AND (CONVERT(VARCHAR, TOW_START, 112)) > '" & OldInvYear & OldInvMonth & OldInvDate & "')", True)
+                    Me.Load_tbl_RC_DATA(" WHERE RC_DATA_STD_INVOICE IN (SELECT INVOICE_NUMBER FROM qry_TRANSPORT_PRINT_DATA WHERE (IS_PAID = 0) AND (CONVERT(VARCHAR, TOW_START, 112)) > '" & OldInvYear & OldInvMonth & OldInvDate & "')", True)
                 Case Else
                     Me.DA_TRN_Print_Data.SelectCommand.CommandText = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA" & " WHERE (IS_PAID = FALSE)" & " AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) > '" & OldInvYear & OldInvMonth & OldInvDate & "'"
                     Me.Load_tbl_RC_DATA(" WHERE RC_DATA_STD_INVOICE IN (SELECT INVOICE_NUMBER FROM qry_TRANSPORT_PRINT_DATA WHERE (IS_PAID = FALSE) AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) > '" & OldInvYear & OldInvMonth & OldInvDate & "')", True)

@@ -317,7 +317,7 @@ Partial Public Class BulkUpdates
                     Select Case TowAdminGlobal.SQL_DatabaseType
                         Case "MDE"
                             If MyIsDate = True Then
-                                DA_tbl_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_IMPOUNDS SET " & AffectedField & " = #" & CDate(NewValue).ToString & "# " & WhereClause
+                                DA_tbl_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_IMPOUNDS SET " & AffectedField & " = #" & CDate(NewValue).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# " & WhereClause
                             Else
                                 DA_tbl_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_IMPOUNDS SET " & AffectedField & " = " & NewValue & WhereClause
                             End If
@@ -405,13 +405,15 @@ Partial Public Class BulkUpdates
         Try
             TowAdminGlobal.DBLockedRetry = 0
             TowAdminGlobal.DBLockedProceed = True
+            TowAdminGlobal.DBLocked = True
+            TowAdminGlobal.DBLockedFail = False
             While TowAdminGlobal.DBLocked
                 Try
                     If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                     Select Case TowAdminGlobal.SQL_DatabaseType
                         Case "MDE"
                             If MyIsDate = True Then
-                                DA_tbl_TRANSPORTS.UpdateCommand.CommandText = "UPDATE tbl_TRANSPORTS SET " & AffectedField & " = #" & CDate(NewValue).ToString & "# " & WhereClause
+                                DA_tbl_TRANSPORTS.UpdateCommand.CommandText = "UPDATE tbl_TRANSPORTS SET " & AffectedField & " = #" & CDate(NewValue).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# " & WhereClause
                             Else
                                 DA_tbl_TRANSPORTS.UpdateCommand.CommandText = "UPDATE tbl_TRANSPORTS SET " & AffectedField & " = " & NewValue & WhereClause
                             End If

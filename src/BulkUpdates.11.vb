@@ -27,7 +27,7 @@ Partial Public Class BulkUpdates
                         Case "MDE"
 
                             If MyIsDate = True Then
-                                DA_tbl_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_DISPATCH SET " & AffectedField & " = #" & CDate(NewValue) & "# " & WhereClause
+                                DA_tbl_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_DISPATCH SET " & AffectedField & " = #" & CDate(NewValue).ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# " & WhereClause
                             Else
                                 DA_tbl_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_DISPATCH SET " & AffectedField & " = " & NewValue & WhereClause
                             End If

@@ -212,6 +212,7 @@ Partial Public Class BulkUpdates
         End Try
 
         If DBLockedProceed = True Then
+            Return (1)
         Else
             AppendSB("TRIM_RC_DATA_PD_CODE FAILED")
         End If
@@ -237,19 +238,19 @@ Partial Public Class BulkUpdates
                         Select Case SQL_DatabaseType
                             Case "MDE"
                                 If MyIsDate = True Then
-                                    DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = #" & CDate(NewValue) & "# " & WhereClause
+                                    DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = #" & CDate(NewValue).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# " & WhereClause
                                 Else
                                     DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = " & NewValue & WhereClause
                                 End If
                             Case "SQL"
                                 If MyIsDate = True Then
-                                    DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = '" & CDate(NewValue) & "' " & WhereClause
+                                    DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = '" & CDate(NewValue).ToString("yyyy-MM-ddTHH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' " & WhereClause
                                 Else
                                     DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = " & NewValue & WhereClause
                                 End If
                             Case Else
                                 If MyIsDate = True Then
-                                    DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = #" & CDate(NewValue) & "# " & WhereClause
+                                    DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = #" & CDate(NewValue).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# " & WhereClause
                                 Else
                                     DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS SET " & AffectedField & " = " & NewValue & WhereClause
                                 End If

@@ -18,7 +18,7 @@ Partial Public Class BulkUpdates
                     Select Case SQL_DatabaseType
                         Case Is = "MDE"
                             If MyIsDate Then
-                                DA_tbl_TEMPLATE_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_DISPATCH SET " & AffectedField & " = #" & CDate(NewValue) & "# " & WhereClause
+                                DA_tbl_TEMPLATE_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_DISPATCH SET " & AffectedField & " = #" & CDate(NewValue).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# " & WhereClause
                             Else
                                 DA_tbl_TEMPLATE_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_DISPATCH SET " & AffectedField & " = " & NewValue & WhereClause
                             End If

@@ -92,15 +92,14 @@ Partial Public Class BulkUpdates
                             End If
                         End If
 
-                        ' The old template is deleted and saved before any copying starts. If the
-                        ' copy step fails or finds no source row, no template is left under this
-                        ' name.
+                        ' The old template is marked deleted here and saved only together with the
+                        ' copy below. If the copy step fails or finds no source row, the old
+                        ' template is kept under this name.
                         If OverWrite Then
                             ' Only row 0 is removed from the header table, so at most one header
                             ' row per template name is expected. All charge rows under the name
                             ' are removed below.
                             DS_tbl_TEMPLATE_IMPOUNDS1.tbl_TEMPLATE_IMPOUNDS(0).Delete()
-                            Save_tbl_TEMPLATE_IMPOUNDS()
                             ' The count is taken once, before deleting. Rows that were loaded and
                             ' then deleted stay in the table marked as Deleted, so the indexes 0
                             ' to count-1 remain valid throughout the loop.
@@ -109,7 +108,6 @@ Partial Public Class BulkUpdates
                                 DS_tbl_TEMPLATE_CHARGES_IMPOUND1.tbl_TEMPLATE_CHARGES_IMPOUND(MyRowReferenceOne).Delete()
                                 MyRowReferenceOne = MyRowReferenceOne + 1
                             End While
-                            Save_tbl_TEMPLATE_CHARGES_IMPOUND()
                         Else
                             ' If the user declines, nothing is copied and the closing message
                             ' reports that the template was not created.
@@ -159,11 +157,22 @@ Partial Public Class BulkUpdates
                             End While
                         End If
 
-                        ' The header is saved before the charge lines. Both saves share the
-                        ' surrounding Try, so an exception in either one reports the template as
-                        ' not created.
-                        Save_tbl_TEMPLATE_IMPOUNDS()
-                        Save_tbl_TEMPLATE_CHARGES_IMPOUND()
+                        ' The header is saved before the charge lines, together with any pending
+                        ' deletions of a replaced template, and only when a source row was copied.
+                        ' Both saves share the surrounding Try, so an exception in either one
+                        ' reports the template as not created.
+                        If Proceed Then
+                            If OverWrite Then
+                                ' The old header's deletion is saved alone first: a deleted and an
+                                ' added row with the same TEMPLATE_NAME cannot be merged back in one save.
+                                Dim MyNewHeader As Object() = DS_tbl_TEMPLATE_IMPOUNDS1.tbl_TEMPLATE_IMPOUNDS(1).ItemArray
+                                DS_tbl_TEMPLATE_IMPOUNDS1.tbl_TEMPLATE_IMPOUNDS(1).Delete()
+                                Save_tbl_TEMPLATE_IMPOUNDS()
+                                DS_tbl_TEMPLATE_IMPOUNDS1.tbl_TEMPLATE_IMPOUNDS.Rows.Add(MyNewHeader)
+                            End If
+                            Save_tbl_TEMPLATE_IMPOUNDS()
+                            Save_tbl_TEMPLATE_CHARGES_IMPOUND()
+                        End If
 
                     Catch ex As Exception
 
@@ -249,15 +258,14 @@ Partial Public Class BulkUpdates
                             End If
                         End If
 
-                        ' The old template is deleted and saved before any copying starts. If the
-                        ' copy step fails or finds no source row, no template is left under this
-                        ' name.
+                        ' The old template is marked deleted here and saved only together with the
+                        ' copy below. If the copy step fails or finds no source row, the old
+                        ' template is kept under this name.
                         If OverWrite Then
                             ' Only row 0 is removed from the header table, so at most one header
                             ' row per template name is expected. All charge rows under the name
                             ' are removed below.
                             DS_tbl_TEMPLATE_TRANSPORTS1.tbl_TEMPLATE_TRANSPORTS(0).Delete()
-                            Save_tbl_TEMPLATE_TRANSPORTS()
                             ' The count is taken once, before deleting. Rows that were loaded and
                             ' then deleted stay in the table marked as Deleted, so the indexes 0
                             ' to count-1 remain valid throughout the loop.
@@ -266,7 +274,6 @@ Partial Public Class BulkUpdates
                                 DS_tbl_TEMPLATE_CHARGES_TRANSPORT1.tbl_TEMPLATE_CHARGES_TRANSPORT(MyRowReferenceOne).Delete()
                                 MyRowReferenceOne = MyRowReferenceOne + 1
                             End While
-                            Save_tbl_TEMPLATE_CHARGES_TRANSPORT()
                         Else
                             ' If the user declines, nothing is copied and the closing message
                             ' reports that the template was not created.
@@ -315,11 +322,22 @@ Partial Public Class BulkUpdates
                             End While
                         End If
 
-                        ' The header is saved before the charge lines. Both saves share the
-                        ' surrounding Try, so an exception in either one reports the template as
-                        ' not created.
-                        Save_tbl_TEMPLATE_TRANSPORTS()
-                        Save_tbl_TEMPLATE_CHARGES_TRANSPORT()
+                        ' The header is saved before the charge lines, together with any pending
+                        ' deletions of a replaced template, and only when a source row was copied.
+                        ' Both saves share the surrounding Try, so an exception in either one
+                        ' reports the template as not created.
+                        If Proceed Then
+                            If OverWrite Then
+                                ' The old header's deletion is saved alone first: a deleted and an
+                                ' added row with the same TEMPLATE_NAME cannot be merged back in one save.
+                                Dim MyNewHeader As Object() = DS_tbl_TEMPLATE_TRANSPORTS1.tbl_TEMPLATE_TRANSPORTS(1).ItemArray
+                                DS_tbl_TEMPLATE_TRANSPORTS1.tbl_TEMPLATE_TRANSPORTS(1).Delete()
+                                Save_tbl_TEMPLATE_TRANSPORTS()
+                                DS_tbl_TEMPLATE_TRANSPORTS1.tbl_TEMPLATE_TRANSPORTS.Rows.Add(MyNewHeader)
+                            End If
+                            Save_tbl_TEMPLATE_TRANSPORTS()
+                            Save_tbl_TEMPLATE_CHARGES_TRANSPORT()
+                        End If
 
                     Catch ex As Exception
 
@@ -404,14 +422,13 @@ Partial Public Class BulkUpdates
                             End If
                         End If
 
-                        ' The old template is deleted and saved before any copying starts. If the
-                        ' copy step fails or finds no source row, no template is left under this
-                        ' name.
+                        ' The old template is marked deleted here and saved only together with the
+                        ' copy below. If the copy step fails or finds no source row, the old
+                        ' template is kept under this name.
                         If OverWrite Then
                             ' Only row 0 is removed. The dispatch branch loads no template charge
                             ' table, so it has no charge lines to clear.
                             DS_tbl_TEMPLATE_DISPATCH1.tbl_TEMPLATE_DISPATCH(0).Delete()
-                            Save_tbl_TEMPLATE_DISPATCH()
                         Else
                             ' If the user declines, nothing is copied and the closing message
                             ' reports that the template was not created.
@@ -444,9 +461,19 @@ Partial Public Class BulkUpdates
                             ProcessingPause = False
                         End If
 
-                        ' This runs even when no source row was found, and in that case Proceed is
-                        ' already False.
-                        Save_tbl_TEMPLATE_DISPATCH()
+                        ' Saved together with any pending deletion of a replaced template, and
+                        ' only when a source row was copied.
+                        If Proceed Then
+                            If OverWrite Then
+                                ' The old header's deletion is saved alone first: a deleted and an
+                                ' added row with the same TEMPLATE_NAME cannot be merged back in one save.
+                                Dim MyNewHeader As Object() = DS_tbl_TEMPLATE_DISPATCH1.tbl_TEMPLATE_DISPATCH(1).ItemArray
+                                DS_tbl_TEMPLATE_DISPATCH1.tbl_TEMPLATE_DISPATCH(1).Delete()
+                                Save_tbl_TEMPLATE_DISPATCH()
+                                DS_tbl_TEMPLATE_DISPATCH1.tbl_TEMPLATE_DISPATCH.Rows.Add(MyNewHeader)
+                            End If
+                            Save_tbl_TEMPLATE_DISPATCH()
+                        End If
 
                     Catch ex As Exception
 

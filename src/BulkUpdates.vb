@@ -66,6 +66,9 @@ Partial Public Class BulkUpdates
                     GC.Collect()
                 End If
                 Me.Close()
+                SubFormLoading = False
+                NoEvents = False
+                Exit Sub
             End If
 
             'handles the invoice list for bulk update
@@ -114,7 +117,7 @@ Partial Public Class BulkUpdates
 
                     If (BUAutoRunField <> "") And (BUAutoRunValue <> "") Then
 
-                        If IMPcboSelectField.FindStringExact(BUAutoRunField) > 0 Then
+                        If IMPcboSelectField.FindStringExact(BUAutoRunField) >= 0 Then
 
                             If BUAutoRunField.Contains("DATE") Then
                                 'AUTORUN - Date Selected of fields (DATE in the name)

@@ -86,6 +86,7 @@ Partial Public Class CA_DMV
                 AppendSB("Message: " & ex.Message)
                 AppendSB("Stack: " & ex.StackTrace)
                 LogGSB()
+                Throw
             Finally
                 OleDbConnection1.Close()
             End Try

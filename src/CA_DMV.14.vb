@@ -129,10 +129,10 @@ Partial Public Class CA_DMV
                     If Not objDataSet Is Nothing Then
                         Try
                             Me.OleDbConnection1.Open()
-                            ' Update runs on the change copy, and DS_tbl_CHARGES_IMPOUND1 is
-                            ' changed only after it succeeds. Each retry therefore builds its
-                            ' change set again from the same pending rows.
-                            Me.DA_tbl_CHARGES_IMPOUND.Update(objDataSet)
+                            ' Update runs on DS_tbl_CHARGES_IMPOUND1 itself, so each row it
+                            ' writes is accepted there at once. A retry then builds its change
+                            ' set only from the rows still pending.
+                            Me.DA_tbl_CHARGES_IMPOUND.Update(Me.DS_tbl_CHARGES_IMPOUND1)
                             Me.DS_tbl_CHARGES_IMPOUND1.Merge(objDataSet)
                             ' Marks every row as unchanged so a later save does not send the same
                             ' rows again.

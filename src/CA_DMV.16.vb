@@ -6,7 +6,7 @@ Partial Public Class CA_DMV
 
     ''' <summary>
     ''' Saves pending tbl_IMPOUNDS edits. It retries while the database is locked and asks the user
-    ''' after five retries. Any other failure is only logged, not shown. The log tags match the
+    ''' after five retries. Any other failure is logged and shown in a dialog. The log tags match the
     ''' first block of SaveIMPIPLFDS, so log lines alone do not tell the two methods apart.
     ''' </summary>
     Private Sub Save_DS_IMP_Information()
@@ -104,11 +104,12 @@ Partial Public Class CA_DMV
                         AppendSB("Message: " & ex.Message)
                         AppendSB("Stack: " & ex.StackTrace)
                         LogGSB()
-                        ' A non-lock error ends the save without a dialog. The rows stay pending,
-                        ' and DBLockedFail stays True after the loop.
+                        ' A non-lock error ends the save and is rethrown so the outer handler shows
+                        ' a dialog. The rows stay pending, and DBLockedFail stays True.
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        Throw ex
                     End If
                 Finally
                     ' Also covers failures before Open, such as in EndCurrentEdit. Closing an
@@ -130,8 +131,8 @@ Partial Public Class CA_DMV
             LogGSB()
             ProcessingPause = True
             SplashPause = True
-            ' Reached only when the lock handling itself throws. Update failures are caught inside
-            ' the loop.
+            ' Reached when the lock handling itself throws or when a non-lock error is rethrown
+            ' from the loop.
             Dim stopProcessing As MsgBoxResult = MsgBox("An error has been detected: " & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.OkOnly, Text.ToString & " Error")
             SplashPause = False
             ProcessingPause = False
@@ -218,6 +219,7 @@ Partial Public Class CA_DMV
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        Throw ex
                     End If
                 Finally
                     OleDbConnection1.Close()
@@ -320,6 +322,7 @@ Partial Public Class CA_DMV
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        Throw ex
                     End If
                 Finally
                     OleDbConnection1.Close()
@@ -419,6 +422,7 @@ Partial Public Class CA_DMV
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        Throw ex
                     End If
                 Finally
                     OleDbConnection1.Close()

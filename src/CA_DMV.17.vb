@@ -15,6 +15,7 @@ Partial Public Class CA_DMV
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
+            Dim RowQueued As Boolean = False
             Do While DBLocked
                 Try
                     Dim MyType As String = ""
@@ -88,6 +89,7 @@ Partial Public Class CA_DMV
                         ' The file location is "\", the two numeric fields are 0 and the three
                         ' dates are 1/1/1901 until the row is processed. The type is "V" for VIN,
                         ' or the plate type.
+                        If Not RowQueued Then
                         DS_DLSData1.tbl_DLSDATA.Addtbl_DLSDATARow("\",
                                                                   MyInvoice,
                                                                   MyLicense,
@@ -102,6 +104,8 @@ Partial Public Class CA_DMV
                                                                   #1/1/1901#,
                                                                   MyPriority,
                                                                   MyType)
+                            RowQueued = True
+                        End If
                         ' Commits any pending binding edit so GetChanges below includes the new
                         ' row.
                         Me.BindingContext(DS_DLSData1, "tbl_DLSDATA").EndCurrentEdit()
@@ -349,8 +353,15 @@ Partial Public Class CA_DMV
 
         ' Requires a selected row. Its first column is the DLS row ID, the second the search ID
         ' and the third the invoice; both IDs must convert to Integer.
-        oWriteText.Write(ProcessDataFile_XML(CInt(FNDlvwSearchResults.SelectedItems(0).Text), CInt(FNDlvwSearchResults.SelectedItems(0).SubItems(1).Text), CStr(FNDlvwSearchResults.SelectedItems(0).SubItems(2).Text.ToString)))
-        oWriteText.Close()
+        Try
+            oWriteText.Write(ProcessDataFile_XML(CInt(FNDlvwSearchResults.SelectedItems(0).Text), CInt(FNDlvwSearchResults.SelectedItems(0).SubItems(1).Text), CStr(FNDlvwSearchResults.SelectedItems(0).SubItems(2).Text.ToString)))
+        Catch exW As Exception
+            AppendSB(Me.Name.ToString & ": XMLOutput") : AppendSB("Message: " & exW.Message) : AppendSB("Stack: " & exW.StackTrace) : LogGSB()
+            ProcessingPause = True : SplashPause = True : MsgBox("An error has been detected: " & vbCrLf & vbCrLf & exW.Message, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error") : SplashPause = False : ProcessingPause = False
+            Exit Sub
+        Finally
+            oWriteText.Close()
+        End Try
         Dim mySource As String = CurDir() & "\XMLOutput.xml"
         If System.IO.File.Exists(mySource) = True Then
             ' Opens the file with whatever program the shell associates with .xml.

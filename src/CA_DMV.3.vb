@@ -427,9 +427,22 @@ Partial Public Class CA_DMV
                     ccsDtb_User_D30 = DLXMLAuthorizationQA.UserID
                 End If
 
-                lAPIRetVal = SendOrder(ccsDtb_Acct_D30, ccsDtb_User_D30, ccsDtb_Origin_D30, Password, newOrders, DLXMLDoc)
+                Try
+                    lAPIRetVal = SendOrder(ccsDtb_Acct_D30, ccsDtb_User_D30, ccsDtb_Origin_D30, Password, newOrders, DLXMLDoc)
+                Catch ex As Exception
+                    AppendSB(Me.Name.ToString & ": TestDLinkConnection")
+                    AppendSB("Message: " & ex.Message)
+                    AppendSB("Stack: " & ex.StackTrace)
+                    LogGSB()
+                    lAPIRetVal = -1
+                    ProcessingPause = True
+                    SplashPause = True
+                    MsgBox("There was an error processing your request: " & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                    SplashPause = False
+                    ProcessingPause = False
+                End Try
                 ' Only a 0 result shows the success box. Non-zero results were already reported
-                ' inside SendOrder.
+                ' inside SendOrder or by the handler above.
                 If lAPIRetVal = 0 Then
                     ProcessingPause = True
                     SplashPause = True

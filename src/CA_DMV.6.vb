@@ -70,9 +70,9 @@ Partial Public Class CA_DMV
                             ' A line counts as a street when its first trimmed character is a
                             ' digit or it starts with "PO", so "152 W. 99th Ave" and "PO BOX 12"
                             ' both qualify. This is a plain prefix match: any text beginning with
-                            ' those two letters qualifies. Chars(0) needs a non-empty trimmed
-                            ' line. An empty one throws, and the catch below logs and rethrows it.
-                            If IsNumeric(DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                            ' those two letters qualifies. An empty trimmed line does not count as
+                            ' a street.
+                            If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                 DETtxtDataROLine2.Text = DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim
                                 If DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Count > 0 Then DETtxtDataROLine3.Text = DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim
                             Else
@@ -81,7 +81,7 @@ Partial Public Class CA_DMV
                                 ' "NAME A / NAME B". The street is then looked for in Line3.
                                 DETtxtDataROName.Text = DETtxtDataROName.Text & " / " & DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim
                                 If DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Count > 0 Then
-                                    If IsNumeric(DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                                    If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                         DETtxtDataROLine2.Text = DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim
                                     Else
                                         DETtxtDataROLine3.Text = DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim
@@ -94,7 +94,7 @@ Partial Public Class CA_DMV
                             End If
                         Else
                             If DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Count > 0 Then
-                                If IsNumeric(DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                                If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                     DETtxtDataROLine2.Text = DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim
                                 Else
                                     DETtxtDataROLine3.Text = DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim
@@ -107,7 +107,7 @@ Partial Public Class CA_DMV
                         ' copied to the Line4 box as it stands.
                         If mstr = "MISSING STREET" Then
                             If DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Count > 0 Then
-                                If IsNumeric(DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                                If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                     DETtxtDataROLine2.Text = DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim
                                 Else
                                     DETtxtDataROLine4.Text = DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim
@@ -169,7 +169,7 @@ Partial Public Class CA_DMV
                                 If DLXMLDoc.GetElementsByTagName("LegalOwnerName").Count > 0 Then DETtxtDataLOName.Text = DLXMLDoc.GetElementsByTagName("LegalOwnerName").Item(0).InnerText.ToString.Trim
 
                                 If DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Count > 0 Then
-                                    If IsNumeric(DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                                    If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                         ' CITY either start a PO or begins with a number '152 W. 99th Ave
                                         DETtxtDataLOLine2.Text = DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim
                                         If DLXMLDoc.GetElementsByTagName("LegalOwnerLine3").Count > 0 Then DETtxtDataLOLine3.Text = DLXMLDoc.GetElementsByTagName("LegalOwnerLine3").Item(0).InnerText.ToString.Trim
@@ -227,7 +227,7 @@ Partial Public Class CA_DMV
 
                                 If DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Count > 0 Then
                                     ' If the "line2" is a PO Box or begins with a number ... like "152 W. 99th Ave"
-                                    If IsNumeric(DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                                    If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine2").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                         ' Items(MyIPCount) must be the row just added, which holds
                                         ' only while MyIPCount equals DETlvwIP.Items.Count before
                                         ' each Add. Every row gets the name plus four subitems, in
@@ -267,12 +267,12 @@ Partial Public Class CA_DMV
 
                                         If DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Count > 0 Then
                                             ' line3 is street
-                                            If IsNumeric(DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                                            If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                                 DETlvwIP.Items(MyIPCount).SubItems.Add(DLXMLDoc.GetElementsByTagName("RegOwnerLine3").Item(0).InnerText.ToString.Trim)
                                             Else
                                                 ' line3 is STREET look for it in line4
                                                 If DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Count > 0 Then
-                                                    If IsNumeric(DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                                                    If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                                         DETlvwIP.Items(MyIPCount).SubItems.Add(DLXMLDoc.GetElementsByTagName("RegOwnerLine4").Item(0).InnerText.ToString.Trim)
                                                     Else
                                                         ' SKIP CITY AS NOT RELIABLE ALTHOUGH LIABLE   line5 skipped
@@ -405,7 +405,7 @@ Partial Public Class CA_DMV
                                             If DLXMLDoc.GetElementsByTagName("LegalOwnerName").Count > 0 Then mstr = DLXMLDoc.GetElementsByTagName("LegalOwnerName").Item(0).InnerText.ToString.Trim
                                             If DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Count > 0 Then
                                                 ' Parseable 2-3: If the "line-2" is a P.O. Box or begins with a number then assume 2 is street
-                                                If IsNumeric(DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim.Chars(0)) Or DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
+                                                If IsNumeric(Strings.Left(DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim, 1)) Or DLXMLDoc.GetElementsByTagName("LegalOwnerLine2").Item(0).InnerText.ToString.Trim.StartsWith("PO") Then
                                                     ' Add legal owner name to ListView or IP Text
                                                     DETlvwIP.Items.Add(mstr)
 
@@ -467,6 +467,8 @@ Partial Public Class CA_DMV
                                             ProcessingPause = True
                                             MsgBox(ti.ToString & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
                                             ProcessingPause = False
+                                            ' No row was added, so offset the increment below.
+                                            If DETlvwIP.Items.Count = MyIPCount Then MyIPCount -= 1
                                         End Try
                                     Case 2
                                         ' name, city, st, zip

@@ -38,7 +38,7 @@ Partial Public Class CA_DMV
                         ' issue date equals the pending date, in which case that response stays
                         ' second. Example: if the first is earlier and the second's date differs
                         ' from the pending date, the swap puts the later response first.
-                        If Date.Compare(MyPendingDate, MyResp2XMLDoc.GetElementsByTagName("RegIssueDate").Item(0).InnerText.ToString.Trim) = 0 Then
+                        If MyPendingDate <> "" AndAlso Date.Compare(MyPendingDate, MyResp2XMLDoc.GetElementsByTagName("RegIssueDate").Item(0).InnerText.ToString.Trim) = 0 Then
                             MyResponseOrder = False
                         Else
                             MyResponseOrder = True
@@ -270,7 +270,6 @@ Partial Public Class CA_DMV
                     If MyRecordsXMLDoc.GetElementsByTagName("ReportNewOwnerName").Count > 0 Then
                         If MyRecordsXMLDoc.GetElementsByTagName("ReportNewOwnerName").Item(0).InnerText.ToString.Trim <> "" Then
                             DETlvwIP.Items.Add(MyRecordsXMLDoc.GetElementsByTagName("ReportNewOwnerName").Item(0).InnerText.ToString.Trim)
-                        End If
                         If MyRecordsXMLDoc.GetElementsByTagName("ReportNewOwnerAddress").Count > 0 Then
                             ' MyIPCount must equal the index the row added above received, which
                             ' is the row count before the add. Sub-items go in the order address,
@@ -290,6 +289,8 @@ Partial Public Class CA_DMV
                             DETlvwIP.Items(MyIPCount).SubItems.Add("N/A")
                         End If
                         DETlvwIP.Items(MyIPCount).SubItems.Add("N/A")
+                        MyIPCount += 1
+                        End If
                     End If
                     ' Covers all the other children nodes.
                     MyCounter2 = 0
@@ -331,7 +332,6 @@ Partial Public Class CA_DMV
                                 Case Else
                             End Select
                             MySubJSB.Append(vbNewLine)
-                            DETtxtSubReports.Text = DETtxtSubReports.Text & MySubJSB.ToString
                         Catch ex As Exception
                             AppendSB(Me.Name.ToString & ": ProcessDataFile-J (1)")
                             AppendSB("Message: " & ex.Message)
@@ -341,9 +341,6 @@ Partial Public Class CA_DMV
                             MyCounter2 += 1
                         End Try
                     Loop
-                    ' Advanced once per pass whether or not a row was added, because a blank name
-                    ' skips the Add.
-                    MyIPCount += 1
                     MyCounter1 += 1
                 Loop
             Catch ex As Exception
@@ -355,6 +352,7 @@ Partial Public Class CA_DMV
                 ' Runs even after an exception, so MySB gets whatever part of the section was
                 ' built.
                 MySB.Append(MySubJSB.ToString)
+                DETtxtSubReports.Text = DETtxtSubReports.Text & MySubJSB.ToString
                 MySubJSB.Remove(0, MySubJSB.Length)
                 MyIPSB.Remove(0, MyIPSB.Length)
                 MyRecordsXMLDoc = Nothing

@@ -147,6 +147,8 @@ Partial Public Class CA_DMV
             MySB.Append("----------------------------------------")
             MySB.Append(vbNewLine)
 
+            If HoldDMVStatus Then MyDMVStop = True
+
 
         End If
 

@@ -22,7 +22,7 @@ Public Partial Class CalculatorStorage
 
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
         ' Blank fields become 0 first because CDbl throws on an empty string; text that is not a
-        ' number still throws.
+        ' number is reported with a message below.
         If txtBaseRate.Text = "" Then txtBaseRate.Text = 0
         If txtHoursWorked.Text = "" Then txtHoursWorked.Text = 0
         If txtMiscCharges.Text = "" Then txtMiscCharges.Text = 0
@@ -38,6 +38,7 @@ Public Partial Class CalculatorStorage
 
 
         ' Labour is rate times hours, so 45 × 2.5 gives 112.50.
+        Try
         Dim lBaseCharge As Double = CDbl(txtBaseRate.Text) * CDbl(txtHoursWorked.Text)
         Dim lStorage As Double = CDbl(txtStorageRate.Text) * CalculatorStorageTime(dtpEndTime.Text, dtpStartTime.Text, txtRemoveStorage.Text)
         ' Tax covers storage, labour, every misc charge and both mileage legs, with the rate given
@@ -45,6 +46,9 @@ Public Partial Class CalculatorStorage
         Dim lTaxCharges As Double = (txtTaxRate.Text / 100) * (lStorage + lBaseCharge + txtMiscCharges.Text + ((CDbl(txtPickupDist.Text) * CDbl(txtPickupRate.Text)) + (CDbl(txtDropDist.Text) * CDbl(txtDropRate.Text))))
         ' Mileage is worked out again here, so it must stay the same as the tax line's formula.
         lblResults.Text = FormatCurrency(BalanceDue(AmountOfLien(txtMiscCharges.Text, lTaxCharges, lBaseCharge, lStorage, ((CDbl(txtPickupDist.Text) * CDbl(txtPickupRate.Text)) + (CDbl(txtDropDist.Text) * CDbl(txtDropRate.Text))), CDbl(txtStorageRate.Text)), txtPayments.Text, 0))
+        Catch ex As InvalidCastException
+            MessageBox.Show("Please enter numbers only in the rate, hours, distance, charge and payment fields.")
+        End Try
     End Sub
 
 

@@ -101,8 +101,9 @@ Public Class ClassSoapErrorBuilder
 
             ' If the XML did not contain the error element build a default error
             errorString.Append("iBridge has encountered an Unknown Error!" & (ControlChars.Lf & ControlChars.Lf))
-            ' mErrorNum and mErrorSource are not set on this path, so parError gets whatever
-            ' mErrorNum held before.
+            ' mErrorNum and mErrorSource are reset on this path so no earlier values remain.
+            Me.mErrorNum = "-1000"
+            Me.mErrorSource = String.Empty
             errorString.Append("Error Number is: -1000." & ControlChars.Lf)
             Me.mErrorMessage = "iBridge has encountered an Unknown Error!"
 

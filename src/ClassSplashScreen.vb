@@ -44,6 +44,7 @@ Public Class ClassSplashScreen
         'At this point, MyThread has finished its job so we may
         'dispose of it.
 
+        SplashScreen.Dispose()
         SplashScreen = Nothing
 
     End Sub

@@ -147,7 +147,15 @@ Public Partial Class ClearPrintQueue
                     Me.BindingContext(DS_Clear_Print_Queue1, "tbl_IMPOUNDS").Position = tRowCnt
                 Loop
 
-                UpdateDataSet()
+                Try
+                    UpdateDataSet()
+                Catch ex As Exception
+                    ProcessingPause = True
+                    SplashPause = True
+                    MsgBox("An error has been detected: " & vbNewLine & vbNewLine & ex.Message & vbNewLine & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                    SplashPause = False
+                    ProcessingPause = False
+                End Try
             End If
         End If
 

@@ -125,7 +125,7 @@ Partial Public Class ConfigManager
 
         'DO THIS FOR v4.16.2.35
         'Default Version
-        If DS_tbl_VERSIONS1.tbl_VERSIONS(0).VERSION_4_162_35 > CDate("1/2/1901") Then
+        If DS_tbl_VERSIONS1.tbl_VERSIONS.Count > 0 AndAlso Not DS_tbl_VERSIONS1.tbl_VERSIONS(0).IsNull("VERSION_4_162_35") AndAlso DS_tbl_VERSIONS1.tbl_VERSIONS(0).VERSION_4_162_35 > CDate("1/2/1901") Then
             ' Reached only when the stored date is after 1/2/1901, with that text parsed by CDate
             ' under the current culture. Earlier dates count as unset and leave the button and
             ' picker as designed.

@@ -371,7 +371,7 @@ Partial Public Class ConfigManager
                     ds = DS_tbl_WS_TOWWEB1.GetChanges()
                     If Not ds Is Nothing Then
                         Try
-                            OleDbConnection1.Open()
+                            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                             ' Update works on the changes-only copy.
                             DA_tbl_WS_TOWWEB.Update(ds)
 
@@ -494,7 +494,7 @@ Partial Public Class ConfigManager
                     ds = DS_tbl_VERSIONS1.GetChanges()
                     If Not ds Is Nothing Then
                         Try
-                            OleDbConnection1.Open()
+                            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                             DA_tbl_VERSIONS.Update(ds)
 
                             DS_tbl_VERSIONS1.Merge(ds)

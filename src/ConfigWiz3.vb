@@ -222,6 +222,7 @@ Partial Public Class ConfigWiz3
                         MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
                         SplashPause = False
                         ProcessingPause = False
+                        AllOK = False
                     End If
                 End Try
 
@@ -275,12 +276,13 @@ Partial Public Class ConfigWiz3
                 MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
                 SplashPause = False
                 ProcessingPause = False
+                AllOK = False
             End Try
 
         End If
 
-        ' AllOK is cleared only by a failed check or a duplicate. Other save errors still
-        ' close the form with ShowNext set.
+        ' AllOK is cleared by a failed check or by any save error, so the form stays open
+        ' and ShowNext is not set.
         If AllOK = True Then
             ShowNext = True
             Me.Close()
@@ -399,6 +401,10 @@ Partial Public Class ConfigWiz3
                     UpdateDataSet()
 
                     DS_tbl_EMPLOYEE1_PositionChanged()
+                    btnNavFirst.Enabled = True
+                    btnNavPrev.Enabled = True
+                    btnNavNext.Enabled = True
+                    btnLast.Enabled = True
 
                 Catch ex As Exception
                     If ex.Message Like "*primary key*" Or ex.Message Like "*unique*" Or ex.Message Like "*Violation of PRIMARY KEY constraint*" Then
@@ -419,6 +425,7 @@ Partial Public Class ConfigWiz3
                         MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
                         SplashPause = False
                         ProcessingPause = False
+                        AllOK = False
                     End If
                 End Try
 

@@ -114,6 +114,7 @@ Public Partial Class ConfigWiz4
                         MsgBox("An error has been detected: " + vbNewLine + vbNewLine + ex.Message + vbNewLine + ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString + " Error")
                         SplashPause = False
                         ProcessingPause = False
+                        proceed = False
                     End If
                 End Try
             End If
@@ -160,6 +161,7 @@ Public Partial Class ConfigWiz4
                 MsgBox("An error has been detected: " + vbNewLine + vbNewLine + ex.Message + vbNewLine + ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString + " Error")
                 SplashPause = False
                 ProcessingPause = False
+                proceed = False
             End Try
         End If
         If proceed = True Then
@@ -243,6 +245,10 @@ Public Partial Class ConfigWiz4
                 Try
                     UpdateDataSet()
                     Call DS_tbl_Truck1_PositionChanged()
+                    btnNavFirst.Enabled = True
+                    btnNavPrev.Enabled = True
+                    btnNavNext.Enabled = True
+                    btnLast.Enabled = True
                 Catch ex As Exception
                     '**Error Trapping
                     If ex.Message Like "*primary key*" _
@@ -261,6 +267,7 @@ Public Partial Class ConfigWiz4
                         MsgBox("An error has been detected: " + vbNewLine + vbNewLine + ex.Message + vbNewLine + ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString + " Error")
                         SplashPause = False
                         ProcessingPause = False
+                        proceed = False
                     End If
                 End Try
             End If

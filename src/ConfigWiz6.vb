@@ -140,6 +140,10 @@ Public Partial Class ConfigWiz6
                 Try
                     UpdateDataSet()
                     DS_tbl_PROPERTY1_PositionChanged()
+                    btnNavFirst.Enabled = True
+                    btnNavPrev.Enabled = True
+                    btnNavNext.Enabled = True
+                    btnLast.Enabled = True
                 Catch eUpdate As Exception
                     ' Duplicates are recognised only by the wording of the provider's message.
                     ' Like compares case-sensitively unless Option Compare Text is set, so the
@@ -149,6 +153,7 @@ Public Partial Class ConfigWiz6
                         _Continue = False
                         txtAGENT_CODE.Focus()
                     Else
+                        _Continue = False
                         AppendSB(Me.Name.ToString & ": Update (1)")
                         AppendSB("Message: " & eUpdate.Message)
                         AppendSB("Stack: " & eUpdate.StackTrace)
@@ -239,6 +244,7 @@ Public Partial Class ConfigWiz6
                         _Continue = False
                         txtAGENT_CODE.Focus()
                     Else
+                        _Continue = False
 
                         AppendSB(Me.Name.ToString & ": Update (1)")
                         AppendSB("Message: " & eUpdate.Message)
@@ -294,6 +300,7 @@ Public Partial Class ConfigWiz6
             Try
                 UpdateDataSet()
             Catch eUpdate As Exception
+                _Continue = False
                 AppendSB(Me.Name.ToString & ": Update (3)")
                 AppendSB("Message: " & eUpdate.Message)
                 AppendSB("Stack: " & eUpdate.StackTrace)

@@ -132,6 +132,10 @@ Public Partial Class ConfigWiz8
                 Try
                     UpdateDataSet()
                     DS_tbl_BILLING1_PositionChanged()
+                    btnNavFirst.Enabled = True
+                    btnNavPrev.Enabled = True
+                    btnNavNext.Enabled = True
+                    btnLast.Enabled = True
                 Catch myException As Exception
                     ' A duplicate is recognised only by text in the exception message. On a
                     ' duplicate, isOK stays False, so no new row is added and the user can correct
@@ -161,6 +165,7 @@ Public Partial Class ConfigWiz8
 
                         SplashPause = False
                         ProcessingPause = False
+                        isOK = False
                     End If
 
                 End Try
@@ -184,8 +189,8 @@ Public Partial Class ConfigWiz8
             btnLast.Enabled = False
         End If
 
-        ' Reached after the first click or after a successful save; a failed check or a duplicate
-        ' skips it.
+        ' Reached after the first click or after a successful save; a failed check or a failed
+        ' save skips it.
         If isOK Then
             Try
                 Me.BindingContext(DS_tbl_BILLING1, "tbl_BILLING").EndCurrentEdit()
@@ -249,6 +254,7 @@ Public Partial Class ConfigWiz8
 
                         SplashPause = False
                         ProcessingPause = False
+                        isOK = False
                     End If
 
                 End Try
@@ -279,8 +285,8 @@ Public Partial Class ConfigWiz8
             txtBILLING_NAME.Text = "TEMP"
             NoNulls()
 
-            ' A failure while saving the placeholder is reported, but isOK stays True, so the
-            ' wizard still moves on.
+            ' A failure while saving the placeholder is reported and clears isOK, so the page
+            ' stays open.
             Try
                 UpdateDataSet()
             Catch myException As Exception
@@ -298,6 +304,7 @@ Public Partial Class ConfigWiz8
 
                 SplashPause = False
                 ProcessingPause = False
+                isOK = False
 
             End Try
 
@@ -497,9 +504,9 @@ Public Partial Class ConfigWiz8
             LogGSB()
             Throw myException
         Finally
+            OleDbConnection1.Close()
             ' Restored even when the fill fails, so the set is never left with checks off.
             dataSet.EnforceConstraints = True
-            OleDbConnection1.Close()
         End Try
     End Sub
     ''' <summary>

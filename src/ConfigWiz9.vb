@@ -106,6 +106,10 @@ Partial Public Class ConfigWiz9
                 Try
                     UpdateDataSet()
                     DS_tbl_COURT1_PositionChanged()
+                    btnNavFirst.Enabled = True
+                    btnNavPrev.Enabled = True
+                    btnNavNext.Enabled = True
+                    btnLast.Enabled = True
                 Catch ex As Exception
                     'Check to see if its a primary key violation
                     If ex.Message Like "*primary key*" Or ex.Message Like "*unique*" Or ex.Message Like "*Violation of PRIMARY KEY constraint*" Then
@@ -127,6 +131,7 @@ Partial Public Class ConfigWiz9
                         MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, 0, Me.Text.ToString & " Error")
                         TowAdminGlobal.SplashPause = False
                         TowAdminGlobal.ProcessingPause = False
+                        proceed = False
                     End If
                 End Try
             End If
@@ -201,6 +206,7 @@ Partial Public Class ConfigWiz9
                             MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, 0, Me.Text.ToString & " Error")
                             TowAdminGlobal.SplashPause = False
                             TowAdminGlobal.ProcessingPause = False
+                            proceed = False
                         End If
                     End Try
                 End If
@@ -246,10 +252,10 @@ Partial Public Class ConfigWiz9
                 MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, 0, Me.Text.ToString & " Error")
                 TowAdminGlobal.SplashPause = False
                 TowAdminGlobal.ProcessingPause = False
+                proceed = False
             End Try
         End If
-        ' The empty-table branch never clears proceed, so the form closes and ShowNext is set
-        ' whatever that save returned.
+        ' A failed save in either branch clears proceed, so the form stays open.
         If proceed = True Then
             TowAdminGlobal.ShowNext = True
             Me.Close()

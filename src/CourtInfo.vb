@@ -207,6 +207,7 @@ Public Partial Class CourtInfo
             txtCOURT_CODE.Text = "TEMP"
             txtCOURT_NAME.Text = "TEMP"
             NoNulls()
+            chkInactive.Checked = False
             Try
                 UpdateDataSet()
             Catch ex As Exception
@@ -230,8 +231,13 @@ Public Partial Class CourtInfo
             If Me.BindingContext(DS_tbl_COURT1, "tbl_COURT").Count > 0 Then
                 ' RemoveAt only marks the current row deleted. Nothing leaves the database until
                 ' UpdateDataSet sends the DELETE.
-                Me.BindingContext(DS_tbl_COURT1, "tbl_COURT").RemoveAt(Me.BindingContext(DS_tbl_COURT1, "tbl_COURT").Position)
                 NoNulls()
+                Me.BindingContext(DS_tbl_COURT1, "tbl_COURT").RemoveAt(Me.BindingContext(DS_tbl_COURT1, "tbl_COURT").Position)
+                If lblInactiveData.Text = "True" Then
+                    chkInactive.Checked = True
+                Else
+                    chkInactive.Checked = False
+                End If
                 Try
                     UpdateDataSet()
                     VerifyRecordCount()
@@ -542,8 +548,8 @@ Public Partial Class CourtInfo
             LogGSB()
             Throw ex
         Finally
-            dataSet.EnforceConstraints = True
             OleDbConnection1.Close()
+            dataSet.EnforceConstraints = True
         End Try
     End Sub
 

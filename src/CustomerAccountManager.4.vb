@@ -57,6 +57,7 @@ Partial Public Class CustomerAccountManager
             ' the current time as an HHmmss prefix. For example, photo.jpg copied at 14:05:09
             ' becomes 140509_photo.jpg. File.Copy without overwrite would throw on the existing
             ' name.
+            Try
             If System.IO.File.Exists(TAFiles(True, "CAM", "", True) & CAMLFInvoice & "\" & GetFileName(FileToLink.FileName)) Then
                 Dim SBtmp As New System.Text.StringBuilder
                 Dim dtNow As Date = Now
@@ -72,6 +73,25 @@ Partial Public Class CustomerAccountManager
                 CAMlblLinkedFileNameData.Text = GetFileName(FileToLink.FileName)
 
             End If
+            Catch ex As Exception
+                AppendSB(Me.Name.ToString & ": CAM LinkedAdd (4)")
+                AppendSB("Message: " & ex.Message)
+                AppendSB("Stack: " & ex.StackTrace)
+                LogGSB()
+                Me.BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").CancelCurrentEdit()
+                ProcessingPause = True
+                SplashPause = True
+                MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                SplashPause = False
+                ProcessingPause = False
+                XProcessCount -= 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                    xp = Nothing
+                End If
+                Exit Sub
+            End Try
 
             CAMlblLinkedFileLocationData.Text = TAFiles(False, "CAM", "", True) & CAMLFInvoice & "\"
             CAMlblLinkedFileInvoiceNumberData.Text = CAMLFInvoice
@@ -245,8 +265,8 @@ Partial Public Class CustomerAccountManager
         End If
 
         Try
-            ' Opened here and closed in Finally on every path, including a rethrown error.
-            OleDbConnection1.Open()
+            ' Opened here when closed, and closed in Finally on every path, including a rethrown error.
+            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
             DBLockedRetry = 0
             DBLockedProceed = True
             DBLocked = True

@@ -178,7 +178,8 @@ Public Partial Class DLSConfig
     Private Sub DecryptText()
         DLStxtDataUserName.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DLStxtDataUserName.Text)))
         DLStxtDataClientCode.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DLStxtDataClientCode.Text)))
-        'DataPassword and DataSKPassword do not need to be loaded
+        DLStxtDataPassword.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DLStxtDataPassword.Text)))
+        DLStxtDataSKPassword.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DLStxtDataSKPassword.Text)))
     End Sub
 
     Private Sub DLSbtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DLSbtnCancel.Click

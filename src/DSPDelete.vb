@@ -157,18 +157,24 @@ Public Partial Class DSPDelete
         DBLockedProceed = True
         DBLocked = True
         DBLockedFail = False
+        Dim seclogSaved As Boolean = False
         While DBLocked
             Try
-                ' Now.ToString and CDate round-trip the time through the current culture text,
-                ' which drops fractions of a second. For example, 14:03:27.615 is stored as
-                ' 14:03:27.
-                GlobalAdd_tbl_SECLOG(Security_Alias, CDate(Now.ToString), "DELETE DISPATCH CALL", "DELETED", "EXISTING", "tbl_DISPATCH", DSPSQLCriteria)
-                ' Save_tbl_SECLOG runs its own retry loop over the same DBLocked* flags. It
-                ' handles its own errors without rethrowing, and the flags it leaves are the ones
-                ' seen here.
-                Save_tbl_SECLOG()
-                UpdateDataSet()
-                If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
+                If Not seclogSaved Then
+                    ' Now.ToString and CDate round-trip the time through the current culture text,
+                    ' which drops fractions of a second. For example, 14:03:27.615 is stored as
+                    ' 14:03:27.
+                    GlobalAdd_tbl_SECLOG(Security_Alias, CDate(Now.ToString), "DELETE DISPATCH CALL", "DELETED", "EXISTING", "tbl_DISPATCH", DSPSQLCriteria)
+                    ' Save_tbl_SECLOG runs its own retry loop over the same DBLocked* flags. It
+                    ' handles its own errors without rethrowing, and the flags it leaves are the ones
+                    ' seen here.
+                    Save_tbl_SECLOG()
+                    seclogSaved = True
+                End If
+                If DBLockedProceed Then
+                    UpdateDataSet()
+                    If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
+                End If
                 DBLocked = False
             Catch ex As Exception
                 If DBException(ex.Message.ToString) Then
@@ -412,7 +418,9 @@ Public Partial Class DSPDelete
     Public Sub UpdateDataSource(ByVal ChangedRows As DS_DSP_Delete)
         Try
             If Not ChangedRows Is Nothing Then
-                OleDbConnection1.Open()
+                If OleDbConnection1.State = ConnectionState.Closed Then
+                    OleDbConnection1.Open()
+                End If
                 OleDbDataAdapter1.Update(ChangedRows)
             End If
         Catch ex As Exception
@@ -458,5 +466,6 @@ Public Partial Class DSPDelete
 
     Private Sub DSPDelete_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         SubFormLoading = True
+        ProcessingPause = False
     End Sub
 End Class

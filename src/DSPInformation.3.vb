@@ -254,7 +254,8 @@ Partial Public Class DSPInformation
                 Dim uploadfile As String
                 ' On a name clash the copy gets an HHmmss_ prefix. For example, report.pdf added
                 ' at 14:05:09 becomes 140509_report.pdf. A second clash within the same second
-                ' still collides, and File.Copy without overwrite throws then, outside any Try.
+                ' still collides, and File.Copy without overwrite throws then.
+                Try
                 If System.IO.File.Exists(TAFiles(True, "DSP", "", True, SupportID) & DSPSQLCriteria & "\" & GetFileName(.FileName)) Then
                     Dim sbTimeString As New System.Text.StringBuilder
                     Dim dtDate As System.DateTime = Now
@@ -267,6 +268,29 @@ Partial Public Class DSPInformation
                     System.IO.File.Copy(.FileName, TAFiles(True, "DSP", "", True, SupportID) & DSPSQLCriteria & "\" & GetFileName(.FileName))
                     uploadfile = GetFileName(.FileName)
                 End If
+                Catch ex As Exception
+                    AppendSB(Me.Name.ToString + ": MSC Add (3)")
+                    AppendSB("Message: " & ex.Message)
+                    AppendSB("Stack: " & ex.StackTrace)
+                    LogGSB()
+
+                    ProcessingPause = True
+                    SplashPause = True
+                    MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString + " Error")
+                    SplashPause = False
+                    ProcessingPause = False
+
+                    XProcessCount = XProcessCount - 1
+
+                    If XProcessCount <= 0 Then
+                        XProcessCount = 0
+                        WorkingBit = False
+
+                        XProcessing = Nothing
+                        GC.Collect()
+                    End If
+                    Exit Sub
+                End Try
 
                 ' The copy target uses TAFiles(True, ...) but the stored location uses
                 ' TAFiles(False, ...). The stored name is the possibly prefixed one.
@@ -378,9 +402,14 @@ Partial Public Class DSPInformation
 
     ''' <summary>
     ''' Builds the path from LinkedFileLoc, subitem 2 and subitem 1 of the selection.
-    ''' SelectedItems(0) needs an item selected; this handler does not check for one.
+    ''' SelectedItems(0) needs an item selected; the handler exits with a message when none is.
     ''' </summary>
     Private Sub TOWbtnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TOWbtnOpen.Click
+
+        If TOWlvwFileNameLoc.SelectedItems.Count = 0 Then
+            MsgBox("Please select an item to open", MsgBoxStyle.OkOnly, "Nothing Selected")
+            Exit Sub
+        End If
 
         Dim Location As String = LinkedFileLoc & "\" & _
                                  TOWlvwFileNameLoc.SelectedItems(0).SubItems(2).Text & "\" & _
@@ -448,7 +477,7 @@ Partial Public Class DSPInformation
                     DBLockedFail = False
 
                     '  Open the connection.
-                    OleDbConnection1.Open()
+                    If OleDbConnection1.State <> System.Data.ConnectionState.Open Then OleDbConnection1.Open()
 
                     Do While DBLocked
 

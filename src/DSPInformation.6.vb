@@ -343,7 +343,7 @@ Partial Public Class DSPInformation
                                 ' carries any values the adapter wrote into those rows.
                                 ' AcceptChanges then clears the row states so the same rows are
                                 ' not sent again.
-                                OleDbConnection1.Open()
+                                If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                                 DA_tbl_DISPATCH.Update(tmpDS)
                                 DS_tbl_DISPATCH1.Merge(tmpDS)
                                 DS_tbl_DISPATCH1.AcceptChanges()
@@ -446,7 +446,7 @@ Partial Public Class DSPInformation
                                 ' Only the changed rows go to Update. Merging back carries values
                                 ' the adapter wrote into those rows. AcceptChanges clears the row
                                 ' states so they are not sent twice.
-                                OleDbConnection1.Open()
+                                If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                                 DA_tbl_LINKED_FILES.Update(tmpDS)
                                 DS_tbl_LINKED_FILES1.Merge(tmpDS)
                                 DS_tbl_LINKED_FILES1.AcceptChanges()

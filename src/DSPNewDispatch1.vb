@@ -664,7 +664,7 @@ Public Partial Class DSPNewDispatch1
                     myXProcessing = Nothing
                     GC.Collect()
                 End If
-                ' Close does not return, so LogGSB and the counter decrement below still run.
+                ' Close does not return, so LogGSB below still runs. The counter is already decremented here.
                 Me.Close()
             End If
 
@@ -682,12 +682,14 @@ Public Partial Class DSPNewDispatch1
 
         TowAdminGlobal.LogGSB()
 
-        TowAdminGlobal.XProcessCount -= 1
-        If TowAdminGlobal.XProcessCount <= 0 Then
-            TowAdminGlobal.XProcessCount = 0
-            TowAdminGlobal.WorkingBit = False
-            myXProcessing = Nothing
-            GC.Collect()
+        If myProceed Then
+            TowAdminGlobal.XProcessCount -= 1
+            If TowAdminGlobal.XProcessCount <= 0 Then
+                TowAdminGlobal.XProcessCount = 0
+                TowAdminGlobal.WorkingBit = False
+                myXProcessing = Nothing
+                GC.Collect()
+            End If
         End If
 
 

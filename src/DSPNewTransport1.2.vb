@@ -94,6 +94,7 @@ Partial Public Class DSPNewTransport1
             TowAdminGlobal.DBLockedProceed = Save_tbl_TRANSPORTS()
 
         Catch ex As Exception
+            TowAdminGlobal.DBLockedProceed = False
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": NewTransport")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)

@@ -21,7 +21,7 @@ Partial Public Class DSPNewTransport1
                     If tempDs IsNot Nothing Then
                         If CheckDBConnection(True) = True Then
                             Try
-                                OleDbConnection1.Open()
+                                If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                                 DA_tbl_DISPATCH.Update(tempDs)
                                 ' The update runs on a copy of the changes. Merging it back and
                                 ' accepting makes the live rows unchanged, so they are not sent

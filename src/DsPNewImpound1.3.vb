@@ -230,18 +230,24 @@ Partial Public Class DSPNewImpound1
             tmpSplash.Start()
         End If
         Dim Proceed As Boolean = False
-        If Load_tbl_IMPOUNDS(" WHERE INVOICE_NUMBER = '" & NewInvoiceNumber & "'", False) > 0 Then
+        Dim FoundCount As Integer = Load_tbl_IMPOUNDS(" WHERE INVOICE_NUMBER = '" & NewInvoiceNumber & "'", False)
+        If FoundCount > 0 Then
             Proceed = False
             ProcessingPause = True
             MsgBox("Invoice # " & NewInvoiceNumber.ToString & " already exists", MsgBoxStyle.OkOnly, "Create New Invoice")
             ProcessingPause = False
+        ElseIf FoundCount < 0 Then
+            Proceed = False
         Else
             If SQL_DatabaseType = "SQL" Or File.Exists(DBLocation & "\TowAdmin_Archive.mde") Then
-                If Load_tbl_IMPOUNDS(" WHERE INVOICE_NUMBER = '" & NewInvoiceNumber & "'", True) > 0 Then
+                Dim ArchiveCount As Integer = Load_tbl_IMPOUNDS(" WHERE INVOICE_NUMBER = '" & NewInvoiceNumber & "'", True)
+                If ArchiveCount > 0 Then
                     Proceed = False
                     ProcessingPause = True
                     MsgBox("Invoice # " & NewInvoiceNumber.ToString & " already exists in the Archive Database", MsgBoxStyle.OkOnly, "Create New Invoice")
                     ProcessingPause = False
+                ElseIf ArchiveCount < 0 Then
+                    Proceed = False
                 Else
                     Proceed = True
                 End If
@@ -348,7 +354,7 @@ Partial Public Class DSPNewImpound1
         If DBLockedProceed Then
             Return Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").Count
         Else
-            Return 0
+            Return -1
         End If
     End Function
 

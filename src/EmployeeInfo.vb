@@ -281,6 +281,10 @@ Public Partial Class EmployeeInfo
                 ' matches on the row's original EMPLOYEE_CODE.
                 Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").RemoveAt(Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Position)
                 DS_tbl_Employee1_PositionChanged()
+                SubFormLoading = True
+                chkInactive.Checked = (lblInactiveData.Text = "True")
+                chkMessagingEnabled.Checked = (lblDataTextEnabled.Text = "True")
+                SubFormLoading = False
                 NoNulls()
                 Try
                     UpdateDataSet()
@@ -428,6 +432,7 @@ Public Partial Class EmployeeInfo
 
         ' After the move, the label shows the new row's INACTIVE value, and the checkbox is
         ' reloaded from it.
+        If lblInactiveData.Text = "" Then lblInactiveData.Text = "False"
         chkInactive.Checked = CBool(lblInactiveData.Text)
 
         ' An empty, "False" or "." EMPLOYEE_TEXT_ENABLED means messaging is off. Any other value
@@ -464,6 +469,7 @@ Public Partial Class EmployeeInfo
         Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Position = DS_tbl_EMPLOYEE1.Tables("tbl_EMPLOYEE").Rows.Count - 1
         DS_tbl_Employee1_PositionChanged()
 
+        If lblInactiveData.Text = "" Then lblInactiveData.Text = "False"
         chkInactive.Checked = CBool(lblInactiveData.Text)
 
         If lblDataTextEnabled.Text = "" Then
@@ -499,6 +505,7 @@ Public Partial Class EmployeeInfo
         Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Position = Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Position - 1
         DS_tbl_Employee1_PositionChanged()
 
+        If lblInactiveData.Text = "" Then lblInactiveData.Text = "False"
         chkInactive.Checked = CBool(lblInactiveData.Text)
 
         If lblDataTextEnabled.Text = "" Then
@@ -533,6 +540,7 @@ Public Partial Class EmployeeInfo
         Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Position = Me.BindingContext(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Position + 1
         DS_tbl_Employee1_PositionChanged()
 
+        If lblInactiveData.Text = "" Then lblInactiveData.Text = "False"
         chkInactive.Checked = CBool(lblInactiveData.Text)
 
         If lblDataTextEnabled.Text = "" Then

@@ -138,7 +138,7 @@ Partial Public Class FINIMPSales
                         AppendSB("Tray " & CurTray.ToString & " of " & NumTrays.ToString)
                         sources = PrintDocument1.PrinterSettings.PaperSources(CurTray)
                         If TrayValue = sources.Kind Then
-                            oRPT = CInt(PrintDocument1.PrinterSettings.PaperSources(CurTray).SourceName)
+                            oRPT = CType(sources.RawKind, CrystalDecisions.Shared.PaperSource)
                             Searching = True
                             AppendSB(CInt(sources.Kind).ToString & " = True (" & sources.SourceName & ")")
                             ' Jumping to NumTrays ends the loop after the increment below, so the

@@ -335,7 +335,8 @@ Partial Public Class IMPAVRReturn
 
     ''' <summary>
     ''' Writes pending impound edits back to the database using the same lock-retry pattern. Changes
-    ''' are accepted locally only after Update succeeds, so a retry resends the same changes.
+    ''' are accepted locally only after Update succeeds, and a retry reuses the same copy, so it
+    ''' resends only the changes not yet written.
     ''' </summary>
     Private Sub Save_tbl_IMPOUNDS()
         Try
@@ -344,13 +345,15 @@ Partial Public Class IMPAVRReturn
 
             DBLocked = True
             DBLockedFail = False
+            Dim myDataSet As DS_tbl_IMPOUNDS = Nothing
             While DBLocked
                 Try
                     ' Commits any edit still open in bound controls. Without this, GetChanges
                     ' would miss the current row's pending edit.
                     Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").EndCurrentEdit()
-                    Dim myDataSet As DS_tbl_IMPOUNDS = New DS_tbl_IMPOUNDS()
-                    myDataSet = DS_tbl_IMPOUNDS1.GetChanges
+                    ' The copy is taken once. Rows written before a lock are accepted in it, so
+                    ' a retry sends only the rows still pending.
+                    If myDataSet Is Nothing Then myDataSet = DS_tbl_IMPOUNDS1.GetChanges
                     ' GetChanges returns Nothing when no rows were added, changed or deleted, and
                     ' in that case no connection is opened.
                     If myDataSet IsNot Nothing Then

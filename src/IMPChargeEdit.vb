@@ -172,7 +172,7 @@ Public Partial Class IMPChargeEdit
                         '~~~actual Load 
                         Me.DA_Charge_List.Fill(Me.DS_Charge_List1)
                         '~~~
-                        If thisCoName <> "" Then
+                        If thisCoName <> "" AndAlso Not Me.DA_Tax_Rate.SelectCommand.CommandText.Contains(" WHERE COMPANY_NAME = ?") Then
                             ' This narrows tbl_COMPANY_INFO to the company passed to the
                             ' constructor. The ? is filled from the single parameter added below,
                             ' which is why Parameters is cleared first.
@@ -561,7 +561,7 @@ Public Partial Class IMPChargeEdit
                 Else
                     'Custom Rate
                     'have to find which comm rate it is in the combo
-                    Dim tempCNT2 As Int32 = 0
+                    Dim tempCNT2 As Int32 = 1
                     ' The search runs only when the combo has a selection, that is, when the rate
                     ' list is not empty.
                     If MSCcboRateSelect.SelectedIndex >= 0 Then
@@ -1693,7 +1693,7 @@ Public Partial Class IMPChargeEdit
                 ProcessingPause = True
                 MsgBox("Numeric QTY Requred", MsgBoxStyle.OkOnly, "VELSANIA Business Rules")
                 ProcessingPause = False
-                txtQTY.Text = 0
+                txtBaseCharge.Text = 0
             End If
         End If
 
@@ -1735,7 +1735,7 @@ Public Partial Class IMPChargeEdit
                 ProcessingPause = True
                 MsgBox("Numeric QTY Requred", MsgBoxStyle.OkOnly, "VELSANIA Business Rules")
                 ProcessingPause = False
-                txtQTY.Text = 0
+                txtTaxRate.Text = 0
             End If
         End If
 

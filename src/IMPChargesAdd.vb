@@ -86,7 +86,7 @@ Public Partial Class IMPChargesAdd
                     DA_Charge_List.Fill(DS_Charge_List1)  'Load Charge List
                     ' A company name from the caller limits the tax-rate load to that company's
                     ' row, so cboCompanyName holds one item.
-                    If thisCoName <> "" Then 'Load Single Tax Rate based on call from Impounds
+                    If thisCoName <> "" AndAlso Not DA_Tax_Rate.SelectCommand.CommandText.EndsWith(" WHERE COMPANY_NAME = '" & SQLStringPrepSQL(thisCoName) & "'") Then 'Load Single Tax Rate based on call from Impounds
                         DA_Tax_Rate.SelectCommand.CommandText = DA_Tax_Rate.SelectCommand.CommandText & " WHERE COMPANY_NAME = '" & SQLStringPrepSQL(thisCoName) & "'"
                     End If
                     DA_Tax_Rate.Fill(DS_Tax_Rate1)  'Load Tax Rate
@@ -428,6 +428,10 @@ Public Partial Class IMPChargesAdd
         ' instead.
         If txtQTY.Text = "" Then
             MsgBox("No Quantity was entered", MsgBoxStyle.OkOnly, "No Quantity was entered")
+            Exit Sub
+        End If
+        If Not IsNumeric(txtQTY.Text) OrElse (txtBaseCharge.Text <> "" AndAlso Not IsNumeric(txtBaseCharge.Text)) OrElse (txtTaxRate.Text <> "" AndAlso Not IsNumeric(txtTaxRate.Text)) Then
+            MsgBox("Base Rate, QTY and Tax Rate need to be a number", MsgBoxStyle.OkOnly, "Invalid Number")
             Exit Sub
         End If
 
@@ -1542,9 +1546,9 @@ Public Partial Class IMPChargesAdd
                 End If
             Else
                 ProcessingPause = True
-                MsgBox("Numeric QTY Requred", MsgBoxStyle.OkOnly, "NMTS Business Rules")
+                MsgBox("Numeric Base Rate Required", MsgBoxStyle.OkOnly, "NMTS Business Rules")
                 ProcessingPause = False
-                txtQTY.Text = CStr(0)
+                txtBaseCharge.Text = CStr(0)
             End If
         End If
 
@@ -1579,9 +1583,9 @@ Public Partial Class IMPChargesAdd
                 End If
             Else
                 ProcessingPause = True
-                MsgBox("Numeric QTY Requred", MsgBoxStyle.OkOnly, "NMTS Business Rules")
+                MsgBox("Numeric Tax Rate Required", MsgBoxStyle.OkOnly, "NMTS Business Rules")
                 ProcessingPause = False
-                txtQTY.Text = CStr(0)
+                txtTaxRate.Text = CStr(0)
             End If
         End If
 

@@ -189,6 +189,7 @@ Public Partial Class IMPChargesDelete
         DBLockedFail = False
         While DBLocked
             Try
+                UpdateDataSet()
                 ' IMPSQLCriteria is the same value that selected the commission rows by
                 ' COMMISSION_INVOICE, so the audit entry identifies the invoice.
                 GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "DELETE IMPOUND CHARGE", "DELETED", "EXISTING", "tbl_CHARGES_IMPOUND", IMPSQLCriteria)
@@ -196,7 +197,6 @@ Public Partial Class IMPChargesDelete
                 ' reset the shared lock flags. Mainly UpdateDataSet failures reach the catch of
                 ' this loop.
                 Save_tbl_SECLOG()
-                UpdateDataSet()
                 Save_tbl_COMMISSION()
                 If DBLockedRetry > 0 Then
                     AppendSB("Lock Resolved, Access Success")

@@ -68,15 +68,23 @@ Public Partial Class IMPDelete
                 Try
                     LoadDataSet()
                     DA_Lien_CA.Fill(DS_Lien_CA1)
+                    If StateName = "IN" Then DA_tbl_LIEN_IN.Fill(DS_tbl_LIEN_IN1)
                     ' Each of these helpers resets the shared DBLocked* flags on entry and runs
-                    ' its own retry loop and error box. The flags after this block therefore
-                    ' reflect the last helper to run.
+                    ' its own retry loop and error box. A failure in any of them is carried
+                    ' into the flags after this block.
                     Load_tbl_CHARGES_IMPOUND()
+                    Dim ChildLoadFailed As Boolean = DBLockedFail
                     Load_tbl_PAYMENTS_IMPOUND()
+                    ChildLoadFailed = ChildLoadFailed Or DBLockedFail
                     Load_tbl_COMMISSION()
+                    ChildLoadFailed = ChildLoadFailed Or DBLockedFail
                     ' Logged only when at least one retry happened.
                     If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
                     DBLocked = False
+                    If ChildLoadFailed Then
+                        DBLockedProceed = False
+                        DBLockedFail = True
+                    End If
                 Catch ex As Exception
                     If DBException(ex.Message.ToString) Then
                         ' Worked count: failures one to five log Retry 1 of 5 through Retry 5 of
@@ -215,24 +223,35 @@ Public Partial Class IMPDelete
         DBLockedProceed = True
         DBLocked = True
         DBLockedFail = False
-        ' Everything in this Try reruns on a lock retry, including staging and saving the log
-        ' entry.
+        ' Everything in this Try reruns on a lock retry, except staging and saving the log
+        ' entry, which happen on the first pass only.
+        Dim SecLogSaved As Boolean = False
         Do While DBLocked
             Try
                 ' The log row is staged and saved before any deletion, so a failure in the
                 ' deletions that follow does not stop it being written.
-                GlobalAdd_tbl_SECLOG(Security_Alias, Date.Now.ToString, "DELETE IMPOUND INVOICE", "DELETED", "EXISTING", "tbl_IMPOUNDS", IMPSQLCriteria)
-                Save_tbl_SECLOG()
+                If Not SecLogSaved Then
+                    GlobalAdd_tbl_SECLOG(Security_Alias, Date.Now.ToString, "DELETE IMPOUND INVOICE", "DELETED", "EXISTING", "tbl_IMPOUNDS", IMPSQLCriteria)
+                    Save_tbl_SECLOG()
+                    SecLogSaved = True
+                End If
 
                 ' Only UpdateDataSet rethrows into this Catch. The Save_tbl_* helpers catch,
                 ' report and swallow their own errors.
                 UpdateDataSet()
                 ' Charges, payments and commissions are sent after the invoice row, in this order.
                 Save_tbl_CHARGES_IMPOUND()
+                Dim ChildSaveFailed As Boolean = DBLockedFail
                 Save_tbl_PAYMENTS_IMPOUND()
+                ChildSaveFailed = ChildSaveFailed Or DBLockedFail
                 Save_tbl_COMMISSION()
+                ChildSaveFailed = ChildSaveFailed Or DBLockedFail
                 If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
                 DBLocked = False
+                If ChildSaveFailed Then
+                    DBLockedProceed = False
+                    DBLockedFail = True
+                End If
             Catch ex As Exception
                 If DBException(ex.Message.ToString) Then
                     If DBLockedRetry >= 5 Then
@@ -1012,8 +1031,8 @@ Public Partial Class IMPDelete
     End Sub
 
     ''' <summary>
-    ''' Precondition: the connection must be closed on entry, since OleDbConnection.Open throws if
-    ''' it is already open. It is closed again in Finally either way.
+    ''' Opens the connection only if it is closed, since OleDbConnection.Open throws if it is
+    ''' already open. It is closed again in Finally either way.
     ''' </summary>
     Public Sub UpdateDataSource(ByVal ChangedRows As DS_IMP_Invoice)
         'Summary:              This function performs the actual updating of the database using the actual changed records.
@@ -1023,7 +1042,7 @@ Public Partial Class IMPDelete
         Try
             Try
                 If Not ChangedRows Is Nothing Then
-                    OleDbConnection1.Open()
+                    If OleDbConnection1.State = System.Data.ConnectionState.Closed Then OleDbConnection1.Open()
                     OleDbDataAdapter1.Update(ChangedRows)
                 End If
             Catch ex As Exception               'Any errors update database fails, throw to trap
@@ -1039,7 +1058,8 @@ Public Partial Class IMPDelete
     End Sub
 
     ''' <summary>
-    ''' Has the same closed-on-entry precondition as UpdateDataSource.
+    ''' Precondition: the connection must be closed on entry, since OleDbConnection.Open throws if
+    ''' it is already open. It is closed again in Finally either way.
     ''' </summary>
     Public Sub FillDataSet(ByVal dataSet As DS_IMP_Invoice)
 
@@ -1120,8 +1140,8 @@ Public Partial Class IMPDelete
                                     ShowNext = True
                                     DBLocked = False
                                 Else
-                                    ' Non-lock errors here are logged but not rethrown, so they
-                                    ' never reach the outer Catch and its error box.
+                                    ' Non-lock errors here are logged and rethrown, so they
+                                    ' reach the outer Catch and its error box.
                                     If DBException(ex.Message.ToString) Then
                                         If DBLockedRetry >= 5 Then
                                             AppendSB("Continue to Wait?")
@@ -1155,6 +1175,7 @@ Public Partial Class IMPDelete
                                         DBLockedProceed = False
                                         DBLocked = False
                                         DBLockedFail = True
+                                        Throw ex
                                     End If
                                 End If
                             End Try
@@ -1250,6 +1271,7 @@ Public Partial Class IMPDelete
                                         DBLockedProceed = False
                                         DBLocked = False
                                         DBLockedFail = True
+                                        Throw ex
                                     End If
                                 End If
                             End Try
@@ -1326,5 +1348,6 @@ Public Partial Class IMPDelete
         '********************************************************************************************************************
         'Security Stuff
         SubFormLoading = True
+        ProcessingPause = False
     End Sub
 End Class

@@ -199,9 +199,8 @@ Partial Public Class IMPInformation
                             Throw ex
                         End If
                     Catch ex As Exception
-                        ' Rethrown to the outer handler, which only logs it. A failed lien sale
-                        ' removal shows no message, and the field and list refresh below still
-                        ' runs.
+                        ' Rethrown to the outer handler, which logs it and tells the user. The
+                        ' field and list refresh below still runs.
                         Throw ex
                     Finally
                         If KeepDBConnectionOpen = False Then
@@ -218,6 +217,9 @@ Partial Public Class IMPInformation
                     AppendSB("Message: " & errormessage)
                     AppendSB("Stack: " & stacktrace)
                     LogGSB()
+                    ProcessingPause = True : SplashPause = True
+                    MsgBox("The pending lien sale for this invoice could not be removed: " & vbCrLf & vbCrLf & errormessage, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                    SplashPause = False : ProcessingPause = False
                 End Try
             End If
             '' v2.5.17 : v0.01
@@ -262,9 +264,17 @@ Partial Public Class IMPInformation
         If SubFormLoading Then Exit Sub
         If NoEvents Then Exit Sub
         If BILbtnCollectionsAmount.Text = "Save Amount" Then
-            ' CDec throws on empty or non-numeric text, and no handler catches it here. The saved
-            ' amount must be a valid number, for example "125.50" becomes 125.50D.
-            DS_tbl_RC_DATA1.tbl_RC_DATA(0).RC_DATA_COLLECTION_AMOUNT = CDec(BILtxtCollectionsAmount.Text)
+            ' CDec throws on empty or non-numeric text; the user is told and nothing is saved. The
+            ' saved amount must be a valid number, for example "125.50" becomes 125.50D.
+            Dim CollAmount As Decimal
+            Try
+                CollAmount = CDec(BILtxtCollectionsAmount.Text)
+            Catch ex As Exception
+                ProcessingPause = True
+                MsgBox("Please enter a valid amount.", MsgBoxStyle.OkOnly, "Invalid Amount")
+                ProcessingPause = False : Exit Sub
+            End Try
+            DS_tbl_RC_DATA1.tbl_RC_DATA(0).RC_DATA_COLLECTION_AMOUNT = CollAmount
             ' Locking the text box after saving keeps the amount unchanged until the button is
             ' switched back to edit mode.
             Save_tbl_RC_DATA() : BILbtnCollectionsAmount.Text = "Set Amount Submitted" : BILtxtCollectionsAmount.Enabled = False

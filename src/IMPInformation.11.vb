@@ -69,6 +69,7 @@ Partial Public Class IMPInformation
                 InvoiceString = TAFilesAutoNumberGen(Me.DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).IMPOUND_START)
                 'get directory to invoice.IMPOUND_START value, if inv folder not found then create one..
                 CheckInvoiceDir("IMPOUND", IMPSQLCriteria, InvoiceString)
+                Try
                 ' A file of the same name is already in the invoice folder.
                 If System.IO.File.Exists(TAFiles(True, "IMPOUND", "", True, InvoiceString) & IMPSQLCriteria & "\" & GetFileName(MSCudlgOpen.FileName)) Then ' check for existing file
 
@@ -96,6 +97,25 @@ Partial Public Class IMPInformation
                     System.IO.File.Copy(MSCudlgOpen.FileName, TAFiles(True, "IMPOUND", "", True, InvoiceString) & IMPSQLCriteria & "\" & GetFileName(MSCudlgOpen.FileName))
                     Me.MSClblLinkedFileNameData.Text = GetFileName(MSCudlgOpen.FileName)
                 End If
+                Catch ex As System.Exception
+                    AppendSB(Me.Name.ToString & ": MSC Add (copy)")
+                    AppendSB("Message: " & ex.Message)
+                    AppendSB("Stack: " & ex.StackTrace)
+                    LogGSB()
+                    Me.BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").CancelCurrentEdit()
+                    ProcessingPause = True
+                    SplashPause = True
+                    MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString + " Error")
+                    SplashPause = False
+                    ProcessingPause = False
+                    XProcessCount -= 1
+                    If XProcessCount <= 0 Then
+                        XProcessCount = 0
+                        WorkingBit = False
+                        USplash = Nothing
+                    End If
+                    Exit Sub
+                End Try
 
                 ' The first argument is False here, unlike in the copy path. Open and View first
                 ' try DBLocation & "\" & location & name, so this stored location is read back
@@ -210,12 +230,13 @@ Partial Public Class IMPInformation
     End Sub
 
     ''' <summary>
-    ''' Opens the selected linked file in its default application. It assumes a row is selected:
+    ''' Opens the selected linked file in its default application. It does nothing unless a row is selected:
     ''' SubItems(1) is the file name and SubItems(2) the stored location. Locations are tried in
     ''' order and the first existing file wins.
     ''' </summary>
     Private Sub MSCbtnOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MSCbtnOpen.Click
         ' Open File in Default Application
+        If Me.MSClvwFileNameLoc.SelectedItems.Count = 0 Then Exit Sub
 
         Dim StrFileToOpen As String
         ' AutoNumberGen is tried first and TAFilesAutoNumberGen last, so files stored under either
@@ -538,8 +559,9 @@ Partial Public Class IMPInformation
     ''' </summary>
     Private Sub MSCbtnView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MSCbtnView.Click
 
+        If Me.MSClvwFileNameLoc.SelectedItems.Count = 0 Then Exit Sub
         ' Like compares case-sensitively under the default Option Compare Binary, so "A.TXT" does
-        ' not match. Also assumes a row is selected.
+        ' not match. Returns first when no row is selected.
         If Me.MSClvwFileNameLoc.SelectedItems(0).SubItems(1).Text Like "*.txt" Then
 
             Dim StrFileToOpen As String

@@ -152,7 +152,7 @@ Partial Public Class IMPInformation
                             ' Only the first row is checked. A null inventory ID there is replaced
                             ' with an empty string and saved inside the retry block, so a lock
                             ' during the save retries the whole load.
-                            If IsDBNull(DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID) Then
+                            If DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).IsNull("WS_AUCTION_HISTORY_INVENTORY_ID") Then
                                 DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID = ""
                                 Save_tbl_WS_AUCTION_HISTORY()
                             End If

@@ -29,15 +29,19 @@ Partial Public Class IMPInformation
             DBLocked = True
             DBLockedFail = False
 
+            Dim dsChanges As DS_tbl_NOTES = Nothing
             While DBLocked
                 Try
                     ' Commits any edit still pending in a bound control, so it appears in
                     ' GetChanges below.
                     BindingContext(DS_tbl_NOTES1, "tbl_NOTES").EndCurrentEdit()
-                    Dim dsChanges As New DS_tbl_NOTES
                     ' GetChanges returns Nothing when no row was added, changed or deleted. In
-                    ' that case no database call is made and the loop ends at once.
-                    dsChanges = DS_tbl_NOTES1.GetChanges()
+                    ' that case no database call is made and the loop ends at once. A retry
+                    ' reuses the copy from the failed pass, where rows already written are no
+                    ' longer pending, so they are not sent again.
+                    If dsChanges Is Nothing Then
+                        dsChanges = DS_tbl_NOTES1.GetChanges()
+                    End If
                     If (dsChanges IsNot Nothing) Then
                         Try
                             If CheckDBConnection(True) Then
@@ -169,21 +173,26 @@ Partial Public Class IMPInformation
             DBLocked = True
             DBLockedFail = False
 
+            Dim ReloadCharges As Boolean = False
             While DBLocked
                 Try
                     BindingContext(DS_tbl_CHARGES_IMPOUND1, "tbl_CHARGES_IMPOUND").EndCurrentEdit()
                     Dim dsChanges As New DS_tbl_CHARGES_IMPOUND
                     dsChanges = DS_tbl_CHARGES_IMPOUND1.GetChanges()
-                    If (dsChanges IsNot Nothing) Then
+                    ' A reload left unfinished after a successful save is run again on the retry.
+                    If (dsChanges IsNot Nothing) OrElse ReloadCharges Then
                         Try
                             If CheckDBConnection(True) Then
                                 If Me.OleDbConnection1.State = ConnectionState.Closed Then
                                     Me.OleDbConnection1.Open()
                                 End If
 
-                                Me.DA_tbl_CHARGES_IMPOUND.Update(dsChanges)
-                                Me.DS_tbl_CHARGES_IMPOUND1.Merge(dsChanges)
-                                Me.DS_tbl_CHARGES_IMPOUND1.AcceptChanges()
+                                If dsChanges IsNot Nothing Then
+                                    Me.DA_tbl_CHARGES_IMPOUND.Update(dsChanges)
+                                    Me.DS_tbl_CHARGES_IMPOUND1.Merge(dsChanges)
+                                    Me.DS_tbl_CHARGES_IMPOUND1.AcceptChanges()
+                                    ReloadCharges = True
+                                End If
 
                                 ' The charge list is reloaded only after a successful save of
                                 ' changed rows. Clear comes before Fill so rows deleted in the
@@ -446,9 +455,11 @@ Partial Public Class IMPInformation
                     dsChanges = DS_tbl_LIEN_CA1.GetChanges()
                     If (dsChanges IsNot Nothing) Then
                         Try
-                            ' Open is called without checking State first. With
-                            ' KeepDBConnectionOpen set, the connection may already be open here.
-                            OleDbConnection1.Open()
+                            ' With KeepDBConnectionOpen set, the connection may already be open
+                            ' here, so it is opened only when closed.
+                            If OleDbConnection1.State = ConnectionState.Closed Then
+                                OleDbConnection1.Open()
+                            End If
 
                             Me.DA_tbl_LIEN_CA.Update(dsChanges)
                             Me.DS_tbl_LIEN_CA1.Merge(dsChanges)

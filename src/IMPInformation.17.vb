@@ -29,7 +29,7 @@ Partial Public Class IMPInformation
                     'Save Changes
                     If Not ChangedRecords Is Nothing Then
                         Try
-                            OleDbConnection1.Open()
+                            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                             DA_tbl_LIEN_IN.Update(ChangedRecords)
                             ' Merge the saved copy back so values written into it during Update
                             ' reach the bound set. AcceptChanges then keeps the same rows from
@@ -199,6 +199,7 @@ Partial Public Class IMPInformation
                         DS_IMP_Charges1.Clear()
                         DS_IMP_Payments1.Clear()
                         DS_IP1.Clear()
+                        DS_Linked_Files1.Clear()
 
                         DA_tbl_IMPOUNDS.Fill(DS_tbl_IMPOUNDS1)
                         DA_tbl_AGENCY.Fill(DS_tbl_AGENCY1)
@@ -345,8 +346,8 @@ Partial Public Class IMPInformation
                         NoNulls()
                         Save_tbl_RC_DATA()
                         ' NoEvents is True while the impound rows are written and merged back, so
-                        ' guarded handlers do not fire. If UpdateDataSet throws, the reset below
-                        ' is skipped and NoEvents stays True for the retry and afterwards.
+                        ' guarded handlers do not fire. If UpdateDataSet throws, the handler below
+                        ' sets NoEvents back to False.
                         NoEvents = True
                         UpdateDataSet()
                         NoEvents = False
@@ -355,6 +356,7 @@ Partial Public Class IMPInformation
                         End If
                         DBLocked = False
                     Catch ex As Exception
+                        NoEvents = False
                         If DBException(ex.Message.ToString) Then
                             'Yes, Ask up to the maximum times
                             If (DBLockedRetry >= 5) Then
@@ -419,8 +421,8 @@ Partial Public Class IMPInformation
     End Sub
     ''' <summary>
     ''' Writes pending impound changes. Errors are logged and rethrown so SaveDataset's retry loop
-    ''' decides what happens; a rethrow skips the cleanup region, so XProcessCount keeps this call's
-    ''' increment.
+    ''' decides what happens; a rethrow skips the cleanup region, but XProcessCount still drops this
+    ''' call's increment.
     ''' </summary>
     Sub UpdateDataSet()
 #Region " Initialize Thread Control "
@@ -451,6 +453,7 @@ Partial Public Class IMPInformation
                 AppendSB("Message: " & ex.Message)
                 AppendSB("Stack: " & ex.StackTrace)
                 LogGSB()
+                ReleaseXProcess()
                 Throw ex
             End Try
         End If
@@ -498,6 +501,7 @@ Partial Public Class IMPInformation
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
             LogGSB()
+            ReleaseXProcess()
             Throw ex
         Finally
             If Not KeepDBConnectionOpen Then OleDbConnection1.Close()
@@ -544,6 +548,7 @@ Partial Public Class IMPInformation
                 AppendSB("Message: " & ex.Message)
                 AppendSB("Stack: " & ex.StackTrace)
                 LogGSB()
+                ReleaseXProcess()
                 Throw ex
             End Try
         End If
@@ -587,6 +592,7 @@ Partial Public Class IMPInformation
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
             LogGSB()
+            ReleaseXProcess()
             Throw ex
         Finally
             If Not KeepDBConnectionOpen Then OleDbConnection1.Close()
@@ -602,6 +608,13 @@ Partial Public Class IMPInformation
             GC.Collect()
         End If
 #End Region
+    End Sub
+    Private Sub ReleaseXProcess()
+        XProcessCount -= 1
+        If XProcessCount <= 0 Then
+            XProcessCount = 0
+            WorkingBit = False
+        End If
     End Sub
 #End Region
 #End Region

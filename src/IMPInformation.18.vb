@@ -53,6 +53,7 @@ Partial Public Class IMPInformation
                                             SecurityLogonScreen1.ShowDialog(Me)
                                             TimerBypass = False
                                             SplashPause = lclHoldSplash
+                                            SecurityLogonScreen1.Dispose()
                                             SecurityLogonScreen1 = Nothing
                                             If SecCredVerified = True Then
                                                 ' The override is logged under LogonAlias, read
@@ -66,6 +67,7 @@ Partial Public Class IMPInformation
                                                 NoEvents = True
                                                 STOchkRemoveStorage.Checked = False
                                                 NoEvents = False
+                                                STOradAuction.Checked = False
                                                 MsgBox("You cannot release a vehicle from inventory unless a payment has been entered first.", , "No Payment Applied")
                                             End If
                                             SecCredVerified = False
@@ -74,6 +76,7 @@ Partial Public Class IMPInformation
                                             NoEvents = True
                                             STOchkRemoveStorage.Checked = False
                                             NoEvents = False
+                                            STOradAuction.Checked = False
                                             MsgBox("You cannot release a vehicle from inventory unless a payment has been entered first.", , "No Payment Applied")
                                         End If
                                     End If
@@ -108,7 +111,9 @@ Partial Public Class IMPInformation
                                     STOlblApplyOwnerInfo.Enabled = False
                                     STOradAuction.Checked = False
                                     STOradRelease.Checked = False
+                                    NoEvents = True
                                     STOchkRemoveStorage.Checked = False
+                                    NoEvents = False
                                 Else
                                     ProcessingPause = False
                                 End If

@@ -121,21 +121,21 @@ Partial Public Class IMPInformation
         If SubFormLoading = True Then Exit Sub
         If NoEvents = True Then Exit Sub
         BILtxtBillingName.Text = BILlblBillingNameData.Text
-        ' The label text is converted to Double for this comparison. Empty or non-numeric text
-        ' raises InvalidCastException. A zero or negative rate leaves the textbox as it is, so an
-        ' existing rate is not wiped.
-        If BILlblData_HourlyRate.Text > 0.0# Then
+        ' The label text is converted to Double for this comparison. Empty text is skipped, and
+        ' non-numeric text raises InvalidCastException. A zero or negative rate leaves the textbox
+        ' as it is, so an existing rate is not wiped.
+        If BILlblData_HourlyRate.Text <> "" AndAlso BILlblData_HourlyRate.Text > 0.0# Then
             ' FormatCurrency follows the current culture. For example, 12.5 shows as $12.50 under
             ' en-US.
             BILtxtHourlyRate.Text = FormatCurrency(CDbl(BILlblData_HourlyRate.Text))
         End If
-        If BILlblData_DailyRate.Text > 0.0# Then
+        If BILlblData_DailyRate.Text <> "" AndAlso BILlblData_DailyRate.Text > 0.0# Then
             BILtxtDailyRate.Text = FormatCurrency(CDbl(BILlblData_DailyRate.Text))
         End If
-        If BILlblData_DropRate.Text > 0.0# Then
+        If BILlblData_DropRate.Text <> "" AndAlso BILlblData_DropRate.Text > 0.0# Then
             BILtxtDropRate.Text = FormatCurrency(CDbl(BILlblData_DropRate.Text))
         End If
-        If BILlblData_PickupRate.Text > 0.0# Then
+        If BILlblData_PickupRate.Text <> "" AndAlso BILlblData_PickupRate.Text > 0.0# Then
             BILtxtPickupRate.Text = FormatCurrency(CDbl(BILlblData_PickupRate.Text))
         End If
 
@@ -202,28 +202,28 @@ Partial Public Class IMPInformation
     Private Sub BILlblData_HourlyRate_TextChanged(sender As Object, e As System.EventArgs) Handles BILlblData_HourlyRate.TextChanged
         If SubFormLoading = True Then Exit Sub
         If NoEvents = True Then Exit Sub
-        If BILlblData_HourlyRate.Text > 0.0# Then
+        If BILlblData_HourlyRate.Text <> "" AndAlso BILlblData_HourlyRate.Text > 0.0# Then
             BILtxtHourlyRate.Text = FormatCurrency(CDbl(BILlblData_HourlyRate.Text))
         End If
     End Sub
     Private Sub BILlblData_DailyRate_TextChanged(sender As Object, e As System.EventArgs) Handles BILlblData_DailyRate.TextChanged
         If SubFormLoading = True Then Exit Sub
         If NoEvents = True Then Exit Sub
-        If BILlblData_DailyRate.Text > 0.0# Then
+        If BILlblData_DailyRate.Text <> "" AndAlso BILlblData_DailyRate.Text > 0.0# Then
             BILtxtDailyRate.Text = FormatCurrency(CDbl(BILlblData_DailyRate.Text))
         End If
     End Sub
     Private Sub BILlblData_DropRate_TextChanged(sender As Object, e As System.EventArgs) Handles BILlblData_DropRate.TextChanged
         If SubFormLoading = True Then Exit Sub
         If NoEvents = True Then Exit Sub
-        If BILlblData_DropRate.Text > 0.0# Then
+        If BILlblData_DropRate.Text <> "" AndAlso BILlblData_DropRate.Text > 0.0# Then
             BILtxtDropRate.Text = FormatCurrency(CDbl(BILlblData_DropRate.Text))
         End If
     End Sub
     Private Sub BILlblData_PickupRate_TextChanged(sender As Object, e As System.EventArgs) Handles BILlblData_PickupRate.TextChanged
         If SubFormLoading = True Then Exit Sub
         If NoEvents = True Then Exit Sub
-        If BILlblData_PickupRate.Text > 0.0# Then
+        If BILlblData_PickupRate.Text <> "" AndAlso BILlblData_PickupRate.Text > 0.0# Then
             BILtxtPickupRate.Text = FormatCurrency(CDbl(BILlblData_PickupRate.Text))
         End If
     End Sub

@@ -20,6 +20,7 @@ Partial Public Class IMPInformation
         End If
 
         TowAdminGlobal.AppendSB("Begin Set Release")
+        Dim lclOldReleaseDate As String = STOlblReleaseDate.Text
 
         If CDate(STOlblReleaseDate.Text).Date > CDate("1/2/1901").Date Then
             If parOverWrite Then
@@ -69,6 +70,7 @@ Partial Public Class IMPInformation
                                 Dim tmpOldArchiveNoEvents As Boolean = TowAdminGlobal.NoEvents
                                 If Me.BindingContext(DS_tbl_WS_AUCTION_HISTORY1, "tbl_WS_AUCTION_HISTORY").Count > 0 Then
                                     TowAdminGlobal.NoEvents = True
+                                    Try
 
 
                                     'Remove Auction Item from Online System?
@@ -91,7 +93,9 @@ Partial Public Class IMPInformation
                                             Save_tbl_WS_AUCTION_HISTORY()
                                         End If
                                     End If  'Remove from Online Auction with the Live API
-                                    TowAdminGlobal.NoEvents = tmpOldArchiveNoEvents
+                                    Finally
+                                        TowAdminGlobal.NoEvents = tmpOldArchiveNoEvents
+                                    End Try
                                 End If  'Loading Online Auction History Record
                             End If  'If Online Active
                         End If  'If Online Configured
@@ -99,6 +103,8 @@ Partial Public Class IMPInformation
                     Else
                         'Stop the Release Function to Prevent Auction from being cleared
                         TowAdminGlobal.ProcessingPause = False
+                        WorkingBit = False
+                        STOlblReleaseDate.Text = lclOldReleaseDate
                         Exit Try
                     End If
                 Else
@@ -110,7 +116,7 @@ Partial Public Class IMPInformation
 
                             'Remove this From the Inventory System
                             '-------------------------------------------------------------------------------------
-                            If TowAdminGlobal.RemoveInventory(DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID.ToString) Then
+                            If Me.BindingContext(DS_tbl_WS_AUCTION_HISTORY1, "tbl_WS_AUCTION_HISTORY").Count > 0 AndAlso TowAdminGlobal.RemoveInventory(DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID.ToString) Then
 
                                 'Reload Inventory Item
                                 Load_tbl_WS_AUCTION_HISTORY(" WHERE WS_AUCTION_HISTORY_INVOICE_NUMBER = '" & TowAdminGlobal.IMPSQLCriteria & "'")
@@ -140,8 +146,10 @@ Partial Public Class IMPInformation
                 TowAdminGlobal.ProcessingPause = False
             End Try
             Try
-                Save_tbl_SECLOG()
-                SaveDataset()
+                If WorkingBit Then
+                    Save_tbl_SECLOG()
+                    SaveDataset()
+                End If
 
             Catch ex As Exception
                 TowAdminGlobal.AppendSB(Me.Name.ToString & ": STO SaveReleaseDate")
@@ -155,7 +163,9 @@ Partial Public Class IMPInformation
                 TowAdminGlobal.SplashPause = False
                 TowAdminGlobal.ProcessingPause = False
             End Try
-            If TowAdminGlobal.DBLockedProceed = True Then
+            If WorkingBit = False Then
+                FieldPrep()
+            ElseIf TowAdminGlobal.DBLockedProceed = True Then
                 ReloadDataSet()
                 Load_qry_IMPOUND_INFO_CALC(" WHERE INVOICE_NUMBER = '" & TowAdminGlobal.IMPSQLCriteria & "'")
                 FieldPrep()
@@ -277,8 +287,8 @@ Partial Public Class IMPInformation
                             End If
                             'Remove Inventory Item From Web
                             '-------------------------------------------------------------------------------------
-                            If parRemoveFromCloud Then           'Remove Auction Item from Online System?
-                                TowAdminGlobal.RemoveAuction(DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_AUCTION_ID.ToString)
+                            If parRemoveFromCloud AndAlso Me.BindingContext(DS_tbl_WS_AUCTION_HISTORY1, "tbl_WS_AUCTION_HISTORY").Count > 0 Then           'Remove Auction Item from Online System?
+                                If TowAdminGlobal.RemoveAuction(DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_AUCTION_ID.ToString) Then
 
                                 'Remove this From the Inventory System
                                 '-------------------------------------------------------------------------------------
@@ -291,6 +301,7 @@ Partial Public Class IMPInformation
                                 DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID = ""
 
                                 Save_tbl_WS_AUCTION_HISTORY()
+                                End If
                             End If
                         End If
                     End If

@@ -269,6 +269,8 @@ Partial Public Class IMPInformation
 
         AppendSB("Begin Apply Discount")
 
+        Try
+
         AppendSB("Saving Changes...")
         Save_tbl_SECLOG()
         SaveDataset()
@@ -292,6 +294,7 @@ Partial Public Class IMPInformation
 
         LogGSB()
 
+        Finally
         XProcessCount -= 1
         If XProcessCount <= 0 Then
             XProcessCount = 0
@@ -299,6 +302,7 @@ Partial Public Class IMPInformation
             XProcessing = Nothing
             GC.Collect()
         End If
+        End Try
 
         ' The discount box holds a percent. For example, 10 gives 0.10, and a lien of 250.00 gives
         ' a write-off of 25.00. The text is converted implicitly, so non-numeric text throws here.
@@ -331,8 +335,9 @@ Partial Public Class IMPInformation
         gvGPSRateLoaded = BILtxtDropRate.Text
         gvGPSRateFlat = "0"
 
-        Dim GPSCalc As CalculatorMileage = New CalculatorMileage
-        GPSCalc.ShowDialog(Me)
+        Using GPSCalc As CalculatorMileage = New CalculatorMileage
+            GPSCalc.ShowDialog(Me)
+        End Using
 
         ' Values are copied back only when the calculator has set gvGPSStartStreet to "SAVE". Any
         ' other value leaves the four boxes unchanged.

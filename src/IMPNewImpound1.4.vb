@@ -191,6 +191,8 @@ Partial Public Class IMPNewImpound1
                             GC.Collect()
                         End If
                         Me.Close()
+                        LogGSB()
+                        Exit Sub
                     End If
                 Else
                     ShowNext = False
@@ -202,6 +204,8 @@ Partial Public Class IMPNewImpound1
                         GC.Collect()
                     End If
                     Me.Close()
+                    LogGSB()
+                    Exit Sub
                 End If
             Else
                 ShowNext = False

@@ -228,6 +228,12 @@ Partial Public Class IMPPaymentsAdd
                         GlobalAdd_tbl_SECLOG(TowAdminGlobal.Security_Alias, Now.ToString, "IMPOUND PAYMENT", "FINALIZED", "PENDING", "tbl_PAYMENTS_EXTERNAL", varInvoiceNumber)
                         ' save tbl_seclog
                         Save_tbl_SECLOG()
+                    Else
+                        AppendSB(Me.Name.ToString & ": Finalize Payment - external payment row not updated, PAYMENT_PID " & DS_tbl_PAYMENTS_EXTERNAL1.tbl_PAYMENTS_EXTERNAL(0).PAYMENT_PID)
+                        LogGSB()
+                        ProcessingPause = True : SplashPause = True
+                        MsgBox("The payment was saved, but it could not be marked as finalized in the payment system record. Do NOT finalize this payment again; please contact TALVETIA for assistance.", MsgBoxStyle.OkOnly, "Finalize Payment")
+                        SplashPause = False : ProcessingPause = False
                     End If
                 Else
                     ' A PAYMENT_PID of 0 or less means the impound payment was not saved. The

@@ -134,7 +134,7 @@ Partial Public Class IMPPaymentsAdd
 
         ' This portion gets data from the actual data source and fills the dataset.
         Try
-            OleDbConnection1.Open()
+            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
             DA_IMP_PAYMENTS_ADD.Fill(dataSet)
         Catch ex As Exception
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": FillDataset")
@@ -172,7 +172,7 @@ Partial Public Class IMPPaymentsAdd
     Public Sub UpdateImpoundDataSource(ByVal ChangedRows As DS_IMP_Deposit)
         Try
             If ChangedRows IsNot Nothing Then
-                OleDbConnection1.Open()
+                If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                 DA_IMP_Deposit.Update(ChangedRows)
             End If
         Catch ex As Exception

@@ -121,11 +121,11 @@ Partial Public Class IMPPaymentsAdd
                     ' the Try. Access ("MDE") needs #-delimited dates, SQL needs quoted ones, and
                     ' any other type is treated as Access. Doubling single quotes keeps the
                     ' invoice number inside its literal.
-                    Load_DS_IMP_Payments_Add(" WHERE (INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "') AND (PAYMENT_DATE = #" & DS_tbl_PAYMENTS_EXTERNAL1.tbl_PAYMENTS_EXTERNAL(0).PAYMENT_DATE.ToString & "#)")
+                    Load_DS_IMP_Payments_Add(" WHERE (INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "') AND (PAYMENT_DATE = #" & DS_tbl_PAYMENTS_EXTERNAL1.tbl_PAYMENTS_EXTERNAL(0).PAYMENT_DATE.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)")
                 Case "SQL"
-                    Load_DS_IMP_Payments_Add(" WHERE (INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "') AND (PAYMENT_DATE = '" & DS_tbl_PAYMENTS_EXTERNAL1.tbl_PAYMENTS_EXTERNAL(0).PAYMENT_DATE.ToString & "')")
+                    Load_DS_IMP_Payments_Add(" WHERE (INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "') AND (PAYMENT_DATE = '" & DS_tbl_PAYMENTS_EXTERNAL1.tbl_PAYMENTS_EXTERNAL(0).PAYMENT_DATE.ToString("yyyy-MM-ddTHH:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture) & "')")
                 Case Else
-                    Load_DS_IMP_Payments_Add(" WHERE (INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "') AND (PAYMENT_DATE = #" & DS_tbl_PAYMENTS_EXTERNAL1.tbl_PAYMENTS_EXTERNAL(0).PAYMENT_DATE.ToString & "#)")
+                    Load_DS_IMP_Payments_Add(" WHERE (INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "') AND (PAYMENT_DATE = #" & DS_tbl_PAYMENTS_EXTERNAL1.tbl_PAYMENTS_EXTERNAL(0).PAYMENT_DATE.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)")
             End Select
 
             ' Returns 0 when the read-back finds no row. It also returns 0 when the save was
@@ -144,6 +144,7 @@ Partial Public Class IMPPaymentsAdd
 
 #Region "SaveQBPPE"
     Private Sub Save_tbl_QB_PPE()
+        Dim varPPERowAdded As Boolean = False
         Try
             DBLockedRetry = 0
             DBLockedProceed = True
@@ -157,20 +158,22 @@ Partial Public Class IMPPaymentsAdd
                         Case "MDE"
                             ' This needs row 0 of tbl_PAYMENTS_IMPOUND to be present, so the
                             ' payment must already be saved and reloaded before this routine runs.
-                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE, PAYMENT_CREDIT_CARD_NAME FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "' AND PAYMENT_DATE = #" & DS_IMP_Payments_Add1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_DATE & "#"
+                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE, PAYMENT_CREDIT_CARD_NAME FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "' AND PAYMENT_DATE = #" & DS_IMP_Payments_Add1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_DATE.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                         Case "SQL"
-                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE, PAYMENT_CREDIT_CARD_NAME FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "' AND PAYMENT_DATE = '" & DS_IMP_Payments_Add1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_DATE & "'"
+                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE, PAYMENT_CREDIT_CARD_NAME FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "' AND PAYMENT_DATE = '" & DS_IMP_Payments_Add1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_DATE.ToString("yyyy-MM-ddTHH:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture) & "'"
                         Case Else
-                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE, PAYMENT_CREDIT_CARD_NAME FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "' AND PAYMENT_DATE = #" & DS_IMP_Payments_Add1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_DATE & "#"
+                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE, PAYMENT_CREDIT_CARD_NAME FROM tbl_PAYMENTS_IMPOUND WHERE INVOICE_NUMBER = '" & Replace(varInvoiceNumber, "'", "''") & "' AND PAYMENT_DATE = #" & DS_IMP_Payments_Add1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_DATE.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#"
                     End Select
 
                     LoadDataSet()
                     If Me.BindingContext(DS_IMP_Payments_Add1, "tbl_PAYMENTS_IMPOUND").Count > 0 Then
-                        ' The amount passes through Single before Decimal, so only about seven
-                        ' significant digits survive. For example, 12345.678 becomes about
-                        ' 12345.68. Non-numeric or empty text throws here and goes to the handler
+                        ' The amount is converted straight to Decimal, so all its digits are
+                        ' kept. Non-numeric or empty text throws here and goes to the handler
                         ' below.
-                        DS_tbl_QB_PPE1.tbl_QB_PPE.Addtbl_QB_PPERow(CDec(CSng(txtAmountPaid.Text)), varInvoiceNumber, DS_IMP_Payments_Add1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_ID, 0, "I")
+                        If Not varPPERowAdded Then
+                            DS_tbl_QB_PPE1.tbl_QB_PPE.Addtbl_QB_PPERow(CDec(txtAmountPaid.Text), varInvoiceNumber, DS_IMP_Payments_Add1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_ID, 0, "I")
+                            varPPERowAdded = True
+                        End If
                         Me.BindingContext(DS_tbl_QB_PPE1, "tbl_QB_PPE").EndCurrentEdit()
                         Dim myDataSet As New DS_tbl_QB_PPE
                         myDataSet = DS_tbl_QB_PPE1.GetChanges

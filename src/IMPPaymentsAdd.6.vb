@@ -214,7 +214,7 @@ Partial Public Class IMPPaymentsAdd
 			' Applies only when an impound row is bound.
 			If Me.BindingContext.Item(DS_IMP_Deposit1, "tbl_IMPOUNDS").Count > 0 Then
 				If DS_IMP_Deposit1.tbl_IMPOUNDS(0).REMOVE_INVENTORY = True Then
-					If CDbl(txtAmountPaid.Text) < 0 Then
+					If IsNumeric(txtAmountPaid.Text) AndAlso CDbl(txtAmountPaid.Text) < 0 Then
 						ProcessingPause = True
 						MsgBox("Negative numbers are not allowed", MsgBoxStyle.OkOnly, "CLB Business Rules")
 						ProcessingPause = False

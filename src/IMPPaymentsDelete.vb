@@ -202,16 +202,16 @@ Public Partial Class IMPPaymentsDelete
         GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "DELETE IMPOUND PAYMENT", "DELETED", "EXISTING", "tbl_PAYMENTS_IMPOUND", DS_IMP_Payments_Delete1.tbl_PAYMENTS_IMPOUND(0).INVOICE_NUMBER)
         DeleteRow()
 
+        ' The log is saved once before the payment delete. The delete runs only when that save
+        ' was not abandoned, and the loop below retries only the delete.
+        Save_tbl_SECLOG()
+        Dim seclogSaved As Boolean = DBLockedProceed
         DBLockedRetry = 0
-        DBLockedProceed = True
-        DBLocked = True
-        DBLockedFail = False
+        DBLockedProceed = seclogSaved
+        DBLocked = seclogSaved
+        DBLockedFail = Not seclogSaved
         Do While DBLocked
             Try
-                ' The log is saved before the payment delete. If the delete then hits a lock, the
-                ' loop retries both steps. A log save that succeeded has already cleared the
-                ' pending table, so its Count check skips a second write.
-                Save_tbl_SECLOG()
                 UpdateDataSet()
                 If DBLockedRetry > 0 Then
                     AppendSB("Lock Resolved, Access Success")
@@ -347,7 +347,9 @@ Public Partial Class IMPPaymentsDelete
     Public Sub UpdateDataSource(ByVal ChangedRows As DS_IMP_Payments_Delete)
         Try
             If Not (ChangedRows Is Nothing) Then
-                OleDbConnection1.Open()
+                If OleDbConnection1.State = ConnectionState.Closed Then
+                    OleDbConnection1.Open()
+                End If
                 OleDbDataAdapter1.Update(ChangedRows)
             End If
         Catch ex As Exception

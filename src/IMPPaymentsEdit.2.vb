@@ -109,11 +109,11 @@ Partial Public Class IMPPaymentsEdit
         ' Constraints are off during the fill so rows can load in any order. Turning them back on
         ' in Finally re-checks every row and throws if the loaded data breaks a constraint.
         dataSet.EnforceConstraints = False
-        ' The connection must be closed on entry, because Open is called without a state check and
-        ' throws if it is already open.
+        ' The connection is opened only if it is closed, so one left open by an earlier update is
+        ' reused.
         Try
             ' Open the connection and fill
-            OleDbConnection1.Open()
+            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
             OleDbDataAdapter1.Fill(dataSet)
 
         Catch ex As Exception
@@ -164,8 +164,8 @@ Partial Public Class IMPPaymentsEdit
     Public Sub UpdateImpoundDataSource(ByVal ChangedRows As DS_IMP_Deposit)
         Try
             If Not ChangedRows Is Nothing Then
-                ' The connection must be closed on entry, because Open here has no state check.
-                OleDbConnection1.Open()
+                ' The connection is opened only if it is closed.
+                If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                 DA_IMP_Deposit.Update(ChangedRows)
             End If
         Catch ex As Exception

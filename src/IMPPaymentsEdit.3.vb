@@ -181,10 +181,10 @@ Partial Public Class IMPPaymentsEdit
                 End If
             Else
                 If chkQBExport.Checked = True Then
-                    ' The amount passes through Single, so it keeps about seven significant
-                    ' digits: "123456.78" is stored as 123456.8. Text that is not a number throws
+                    ' The amount is converted straight to Decimal, so all its digits are kept.
+                    ' Text that is not a number throws
                     ' here.
-                    DS_tbl_QB_PPE1.tbl_QB_PPE.Addtbl_QB_PPERow(CDec(CSng(txtAmountPaid.Text)), IMPSQLCriteria, DS_IMP_Payments_Edit1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_ID, 0, "I")
+                    DS_tbl_QB_PPE1.tbl_QB_PPE.Addtbl_QB_PPERow(CDec(txtAmountPaid.Text), IMPSQLCriteria, DS_IMP_Payments_Edit1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_ID, 0, "I")
                 End If
             End If
         End If
@@ -228,8 +228,8 @@ Partial Public Class IMPPaymentsEdit
             If Me.BindingContext(DS_IMP_Deposit1, "tbl_IMPOUNDS").Count > 0 Then
                 If DS_IMP_Deposit1.tbl_IMPOUNDS(0).REMOVE_INVENTORY = True Then
                     ' Applies only to this client and only when REMOVE_INVENTORY is set. A
-                    ' negative entry is flipped, so -25.5 becomes 25.5. Non-numeric text throws.
-                    If CDbl(txtAmountPaid.Text) < 0 Then
+                    ' negative entry is flipped, so -25.5 becomes 25.5. Non-numeric text is skipped.
+                    If IsNumeric(txtAmountPaid.Text) AndAlso CDbl(txtAmountPaid.Text) < 0 Then
                         ProcessingPause = True
                         MsgBox("Negative numbers are not allowed", MsgBoxStyle.OkOnly, "FMI Business Rules")
                         ProcessingPause = False

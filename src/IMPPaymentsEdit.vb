@@ -113,7 +113,8 @@ Partial Public Class IMPPaymentsEdit
                 Do While DBLocked
                     Try
                         ' Both tables must load in the same attempt. A lock on the second Fill
-                        ' retries both, and the first Fill appends its rows again.
+                        ' retries both, so the first table is cleared before each attempt.
+                        DS_Tax_Rate1.Clear()
                         DA_Tax_Rate.Fill(DS_Tax_Rate1)
                         DA_IMP_Deposit.Fill(DS_IMP_Deposit1)
                         If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
@@ -149,13 +150,13 @@ Partial Public Class IMPPaymentsEdit
                 DBLocked = True : DBLockedPause = True : DBLockedRetry = 0
 
             Catch ex3 As Exception
-                AppendSB(Me.Name.ToString & ": Load (4)") : AppendSB("Message: " & ex3.Message) : AppendSB("Stack: " & ex3.StackTrace) : LogGSB() : ProcessingPause = True : SplashPause = True : MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex3.Message & vbCrLf & ex3.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error") : SplashPause = False : ProcessingPause = False
+                AppendSB(Me.Name.ToString & ": Load (4)") : AppendSB("Message: " & ex3.Message) : AppendSB("Stack: " & ex3.StackTrace) : LogGSB() : ProcessingPause = True : SplashPause = True : MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex3.Message & vbCrLf & ex3.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error") : SplashPause = False : ProcessingPause = False : DBLockedProceed = False : DBLockedFail = True
             Finally
                 OleDbConnection1.Close()
             End Try
 
             'Update successful
-            If DBLockedProceed = True Then
+            If DBLockedProceed = True AndAlso DS_IMP_Payments_Edit1.tbl_PAYMENTS_IMPOUND.Rows.Count > 0 Then
 
                 'Selections
                 BindLists(Me)
@@ -188,6 +189,7 @@ Partial Public Class IMPPaymentsEdit
                 End If
 
             Else
+                DBLockedFail = True
                 '            Database Connection Error          '
 
                 'SUB ERROR STOP

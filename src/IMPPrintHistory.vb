@@ -341,6 +341,9 @@ Public Partial Class IMPPrintHistory
 
         If DBLockedProceed = True Then
 
+            lvwNOI.Items.Clear()
+            lvwNOCAS.Items.Clear()
+            lvwAVR.Items.Clear()
             FillListView()
             DataGridTableStyle1.MappingName = dgdNOI.DataMember
             DataGridTableStyle1.GridColumnStyles(0).Width = 0

@@ -196,6 +196,7 @@ Public Partial Class IMPPrintInventoryDispatch
         Dim Choice As PRINT_VIEW = New PRINT_VIEW
         ' ShowDialog is modal, so the counter cleanup below runs only after the viewer closes.
         Choice.ShowDialog(Me)
+        Choice.Dispose()
 
         AppendSB("End Loading Dataset")
 
@@ -271,6 +272,7 @@ Public Partial Class IMPPrintInventoryDispatch
 
         Dim Choice As PRINT_VIEW = New PRINT_VIEW
         Choice.ShowDialog(Me)
+        Choice.Dispose()
 
         AppendSB("End Loading Dataset")
 
@@ -353,6 +355,7 @@ Public Partial Class IMPPrintInventoryDispatch
 
         Dim Choice As PRINT_VIEW = New PRINT_VIEW
         Choice.ShowDialog(Me)
+        Choice.Dispose()
 
         AppendSB("End Loading Dataset")
 

@@ -206,6 +206,7 @@ Partial Public Class IMPInformation
                         xprocessing.Start()
                     End If
 
+                    Try
                     Dim strDMVLocation As String = ""
                     ' Fields are read from row 0 of the impound table, so the dataset must already
                     ' hold the current impound.
@@ -281,6 +282,7 @@ Partial Public Class IMPInformation
                     ' refresh and show, so it loads the complete packet.
                     Save_tbl_PRINT_MGR()
                     TowAdminGlobal.LogGSB()
+                    Finally
                     TowAdminGlobal.XProcessCount -= 1
                     If TowAdminGlobal.XProcessCount <= 0 Then
                         TowAdminGlobal.XProcessCount = 0
@@ -288,6 +290,7 @@ Partial Public Class IMPInformation
                         xprocessing = Nothing
                         GC.Collect()
                     End If
+                    End Try
                     'Show the Print Manager
                     Try
                         ' These flags only request the Print Manager. Something else has to act on
@@ -369,6 +372,8 @@ Partial Public Class IMPInformation
                                 DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_AUCTION_ID = ""
                                 Save_tbl_WS_AUCTION_HISTORY()
                             End If
+                        Else
+                            SaveWebSite = False
                         End If
                         ' NoEvents is restored to the value captured before the removal, in case
                         ' the calls above changed it.

@@ -79,11 +79,11 @@ Public Partial Class INTFavoriteAdd
             ' Closes only on success; on an error the entered row stays for another try.
             Close()
         Catch ex As Exception
-            ' Duplicates are recognised only by message text. With the default binary compare,
-            ' Like is case-sensitive, so upper- and lower-case forms are listed separately.
-            If ex.Message Like "*primary key*" Or
-               ex.Message Like "*unique*" Or
-               ex.Message Like "*Violation of PRIMARY KEY constraint*" Then
+            ' Duplicates are recognised only by message text. The text is lowered before the
+            ' Like compare, so upper- and lower-case forms both match.
+            If ex.Message.ToLower() Like "*primary key*" Or
+               ex.Message.ToLower() Like "*unique*" Or
+               ex.Message.ToLower() Like "*violation of primary key constraint*" Then
                 MsgBox("This Charge Code already exists in the Database", , "Duplicate Charge Code")
             Else
                 AppendSB(Me.Name.ToString & ": Update")

@@ -69,7 +69,17 @@ Public Partial Class INTFavoriteDelete
         DeleteRow()
 
         'Update Datasources
-        UpdateDataSet()
+        Try
+            UpdateDataSet()
+        Catch objException As Exception
+            'Show Error Message
+            ProcessingPause = True
+            SplashPause = True
+            MsgBox("An error has been detected: " & vbCrLf & vbCrLf & objException.Message & vbCrLf & objException.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+            SplashPause = False
+            ProcessingPause = False
+            Exit Sub
+        End Try
 
         'Show Favorite Home
         Me.Close()
@@ -123,7 +133,7 @@ Public Partial Class INTFavoriteDelete
                 'Log Error
                 LogGSB()
 
-                ' Nothing in btnYes_Click catches this, so after a failed delete the form stays
+                ' btnYes_Click catches this and shows it, so after a failed delete the form stays
                 ' open.
                 Throw objException
             End Try

@@ -99,8 +99,8 @@ Public Partial Class IPAdd
         NoEvents = False
 
         ' Closing waits until the counters and loading flags are reset, so a failed load does not
-        ' leave SubFormLoading set. DBLockedFail is a shared flag written by the retry loops.
-        If DBLockedFail Then Me.Close()
+        ' leave SubFormLoading set. DBLockedProceed is set by NewCharge above on every load.
+        If DBLockedProceed = False Then Me.Close()
 
     End Sub
 

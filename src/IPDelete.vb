@@ -135,7 +135,7 @@ Public Partial Class IPDelete
 
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
         DeleteRow()
-        UpdateDataSet()
+        SaveDataset()
         If DBLockedProceed = True Then
             Save_tbl_SECLOG()
         Else

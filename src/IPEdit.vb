@@ -152,6 +152,7 @@ Public Partial Class IPEdit
         ' RejectChanges discards edits not yet accepted, so nothing reaches the database after
         ' Close.
         DS_IP1.RejectChanges()
+        Clear_tbl_SECLOG()
         Me.Close()
     End Sub
 
@@ -341,12 +342,12 @@ Public Partial Class IPEdit
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
+            ' The shared queue is merged into the local set once, before the first write. An
+            ' empty queue counts as success.
+            If GDS_tbl_SECLOG.tbl_SECLOG.Count > 0 Then DS_tbl_SECLOG1.Merge(GDS_tbl_SECLOG)
             While DBLocked = True
                 Try
-                    ' The shared queue is merged into the local set before each write. An empty
-                    ' queue counts as success.
                     If GDS_tbl_SECLOG.tbl_SECLOG.Count > 0 Then
-                        DS_tbl_SECLOG1.Merge(GDS_tbl_SECLOG)
                         BindingContext(DS_tbl_SECLOG1, "tbl_SECLOG").EndCurrentEdit()
                         Dim ChangedRows As New DS_tbl_SECLOG
                         ChangedRows = CType(DS_tbl_SECLOG1.GetChanges(), DS_tbl_SECLOG)
@@ -364,6 +365,11 @@ Public Partial Class IPEdit
                                     Throw XX
                                 End If
                             Catch ex As Exception
+                                ' Rows the adapter already wrote are accepted in ChangedRows; they
+                                ' are accepted here too, so a retry does not send them again.
+                                For Each r As DataRow In ChangedRows.tbl_SECLOG.Rows
+                                    If r.RowState = DataRowState.Unchanged Then DS_tbl_SECLOG1.tbl_SECLOG.Rows.Find(r("SECLOG_ID")).AcceptChanges()
+                                Next
                                 Throw ex
                             Finally
                                 ' The connection is left open only when KeepDBConnectionOpen is

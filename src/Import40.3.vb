@@ -48,8 +48,8 @@ Partial Public Class Import40
                                                         "DEFAULT_PROXY " &
                                                         "FROM tbl_DEFAULT_SETTINGS"
 
-                        ' The connection is opened only when it is closed, and it is not closed
-                        ' here. FillDataSet and UpdateSecurityDS call Open without checking State,
+                        ' The connection is opened only when it is closed, and it is closed again
+                        ' in Finally. FillDataSet and UpdateSecurityDS call Open without checking State,
                         ' so they need it closed before they run.
                         If OleDbConnection1.State = ConnectionState.Closed Then
                             OleDbConnection1.Open()
@@ -123,7 +123,7 @@ Partial Public Class Import40
                         Throw ex
                     End If
                 Finally
-
+                    OleDbConnection1.Close()
                 End Try
             Loop
 
@@ -210,7 +210,7 @@ Partial Public Class Import40
                             End Try
 
                         Finally
-
+                            OleDbConnection1.Close()
                         End Try
 
                     End If
@@ -458,6 +458,7 @@ Partial Public Class Import40
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
             LogGSB()
+            Throw ex
         Finally
             OleDbConnection1.Close()
         End Try

@@ -59,6 +59,7 @@ Partial Public Class Import40
                 If File.Exists("TowAdminUpdate.txt") Then
                     Dim objReader As New StreamReader("TowAdminUpdate.txt")
                     Dim strbits() As String = Split(objReader.ReadLine, "|")
+                    objReader.Close()
                     objReader = Nothing
 
                     TowAdminCo.CompanyName1 = strbits(0)

@@ -264,8 +264,8 @@ Public Partial Class LienFormPrinting
                 DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(varDate, varInvoice, varQTY, varReport, varStatus)
             Next
 
-            ' Save reports its own errors and returns nothing, so the print manager is still
-            ' requested and the dialog closes even if no rows were written.
+            ' Save reports its own errors and sets DBLockedFail when no rows were written. The
+            ' print manager is then not requested, but the dialog still closes.
             Save_tbl_PRINT_MGR()
 
             XProcessCount -= 1
@@ -277,7 +277,7 @@ Public Partial Class LienFormPrinting
             End If
 
             Try
-                ShowPrintManager = True
+                If Not DBLockedFail Then ShowPrintManager = True
             Catch ex As Exception
                 AppendSB(Me.Name.ToString & ": Submit")
                 AppendSB("Message: " & ex.Message)
@@ -390,12 +390,17 @@ Public Partial Class LienFormPrinting
                             DBLockedPause = True
                         End If
                     Else
-                        ' Non-lock errors are only logged here and the loop stops without
-                        ' retrying, so the user sees no message on this path.
+                        ' Non-lock errors are logged and shown here, and the loop stops without
+                        ' retrying.
                         AppendSB(Me.Name.ToString & ": Save PrintMGR (2)")
                         AppendSB("Message: " & ex.Message)
                         AppendSB("Stack: " & ex.StackTrace)
                         LogGSB()
+                        ProcessingPause = True
+                        SplashPause = True
+                        MsgBox("Unable to save the print jobs. An error has been detected: " & vbNewLine & vbNewLine & ex.Message, vbOKOnly, Me.Text.ToString & " Error")
+                        SplashPause = False
+                        ProcessingPause = False
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True

@@ -283,9 +283,11 @@ Partial Public Class LienManagement
 
                     If (Not (myProposedChanges Is Nothing)) Then
                         Try
-                            ' Opened unconditionally here and closed in both Finally blocks, so it
+                            ' Opened here when closed and closed in both Finally blocks, so it
                             ' is closed after every save attempt.
-                            Me.OleDbConnection1.Open()
+                            If Me.OleDbConnection1.State = ConnectionState.Closed Then
+                                Me.OleDbConnection1.Open()
+                            End If
 
                             Dim num As Integer = Me.DA_Impounds.Update(myProposedChanges)
                             ' Update runs on the change copy, so Merge carries its results back
@@ -404,7 +406,9 @@ Partial Public Class LienManagement
 
                     If (Not (myProposedChanges Is Nothing)) Then
                         Try
-                            Me.OleDbConnection1.Open()
+                            If Me.OleDbConnection1.State = ConnectionState.Closed Then
+                                Me.OleDbConnection1.Open()
+                            End If
 
                             Dim num As Integer = Me.DA_Impounds.Update(myProposedChanges)
                             Me.DS_IMP_Information1.Merge(myProposedChanges)

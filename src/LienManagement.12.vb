@@ -112,6 +112,7 @@ Partial Public Class LienManagement
             ' ShowDialog holds this handler until the preview is closed, with this form as its
             ' owner.
             myPrintView.ShowDialog(Me)
+            myPrintView.Dispose()
 
         Else
             ' There are no invoices - message user
@@ -203,6 +204,7 @@ Partial Public Class LienManagement
 
             Dim myPrintView As New PRINT_VIEW()
             myPrintView.ShowDialog(Me)
+            myPrintView.Dispose()
 
         Else
             ' There are no invoices - message user
@@ -292,6 +294,7 @@ Partial Public Class LienManagement
 
             Dim myPrintView As New PRINT_VIEW()
             myPrintView.ShowDialog(Me)
+            myPrintView.Dispose()
 
         Else
             ' There are no invoices - message user

@@ -192,8 +192,8 @@ Partial Public Class LienManagement
                 Return " WHERE DLSDATA_STATUS = 99"
             Case "SEARCH ID"
                 ' IsNumeric also accepts decimals, which CInt rounds ("12.7" gives 13). Values
-                ' beyond Integer range make CInt throw.
-                If IsNumeric(MyCriteria) Then
+                ' beyond Integer range get the same message as non-numeric text.
+                If IsNumeric(MyCriteria) AndAlso CDbl(MyCriteria) >= Integer.MinValue AndAlso CDbl(MyCriteria) <= Integer.MaxValue Then
                     Return " WHERE DLSDATA_SEARCHID = " & CInt(MyCriteria)
                 Else
                     ProcessingPause = True

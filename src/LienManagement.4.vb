@@ -27,6 +27,7 @@ Partial Public Class LienManagement
 
                 MyXProcess.Start()
             End If
+            Try
 
             Dim vldLienReady As Boolean
             ' Row 0 of tbl_IMPOUNDS is read below without a count check, so LoadIMPInvoice must
@@ -63,9 +64,9 @@ Partial Public Class LienManagement
 
                 'IMPOUND SQL INTEGRITY
                 If DS_IMP_Information1.tbl_IMPOUNDS(0).VEHICLE_VIN.ToString = "." Then
-                    ' A field holding "." counts as not entered and blocks the upload. The local
-                    ' variable then stays empty.
-                    vldLienReady = False
+                    ' A VIN of "." is sent as "UNKNOWN" below. A make, model or year of "."
+                    ' blocks the upload.
+                    strVIN = "."
                 Else
                     strVIN = DS_IMP_Information1.tbl_IMPOUNDS(0).VEHICLE_VIN.ToString
                     If DS_IMP_Information1.tbl_IMPOUNDS(0).VEHICLE_VIN.Length > 5 Then
@@ -102,12 +103,12 @@ Partial Public Class LienManagement
                     vldLienReady = False
                     sbLRError.Append(" VIN is too long;")
                 End If
-                If strVehicleMake = "." Then
+                If DS_IMP_Information1.tbl_IMPOUNDS(0).VEHICLE_MAKE.ToString = "." Then
                     vldLienReady = False
                     sbLRError.Append(" Vehicle Make is required;")
                 End If
 
-                If strVehicleModel = "." Then
+                If DS_IMP_Information1.tbl_IMPOUNDS(0).VEHICLE_MODEL.ToString = "." Then
                     vldLienReady = False
                     sbLRError.Append(" Vehicle Model is required;")
                 End If
@@ -224,9 +225,10 @@ Partial Public Class LienManagement
             AppendSB("End Upload to TowWeb")
             LogGSB()
 
+            Finally
             ' Only the outermost call, the one that brings the count back to zero, clears
             ' WorkingBit. Nested calls just decrement. Clamping at zero keeps an extra decrement
-            ' from pushing the count negative. This step is reached only if nothing above throws.
+            ' from pushing the count negative. This step runs even if something above throws.
             XProcessCount = XProcessCount - 1
             If XProcessCount <= 0 Then
                 XProcessCount = 0
@@ -234,6 +236,7 @@ Partial Public Class LienManagement
                 MyXProcess = Nothing
                 GC.Collect()
             End If
+            End Try
         Else
             ' Auction dates earlier than the cutoff checked above are treated as not set. No
             ' upload is attempted and the progress counter is left untouched.

@@ -282,6 +282,7 @@ Partial Public Class LienManagement
             LogGSB()
             DBLockedProceed = False
             DBLocked = False : DBLockedFail = True
+            Throw ex
           End If
         Finally
           OleDbConnection1.Close()

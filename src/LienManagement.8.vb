@@ -175,7 +175,9 @@ Partial Public Class LienManagement
         Try
 
             DS_Linked_Files1.Clear()
-            OleDbConnection1.Open()
+            If OleDbConnection1.State = ConnectionState.Closed Then
+                OleDbConnection1.Open()
+            End If
             DA_Linked_Files.Fill(DS_Linked_Files1)
 
             XLinked_File_Row_Count = Me.BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").Count

@@ -28,6 +28,7 @@ Partial Public Class LienManagement
             End If
 
         Catch ex As Exception
+            LoadOK = False
             AppendSB(Me.Name.ToString & ": LoadTowCoInvoice")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -215,7 +216,7 @@ Partial Public Class LienManagement
                                                              DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & strINVNumX & "'")(0)("CA_OPP_CLEAR_COURT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & strINVNumX & "'")(0)("CA_OPP_CLEAR_CVC22851"),
                                                              DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & strINVNumX & "'")(0)("CA_OPP_REQUEST_LS"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & strINVNumX & "'")(0)("CA_OPP_REQUEST_LS_DATE"), dtAuctionX)
 
-                                LienStatusText = CA_LienStatusText(LienStatusXX, 1, dtAuctionX, DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT, DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_DMV_RECORD, DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_OPP_CLEAR_DATE)
+                                LienStatusText = CA_LienStatusText(LienStatusXX, 1, dtAuctionX, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & strINVNumX & "'")(0)("CA_REG6xx_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & strINVNumX & "'")(0)("CA_DMV_RECORD"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & strINVNumX & "'")(0)("CA_OPP_CLEAR_DATE"))
                             Else
 
                                 If CountyName = "SANTA CRUZ" Then

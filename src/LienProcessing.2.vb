@@ -136,8 +136,8 @@ Partial Public Class LienProcessing
                         If TowAdminCo.CompanyName1 = "CITY OF ALRODEX, TOWING OPERATIONS" And (Security_Alias = "jdoe" Or Security_Alias = "asmith") Then
                             'This rule is a passthrough based on company name
                         Else
-                            If Security_Alias = "asmith" Then
-                                'Second passthrough; an exception for select testing.
+                            If Security_Alias = "asmith" And TowAdminCo.CompanyName1 = "CITY OF ALRODEX, TOWING OPERATIONS" Then
+                                'Second passthrough; limited to the company above.
                             Else
                                 CAgbx1.Enabled = False
                             End If
@@ -437,6 +437,7 @@ Partial Public Class LienProcessing
             CAchkOpposition.Checked = False
             CAchkOppositionCleared.Checked = False
             CAchkCourtAction.Checked = False
+            CAchkRequestLienSale.Checked = False
             CAlblCourtDate_Date.Text = "No Opposition Filed"
             CAlblOppositionDate_Date.Text = "No Opposition Filed"
             CAlblOppositionClear_Date.Text = "No Opposition Filed"

@@ -18,7 +18,7 @@ Partial Public Class LienProcessing
         ' end.
         Dim ImpoundAgeDate As Date = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).IMPOUND_END
         Dim AuctionDate As Date
-        If IsNothing(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).AUCTION_DATE) Then
+        If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).IsNull("AUCTION_DATE") Then
             ' 1/1/1901 is this screen's "no date" value. The date checks below treat any date on
             ' or before it as unset. The local AuctionDate only feeds IN_LienStatusText, and the
             ' auction date labels further down read AUCTION_DATE from the row directly.

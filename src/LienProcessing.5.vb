@@ -31,6 +31,7 @@ Partial Public Class LienProcessing
             XProcessing.Start()
         End If
 
+        Try
         Select Case StateName
             Case "FL"
             Case "TX"
@@ -55,6 +56,7 @@ Partial Public Class LienProcessing
         End Select
         ' This runs for every state, including those with no save branch.
         CAchkPostToTowWeb.Visible = True
+        Finally
         XProcessCount -= 1
         ' Only the outermost call reaches zero and clears WorkingBit; nested calls just decrement.
         If XProcessCount <= 0 Then
@@ -66,6 +68,7 @@ Partial Public Class LienProcessing
         End If
         LogGSB()
         NoEvents = False
+        End Try
     End Sub
 #End Region
 

@@ -11,6 +11,7 @@ Partial Public Class LienProcessing
         XProcessCount += 1
 
         Dim pX As New ClassXProcessing(10)
+        Try
 
         If XProcessCount <= 1 Then
             XProcessCount = 1
@@ -42,7 +43,7 @@ Partial Public Class LienProcessing
 
             'We have to perform some validation before trying to upload
             If DS_IMP_Information1.tbl_IMPOUNDS.Item(0).VEHICLE_VIN.ToString = "." Then
-                bValidationSuccess = False
+                sVIN = "."
             Else
                 sVIN = DS_IMP_Information1.tbl_IMPOUNDS.Item(0).VEHICLE_VIN.ToString
                 If DS_IMP_Information1.tbl_IMPOUNDS.Item(0).VEHICLE_VIN.Length > 5 Then
@@ -53,13 +54,13 @@ Partial Public Class LienProcessing
             End If
 
             If DS_IMP_Information1.tbl_IMPOUNDS.Item(0).VEHICLE_MAKE.ToString = "." Then
-                bValidationSuccess = False
+                sMake = "."
             Else
                 sMake = DS_IMP_Information1.tbl_IMPOUNDS.Item(0).VEHICLE_MAKE.ToString
             End If
 
             If DS_IMP_Information1.tbl_IMPOUNDS.Item(0).VEHICLE_MODEL.ToString = "." Then
-                bValidationSuccess = False
+                sModel = "."
             Else
                 sModel = DS_IMP_Information1.tbl_IMPOUNDS.Item(0).VEHICLE_MODEL.ToString
             End If
@@ -173,6 +174,7 @@ Partial Public Class LienProcessing
             ProcessingPause = False
         End If
 
+        Finally
         XProcessCount -= 1
         If XProcessCount <= 0 Then
             XProcessCount = 0
@@ -181,6 +183,7 @@ Partial Public Class LienProcessing
             pX = Nothing
             GC.Collect()
         End If
+        End Try
 
     End Sub
 

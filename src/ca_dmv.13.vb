@@ -380,6 +380,7 @@ Partial Public Class CA_DMV
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        Throw ex
                     End If
                 Finally
                     OleDbConnection1.Close()

@@ -32,7 +32,7 @@ Partial Public Class MainWindow
                     If Not dsTemp Is Nothing Then
 
                         Try
-                            oConnTowAdmin.Open()
+                            If oConnTowAdmin.State = ConnectionState.Closed Then oConnTowAdmin.Open()
                             DA_tbl_WS_AUCTION_HISTORY.Update(dsTemp)
                             ' Merge copies back into the bound DataSet any values the adapter
                             ' refreshed in the copy. AcceptChanges then marks the bound rows

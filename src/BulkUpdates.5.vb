@@ -38,9 +38,9 @@ Partial Public Class BulkUpdates
                 Else
                     MyProceed = True
                     If UpdateDS Then
-                        ' The picker text goes out as it is, without quote marks. ReturnIsDate is
+                        ' The picker's date goes out as text, without quote marks. ReturnIsDate is
                         ' the only sign that this value is a date and not already-quoted text.
-                        MyNewValue = TRNdtpNewValue.Text
+                        MyNewValue = TRNdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         ReturnIsDate = True
                         SetString = "TOW_START"
                     End If
@@ -53,7 +53,7 @@ Partial Public Class BulkUpdates
                 Else
                     MyProceed = True
                     If UpdateDS Then
-                        MyNewValue = TRNdtpNewValue.Text
+                        MyNewValue = TRNdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         ReturnIsDate = True
                         SetString = "TOW_END"
                     End If

@@ -98,7 +98,7 @@ Public Partial Class TRN3060Over
                         AppendSB("Tray " & PSIDX.ToString & " of " & PSMax.ToString)
                         PaperSources = SettingsPD.PrinterSettings.PaperSources(PSIDX)
                         If TrayValue = PaperSources.Kind Then
-                            oRPT = SettingsPD.PrinterSettings.PaperSources(PSIDX).SourceName
+                            oRPT = CType(PaperSources.RawKind, CrystalDecisions.Shared.PaperSource)
                             FoundIt = True
                             AppendSB(PaperSources.Kind & " = True (" & PaperSources.SourceName & ")")
                             ' Setting the index to PSMax, plus the increment below, ends the loop

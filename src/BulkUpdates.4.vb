@@ -52,10 +52,10 @@ Partial Public Class BulkUpdates
                 Else
                     MyProceed = True
                     If UpdateDS = True Then
-                        ' The raw picker text is passed without quotes. ReturnIsDate tells the
+                        ' The picker's date is passed as text without quotes. ReturnIsDate tells the
                         ' caller that this value still has to be handled as a date before it goes
                         ' into the update.
-                        MyNewValue = IMPdtpNewValue.Text
+                        MyNewValue = IMPdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         ReturnIsDate = True
                         DBField = "IMPOUND_START"
 
@@ -69,7 +69,7 @@ Partial Public Class BulkUpdates
                 Else
                     MyProceed = True
                     If UpdateDS = True Then
-                        MyNewValue = IMPdtpNewValue.Text
+                        MyNewValue = IMPdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         ReturnIsDate = True
                         DBField = "IMPOUND_END"
 
@@ -81,7 +81,7 @@ Partial Public Class BulkUpdates
                 Else
                     MyProceed = True
                     If UpdateDS = True Then
-                        MyNewValue = IMPdtpNewValue.Text
+                        MyNewValue = IMPdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         ReturnIsDate = True
                         DBField = "AUCTION_DATE"
 
@@ -93,7 +93,7 @@ Partial Public Class BulkUpdates
                 Else
                     MyProceed = True
                     If UpdateDS = True Then
-                        MyNewValue = IMPdtpNewValue.Text
+                        MyNewValue = IMPdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         ReturnIsDate = True
                         DBField = "AUCTION_ADVERTISED"
 
@@ -105,7 +105,7 @@ Partial Public Class BulkUpdates
                 Else
                     MyProceed = True
                     If UpdateDS = True Then
-                        MyNewValue = IMPdtpNewValue.Text
+                        MyNewValue = IMPdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         ReturnIsDate = True
                         DBField = "RELEASE_DATE"
 

@@ -142,7 +142,7 @@ Partial Public Class Reporting
                         AppendSB("Tray " & _TrayCurrent.ToString & " of " & _TrayMax.ToString)
                         CurrentSource = PageSettings.PrinterSettings.PaperSources.Item(_TrayCurrent)
                         If TrayValue = CurrentSource.Kind Then
-                            oRPT = PageSettings.PrinterSettings.PaperSources.Item(_TrayCurrent).SourceName
+                            oRPT = CType(CurrentSource.RawKind, CrystalDecisions.Shared.PaperSource)
                             _TrayMatched = True
                             AppendSB(CurrentSource.Kind & " = " & "True (" & CurrentSource.SourceName & ")")
                             ' Jumping to _TrayMax stops the loop at the first matching tray. The

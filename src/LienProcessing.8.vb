@@ -39,7 +39,7 @@ Partial Public Class LienProcessing
                     myChangedRecords = DS_tbl_WS_AUCTION_HISTORY1.GetChanges
                     If Not myChangedRecords Is Nothing Then
                         Try
-                            OleDbConnection1.Open()
+                            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                             DA_tbl_WS_AUCTION_HISTORY.Update(myChangedRecords)
                             ' Merging the changes copy back carries any values the adapter wrote
                             ' into those rows during Update. AcceptChanges then marks the rows

@@ -320,6 +320,7 @@ Partial Public Class Archive
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        NoEvents = PrevNoEvents
                         Throw ex
                     End If
                 Finally

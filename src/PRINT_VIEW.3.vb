@@ -49,7 +49,7 @@ Partial Public Class PRINT_VIEW
                 For ps As Integer = 0 To PD.PrinterSettings.PaperSources.Count - 1
                     AppendSB("Tray " & ps.ToString & " of " & PD.PrinterSettings.PaperSources.Count.ToString)
                     If TrayValue = PD.PrinterSettings.PaperSources(ps).Kind Then
-                        oRPT = PD.PrinterSettings.PaperSources(ps).SourceName
+                        oRPT = CType(PD.PrinterSettings.PaperSources(ps).RawKind, CrystalDecisions.Shared.PaperSource)
                         AppendSB(PD.PrinterSettings.PaperSources(ps).Kind & " = True (" & PD.PrinterSettings.PaperSources(ps).SourceName & ")")
                         ' Moving ps to the last index ends the loop after this pass, so the first
                         ' matching tray wins.

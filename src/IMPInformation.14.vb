@@ -397,7 +397,7 @@ Partial Public Class IMPInformation
                     If Not IsNothing(LocalChanges) Then
                         Try
                             If CheckDBConnection(True) Then
-                                OleDbConnection1.Open()
+                                If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                                 DA_tbl_WS_AUCTION_HISTORY.Update(LocalChanges)
                                 ' This brings the saved rows back into the bound set.
                                 ' AcceptChanges then clears their changed state so they are not

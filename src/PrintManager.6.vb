@@ -55,9 +55,8 @@ Partial Public Class PrintManager
                             ' Kind is compared as its numeric value, so only a tray whose kind
                             ' equals TrayValue can match.
                             If TrayValue = PaperSource.Kind Then
-                                ' This reads the matching tray's SourceName as a number and casts
-                                ' it to the Crystal enum. It does not use the tray's Kind.
-                                oRPT = CType(CInt(pDoc.PrinterSettings.PaperSources(I).SourceName), CrystalDecisions.Shared.PaperSource)
+                                ' The matching tray's RawKind (its bin) is cast to the Crystal enum.
+                                oRPT = CType(PaperSource.RawKind, CrystalDecisions.Shared.PaperSource)
                                 TrayFound = True
                                 AppendSB(PaperSource.Kind & " = True (" & PaperSource.SourceName & ")")
                                 I = J 'We found it, so exit loop

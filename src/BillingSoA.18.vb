@@ -117,6 +117,7 @@ Partial Public Class BillingSoA
             ' The dialog is modal, so the next customer's clauses are not built until this one
             ' closes.
             PrintForm.ShowDialog(Me)
+            PrintForm.Dispose()
             Count += 1
             SplashProgress += 1
             ' Clearing the builder keeps the next customer's clause from being appended to this
@@ -209,6 +210,7 @@ Partial Public Class BillingSoA
             SQLWhereClause = SQLStringBuilder.ToString
             Dim PrintForm As New PRINT_VIEW
             PrintForm.ShowDialog(Me)
+            PrintForm.Dispose()
         ElseIf lvwCustomerList.SelectedItems.Count > 1 Then
             ' This uses the same overlapping-run counting as the print-all loop.
             WorkingBit = True
@@ -283,6 +285,7 @@ Partial Public Class BillingSoA
                 Dim PrintForm As New PRINT_VIEW
                 ' The dialog is modal, so statements print one customer at a time.
                 PrintForm.ShowDialog(Me)
+                PrintForm.Dispose()
                 Count += 1
                 SplashProgress += 1
                 ' Clearing the builder keeps this customer's clause out of the next one.

@@ -72,12 +72,11 @@ Partial Public Class BulkUpdates
                     myproceed = True
                     ' Set Newvalue with any required modification if UpdateDataSource is True
                     If updatedatasource Then
-                        ' The picker text is handed back raw and unquoted, unlike the text fields.
+                        ' The picker's date is handed back as unquoted text, unlike the text fields.
                         ' returnisdate is set True so the caller knows it must convert or quote
-                        ' the value before using it. The string's layout follows the picker's
-                        ' display format, so changing that format changes what the caller
-                        ' receives.
-                        mynewvalue = DSPdtpNewValue.Text
+                        ' the value before using it. The text is not the picker's display format,
+                        ' which CDate cannot read on a day-month culture.
+                        mynewvalue = DSPdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         returnisdate = True
                         ' Set myDBfield with the correcponding field name in the database if UpdateDataSource is True
                         MyDBField = "PICKUP_TIME_ACTUAL"
@@ -92,9 +91,9 @@ Partial Public Class BulkUpdates
                     myproceed = True
                     ' Set Newvalue with any required modification if UpdateDataSource is True
                     If updatedatasource Then
-                        ' As with the pickup time, this is raw, unquoted picker text with
+                        ' As with the pickup time, this is the picker's date as unquoted text with
                         ' returnisdate True, so the caller must format it before use.
-                        mynewvalue = DSPdtpNewValue.Text
+                        mynewvalue = DSPdtpNewValue.Value.ToString("yyyy-MM-dd HH:mm")
                         returnisdate = True
                         ' Set myDBfield with the correcponding field name in the database if UpdateDataSource is True
                         MyDBField = "DROP_TIME_ACTUAL"

@@ -478,10 +478,9 @@ Partial Public Class CustomerAccountManager
         Try
             ' Reopen the connection if you've closed.
             If ChangedRows IsNot Nothing Then
-                ' Open is called unconditionally, and opening an already open OleDbConnection
-                ' throws, so the connection must be closed on entry. Finally closes it again on
-                ' every path.
-                OleDbConnection1.Open()
+                ' Opened here when closed (KeepDBConnectionOpen can leave it open). Finally closes
+                ' it again on every path.
+                If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                 DA_tbl_BILLING.Update(ChangedRows)
             End If
         Catch ex As Exception
@@ -535,7 +534,7 @@ Partial Public Class CustomerAccountManager
         Try
             ' Reopen the connection if you've closed.
             If ChangedRows IsNot Nothing Then
-                OleDbConnection1.Open()
+                If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                 DA_Linked_Files.Update(ChangedRows)
             End If
         Catch ex As Exception

@@ -134,7 +134,7 @@ Partial Public Class LienManagement
                         Try
 
                             If (CheckDBConnection(True)) Then
-                                Me.OleDbConnection1.Open()
+                                If Me.OleDbConnection1.State = ConnectionState.Closed Then Me.OleDbConnection1.Open()
                                 Me.DA_tbl_WS_AUCTION_HISTORY.Update(DSWriteAuctionHistory)
                                 DS_tbl_WS_AUCTION_HISTORY1.Merge(DSWriteAuctionHistory)
                                 DS_tbl_WS_AUCTION_HISTORY1.AcceptChanges()

@@ -91,7 +91,7 @@ Public Partial Class IMPPrintRTTOML
                         AppendSB("Tray " & PrintSourceCT.ToString & " of " & PrintSourceTotal.ToString)
                         PrinterTray = oPrintDocument.PrinterSettings.PaperSources.Item(PrintSourceCT)
                         If TrayValue = PrinterTray.Kind Then
-                            oRPT = CInt(oPrintDocument.PrinterSettings.PaperSources.Item(PrintSourceCT).SourceName)
+                            oRPT = CType(PrinterTray.RawKind, CrystalDecisions.Shared.PaperSource)
                             PrinterTrayFound = True
                             AppendSB(PrinterTray.Kind & " = True (" & PrinterTray.SourceName & ")")
                             ' Pushes the counter to the end so the loop stops at the first

@@ -729,7 +729,7 @@ Public Partial Class WS_TowWeb
                     If DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY.Count > 0 Then
                         ' Only the first history row is checked. A null inventory ID is replaced
                         ' with an empty string and written back straight away.
-                        If IsDBNull(DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID) Then
+                        If DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).IsNull("WS_AUCTION_HISTORY_INVENTORY_ID") Then
                             DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID = ""
                             Save_tbl_WS_AUCTION_HISTORY()
                         End If
@@ -971,7 +971,7 @@ Public Partial Class WS_TowWeb
                     MyTable = CType(DS_tbl_WS_AUCTION_HISTORY1.GetChanges, DS_tbl_WS_AUCTION_HISTORY)
                     If MyTable IsNot Nothing Then
                         Try
-                            OleDbConnection1.Open()
+                            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                             DA_tbl_WS_AUCTION_HISTORY.Update(MyTable)
                             DS_tbl_WS_AUCTION_HISTORY1.Merge(MyTable)
                             DS_tbl_WS_AUCTION_HISTORY1.AcceptChanges()

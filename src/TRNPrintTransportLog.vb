@@ -123,7 +123,7 @@ Public Partial Class TRNPrintTransportLog
                         AppendSB("Tray " & myCounter.ToString & " of " & mySources.ToString)
                         Dim myTray As System.Drawing.Printing.PaperSource = myPrintDoc.PrinterSettings.PaperSources.Item(myCounter)
                         If TrayValue = myTray.Kind Then
-                            oRPT = myPrintDoc.PrinterSettings.PaperSources.Item(myCounter).SourceName
+                            oRPT = CType(myTray.RawKind, CrystalDecisions.Shared.PaperSource)
                             myMatchFound = True
                             AppendSB(myTray.Kind & " = True (" & myTray.SourceName & ")")
                             ' Jumping the counter to the end stops the loop at the first matching

@@ -351,7 +351,7 @@ Partial Public Class MainWindow
                     ' string and saved back. Because this runs inside the retry block, a lock
                     ' during the save repeats the whole fill.
                     If DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY.Count > 0 Then
-                        If IsDBNull(DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID) Then
+                        If DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).IsNull("WS_AUCTION_HISTORY_INVENTORY_ID") Then
                             DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID = ""
                             Save_tbl_WS_AUCTION_HISTORY()
                         End If

@@ -266,7 +266,7 @@ Partial Public Class LienProcessing
                         ' Only the first row is checked. A null inventory id is replaced with an
                         ' empty string and saved at once, inside the retry loop, so a lock during
                         ' that save repeats the whole read.
-                        If IsDBNull(DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID) Then
+                        If DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).IsNull("WS_AUCTION_HISTORY_INVENTORY_ID") Then
                             DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_INVENTORY_ID = ""
                             Save_tbl_WS_AUCTION_HISTORY()
                         End If

@@ -118,7 +118,7 @@ Partial Public Class ROIReports
                         ' Kind is compared as a number with the configured tray value, so any
                         ' printer-specific source code above 14 can still match.
                         If TrayValue = PrtDocSX.Kind Then
-                            oRPT = PrtDocSPrinter.PrinterSettings.PaperSources(PrtDocLoop).SourceName
+                            oRPT = CType(PrtDocSX.RawKind, CrystalDecisions.Shared.PaperSource)
                             PrtDocFound = True
                             AppendSB(PrtDocSX.Kind & " = True (" & PrtDocSX.SourceName & ")")
                             ' Setting the index to the count, then incrementing, ends the loop at

@@ -118,6 +118,9 @@ Public Class PrintingJobTests
         Dim w As TowAdmin.MainWindow = StartProgram()
         Dim inv As String = "S" & Now.ToString("HHmmssfff")
         NewTow(inv, 120)
+        NewTow(inv & "B", 75)
+        ' The collection rows are kept in the other order than the list shows the invoices.
+        Query("INSERT INTO tbl_RC_DATA (RC_DATA_STD_INVOICE) VALUES (?)", inv & "B")
         Query("INSERT INTO tbl_RC_DATA (RC_DATA_STD_INVOICE) VALUES (?)", inv)
         Dim listed As New List(Of String)
         WhenLoaded("BillingSoA", Sub(f)
@@ -129,7 +132,9 @@ Public Class PrintingJobTests
                                     Run(f, "COLbtnRunReport_Click")
                                     Dim list As Windows.Forms.ListView = Ctl(f, "COLlvwInvoiceList")
                                     listed.AddRange(list.Items.Cast(Of Windows.Forms.ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(3).Text))
-                                    list.Items(0).Checked = True
+                                    For Each i As Windows.Forms.ListViewItem In list.Items
+                                        i.Checked = True
+                                    Next
                                     Ctl(f, "COLcboActionType").Text = "Mark as Ready + Set Date + Amount + Export"
                                     Run(f, "COLbtnExecute_Click")
                                     f.Close()
@@ -138,10 +143,11 @@ Public Class PrintingJobTests
         Run(w.mnuCollections, "PerformClick")
         Assert.Empty(Messages)
         Assert.True(Printed("Report CR_XI_BILLING_STATEMENT_TRANSPORT", inv))
-        Assert.Equal({inv & " $120.00"}, listed)
+        Assert.Equal({inv & " $120.00", inv & "B $75.00"}, listed.OrderBy(Function(s) s, StringComparer.Ordinal))
         Dim rc As DataRow = Query("SELECT RC_DATA_COLLECTION_READY, RC_DATA_COLLECTION_AMOUNT FROM tbl_RC_DATA WHERE RC_DATA_STD_INVOICE = ?", inv).Rows(0)
         Assert.True(CBool(rc(0)))
         Assert.Equal(120D, CDec(rc(1)))
+        Assert.Equal(75D, CDec(Query("SELECT RC_DATA_COLLECTION_AMOUNT FROM tbl_RC_DATA WHERE RC_DATA_STD_INVOICE = ?", inv & "B").Rows(0)(0)))
         Assert.Contains(inv, IO.File.ReadAllText(IO.Path.Combine(CurDir(), "ExportCollectionsCSV.csv")))
         w.MdiParent.Close()
     End Sub

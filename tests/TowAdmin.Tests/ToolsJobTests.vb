@@ -399,6 +399,8 @@ Public Class ToolsJobTests
         Answer(w.mnuDBSecurity, "PerformClick")
         Assert.Equal(2, users)
         Assert.True(audited > 0)
+        ' Each log row keeps its table and its row in their own columns.
+        Assert.Equal(0, CInt(Execute("SELECT COUNT(*) FROM tbl_SECLOG WHERE SECLOG_TABLE NOT LIKE 'tbl_%'")))
         Assert.Equal(audited + 1, IO.File.ReadAllLines("AUDIT.csv").Length)
         Dim enc As Func(Of String, String) = Function(s) TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(s)))
         Assert.Equal(True, CBool(Execute("SELECT SECURITY_ACTIVATE FROM tbl_SECURITY WHERE SECURITY_ALIAS = '" & enc("ADMIN") & "'")))

@@ -36,9 +36,8 @@ Partial Public Class LienProcessing
         End Select
 
         Try
-            ' The connection stays open across every retry of the loop and is closed once, in the
-            ' Finally below.
-            OleDbConnection1.Open()
+            ' The connection is opened inside the loop, stays open across later retries and is
+            ' closed once, in the Finally below.
             DBLockedRetry = 0
             DBLockedProceed = True
             DBLocked = True
@@ -46,6 +45,9 @@ Partial Public Class LienProcessing
             While DBLocked
 
                 Try
+                    If OleDbConnection1.State = ConnectionState.Closed Then
+                        OleDbConnection1.Open()
+                    End If
                     ' Both impound datasets are cleared before each fill, so a retry after a lock
                     ' does not keep rows from the failed attempt.
                     DS_IMP_Information1.Clear()

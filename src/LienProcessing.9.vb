@@ -363,11 +363,13 @@ Partial Public Class LienProcessing
         ' The California and Indiana menus open the same printing dialog, modal, with this form as
         ' its owner.
         LienPrintLetters.ShowDialog(Me)
+        LienPrintLetters.Dispose()
     End Sub
 
     Private Sub mnuIN_Click(sender As Object, e As EventArgs) Handles mnuIN.Click
         Dim LienPrintLetters As New LienFormPrinting
         LienPrintLetters.ShowDialog(Me)
+        LienPrintLetters.Dispose()
 
     End Sub
 

@@ -88,6 +88,8 @@ Public Partial Class LinkedFileDelete
             DBLockedRetry = 0
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         Catch ex As Exception
+            DBLockedProceed = False
+            DBLockedFail = True
             AppendSB(Me.Name.ToString & ": " & "Load (2)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -107,7 +109,8 @@ Public Partial Class LinkedFileDelete
                 If Security_Impound_Delete = False Then
                     btnYes.Enabled = False
                 End If
-                ' Requires that RowID matched a row, since row 0 is read without a count check.
+                ' Row 0 is read only when RowID matched a row.
+                If DS_tbl_LINKED_FILES1.tbl_LINKED_FILES.Count > 0 Then
                 Select Case DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_TYPE.ToString
                     Case "CAM", "PAM"
                         ' Files of type CAM or PAM are governed by the configuration delete right
@@ -119,6 +122,7 @@ Public Partial Class LinkedFileDelete
                         End If
                     Case Else
                 End Select
+                End If
             Else
             End If
             '

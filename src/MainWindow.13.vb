@@ -59,6 +59,7 @@ Partial Public Class MainWindow
                 End If
 
             Catch ex As Exception
+                TimerBypass = False
 
                 AppendSB(Name.ToString & ": MAIN NewDispatch")
                 AppendSB("Message: " & ex.Message)
@@ -77,6 +78,10 @@ Partial Public Class MainWindow
             DispatchQueueRefresh = bSaveInQueue
             DSPFillQueueTreeView()
             DSPFillQueueListView()
+
+        Else
+
+            DispatchQueueRefresh = bSaveInQueue
 
         End If
 
@@ -205,6 +210,9 @@ Partial Public Class MainWindow
                 LogGSB()
 
             Catch ex As Exception
+                TimerBypass = False
+                KeepDBConnectionOpen = False
+                oConnTowAdmin.Close()
 
                 AppendSB(Name.ToString & ": MAIN NewImpound")
                 AppendSB("Message: " & ex.Message)
@@ -216,7 +224,13 @@ Partial Public Class MainWindow
                 MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Text.ToString & " Error")
                 SplashPause = False
                 ProcessingPause = False
-                Throw ex
+
+                XProcessCount -= 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                    GC.Collect()
+                End If
 
             End Try
 
@@ -374,13 +388,15 @@ Partial Public Class MainWindow
 
             KeepDBConnectionOpen = True
 
-            LoadDataSet()
+            Try
+                LoadDataSet()
 
-            StateFillDataSet()
+                StateFillDataSet()
+            Finally
+                KeepDBConnectionOpen = False
 
-            KeepDBConnectionOpen = False
-
-            oConnTowAdmin.Close()
+                oConnTowAdmin.Close()
+            End Try
 
             SplashProgress += 40
 

@@ -385,6 +385,8 @@ Partial Public Class MainWindow
                     TowAdminGlobal.AppendSB("Load Dataset Failed - MainWindow_INVDetails")
                 End If
             Catch ex As Exception
+                TowAdminGlobal.KeepDBConnectionOpen = False
+                oConnTowAdmin.Close()
                 TowAdminGlobal.AppendSB(Me.Name.ToString() & ": INV Details")
                 TowAdminGlobal.AppendSB("Message: " & ex.Message)
                 TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
@@ -463,6 +465,8 @@ Partial Public Class MainWindow
                     TowAdminGlobal.AppendSB("Load Dataset Failed - MainWindow_INVDetails")
                 End If
             Catch ex As Exception
+                TowAdminGlobal.KeepDBConnectionOpen = False
+                oConnTowAdmin.Close()
                 TowAdminGlobal.AppendSB(Me.Name.ToString() & ": INV Inventory")
                 TowAdminGlobal.AppendSB("Message: " & ex.Message)
                 TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)

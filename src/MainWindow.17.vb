@@ -5,11 +5,13 @@ Partial Public Class MainWindow
     Inherits System.Windows.Forms.Form
 
     Private Sub IMPbtnQuickFind_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles IMPbtnQuickFind.Click
+        Dim xCounted As Boolean = False
         Try
             If IMPtxtQuickFind.Text = "" Then
             Else
                 WorkingBit = True
                 XProcessCount = XProcessCount + 1
+                xCounted = True
                 Dim xFinish As String
                 Dim xProcessing As ClassXProcessing = New ClassXProcessing(10)
                 If XProcessCount > 1 Then
@@ -73,6 +75,7 @@ Partial Public Class MainWindow
                 AppendSB("End Click Quick Search")
                 LogGSB()
                 XProcessCount = XProcessCount - 1
+                xCounted = False
                 If XProcessCount <= 0 Then
                     XProcessCount = 0
                     WorkingBit = False
@@ -83,6 +86,15 @@ Partial Public Class MainWindow
             End If
             IMPtxtQuickFind.Text = ""
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
+            If xCounted Then
+                XProcessCount = XProcessCount - 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                End If
+            End If
             AppendSB(Me.Name.ToString + ": IMP QuickFind")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)

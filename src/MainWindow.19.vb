@@ -181,14 +181,15 @@ Partial Public Class MainWindow
             ' cleared in this handler.
             TowAdminGlobal.SubFormLoading = True
             TowAdminGlobal.NoEvents = True
-            ' TimerBypass is raised while the modal dialog is open and lowered only after it
-            ' returns normally.
+            ' TimerBypass is raised while the modal dialog is open and lowered after it returns
+            ' or, in the Catch, after it throws.
             TowAdminGlobal.TimerBypass = True
             Using NewForm As New IMPInformation
                 NewForm.ShowDialog(Me)
             End Using
             TowAdminGlobal.TimerBypass = False
         Catch ex As Exception
+            TowAdminGlobal.TimerBypass = False
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": IMP TowInformation (1)")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
@@ -237,6 +238,8 @@ Partial Public Class MainWindow
             TowAdminGlobal.AppendSB("End Tow Information")
             TowAdminGlobal.LogGSB()
         Catch ex As Exception
+            TowAdminGlobal.KeepDBConnectionOpen = False
+            Me.oConnTowAdmin.Close()
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": IMPTowInformation (2)")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
@@ -275,6 +278,7 @@ Partial Public Class MainWindow
             End Using
             TowAdminGlobal.TimerBypass = False
         Catch ex As Exception
+            TowAdminGlobal.TimerBypass = False
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": IMPVehicleInformation (1)")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
@@ -313,6 +317,8 @@ Partial Public Class MainWindow
                 TowAdminGlobal.ProcessingPause = False
             End If
         Catch ex As Exception
+            TowAdminGlobal.KeepDBConnectionOpen = False
+            Me.oConnTowAdmin.Close()
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": IMPVehicleInformation (2)")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
@@ -353,6 +359,7 @@ Partial Public Class MainWindow
             End Using
             TowAdminGlobal.TimerBypass = False
         Catch ex As Exception
+            TowAdminGlobal.TimerBypass = False
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": IMPStorageInformation (1)")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
@@ -391,6 +398,8 @@ Partial Public Class MainWindow
                 TowAdminGlobal.ProcessingPause = False
             End If
         Catch ex As Exception
+            TowAdminGlobal.KeepDBConnectionOpen = False
+            Me.oConnTowAdmin.Close()
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": IMPStorageInformation (2)")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
@@ -514,13 +523,14 @@ Partial Public Class MainWindow
                 TowAdminGlobal.CalculatorDropRate = Me.IMPlblDropRateData.Text
             End If
             ' TimerBypass is held only while the calculator dialog is open. If the dialog throws,
-            ' it is not reset here.
+            ' the Catch resets it.
             TowAdminGlobal.TimerBypass = True
             Using NewForm As New CalculatorStorage
                 NewForm.ShowDialog(Me)
             End Using
             TowAdminGlobal.TimerBypass = False
         Catch ex As Exception
+            TowAdminGlobal.TimerBypass = False
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": IMPCalculator (1)")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
             TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)

@@ -43,14 +43,15 @@ Partial Public Class MainWindow
 
             ' The shared values above are set before the dialog is constructed, so they are
             ' already in place when it is created and shown.
-            Using IMPInformation = New IMPInformation
-                IMPInformation.ShowDialog(Me)
-            End Using
-
-            ' These resets run only when the dialog returns normally. After an exception,
-            ' TimerBypass stays True and GlobalStringParam keeps "ReleaseVehicle".
-            TimerBypass = False
-            GlobalStringParam = ""
+            Try
+                Using IMPInformation = New IMPInformation
+                    IMPInformation.ShowDialog(Me)
+                End Using
+            Finally
+                ' These resets run whether the dialog returns normally or throws.
+                TimerBypass = False
+                GlobalStringParam = ""
+            End Try
 
         Catch ex As Exception
             AppendSB(Name.ToString & ": IMPRelease (1)")
@@ -81,8 +82,8 @@ Partial Public Class MainWindow
         Try
 
             ' KeepDBConnectionOpen is held True across both fills, and the connection is then
-            ' closed here explicitly. If a fill throws, both steps are skipped and the flag stays
-            ' True.
+            ' closed here explicitly. If a fill throws, the Catch resets the flag and closes the
+            ' connection.
             KeepDBConnectionOpen = True
             LoadDataSet()
             StateFillDataSet()
@@ -105,6 +106,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Name.ToString & ": IMPRelease (2)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -147,11 +150,14 @@ Partial Public Class MainWindow
             NoEvents = True
             GlobalStringParam = "AuctionVehicle"
             TimerBypass = True
-            Using IMPInformation = New IMPInformation
-                IMPInformation.ShowDialog(Me)
-            End Using
-            TimerBypass = False
-            GlobalStringParam = ""
+            Try
+                Using IMPInformation = New IMPInformation
+                    IMPInformation.ShowDialog(Me)
+                End Using
+            Finally
+                TimerBypass = False
+                GlobalStringParam = ""
+            End Try
 
         Catch ex As Exception
             AppendSB(Name.ToString & ": IMPAuction (1)")
@@ -195,6 +201,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Name.ToString & ": IMPAuction (2)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -241,6 +249,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Name.ToString & ": IMPCharges (1)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -282,6 +291,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Name.ToString & ": IMPCharges (2)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -394,6 +405,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Name.ToString & ": IMPPayments (1)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -435,6 +447,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Name.ToString & ": IMPPayments (2)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -480,6 +494,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Name.ToString & ": IMPBaseCharge (1)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
@@ -521,6 +536,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Name.ToString & ": IMPBaseCharge (2)")
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)

@@ -54,6 +54,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Me.Name.ToString + ": IMPStorageRate (1)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -113,6 +114,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Me.Name.ToString + ": IMPStorageRate (2)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -163,6 +166,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Me.Name.ToString + ": IMPMileageRate (1)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -209,6 +213,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Me.Name.ToString + ": IMPMileageRate (2)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -261,6 +267,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Me.Name.ToString + ": IMPCollections (1)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -307,6 +314,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Me.Name.ToString + ": IMPCollections (2)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -354,6 +363,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Me.Name.ToString + ": IMPBilling (1)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -400,6 +410,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Me.Name.ToString + ": IMPBilling (2)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -464,6 +476,7 @@ Partial Public Class MainWindow
             End Select
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Me.Name.ToString + ": IMPPrintHistory (1)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -532,6 +545,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Me.Name.ToString + ": IMP AVRReturned (1)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -580,6 +594,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Me.Name.ToString + ": IMPAVRReturned (2)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)

@@ -26,6 +26,7 @@ Partial Public Class MainWindow
 
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Me.Name.ToString + ": " + "IMPOwnerInformation (1)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -79,6 +80,8 @@ Partial Public Class MainWindow
                 ProcessingPause = False
             End If
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Me.Name.ToString + ": " + "IMPOwnerInformation (2)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -123,6 +126,7 @@ Partial Public Class MainWindow
             TimerBypass = False
 
         Catch ex As Exception
+            TimerBypass = False
             AppendSB(Me.Name.ToString + ": " + "IMPMiscInformation (1)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)
@@ -166,6 +170,8 @@ Partial Public Class MainWindow
                 ProcessingPause = False
             End If
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             AppendSB(Me.Name.ToString + ": " + "IMPMiscInformation (2)")
             AppendSB("Message: " + ex.Message)
             AppendSB("Stack: " + ex.StackTrace)

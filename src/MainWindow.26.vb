@@ -483,10 +483,10 @@ Partial Public Class MainWindow
                         End If : csv.Append(",")
 
                         ' STORAGE RATE takes AGENCY_DAILY_RATE, and the second STORAGE DAYS header
-                        ' takes StorageTotal, which is appended as the Single's own text without
-                        ' RemoveComma.
+                        ' takes StorageTotal, which is appended in the invariant culture so a
+                        ' decimal comma cannot split the column.
                         csv.Append(RemoveComma(((DS_IMP_Find_Results1.qry_IMPOUND_INFO(ProcessIndex).AGENCY_DAILY_RATE.ToString)))) : csv.Append(",")
-                        csv.Append(StorageTotal) : csv.Append(",")
+                        csv.Append(StorageTotal.ToString(System.Globalization.CultureInfo.InvariantCulture)) : csv.Append(",")
 
                         If DS_IMP_Find_Results1.qry_IMPOUND_INFO(ProcessIndex).COMPANY_NAME.ToString = "" Then
                         ElseIf DS_IMP_Find_Results1.qry_IMPOUND_INFO(ProcessIndex).COMPANY_NAME.ToString = "." Then
@@ -535,6 +535,7 @@ Partial Public Class MainWindow
                     csv.Remove(0, csv.Length)
                     csv = Nothing
                 Catch ex As Exception
+                    KeepDBConnectionOpen = False : If oConnTowAdmin.State = ConnectionState.Open Then oConnTowAdmin.Close()
                     AppendSB(Name.ToString & ": FNDIMP PrintReport")
                     AppendSB("Message: " & ex.Message)
                     AppendSB("Stack: " & ex.StackTrace)

@@ -60,6 +60,7 @@ Partial Public Class MainWindow
         Dim DateSold As Date
         Dim HoldTime As Double
         Dim LienStatus As String
+        Dim StateRulesFailed As Boolean = False
 
         ' Read first because the lien lookups below filter on the invoice number.
         parInvoiceNumber = DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).INVOICE_NUMBER.ToString
@@ -293,19 +294,19 @@ Partial Public Class MainWindow
                     ' Lien details are read only when tbl_LIEN_CA has a row for this invoice.
                     ' Otherwise storage days are still computed and the lien status is marked
                     ' "*Unknown".
-                    If DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'").Length > 0 Then
+                    If DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'").Length > 0 Then
 
                         ' In Santa Cruz County storage days are counted from the impound end time.
                         ' Elsewhere in CA they are counted from the impound start held in
                         ' ImpDateEnd.
                         If CountyName = "SANTA CRUZ" Then
-                            parStorageDays = TowAdminWA.CA_StorageTime(parInvoiceNumber, parImpoundEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).SALVAGE_VALUE.ToString, DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_INF1126_PRINT"), RemoveStorage, DateReleased, DateSold, LicenseState, True, parEffectiveReleaseDate)
+                            parStorageDays = TowAdminWA.CA_StorageTime(parInvoiceNumber, parImpoundEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).SALVAGE_VALUE.ToString, DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_INF1126_PRINT"), RemoveStorage, DateReleased, DateSold, LicenseState, True, parEffectiveReleaseDate)
                         Else
-                            parStorageDays = TowAdminWA.CA_StorageTime(parInvoiceNumber, ImpDateEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).SALVAGE_VALUE.ToString, DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_INF1126_PRINT"), RemoveStorage, DateReleased, DateSold, LicenseState, True, parEffectiveReleaseDate)
+                            parStorageDays = TowAdminWA.CA_StorageTime(parInvoiceNumber, ImpDateEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).SALVAGE_VALUE.ToString, DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_INF1126_PRINT"), RemoveStorage, DateReleased, DateSold, LicenseState, True, parEffectiveReleaseDate)
                         End If
                         LienStatus = TowAdminWA.CA_LienStatus(DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).SALVAGE_VALUE.ToString,
-                    parInvoiceNumber, DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_INF1126_PRINT"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_INF1126_RETURN"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_STOP"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_LSU_CONTACTED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_STOP_CLEARED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_DMV_RECORD"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_REG6xx_PRINT"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_LIEN_SALE_APPROVED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_LSA_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_ADVERTISE_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPPOSITION"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPPOSITION_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_COURT_ACTION_FILED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_COURT_FILE_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPPOSITION_CLEARED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPP_CLEAR_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPP_CLEAR_RELEASE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPP_CLEAR_COURT"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPP_CLEAR_CVC22851"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPP_REQUEST_LS"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("CA_OPP_REQUEST_LS_DATE"), DateSold)
-                        parLienStatus = TowAdminWA.CA_LienStatusText(CInt(LienStatus), 1, DateSold, DS_Lien_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT, DS_Lien_CA1.tbl_LIEN_CA(0).CA_DMV_RECORD, DS_Lien_CA1.tbl_LIEN_CA(0).CA_OPP_CLEAR_DATE)
+                    parInvoiceNumber, DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_INF1126_PRINT"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_INF1126_RETURN"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_STOP"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_LSU_CONTACTED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_STOP_CLEARED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_DMV_RECORD"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_REG6xx_PRINT"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_LIEN_SALE_APPROVED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_LSA_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_ADVERTISE_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPPOSITION"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPPOSITION_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_COURT_ACTION_FILED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_COURT_FILE_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPPOSITION_CLEARED"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPP_CLEAR_DATE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPP_CLEAR_RELEASE"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPP_CLEAR_COURT"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPP_CLEAR_CVC22851"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPP_REQUEST_LS"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPP_REQUEST_LS_DATE"), DateSold)
+                        parLienStatus = TowAdminWA.CA_LienStatusText(CInt(LienStatus), 1, DateSold, DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_REG6xx_PRINT"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_DMV_RECORD"), DS_Lien_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("CA_OPP_CLEAR_DATE"))
                     Else
                         If CountyName = "SANTA CRUZ" Then
                             parStorageDays = TowAdminWA.CA_StorageTime(parInvoiceNumber, parImpoundEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).SALVAGE_VALUE.ToString, #1/1/1900#, RemoveStorage, DateReleased, DateSold, LicenseState, True, parEffectiveReleaseDate)
@@ -322,20 +323,20 @@ Partial Public Class MainWindow
                 Case "IN"
                     ' As in CA, lien details are read only when tbl_LIEN_IN has a row for this
                     ' invoice.
-                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'").Length > 0 Then
+                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'").Length > 0 Then
                         parStorageDays = TowAdminWA.IN_StorageTime(parInvoiceNumber, ImpDateEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).SALVAGE_VALUE.ToString, RemoveStorage, DateReleased, DateSold, LicenseState, True, parEffectiveReleaseDate)
                         LienStatus = TowAdminWA.IN_LienStatus(DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).IMPOUND_END,
                                 DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).AUCTION_DATE,
                                  DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).AUCTION_ADVERTISED,
                                  DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).JUNK,
-                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("IN_BMV_OWNER_INFO_DATE"),
-                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("IN_BMV_RESPONSE_DATE"),
-                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("IN_OWNER_NOTIFY_DATE"),
-                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("IN_AUCTION_NOTIFY_DATE"),
-                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("IN_NO_IN_RECORD"),
-                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("IN_SEARCH_OTHER_DATE"),
-                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0).Item("IN_NO_OTHER_RECORD"))
-                        parLienStatus = TowAdminWA.IN_LienStatusText(CInt(LienStatus), 1, parImpoundEnd, DateSold, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_BMV_OWNER_INFO_DATE, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_OWNER_NOTIFY_DATE)
+                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_BMV_OWNER_INFO_DATE"),
+                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_BMV_RESPONSE_DATE"),
+                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_OWNER_NOTIFY_DATE"),
+                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_AUCTION_NOTIFY_DATE"),
+                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_NO_IN_RECORD"),
+                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_SEARCH_OTHER_DATE"),
+                                 DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_NO_OTHER_RECORD"))
+                        parLienStatus = TowAdminWA.IN_LienStatusText(CInt(LienStatus), 1, parImpoundEnd, DateSold, DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_BMV_OWNER_INFO_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber.Replace("'", "''") & "'")(0).Item("IN_OWNER_NOTIFY_DATE"))
                     Else
                         parStorageDays = TowAdminWA.IN_StorageTime(parInvoiceNumber, ImpDateEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO.Item(parRowCount).SALVAGE_VALUE.ToString, RemoveStorage, DateReleased, DateSold, LicenseState, True, parEffectiveReleaseDate)
                         parLienStatus = "*Unknown"
@@ -373,9 +374,12 @@ Partial Public Class MainWindow
             AppendSB("Stack: " & ex.StackTrace)
             LogGSB()
             parInventoryText = "Unknown"
+            StateRulesFailed = True
         End Try
 
-        parInventoryText = parStorageDays.ToString & " Days"
+        If Not StateRulesFailed Then
+            parInventoryText = parStorageDays.ToString & " Days"
+        End If
 
         ' Amount due is the lien amount plus tax added here on three parts: the hourly charge, the
         ' storage charge and the mileage charge. Each is multiplied by TaxRate / 100 because

@@ -157,9 +157,9 @@ Partial Public Class MainWindow
                         GetTRNFindData(iCntr, tInvoiceNumber, tInvoiceDate, tLicenseNumber, tVIN, tMake, tModel, tColor, tBillingName, tTotalBalanceDue, tTotalBasePaymentCollected, tTotalTaxesCollected, tTotalPaymentsCollected)
                         sbOut.Append(tInvoiceNumber)
                         sbOut.Append(",")
-                        ' The Date and Double values are appended with the current culture's
-                        ' default string format, so the columns follow the machine's regional
-                        ' settings.
+                        ' The Date value is appended with the current culture's default string
+                        ' format, so that column follows the machine's regional settings. The
+                        ' Double values are written with the invariant culture.
                         sbOut.Append(tInvoiceDate)
                         sbOut.Append(",")
                         sbOut.Append(tLicenseNumber)
@@ -177,13 +177,13 @@ Partial Public Class MainWindow
                         ' from GetTRNFindData.
                         sbOut.Append(RemoveComma(tBillingName))
                         sbOut.Append(",")
-                        sbOut.Append(tTotalBalanceDue)
+                        sbOut.Append(tTotalBalanceDue.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         sbOut.Append(",")
-                        sbOut.Append(tTotalBasePaymentCollected)
+                        sbOut.Append(tTotalBasePaymentCollected.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         sbOut.Append(",")
-                        sbOut.Append(tTotalTaxesCollected)
+                        sbOut.Append(tTotalTaxesCollected.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         sbOut.Append(",")
-                        sbOut.Append(tTotalPaymentsCollected)
+                        sbOut.Append(tTotalPaymentsCollected.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         sbOut.Append(vbCrLf)
                         iCntr = iCntr + 1
                         SplashProgress = SplashProgress + 1

@@ -208,6 +208,7 @@ Partial Public Class MainWindow
                     FNDDSPtxtQuickFind.Text = DSPSQLCriteria.ToString
                 End If
             Catch ex As Exception
+                TimerBypass = False
                 AppendSB(Me.Name.ToString & ": DSPbtnCreateNew")
                 AppendSB("Message: " & ex.Message)
                 AppendSB("Stack: " & ex.StackTrace)
@@ -223,6 +224,8 @@ Partial Public Class MainWindow
             DispatchQueueRefresh = bkStatus
             DSPFillQueueTreeView()
             DSPFillQueueListView()
+        Else
+            DispatchQueueRefresh = bkStatus
         End If
         AppendSB("End Click New Dispatch")
         LogGSB()

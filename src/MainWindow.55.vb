@@ -416,7 +416,7 @@ Partial Public Class MainWindow
         PrintCount = 1
         PrintDS = "TRNDS"
         ReportType = "CR_XI_FAX_REPORT_TRN"
-        IMPSQLCriteria = IMPlblInvoiceNumberData.Text
+        TRNSQLCriteria = IMPlblInvoiceNumberData.Text
         ReportSource = "CR_XI_FAX_REPORT_TRN.rpt"
         Dim sbWhereClause As New Text.StringBuilder
 
@@ -425,12 +425,12 @@ Partial Public Class MainWindow
         If response = "" Then
             ' user either pressed cancel or entered a blank string
         Else
-            sbWhereClause.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
+            sbWhereClause.Insert(0, " WHERE tbl_TRANSPORTS.INVOICE_NUMBER = '")
             sbWhereClause.Append(response.Replace("'", "''"))
             sbWhereClause.Append("'")
             SQLWhereClause = sbWhereClause.ToString
             RCReportNumber = response
-            SQLSelectClause = IMPPrintInvoiceNumber(response)
+            SQLSelectClause = TRNPrintInvoiceNumber(response)
             TimerBypass = True
 
             Using FormPopUp As New PRINT_VIEW

@@ -296,8 +296,18 @@ Partial Public Class MainWindow
                 SplashProgress = 1
                 LoadSplash.Start()
             End If
-            DSPFillQueueTreeView()
-            DSPFillQueueListView()
+            Try
+                DSPFillQueueTreeView()
+                DSPFillQueueListView()
+            Catch ex As Exception
+                AppendSB(Me.Name.ToString & ": " & "DSP CreateImpound")
+                AppendSB("Message: " & ex.Message)
+                AppendSB("Stack: " & ex.StackTrace)
+                LogGSB()
+                ProcessingPause = True
+                MsgBox("Unable to refresh Dispatch Queue", MsgBoxStyle.OkOnly, "Create Impound")
+                ProcessingPause = False
+            End Try
             XProcessCount -= 1
             If XProcessCount <= 0 Then
                 XProcessCount = 0
@@ -384,6 +394,8 @@ Partial Public Class MainWindow
                     End If
                     LogGSB()
                 Catch ex As Exception
+                    KeepDBConnectionOpen = False
+                    oConnTowAdmin.Close()
                     AppendSB(Me.Name.ToString & ": " & "DSP CreateImpound")
                     AppendSB("Message: " & ex.Message)
                     AppendSB("Stack: " & ex.StackTrace)
@@ -468,8 +480,18 @@ Partial Public Class MainWindow
                 SplashProgress = 1
                 LoadSplash.Start()
             End If
-            DSPFillQueueTreeView()
-            DSPFillQueueListView()
+            Try
+                DSPFillQueueTreeView()
+                DSPFillQueueListView()
+            Catch ex As Exception
+                AppendSB(Me.Name.ToString & ": " & "DSP CreateTransport")
+                AppendSB("Message: " & ex.Message)
+                AppendSB("Stack: " & ex.StackTrace)
+                LogGSB()
+                ProcessingPause = True
+                MsgBox("Unable to refresh Dispatch Queue", MsgBoxStyle.OkOnly, "Create Transport")
+                ProcessingPause = False
+            End Try
             XProcessCount -= 1
             If XProcessCount <= 0 Then
                 XProcessCount = 0

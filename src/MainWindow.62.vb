@@ -703,6 +703,7 @@ Partial Public Class MainWindow
                 MsgBox("Unable to Send Dispatch Test Message", , "Send Dispatch Text Message")
                 ProcessingPause = False
             Finally
+                TimerBypass = False
                 DispatchQueueRefresh = DS_SAVE
                 DSPlvwSelectedInvoice = -1
             End Try

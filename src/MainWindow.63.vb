@@ -72,6 +72,7 @@ Partial Public Class MainWindow
             Finally
 
                 DispatchQueueRefresh = TmpDispatchQueueRefresh
+                TimerBypass = False
                 ' -1 means no invoice is selected, the same value Timer1 uses when the queue has
                 ' no selection.
                 DSPlvwSelectedInvoice = -1
@@ -88,6 +89,7 @@ Partial Public Class MainWindow
     Private Sub mnuDSPMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDSPMap.Click
 
         AppendSB("Begin Show Map")
+        If DSPlvwQueueSum.SelectedItems.Count = 0 Then Exit Sub
         AppendSB("Call " & DSPlvwQueueSum.SelectedItems(0).Text)
         AppendSB("Current Status: " & DSPlvwQueueSum.SelectedItems(0).SubItems(1).Text)
 
@@ -101,17 +103,17 @@ Partial Public Class MainWindow
 
                 ' SubItems 13 to 15 hold the call's address (q1) and 16 to 18 the origin (q2).
                 ' These column positions must match how the queue list is filled.
-                TmpAddress.Insert(0, DSPlvwQueueSum.SelectedItems(0).SubItems(13).Text.ToString)       'Street
+                TmpAddress.Insert(0, Uri.EscapeDataString(DSPlvwQueueSum.SelectedItems(0).SubItems(13).Text.ToString).Replace("%20", " "))       'Street
                 TmpAddress.Append("+")
-                TmpAddress.Append(DSPlvwQueueSum.SelectedItems(0).SubItems(14).Text.ToString)           'City
+                TmpAddress.Append(Uri.EscapeDataString(DSPlvwQueueSum.SelectedItems(0).SubItems(14).Text.ToString).Replace("%20", " "))           'City
                 TmpAddress.Append("+")
-                TmpAddress.Append(DSPlvwQueueSum.SelectedItems(0).SubItems(15).Text.ToString)           'State
+                TmpAddress.Append(Uri.EscapeDataString(DSPlvwQueueSum.SelectedItems(0).SubItems(15).Text.ToString).Replace("%20", " "))           'State
 
-                TmpOriginAddress.Insert(0, DSPlvwQueueSum.SelectedItems(0).SubItems(16).Text.ToString)          'Street
+                TmpOriginAddress.Insert(0, Uri.EscapeDataString(DSPlvwQueueSum.SelectedItems(0).SubItems(16).Text.ToString).Replace("%20", " "))          'Street
                 TmpOriginAddress.Append("+")
-                TmpOriginAddress.Append(DSPlvwQueueSum.SelectedItems(0).SubItems(17).Text.ToString)          'City
+                TmpOriginAddress.Append(Uri.EscapeDataString(DSPlvwQueueSum.SelectedItems(0).SubItems(17).Text.ToString).Replace("%20", " "))          'City
                 TmpOriginAddress.Append("+")
-                TmpOriginAddress.Append(DSPlvwQueueSum.SelectedItems(0).SubItems(18).Text.ToString)          'State
+                TmpOriginAddress.Append(Uri.EscapeDataString(DSPlvwQueueSum.SelectedItems(0).SubItems(18).Text.ToString).Replace("%20", " "))          'State
 
                 ' Spaces are replaced after the fields are joined, so spaces inside a field also
                 ' become "+". For example, "12 Main St", "Springfield", "IL" becomes
@@ -189,6 +191,7 @@ Partial Public Class MainWindow
         End If
 
         If Not TimerBypass Then
+            Dim TickSetWorkingBit As Boolean = False
             Try
                 ' WorkingBit keeps ticks from overlapping with each other and with tab loads,
                 ' which set the same bit. The tick also does nothing while gvSubProcessCount is 1
@@ -196,6 +199,7 @@ Partial Public Class MainWindow
                 If Not WorkingBit Then
                     If gvSubProcessCount < 1 Then
                         WorkingBit = True
+                        TickSetWorkingBit = True
                         ' The interval is set on every tick that does work, so only the first tick
                         ' can follow a different interval.
                         Timer1.Interval = 90000         '1.5 min
@@ -281,7 +285,7 @@ Partial Public Class MainWindow
                 If GlobalSB.Length > 0 Then
                     LogGSB()
                 End If
-                WorkingBit = False
+                If TickSetWorkingBit Then WorkingBit = False
 
             End Try
 

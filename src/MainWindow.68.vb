@@ -123,12 +123,12 @@ Partial Public Class MainWindow
                 ' EndCurrentEdit commits in UpdateAbandonedDS is the one last edited.
                 Me.BindingContext(Me.DS_MAIN_Print_AVR1, "tbl_IMPOUNDS").Position = ItemCount
                 While ItemCount < Me.BindingContext(Me.DS_MAIN_Print_AVR1, "tbl_IMPOUNDS").Count
-                    ' The deposit flag comes from the IMPchkDepositData checkbox for every row,
-                    ' not from the row's own PAYMENT_DEPOSIT as in UpdateAbandoned. IMPOUND_END is
+                    ' The deposit flag comes from the row's own PAYMENT_DEPOSIT, as in
+                    ' UpdateAbandoned. IMPOUND_END is
                     ' turned into text and parsed back with CDate, so it passes through the
                     ' current culture's date format. For example, entering 7 marks a row whose
                     ' abandoned date falls on or before now plus seven days.
-                    If (CDate(WA_AbandonedDate(CDate(Format(DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).IMPOUND_END.ToString, "General Date")), DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).HOLD_TIME, IMPchkDepositData.Checked)) <= DateAdd(DateInterval.Day, ColValueDouble, Now)) Then
+                    If (CDate(WA_AbandonedDate(CDate(Format(DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).IMPOUND_END.ToString, "General Date")), DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).HOLD_TIME, DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).PAYMENT_DEPOSIT)) <= DateAdd(DateInterval.Day, ColValueDouble, Now)) Then
                         ' Every loaded row is written either True or False, so rows that are not
                         ' yet due have any earlier mark reset.
                         DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).ABANDONED = True
@@ -247,7 +247,7 @@ Partial Public Class MainWindow
                 While ItemCount < Me.BindingContext(Me.DS_MAIN_Print_AVR1, "tbl_IMPOUNDS").Count
                     ' The cutoff is now with no days added, so only rows whose date has truly
                     ' passed stay marked.
-                    If (CDate(WA_AbandonedDate(CDate(Format(DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).IMPOUND_END.ToString, "General Date")), DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).HOLD_TIME, IMPchkDepositData.Checked)) <= Now) Then
+                    If (CDate(WA_AbandonedDate(CDate(Format(DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).IMPOUND_END.ToString, "General Date")), DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).HOLD_TIME, DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).PAYMENT_DEPOSIT)) <= Now) Then
                         DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).ABANDONED = True
                         cnt += 1
                     Else
@@ -362,7 +362,7 @@ Partial Public Class MainWindow
                 Dim ItemCount As Integer = 0
                 Me.BindingContext(Me.DS_MAIN_Print_AVR1, "tbl_IMPOUNDS").Position = ItemCount
                 While ItemCount < Me.BindingContext(Me.DS_MAIN_Print_AVR1, "tbl_IMPOUNDS").Count
-                    ' Unlike the advance variants, this pass uses each row's own PAYMENT_DEPOSIT
+                    ' This pass uses each row's own PAYMENT_DEPOSIT
                     ' and a cutoff of exactly now.
                     If (CDate(WA_AbandonedDate(CDate(Format(DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).IMPOUND_END.ToString, "General Date")), DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).HOLD_TIME, DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).PAYMENT_DEPOSIT)) <= Now) Then
                         DS_MAIN_Print_AVR1.tbl_IMPOUNDS(ItemCount).ABANDONED = True

@@ -15,7 +15,7 @@ Partial Public Class MainWindow
         Try
             If Not ChangedRows Is Nothing Then
 
-                Me.oConnTowAdmin.Open()
+                If Me.oConnTowAdmin.State <> System.Data.ConnectionState.Open Then Me.oConnTowAdmin.Open()
 
                 TowAdminGlobal.DBLockedRetry = 0
                 TowAdminGlobal.DBLockedProceed = True

@@ -156,6 +156,7 @@ Partial Public Class MainWindow
         Catch exUpdate As Exception
 
             ' Reached for failures outside the retry loop, such as opening the connection.
+            DBLockedProceed = False
             AppendSB(Me.Name.ToString & ": Update90 (2)")
             AppendSB("Message: " & exUpdate.Message)
             AppendSB("Stack: " & exUpdate.StackTrace)

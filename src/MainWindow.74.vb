@@ -460,12 +460,16 @@ Partial Public Class MainWindow
             DBLockedFail = False
             While DBLocked
                 Try
-                    ' Index 0 requires at least one row in the table. An empty table raises an
-                    ' exception here, inside the retry handler.
-                    DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_INVOICE_NUMBER.Trim()
-                    DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_LOCATION.Trim()
-                    DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_NAME.Trim()
-                    DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_TYPE.Trim()
+                    ' Index 0 requires at least one readable row in the table. An empty table, a
+                    ' deleted first row or a null column raises an exception here, which is ignored
+                    ' because these results are not kept.
+                    Try
+                        DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_INVOICE_NUMBER.Trim()
+                        DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_LOCATION.Trim()
+                        DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_NAME.Trim()
+                        DS_tbl_LINKED_FILES1.tbl_LINKED_FILES(0).LINKED_FILE_TYPE.Trim()
+                    Catch
+                    End Try
 
                     Me.BindingContext(DS_tbl_LINKED_FILES1, "tbl_LINKED_FILES").EndCurrentEdit()
 
@@ -550,13 +554,14 @@ Partial Public Class MainWindow
         End Try
 
         ' The trim statements cover every row in tbl_LINKED_FILES, not just the rows saved here.
-        ' They run outside any Try, so a failure here reaches the caller as an exception.
+        ' A failure here still reaches the caller as an exception.
         If DBLockedProceed = True Then
             If oConnTowAdmin.State = ConnectionState.Closed Then
                 oConnTowAdmin.Open()
             End If
             ' One command object is reused, with its text replaced before each statement. The four
             ' updates run one after another on the same connection.
+            Try
             Using cmdTrim As New OleDbCommand("", oConnTowAdmin)
                 cmdTrim.CommandText = "UPDATE tbl_LINKED_FILES SET LINKED_FILE_INVOICE_NUMBER = LTRIM(RTRIM(LINKED_FILE_INVOICE_NUMBER))"
                 cmdTrim.ExecuteNonQuery()
@@ -567,12 +572,14 @@ Partial Public Class MainWindow
                 cmdTrim.CommandText = "UPDATE tbl_LINKED_FILES SET LINKED_FILE_TYPE = LTRIM(RTRIM(LINKED_FILE_TYPE))"
                 cmdTrim.ExecuteNonQuery()
             End Using
+            Finally
             ' Matches the save loop: the connection closes only when KeepDBConnectionOpen is not
             ' set.
             If KeepDBConnectionOpen Then
             Else
                 oConnTowAdmin.Close()
             End If
+            End Try
         End If
         ' True also when there were no changes to save, since the trim step still runs in that
         ' case.

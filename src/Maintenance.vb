@@ -179,7 +179,7 @@ Public Partial Class Maintenance
             End If
 
             ' 1/1/1901 is treated the same as a missing date.
-            If lblMAIDate.Text = "" Or lblMAIDate.Text = #1/1/1901# Then
+            If lblMAIDate.Text = "" OrElse lblMAIDate.Text = #1/1/1901# Then
                 MAIDate = "Unknown"
             Else
                 MAIDate = lblMAIDate.Text
@@ -222,7 +222,7 @@ Public Partial Class Maintenance
             ' delete buttons.
             lvwMaintenance.Items.Add(MAIRowID)
             lvwMaintenance.Items(Pointer).SubItems.Add(MAITruckNumber)
-            lvwMaintenance.Items(Pointer).SubItems.Add(FormatDateTime(MAIDate, DateFormat.ShortDate))
+            lvwMaintenance.Items(Pointer).SubItems.Add(If(MAIDate = "Unknown", MAIDate, FormatDateTime(MAIDate, DateFormat.ShortDate)))
             lvwMaintenance.Items(Pointer).SubItems.Add(FormatCurrency(MAICost, -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
             lvwMaintenance.Items(Pointer).SubItems.Add(MAIFuel.ToString)
             lvwMaintenance.Items(Pointer).SubItems.Add(MAIOdometer)
@@ -243,7 +243,7 @@ Public Partial Class Maintenance
         AddForm.ShowDialog(Me)
 
         ' The list is reloaded after the dialog closes, whatever the user did in it.
-        ViewReport(cboTruck.Text)
+        ViewReport(If(radSelectAll.Checked, "ALL", cboTruck.Text))
 
     End Sub
 
@@ -262,7 +262,7 @@ Public Partial Class Maintenance
 
         EditForm.ShowDialog(Me)
 
-        ViewReport(cboTruck.Text)
+        ViewReport(If(radSelectAll.Checked, "ALL", cboTruck.Text))
 
     End Sub
 
@@ -279,7 +279,7 @@ Public Partial Class Maintenance
 
         DeleteForm.ShowDialog(Me)
 
-        ViewReport(cboTruck.Text)
+        ViewReport(If(radSelectAll.Checked, "ALL", cboTruck.Text))
 
     End Sub
 
@@ -313,6 +313,7 @@ Public Partial Class Maintenance
                 clsXProc.Start()
             End If
 
+            Try
             ' Prints whatever the last ViewReport loaded; a count of zero means nothing has been
             ' viewed yet or the range was empty.
             If Me.BindingContext(DS_Maintenance1, "tbl_TRUCK_MAINTENANCE").Count > 0 Then
@@ -331,6 +332,8 @@ Public Partial Class Maintenance
 
             End If
 
+            Finally
+
             ' The counter is decremented on both branches, so WorkingBit is cleared only when the
             ' outermost call finishes.
             XProcessCount -= 1
@@ -340,6 +343,7 @@ Public Partial Class Maintenance
                 clsXProc = Nothing
                 GC.Collect()
             End If
+            End Try
 
         Else
 

@@ -28,7 +28,9 @@ Public Partial Class MaintenanceDelete
         End Try
 
         ' Runs after Fill because it reads the text of the labels bound to the loaded row.
-        DataStringBuilder()
+        If BindingContext(DS_Maintenance1, "tbl_TRUCK_MAINTENANCE").Count > 0 Then
+            DataStringBuilder()
+        End If
 
         ' Only Yes is disabled; No stays available to back out.
         If Security_Activate Then
@@ -67,7 +69,15 @@ Public Partial Class MaintenanceDelete
 
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
         DeleteRow()
-        UpdateDataSet()
+        Try
+            UpdateDataSet()
+        Catch exception_err As Exception
+            ProcessingPause = True
+            SplashPause = True
+            MsgBox("An error has been detected: " & vbCrLf & vbCrLf & exception_err.Message & vbCrLf & exception_err.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+            SplashPause = False
+            ProcessingPause = False
+        End Try
         Me.Close()
     End Sub
 

@@ -43,8 +43,9 @@ Public Partial Class NotesAddEdit
             Case "TXT", "TEXT"
                 If File.Exists(gvTempFileURL) Then
                     Try
-                        Dim objreader As New System.IO.StreamReader(gvTempFileURL)
-                        txtNotes.Text = objreader.ReadToEnd
+                        Using objreader As New System.IO.StreamReader(gvTempFileURL)
+                            txtNotes.Text = objreader.ReadToEnd
+                        End Using
                     Catch ex As Exception
                         AppendSB(Me.Name.ToString + ": MSC Open")
                         AppendSB("Message: " + ex.Message)
@@ -117,12 +118,17 @@ Public Partial Class NotesAddEdit
                 End If
         End Select
 
-        ' The audit log is written before the note. If the note save then fails or the lock wait
-        ' is declined, the audit rows are already stored. Both saves also run when the text was
-        ' empty or the delete was not confirmed; with nothing pending they change nothing.
-        Save_tbl_SECLOG()
-        Save_tbl_NOTES()
-        Me.Close()
+        ' The note is written before the audit log. If the note save fails or the lock wait is
+        ' declined, the pending change and its queued audit rows are discarded and the form stays
+        ' open. Both saves also run when the text was empty or the delete was not confirmed; with
+        ' nothing pending they change nothing.
+        If Save_tbl_NOTES() Then
+            Save_tbl_SECLOG()
+            Me.Close()
+        Else
+            DS_tbl_NOTES1.RejectChanges()
+            Clear_tbl_SECLOG()
+        End If
 
     End Sub
 

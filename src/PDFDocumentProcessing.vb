@@ -111,9 +111,9 @@ Partial Public Class PDFDocumentProcessing
                 End If
             Case "Time of impoundment"
                 If IsDBNull(parPCore.RowData("IMPOUND_END")) = False AndAlso parPCore.RowData.IMPOUND_END > "1/2/1901" Then
-                    ' "h:mm" is a 12-hour clock with no AM/PM marker, so 14:30 and 2:30 both print
-                    ' "2:30".
-                    Return parPCore.RowData.IMPOUND_END.ToString("h:mm")
+                    ' "h:mm tt" is a 12-hour clock with an AM/PM marker, so under en-US 14:30 prints
+                    ' "2:30 PM" and 2:30 prints "2:30 AM".
+                    Return parPCore.RowData.IMPOUND_END.ToString("h:mm tt")
                 Else
                     Return "-"
                 End If
@@ -246,7 +246,7 @@ Partial Public Class PDFDocumentProcessing
             Case "Time of impoundment"
                 If IsDBNull(parPCore.RowData("IMPOUND_END")) = False AndAlso parPCore.RowData.IMPOUND_END > "1/2/1901" Then
                     ' ToShortTimeString follows the current culture, so under en-US 14:30 prints
-                    ' "2:30 PM", unlike the fixed "h:mm" output of the first version.
+                    ' "2:30 PM", unlike the fixed "h:mm tt" pattern of the first version.
                     Return parPCore.RowData.IMPOUND_END.ToShortTimeString
                 Else
                     Return "-"

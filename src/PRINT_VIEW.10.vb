@@ -99,6 +99,8 @@ Partial Public Class PRINT_VIEW
                         ' Each invoice is saved on its own, so the lock prompt can come up once
                         ' per impound.
                         Save_tbl_PRINT_NOTICE_OF_IMPOUND()
+                        ' When the history row could not be saved, this impound's mark is undone.
+                        If DBLockedFail = True Then DS_Print_Update_Impounds1.tbl_IMPOUNDS(liRecord).RejectChanges()
 
                     Catch exc As Exception
                         AppendSB(Me.Name.ToString & ": UpdateImpoundNOI (4)")
@@ -313,7 +315,7 @@ Partial Public Class PRINT_VIEW
                     ' through Save_Print_Update_Impounds after the loop.
                     DS_Print_Update_Impounds1.tbl_IMPOUNDS(liRecord).PRINT_NOCAS = True
 
-                    DA_tbl_PRINT_NOTICE_OF_CUSTODY.SelectCommand.CommandText = "SELECT INVOICE_NUMBER, PRINT_DATE, PRINT_ID FROM tbl_PRINT_NOTICE_OF_IMPOUND WHERE INVOICE_NUMBER = 'X'"
+                    DA_tbl_PRINT_NOTICE_OF_CUSTODY.SelectCommand.CommandText = "SELECT INVOICE_NUMBER, PRINT_DATE, PRINT_ID FROM tbl_PRINT_NOTICE_OF_CUSTODY WHERE INVOICE_NUMBER = 'X'"
 
                     Try
 
@@ -344,6 +346,8 @@ Partial Public Class PRINT_VIEW
                         DS_tbl_PRINT_NOTICE_OF_CUSTODY1.tbl_PRINT_NOTICE_OF_CUSTODY.Addtbl_PRINT_NOTICE_OF_CUSTODYRow(lInvoice, Now())
 
                         Save_tbl_PRINT_NOTICE_OF_CUSTODY()
+                        ' When the history row could not be saved, this impound's mark is undone.
+                        If DBLockedFail = True Then DS_Print_Update_Impounds1.tbl_IMPOUNDS(liRecord).RejectChanges()
 
                     Catch exc As Exception
                         AppendSB(Me.Name.ToString & ": UpdateImpoundNOCAS (4)")

@@ -82,6 +82,14 @@ Partial Public Class PRINT_VIEW
 
                     Save_tbl_PRINT_AVR()
 
+                    ' When the log row could not be saved, this invoice's mark is undone so the
+                    ' impound is not written as printed without a log row.
+                    If DBLockedFail = True Then
+                        DS_Print_Update_Impounds1.tbl_IMPOUNDS(linenumber).RejectChanges()
+                        AppendSB(Name.ToString() & ": UpdateImpoundAVR (3) Print log not saved: " & INVOICE_NUMBER)
+                        LogGSB()
+                    End If
+
                 Catch ex As Exception
                     AppendSB(Name.ToString() & ": UpdateImpoundAVR (4)")
                     AppendSB("Message: " + ex.Message)

@@ -138,6 +138,10 @@ Partial Public Class PRINT_VIEW
                        MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
                 SplashPause = False
                 ProcessingPause = False
+            Finally
+                If streamToPrint IsNot Nothing Then
+                    streamToPrint.Close()
+                End If
             End Try
         Else
             ' The pause flag is raised only while this message box is open.
@@ -174,7 +178,7 @@ Partial Public Class PRINT_VIEW
         End While
 
         ' If more lines exist, print another page.
-        If line IsNot Nothing Then
+        If line IsNot Nothing AndAlso streamToPrint.Peek() >= 0 Then
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False
@@ -268,6 +272,7 @@ Partial Public Class PRINT_VIEW
         Else
             ProcessingPause = True
             MsgBox("Unknown Print Viewer, Unable to Print", MsgBoxStyle.OkOnly, "Print Document")
+            ProcessingPause = False
         End If
 
     End Sub

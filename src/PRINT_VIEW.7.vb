@@ -137,6 +137,8 @@ Partial Public Class PRINT_VIEW
                 While DBLocked = True
                     Try
                         Try
+                            ' Each attempt, including a retry, reads from the local database.
+                            OleDbConnection1.ConnectionString = SetConnectionString("MDE", "", "USELOCAL", False)
                             ' Opening an already open connection throws, so it is opened only when
                             ' closed.
                             If (OleDbConnection1.State = ConnectionState.Closed) Then
@@ -232,6 +234,7 @@ Partial Public Class PRINT_VIEW
 
                             If Not (vDataSetChanges Is Nothing) Then
                                 Try
+                                    OleDbConnection1.ConnectionString = SetConnectionString("MDE", "", "USELOCAL", False)
                                     OleDbConnection1.Open()
                                     DA_tbl_PRINT_CONFIG.Update(vDataSetChanges)    'Updates tables in database.
                                     DS_tbl_PRINT_CONFIG1.Merge(vDataSetChanges)    'Apply changes from table to the dataset.

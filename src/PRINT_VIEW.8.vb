@@ -479,6 +479,7 @@ Partial Public Class PRINT_VIEW
             ' Single quotes in the invoice number are doubled so the value stays one SQL string
             ' literal. The count is the number of LIEN FEE rows already on the invoice.
             LienFeeCount = Load_tbl_CHARGES_IMPOUND(" WHERE (INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "') AND (CHARGE_DESCRIPTION = 'LIEN FEE')")
+            If DBLockedFail Then Exit Sub
             If LienFeeCount > 0 Then
                 ' Below the limit another fee row is added. With parMaxCount 2 and one existing
                 ' fee, a second is added. With two existing fees, the first is only repriced when

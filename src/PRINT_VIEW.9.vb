@@ -178,27 +178,27 @@ Partial Public Class PRINT_VIEW
                         Select Case ReportType
                             Case "CR_CA_INF1126"
                                 ' Only row 0 is stamped, and the empty check above means it
-                                ' exists. Formatting Now and converting back keeps the date and
+                                ' exists. Taking the date part of Now keeps the date and
                                 ' drops the time, so 3:45 PM becomes midnight of the same day.
-                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_INF1126_PRINT = CDate(Format(Now, "MM/dd/yyyy"))
+                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_INF1126_PRINT = Now.Date
                                 RecalculateTitleNumber = True
                             Case "CR_CA_INF70"
-                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_INF1126_PRINT = CDate(Format(Now, "MM/dd/yyyy"))
+                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_INF1126_PRINT = Now.Date
                                 RecalculateTitleNumber = True
                             Case "CR_CA_REG656"
-                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_INF1126_PRINT = CDate(Format(Now, "MM/dd/yyyy"))
+                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_INF1126_PRINT = Now.Date
                                 RecalculateTitleNumber = True
                             Case "CR_CA_REG656_LB2"
-                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_INF1126_PRINT = CDate(Format(Now, "MM/dd/yyyy"))
+                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_INF1126_PRINT = Now.Date
                                 RecalculateTitleNumber = True
                             Case "CR_CA_REG280"
-                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT = CDate(Format(Now, "MM/dd/yyyy"))
+                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT = Now.Date
                                 RecalculateTitleNumber = True
                             Case "CR_CA_REG668"
-                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT = CDate(Format(Now, "MM/dd/yyyy"))
+                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT = Now.Date
                                 RecalculateTitleNumber = True
                             Case "CR_CA_REG684"
-                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT = CDate(Format(Now, "MM/dd/yyyy"))
+                                DS_tbl_LIEN_CA1.tbl_LIEN_CA(0).CA_REG6xx_PRINT = Now.Date
                                 RecalculateTitleNumber = True
                         End Select
 
@@ -215,9 +215,8 @@ Partial Public Class PRINT_VIEW
 
                             'UpDate table
                             If UpdateDS_tbl_LIEN_CA IsNot Nothing Then
-                                ' Exceptions here are handled locally and never reach the
-                                ' lock-retry catch below. A locked database during this update is
-                                ' shown by message box, not retried.
+                                ' Lock errors here are passed on to the lock-retry catch below.
+                                ' Other errors are handled locally and shown by message box.
                                 Try
                                     OleDbConnection1.Open()
                                     ' Order matters here. Update writes the change set, Merge
@@ -228,6 +227,7 @@ Partial Public Class PRINT_VIEW
                                     DS_tbl_LIEN_CA1.Merge(UpdateDS_tbl_LIEN_CA)
                                     DS_tbl_LIEN_CA1.AcceptChanges()
                                 Catch ex As Exception
+                                    If DBException(ex.Message.ToString) Then Throw ex
 
                                     'Log Error
                                     AppendSB(Me.Name.ToString & ": Save LienCA (1)")
@@ -241,6 +241,7 @@ Partial Public Class PRINT_VIEW
                                     MsgBox("An error has been detected: " & vbNewLine & vbNewLine & ex.Message & vbNewLine & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
                                     SplashPause = False
                                     ProcessingPause = False
+                                    DBLockedFail = True
 
                                 Finally
                                     ' The outer Finally closes the connection again. Closing an

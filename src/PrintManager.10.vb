@@ -119,7 +119,7 @@ Partial Public Class PrintManager
                         ProcessingPause = True
                         SplashPause = True
                         MsgBox("Postage rates need to be numbers", vbOKOnly, "Invalid Postage Rates")
-                        ProcessingPause = False
+                        SplashPause = False
                         ProcessingPause = False
                     Else
 
@@ -165,8 +165,8 @@ Partial Public Class PrintManager
                                     ProcessingPause = True
                                     SplashPause = True
                                     MsgBox("Unable to print invoice number " + COMlvwPrintList.CheckedItems(CountTemp).SubItems(1).Text, vbOKOnly, "Unable to Determine Addressee")
+                                    SplashPause = False
                                     ProcessingPause = False
-                                    ProcessingPause = True
 
                             End Select
 
@@ -384,7 +384,7 @@ Partial Public Class PrintManager
                             ProcessingPause = True
                             SplashPause = True
                             MsgBox("Postage rates need to be numbers", vbOKOnly, "Invalid Postage Rates")
-                            ProcessingPause = False
+                            SplashPause = False
                             ProcessingPause = False
                         Else
 
@@ -430,8 +430,8 @@ Partial Public Class PrintManager
                                         ProcessingPause = True
                                         SplashPause = True
                                         MsgBox("Unable to print invoice number " + COMlvwPrintList.CheckedItems(CountTemp).SubItems(1).Text, vbOKOnly, "Unable to Determine Addressee")
+                                        SplashPause = False
                                         ProcessingPause = False
-                                        ProcessingPause = True
 
                                 End Select
 

@@ -47,7 +47,8 @@ Partial Public Class PrintManager
                             PrintManagerActive = True
                             ' The timer stays stopped for the whole job because ShowDialog below
                             ' keeps pumping messages, and a live timer would tick again inside the
-                            ' dialog. Finally restarts it only while chkActivatePM is checked.
+                            ' dialog. Finally restarts it only while chkActivatePM is checked and
+                            ' debug mode is off.
                             Timer2.Stop()
                             Dim _RowCount As Integer
                             Dim prt_rpt As Boolean = False
@@ -303,7 +304,7 @@ Partial Public Class PrintManager
                         Finally
                             GC.Collect()
                             PrintManagerActive = False
-                            If chkActivatePM.Checked Then
+                            If chkActivatePM.Checked AndAlso Not gvDebugMode = "DEBUG" Then
                                 Timer2.Start()
                             End If
                         End Try
@@ -323,6 +324,8 @@ Partial Public Class PrintManager
                    & vbNewLine & ex.StackTrace, MsgBoxStyle.OkOnly, Text.ToString & " Error")
             SplashPause = False
             ProcessingPause = False
+            TimerBypass = False
+            WorkingBit = False
         Finally
             ' All loaded tables are cleared after every tick, so each poll reads fresh rows.
             DS_tbl_PRINT_MGR2.Clear()

@@ -303,6 +303,9 @@ Partial Public Class PrintManager
                         Next
                     End If
                 Catch exErr As Exception
+                    ' Keep intListCount in step with the list, in case an item was added before
+                    ' the error.
+                    intListCount = COMlvwPrintList.Items.Count
                     ' The "(1)" tag marks a failure inside a single print log row, as opposed to
                     ' "(2)" for the whole method.
                     TowAdminGlobal.AppendSB(Me.Name.ToString & ": FillPrintList (1)")
@@ -566,6 +569,9 @@ Partial Public Class PrintManager
                         intListCount += 1
                     End If
                 Catch exErr As Exception
+                    ' Keep intListCount in step with the list, in case an item was added before
+                    ' the error.
+                    intListCount = COMlvwPrintList.Items.Count
                     ' This uses the same tag text as FillCOMlvwPrintList, so log entries alone do
                     ' not show which of the two methods failed.
                     TowAdminGlobal.AppendSB(Me.Name.ToString & ": FillPrintList (1)")

@@ -183,7 +183,7 @@ Partial Public Class PrintManager
 
                             MsgBox("Postage Rates and Certified Bundle need to be numbers", MsgBoxStyle.OkOnly + MsgBoxStyle.OkOnly, "Invalid Postage Rates / Certified Number")
 
-                            ProcessingPause = False
+                            SplashPause = False
                             ProcessingPause = False
                         Else
                             DS_xds_ADDRESS1.xds_ADDRESS.Clear()
@@ -265,7 +265,7 @@ Partial Public Class PrintManager
                                         MsgBox("Unable to print invoice number " + COMlvwPrintList.CheckedItems(i).SubItems(1).Text, MsgBoxStyle.OkOnly, "Unable to Determine Addressee")
 
                                         ProcessingPause = False
-                                        ProcessingPause = True
+                                        SplashPause = False
                                 End Select
 
                                 sCustomerName = COMlvwPrintList.CheckedItems(i).SubItems(4).Text

@@ -473,6 +473,16 @@ Partial Public Class PrintManager
                 SplashPause = False
                 ProcessingPause = False
 
+            Finally
+                If streamToPrint IsNot Nothing Then
+                    streamToPrint.Close()
+                    streamToPrint = Nothing
+                End If
+                If printFont IsNot Nothing Then
+                    printFont.Dispose()
+                    printFont = Nothing
+                End If
+
             End Try
 
         Else
@@ -507,7 +517,7 @@ Partial Public Class PrintManager
         Loop
 
         ' If more lines exist, print another page.
-        If (line Is Nothing) = False Then
+        If (line Is Nothing) = False AndAlso streamToPrint.Peek() >= 0 Then
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False

@@ -295,12 +295,19 @@ Partial Public Class PropertyManager
                 Dim tempName As New System.Text.StringBuilder
                 Dim theDateTime As System.DateTime = Now
                 ' The suffix is day, hour, minute and second only. For example, the 15th at
-                ' 14:03:07 gives "15140307_Comments.txt". The same time on the 15th of another
-                ' month gives the same name, and append=False overwrites that file.
+                ' 14:03:07 gives "15140307_Comments.txt". If that name is already in use, a
+                ' number is added, such as "15140307_2_Comments.txt", so no earlier file is replaced.
                 tempName.Insert(0, Format(theDateTime, "dd"))
                 tempName.Append(Format(theDateTime, "HH"))
                 tempName.Append(Format(theDateTime, "mm"))
                 tempName.Append(Format(theDateTime, "ss"))
+                Dim stampName As String = tempName.ToString
+                Dim copyNumber As Integer = 1
+                Do While System.IO.File.Exists(TowAdminGlobal.TAFiles(True, "PAM", "", True) & TowAdminGlobal.PAMLFInvoice & "\" & tempName.ToString & "_Comments.txt")
+                    copyNumber = copyNumber + 1
+                    tempName.Length = 0
+                    tempName.Append(stampName & "_" & copyNumber.ToString)
+                Loop
 
                 Dim tempFile As New System.IO.StreamWriter(TowAdminGlobal.TAFiles(True, "PAM", "", True) & TowAdminGlobal.PAMLFInvoice & "\" & tempName.ToString & "_Comments.txt", False)
                 tempFile.Write(PAMtxtComments.Text.ToString)

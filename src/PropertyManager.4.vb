@@ -324,6 +324,7 @@ Partial Public Class PropertyManager
         'bring on the customer account manager
         Dim f As New CustomerAccountManager
         f.ShowDialog(Me)
+        f.Dispose()
         ' ShowDialog blocks until the customer manager closes. The form is then shown again, and
         ' the billing combo is rebuilt so any accounts added there appear.
         MyBase.Show()

@@ -275,18 +275,39 @@ Partial Public Class PropertyManager
             ' prefix from the current time. For example, report.pdf linked at 14:05:09 is stored
             ' as 140509_report.pdf. The label keeps the name actually used so the stored row
             ' matches the copied file.
-            If System.IO.File.Exists(ServerDir & GetFileName(XOpen.FileName)) = True Then
-                Dim XSB As New StringBuilder
-                Dim LNow As Date = Now
-                XSB.Insert(0, Format(LNow, "HH"))
-                XSB.Append(Format(LNow, "mm"))
-                XSB.Append(Format(LNow, "ss"))
-                System.IO.File.Copy(XOpen.FileName, ServerDir & XSB.ToString & "_" & GetFileName(XOpen.FileName))
-                PAMlblLinkedFileNameData.Text = XSB.ToString & "_" & GetFileName(XOpen.FileName)
-            Else
-                System.IO.File.Copy(XOpen.FileName, ServerDir & GetFileName(XOpen.FileName))
-                PAMlblLinkedFileNameData.Text = GetFileName(XOpen.FileName)
-            End If
+            Try
+                If System.IO.File.Exists(ServerDir & GetFileName(XOpen.FileName)) = True Then
+                    Dim XSB As New StringBuilder
+                    Dim LNow As Date = Now
+                    XSB.Insert(0, Format(LNow, "HH"))
+                    XSB.Append(Format(LNow, "mm"))
+                    XSB.Append(Format(LNow, "ss"))
+                    System.IO.File.Copy(XOpen.FileName, ServerDir & XSB.ToString & "_" & GetFileName(XOpen.FileName))
+                    PAMlblLinkedFileNameData.Text = XSB.ToString & "_" & GetFileName(XOpen.FileName)
+                Else
+                    System.IO.File.Copy(XOpen.FileName, ServerDir & GetFileName(XOpen.FileName))
+                    PAMlblLinkedFileNameData.Text = GetFileName(XOpen.FileName)
+                End If
+            Catch ex As Exception
+                AppendSB(Me.Name.ToString & ": PAM LinkedAdd (4)")
+                AppendSB("Message: " & ex.Message)
+                AppendSB("Stack: " & ex.StackTrace)
+                LogGSB()
+                ProcessingPause = True
+                SplashPause = True
+                MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, 0, Me.Text.ToString & " Error")
+                SplashPause = False
+                ProcessingPause = False
+                BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").CancelCurrentEdit()
+                XProcessCount -= 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                    XlocalProcess = Nothing
+                    GC.Collect()
+                End If
+                Exit Sub
+            End Try
             PAMlblLinkedFileLocationData.Text = TAFiles(False, "PAM", "", True) & PAMLFInvoice & "\"
             PAMlblLinkedFileInvoiceNumberData.Text = PAMLFInvoice
             PAMlblLinkedFileTypeData.Text = "PAM"

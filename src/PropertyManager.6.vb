@@ -482,7 +482,15 @@ Partial Public Class PropertyManager
                     DA_Linked_Files.UpdateCommand.CommandText = OriginalCommandText_Linked_Files
 
                 Catch ex As Exception
-
+                    AppendSB(Me.Name.ToString & ": Save_tbl_PROPERTY - Account Number")
+                    AppendSB("Message: " & ex.Message)
+                    AppendSB("Stack: " & ex.StackTrace)
+                    LogGSB()
+                    ProcessingPause = True
+                    SplashPause = True
+                    MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Text.ToString & " Error")
+                    SplashPause = False
+                    ProcessingPause = False
                 Finally
                     OleDbConnection1.Close()
                 End Try

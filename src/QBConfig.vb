@@ -263,7 +263,11 @@ Partial Public Class QBConfig
                 ' each "." for its default text.
                 DS_tbl_QB_PARAMETERS1.tbl_QB_PARAMETERS.Addtbl_QB_PARAMETERSRow(".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", False, False)
                 Save_tbl_QB_PARAMETERS()
-                Load_tbl_QB_PARAMETERS()
+                If DBLockedProceed Then
+                    Load_tbl_QB_PARAMETERS()
+                Else
+                    DS_tbl_QB_PARAMETERS1.RejectChanges()
+                End If
             End If
         Else
 

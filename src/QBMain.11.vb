@@ -24,6 +24,8 @@ Partial Public Class QBMain
             xReturn.Start()
         End If
 
+        Try
+
         Dim XDateFrom_Day As String = DatePart(DateInterval.Day, PMTdtpDateFrom.Value)
         Dim XDateFrom_Month As String = DatePart(DateInterval.Month, PMTdtpDateFrom.Value)
         Dim XDateFrom_Year As String = DatePart(DateInterval.Year, PMTdtpDateFrom.Value)
@@ -137,6 +139,7 @@ Partial Public Class QBMain
         AppendSB("Load complete!")
         LogGSB()
 
+        Finally
         'End processing thread - back to normal
         XProcessCount -= 1
         ' Only the last search to finish clears WorkingBit and releases the progress object.
@@ -146,6 +149,7 @@ Partial Public Class QBMain
             xReturn = Nothing
             GC.Collect()
         End If
+        End Try
 
 
     End Sub

@@ -435,7 +435,11 @@ Partial Public Class QBMain
             LBuff.Append(Chr(9))
             LBuff.Append(DS_tbl_CHARGES1.tbl_CHARGES(CurrentCount).CHARGE_DESCRIPTION.ToString) 'Description
             LBuff.Append(Chr(9))
-            LBuff.Append("Towing")
+            If DS_tbl_QB_PARAMETERS1.tbl_QB_PARAMETERS(0).QB_DEFAULT_ACCOUNT.ToString = "." Or DS_tbl_QB_PARAMETERS1.tbl_QB_PARAMETERS(0).QB_DEFAULT_ACCOUNT.ToString = "" Then
+                LBuff.Append("Towing")
+            Else
+                LBuff.Append(DS_tbl_QB_PARAMETERS1.tbl_QB_PARAMETERS(0).QB_DEFAULT_ACCOUNT.ToString)
+            End If
             LBuff.Append(Chr(9))
             LBuff.Append(DS_tbl_CHARGES1.tbl_CHARGES(CurrentCount).CHARGE_BASE.ToString) 'Price
             LBuff.Append(Chr(9))

@@ -539,7 +539,7 @@ Partial Public Class QBMain
             ' Cleared before each merge; otherwise the previous invoice's charges would stay in
             ' the table and be written again on this one.
             DS_tbl_CHARGES_IMPOUND2.Clear()                                                                      ' first clear the table
-            DS_tbl_CHARGES_IMPOUND2.Merge(DS_tbl_CHARGES_IMPOUND1.tbl_CHARGES_IMPOUND.Select("INVOICE_NUMBER = '" & DS_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(qry_IMPOUND_INFORow).INVOICE_NUMBER.ToString & "'"))
+            DS_tbl_CHARGES_IMPOUND2.Merge(DS_tbl_CHARGES_IMPOUND1.tbl_CHARGES_IMPOUND.Select("INVOICE_NUMBER = '" & DS_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(qry_IMPOUND_INFORow).INVOICE_NUMBER.ToString.Replace("'", "''") & "'"))
             CHARGES_IMPOUNDCount = BindingContext(DS_tbl_CHARGES_IMPOUND2, "tbl_CHARGES_IMPOUND").Count
 
             Dim _CHARGES_IMPOUND_CHARGE_TOTAL As Double
@@ -547,7 +547,7 @@ Partial Public Class QBMain
             Do Until CHARGES_IMPOUNDRow = CHARGES_IMPOUNDCount '  do once for each tow call row
                 ' Amount is base rate times quantity, written without rounding; 12.50 × 2 gives
                 ' -25.
-                _CHARGES_IMPOUND_CHARGE_TOTAL = Convert.ToSingle(DS_tbl_CHARGES_IMPOUND2.tbl_CHARGES_IMPOUND(CHARGES_IMPOUNDRow).CHARGE_BASE_RATE) * DS_tbl_CHARGES_IMPOUND2.tbl_CHARGES_IMPOUND(CHARGES_IMPOUNDRow).CHARGE_QTY
+                _CHARGES_IMPOUND_CHARGE_TOTAL = Convert.ToDouble(DS_tbl_CHARGES_IMPOUND2.tbl_CHARGES_IMPOUND(CHARGES_IMPOUNDRow).CHARGE_BASE_RATE) * DS_tbl_CHARGES_IMPOUND2.tbl_CHARGES_IMPOUND(CHARGES_IMPOUNDRow).CHARGE_QTY
                 sbINV.Append(vbNewLine)
                 sbINV.Append("SPL")
                 sbINV.Append(Chr(9))
@@ -682,9 +682,9 @@ Partial Public Class QBMain
             sbINV.Append("ENDTRNS")
 
             ' The row is added to the in-memory history table only; this method does not save it.
-            ' Format followed by CDate drops the time, so only today's date is logged.
+            ' Taking the date part of Now drops the time, so only today's date is logged.
             DS_tbl_QB_HISTORY1.tbl_QB_HISTORY.Addtbl_QB_HISTORYRow _
-            (TowAdminGlobal.Security_Alias, DS_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(qry_IMPOUND_INFORow).INVOICE_NUMBER.ToString, 0, 1, CDate(Format(Now, "MM/dd/yyyy")), "INV-I")
+            (TowAdminGlobal.Security_Alias, DS_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(qry_IMPOUND_INFORow).INVOICE_NUMBER.ToString, 0, 1, Now.Date, "INV-I")
 
             qry_IMPOUND_INFORow += 1
         Loop 'loop 4 for a single tow call

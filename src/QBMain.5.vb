@@ -550,10 +550,10 @@ Partial Public Class QBMain
             Dim InvCharges As Integer = BindingContext(DS_tbl_CHARGES_TRANSPORT2, "tbl_CHARGES_TRANSPORT").Count
             While InvCharge < InvCharges
                 Dim ChargeAmt As Double
-                ' The base rate is converted to Single before it is multiplied by the quantity.
+                ' The base rate is converted to Double before it is multiplied by the quantity.
                 ' The result is not rounded to two decimals, unlike the other split amounts.
                 ' Example: 12.5 × 3 is written as -37.5.
-                ChargeAmt = System.Convert.ToSingle(DS_tbl_CHARGES_TRANSPORT2.tbl_CHARGES_TRANSPORT(InvCharge).CHARGE_BASE_RATE) * DS_tbl_CHARGES_TRANSPORT2.tbl_CHARGES_TRANSPORT(InvCharge).CHARGE_QTY
+                ChargeAmt = System.Convert.ToDouble(DS_tbl_CHARGES_TRANSPORT2.tbl_CHARGES_TRANSPORT(InvCharge).CHARGE_BASE_RATE) * DS_tbl_CHARGES_TRANSPORT2.tbl_CHARGES_TRANSPORT(InvCharge).CHARGE_QTY
 
                 '>>>>>>>>>>>>>>>>>>>>>>>>>>>>>>>
                 '>>>>>>>> CHARGE ITEM LINES
@@ -703,9 +703,9 @@ Partial Public Class QBMain
             ' ENDTRNS closes the block opened by the TRNS header. Every header needs exactly one.
             QB_Export_String.Append("ENDTRNS") '43 End of Transaction
 
-            ' One history row is added per exported invoice, typed "INV-T". Formatting Now as a
-            ' date and converting it back removes the time part.
-            DS_tbl_QB_HISTORY1.tbl_QB_HISTORY.Addtbl_QB_HISTORYRow(Security_Alias, DS_qry_TRANSPORT_INFO1.qry_TRANSPORT_INFO(i).INVOICE_NUMBER.ToString, 0, 1, CDate(Format(Now, "MM/dd/yyyy")), "INV-T")
+            ' One history row is added per exported invoice, typed "INV-T". Taking the date part
+            ' of Now removes the time part.
+            DS_tbl_QB_HISTORY1.tbl_QB_HISTORY.Addtbl_QB_HISTORYRow(Security_Alias, DS_qry_TRANSPORT_INFO1.qry_TRANSPORT_INFO(i).INVOICE_NUMBER.ToString, 0, 1, Now.Date, "INV-T")
         Next
 
         Return QB_Export_String.ToString

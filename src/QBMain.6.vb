@@ -112,7 +112,7 @@ Partial Public Class QBMain
                     DS_tbl_PAYMENTS_IMPOUND1.tbl_PAYMENTS_IMPOUND(rowPayment).INVOICE_NUMBER.ToString, _
                     DS_tbl_PAYMENTS_IMPOUND1.tbl_PAYMENTS_IMPOUND(rowPayment).PAYMENT_ID.ToString, _
                     1, _
-                    Format(Now(), "MM/dd/yyyy"), _
+                    Now.Date, _
                     "PMT-I" _
             )
             'Increment the account
@@ -223,7 +223,7 @@ Partial Public Class QBMain
                     DS_tbl_PAYMENTS_TRANSPORT1.tbl_PAYMENTS_TRANSPORT(rowPayment).INVOICE_NUMBER.ToString, _
                     DS_tbl_PAYMENTS_TRANSPORT1.tbl_PAYMENTS_TRANSPORT(rowPayment).PAYMENT_ID.ToString, _
                     1, _
-                    Format(Now(), "MM/dd/yyyy"), _
+                    Now.Date, _
                     "PMT-T" _
             )
 
@@ -435,7 +435,7 @@ Partial Public Class QBMain
                     AppendSB("Creating QB import file...")
 
                     ' StreamWriter(path) writes UTF-8 without a byte order mark.
-                    Dim sw As New StreamWriter(sFileName)
+                    Using sw As New StreamWriter(sFileName)
 
                     ' CreateIIF runs while the file is open and adds the history rows as it goes.
                     sw.Write(CreateIIF())
@@ -443,6 +443,7 @@ Partial Public Class QBMain
                     ' The file is closed before the history is saved, so history is recorded only
                     ' after the whole file has been written.
                     sw.Close()
+                    End Using
 
                     'Save the history that was created.
                     Save_tbl_QB_HISTORY()

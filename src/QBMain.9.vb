@@ -567,8 +567,9 @@ LogGSB()
 
     Private Sub mnuHistory_Click(sender As Object, e As System.EventArgs) Handles mnuHistory.Click
 
-        Dim ShowQBHistory As New QBHistory
-        ShowQBHistory.ShowDialog(Me)
+        Using ShowQBHistory As New QBHistory
+            ShowQBHistory.ShowDialog(Me)
+        End Using
 
     End Sub
 

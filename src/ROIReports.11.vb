@@ -96,6 +96,7 @@ Partial Public Class ROIReports
                 SplashProgress = 1
                 XProcessingAlert.Start()
             End If
+            Try
             Dim _CheckOK As Boolean = False
             If COMcboEmployee.Text <> "" Then
                 AppendSB("Print Commission Report...")
@@ -193,6 +194,7 @@ Partial Public Class ROIReports
                 End If
 
             End If
+            Finally
             LogGSB()
             XProcessCount -= 1
             If XProcessCount <= 0 Then
@@ -201,6 +203,7 @@ Partial Public Class ROIReports
                 XProcessingAlert = Nothing
                 GC.Collect()
             End If
+            End Try
         Else
             DBLockedFail = True
             AppendSB(Name.ToString & ": No Printer Detected")

@@ -150,7 +150,7 @@ Partial Public Class ROIReports
                         Invoice = lblTRKInvoice.Text
                     End If
                     ProcessingPause = True
-                    ' The loop continues after this message, and a row is still added below.
+                    ' The loop continues after this message, but no row is added for this invoice.
                     MsgBox("This report has detected an invoice with no truck number assigned. Please correct this and re-run the report. Invoice Number is " & Invoice, MsgBoxStyle.OkOnly, "Null Truck Number Detected")
                     ProcessingPause = False
                 Else
@@ -222,15 +222,17 @@ Partial Public Class ROIReports
                 End If
 
                 'Write new record
-                DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(AgencyHourly * Hours,
-                                                                0,
-                                                                Invoice,
-                                                                (PeriodPickupDist * PeriodPickupRate) + (PeriodDropDist * PeriodDropRate),
-                                                                MisC,
-                                                                PeriodTotal,
-                                                                #1/1/1901#,
-                                                                Hours,
-                                                                Truck)
+                If lblTRKTruckNumber.Text <> "" Then
+                    DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(AgencyHourly * Hours,
+                                                                    0,
+                                                                    Invoice,
+                                                                    (PeriodPickupDist * PeriodPickupRate) + (PeriodDropDist * PeriodDropRate),
+                                                                    MisC,
+                                                                    PeriodTotal,
+                                                                    #1/1/1901#,
+                                                                    Hours,
+                                                                    Truck)
+                End If
 
                 'Change position
                 Counter += 1
@@ -386,15 +388,17 @@ Partial Public Class ROIReports
                 End If
 
                 'Write new record
-                DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(AgencyHourly * Hours,
-                                                                0,
-                                                                Invoice,
-                                                                TotalCharge,
-                                                                MisC,
-                                                                PeriodTotal,
-                                                                #1/1/1901#,
-                                                                Hours,
-                                                                Truck)
+                If lblTRKTrnTruckNumber.Text <> "" Then
+                    DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(AgencyHourly * Hours,
+                                                                    0,
+                                                                    Invoice,
+                                                                    TotalCharge,
+                                                                    MisC,
+                                                                    PeriodTotal,
+                                                                    #1/1/1901#,
+                                                                    Hours,
+                                                                    Truck)
+                End If
 
                 'Change position
                 Counter += 1

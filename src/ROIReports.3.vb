@@ -193,12 +193,12 @@ Partial Public Class ROIReports
                     Else
                         myImpoundDropRate = Me.lblTRKIMPDropRate.Text
                     End If
+                    ' Argument order must follow the typed table's column order. Base income is hourly
+                    ' rate times hours, expenditures start at 0, and #1/1/1901# fills the date.
+                    ' Mileage is pickup plus drop. For example, 5 miles at 2.50 plus 10 miles at 3.00
+                    ' gives 42.50.
+                    DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(myBaseRate * myTowHours, 0, myInvoiceNum, (myImpoundPickupDist * myImpoundPickupRate) + (myImpoundDropDist * myImpoundDropRate), myMisc, myPaymentBase, #1/1/1901#, myTowHours, myRunDate)
                 End If
-                ' Argument order must follow the typed table's column order. Base income is hourly
-                ' rate times hours, expenditures start at 0, and #1/1/1901# fills the date.
-                ' Mileage is pickup plus drop. For example, 5 miles at 2.50 plus 10 miles at 3.00
-                ' gives 42.50.
-                DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(myBaseRate * myTowHours, 0, myInvoiceNum, (myImpoundPickupDist * myImpoundPickupRate) + (myImpoundDropDist * myImpoundDropRate), myMisc, myPaymentBase, #1/1/1901#, myTowHours, myRunDate)
                 myCount = myCount + 1
                 BindingContext.Item(DS_ROI_Truck_Impound1, "qry_IMPOUND_INFO").Position = myCount
             End While
@@ -314,8 +314,8 @@ Partial Public Class ROIReports
                     End If
                     ' Transport hours are always computed with the hourly-agency flag False.
                     myTowHours = HoursWorked(myTransportStart, myTransportEnd, False)
+                    DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(myBaseRate * myTowHours, 0, myInvoiceNum, myTransportTowMileageRate, myMisc, myPaymentBase, #1/1/1901#, myTowHours, myRunDate)
                 End If
-                DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(myBaseRate * myTowHours, 0, myInvoiceNum, myTransportTowMileageRate, myMisc, myPaymentBase, #1/1/1901#, myTowHours, myRunDate)
                 myCount = myCount + 1
                 BindingContext.Item(DS_ROI_Truck_Transport1, "qry_TRANSPORT_INFO").Position = myCount
                 SplashProgress = SplashProgress + 1

@@ -291,12 +291,12 @@ Partial Public Class ROIReports
                         Else
                             TruckDropRate = CSng(lblTRKIMPDropRate.Text)
                         End If
-                    End If
 
-                    ' The first value is hourly rate times hours, for example 85 × 2.5 = 212.5.
-                    ' The fourth is pickup plus drop mileage charge, for example 10 × 3 + 12 × 2.5
-                    ' = 60. Expenditures start at 0 and are added per truck later.
-                    DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(CDbl(TruckAgencyHourly * TruckMilesHour), 0, TruckName, CDbl(TruckPickupDist * TruckPickupRate + TruckDropDist * TruckDropRate), CDbl(TruckTotalCharge), CDbl(TruckPaymentBase), #1/1/1901#, CDbl(TruckMilesHour), TruckNumber)
+                        ' The first value is hourly rate times hours, for example 85 × 2.5 = 212.5.
+                        ' The fourth is pickup plus drop mileage charge, for example 10 × 3 + 12 × 2.5
+                        ' = 60. Expenditures start at 0 and are added per truck later.
+                        DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(CDbl(TruckAgencyHourly * TruckMilesHour), 0, TruckName, CDbl(TruckPickupDist * TruckPickupRate + TruckDropDist * TruckDropRate), CDbl(TruckTotalCharge), CDbl(TruckPaymentBase), #1/1/1901#, CDbl(TruckMilesHour), TruckNumber)
+                    End If
 
                     CounterTruck += 1
                     ' The loop body reads the record through the lbl controls, not the row, so
@@ -425,11 +425,11 @@ Partial Public Class ROIReports
                         End If
                         ' Transport jobs always pass False for the flat flag, unlike impounds.
                         TruckMilesHour = CSng(HoursWorked(TruckImpoundStart, TruckImpoundEnd, False))
-                    End If
 
-                    ' Uses the same column layout as the impound rows, so the grouped query sums
-                    ' both kinds of job together per truck.
-                    DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(CDbl(TruckAgencyHourly * TruckMilesHour), 0, TruckName, CDbl(TruckMileageDelivered), CDbl(TruckTotalCharge), CDbl(TruckPaymentBase), #1/1/1901#, CDbl(TruckMilesHour), TruckNumber)
+                        ' Uses the same column layout as the impound rows, so the grouped query sums
+                        ' both kinds of job together per truck.
+                        DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(CDbl(TruckAgencyHourly * TruckMilesHour), 0, TruckName, CDbl(TruckMileageDelivered), CDbl(TruckTotalCharge), CDbl(TruckPaymentBase), #1/1/1901#, CDbl(TruckMilesHour), TruckNumber)
+                    End If
 
                     CounterTruck += 1
                     Me.BindingContext(DS_ROI_Truck_Transport1, "qry_TRANSPORT_INFO").Position() = CounterTruck
@@ -589,6 +589,7 @@ Partial Public Class ROIReports
                     Unemp.PrintOptions.PaperOrientation = PaperOrientation.Landscape
                     ' Prints one collated copy. Page range 0 to 0 prints every page.
                     Unemp.PrintToPrinter(1, True, 0, 0)
+                    Unemp.Dispose()
                 Else
                     ProcessingPause = True
                     MsgBox("There are no records to print", , "No Records Selected")

@@ -27,6 +27,7 @@ Partial Public Class ROIReports
         ' An unrecognized report type skips all querying and cleanup, but still logs "Report
         ' Complete!" below.
         Dim ROITitleBit As Boolean = False
+        Dim LoadFailed As Boolean = False
         Select Case ADLcboReportType.Text
             Case "AGENCY ROI"
                 AppendSB("View Agency ROI Report...")
@@ -102,6 +103,7 @@ Partial Public Class ROIReports
                     Me.DA_qry_TRANSPORT_PRINT_DATA.Fill(DS_TRN_Print_Data1)
                     Me.DA_tbl_VERSIONS.Fill(DS_TRN_Print_Data1)
                 Catch ex As Exception
+                    LoadFailed = True
                     AppendSB(Me.Name.ToString & ": ADL View (1)")
                     AppendSB("Message: " & ex.Message)
                     AppendSB("Stack: " & ex.StackTrace)
@@ -116,6 +118,7 @@ Partial Public Class ROIReports
                 Finally
                     OleDbConnection1.Close()
                 End Try
+                If LoadFailed Then Exit Try
 
                 Dim intRows As Integer = 0
                 Dim intTotalRows As Integer
@@ -414,8 +417,9 @@ Partial Public Class ROIReports
         End Try
 
 
-        ' This runs after errors and after an unspecified report type as well.
-        AppendSB("Report Complete!")
+        ' This runs after later errors and after an unspecified report type as well, but not
+        ' when the preliminary data failed to load.
+        If Not LoadFailed Then AppendSB("Report Complete!")
         LogGSB()
 
         ' Only the outermost run resets the counter, clears WorkingBit and releases the splash

@@ -99,6 +99,7 @@ Partial Public Class ROIReports
             End If
             ' Despite its name, this flag marks a recognised report type, not a checked printer.
             Dim ValidPrinter As Boolean = False
+            Dim LoadFailed As Boolean = False
             Select Case ADLcboReportType.Text
                 Case "AGENCY ROI"
                     AppendSB("View Agency ROI Report...")
@@ -151,14 +152,15 @@ Partial Public Class ROIReports
                     DS_IMP_Print_Data1.Clear()
                     DS_TRN_Print_Data1.Clear()
                     Try
-                        ' The connection is closed in Finally. If a fill fails, the loops below
-                        ' still run over whatever rows were loaded.
+                        ' The connection is closed in Finally. If a fill fails, the error is shown
+                        ' and the run stops, so no report is built from partial data.
                         If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                         DA_qry_IMPOUND_PRINT_DATA.Fill(DS_IMP_Print_Data1)
                         DA_qry_TRANSPORT_PRINT_DATA.Fill(DS_TRN_Print_Data1)
 
                         DA_tbl_VERSIONS.Fill(DS_TRN_Print_Data1)
                     Catch ex As Exception
+                        LoadFailed = True
                         AppendSB(Me.Name.ToString & ": ADL Print (1)")
                         AppendSB("Message: " & ex.Message)
                         AppendSB("Stack: " & ex.StackTrace)
@@ -173,6 +175,7 @@ Partial Public Class ROIReports
                     Finally
                         OleDbConnection1.Close()
                     End Try
+                    If LoadFailed Then Exit Try
 
                     Dim Z As Integer = 0
                     Dim ZCNT As Integer = 0
@@ -339,17 +342,18 @@ Partial Public Class ROIReports
                             ' An empty range still prints nothing. The user is told instead, and
                             ' cleanup still runs.
                             If BindingContext.Item(DS_ROI_Truck1, "tbl_ROI_TRUCK").Count > 0 Then
-                                Dim R As New CR_XI_ROI_AGENCY
-                                R.SetDataSource(DS_ROI_Truck1)
-                                R.PrintOptions.PrinterName = DefaultPrinter
-                                ' All three reports use the default printer and the default
-                                ' (agency) tray. The tray is overridden only when it is not the
-                                ' marker value 7.
-                                If PrintTraySelectionAgency <> 7 Then SetTray(R.PrintOptions.PaperSource, PrintTraySelectionAgency)
-                                R.PrintOptions.PaperOrientation = PaperOrientation.Landscape
-                                ' Prints one collated copy. Page bounds of 0 and 0 print every
-                                ' page.
-                                R.PrintToPrinter(1, True, 0, 0)
+                                Using R As New CR_XI_ROI_AGENCY
+                                    R.SetDataSource(DS_ROI_Truck1)
+                                    R.PrintOptions.PrinterName = DefaultPrinter
+                                    ' All three reports use the default printer and the default
+                                    ' (agency) tray. The tray is overridden only when it is not the
+                                    ' marker value 7.
+                                    If PrintTraySelectionAgency <> 7 Then SetTray(R.PrintOptions.PaperSource, PrintTraySelectionAgency)
+                                    R.PrintOptions.PaperOrientation = PaperOrientation.Landscape
+                                    ' Prints one collated copy. Page bounds of 0 and 0 print every
+                                    ' page.
+                                    R.PrintToPrinter(1, True, 0, 0)
+                                End Using
                             Else
                                 ProcessingPause = True
                                 MsgBox("There are no records to print", MsgBoxStyle.OkOnly, "No Records Selected")
@@ -357,12 +361,13 @@ Partial Public Class ROIReports
                             End If
                         Case "PROPERTY ROI"
                             If BindingContext.Item(DS_ROI_Truck1, "tbl_ROI_TRUCK").Count > 0 Then
-                                Dim R As New CR_XI_ROI_PROPERTY
-                                R.SetDataSource(DS_ROI_Truck1)
-                                R.PrintOptions.PrinterName = DefaultPrinter
-                                If PrintTraySelectionAgency <> 7 Then SetTray(R.PrintOptions.PaperSource, PrintTraySelectionAgency)
-                                R.PrintOptions.PaperOrientation = PaperOrientation.Landscape
-                                R.PrintToPrinter(1, True, 0, 0)
+                                Using R As New CR_XI_ROI_PROPERTY
+                                    R.SetDataSource(DS_ROI_Truck1)
+                                    R.PrintOptions.PrinterName = DefaultPrinter
+                                    If PrintTraySelectionAgency <> 7 Then SetTray(R.PrintOptions.PaperSource, PrintTraySelectionAgency)
+                                    R.PrintOptions.PaperOrientation = PaperOrientation.Landscape
+                                    R.PrintToPrinter(1, True, 0, 0)
+                                End Using
                             Else
                                 ProcessingPause = True
                                 MsgBox("There are no records to print", MsgBoxStyle.OkOnly, "No Records Selected")
@@ -370,12 +375,13 @@ Partial Public Class ROIReports
                             End If
                         Case "CUSTOMER ROI"
                             If BindingContext.Item(DS_ROI_Truck1, "tbl_ROI_TRUCK").Count > 0 Then
-                                Dim R As New CR_XI_ROI_CUSTOMER
-                                R.SetDataSource(DS_ROI_Truck1)
-                                R.PrintOptions.PrinterName = DefaultPrinter
-                                If PrintTraySelectionAgency <> 7 Then SetTray(R.PrintOptions.PaperSource, PrintTraySelectionAgency)
-                                R.PrintOptions.PaperOrientation = PaperOrientation.Landscape
-                                R.PrintToPrinter(1, True, 0, 0)
+                                Using R As New CR_XI_ROI_CUSTOMER
+                                    R.SetDataSource(DS_ROI_Truck1)
+                                    R.PrintOptions.PrinterName = DefaultPrinter
+                                    If PrintTraySelectionAgency <> 7 Then SetTray(R.PrintOptions.PaperSource, PrintTraySelectionAgency)
+                                    R.PrintOptions.PaperOrientation = PaperOrientation.Landscape
+                                    R.PrintToPrinter(1, True, 0, 0)
+                                End Using
                             Else
                                 ProcessingPause = True
                                 MsgBox("There are no records to print", MsgBoxStyle.OkOnly, "No Records Selected")
@@ -405,7 +411,7 @@ Partial Public Class ROIReports
             End Try
             ' This is reached after success, after the no-records message and after a caught
             ' error, so the run counter is always decremented.
-            AppendSB("Report Complete!")
+            If Not LoadFailed Then AppendSB("Report Complete!")
             LogGSB()
             XProcessCount -= 1
             If XProcessCount <= 0 Then

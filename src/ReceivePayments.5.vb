@@ -79,13 +79,13 @@ Partial Public Class ReceivePayments
                         Select Case StateName
                             Case "CA"
                                 'CA Liens
-                                If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+                                If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString.Replace("'", "''") & "'").Length > 0 Then
                                     ' DS_tbl_LIEN_CA2 is cleared and then given this invoice's
                                     ' lien row, so Item(0) below is always this invoice's row and
                                     ' never one left from an earlier row. If several lien rows
                                     ' share the invoice number, only the first match is used.
                                     DS_tbl_LIEN_CA2.Clear()
-                                    DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString & "'")(0))
+                                    DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString.Replace("'", "''") & "'")(0))
                                     ' TaxMultiplier holds the percent as stored, for example 8.25.
                                     ' It is not divided by 100 here, unlike the rate inside the
                                     ' tax formulas.
@@ -206,9 +206,9 @@ Partial Public Class ReceivePayments
                             ' matched row.
                             Case "IN"
                                 'IN Liens
-                                If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+                                If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString.Replace("'", "''") & "'").Length > 0 Then
                                     DS_tbl_LIEN_IN2.Clear()
-                                    DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString & "'")(0))
+                                    DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString.Replace("'", "''") & "'")(0))
                                     TaxMultiplier = DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).TAX_RATE
                                     TotalTaxesPaid = Convert.ToDouble(DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).PAYMENT_TAX_PAID)
                                     TaxesTotal = DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).TOTAL_TAX + (Convert.ToDouble(DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).AGENCY_HOURLY_RATE) * HoursWorked(DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).IMPOUND_START, DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).IMPOUND_END, DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).AGENCY_FLAT) * (DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).TAX_RATE / 100)) + StorageDue(IN_StorageTime(DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).INVOICE_NUMBER, DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).IMPOUND_START, Convert.ToDouble(DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).SALVAGE_VALUE), DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).REMOVE_STORAGE, DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).RELEASE_DATE, DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).AUCTION_DATE, DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).VEHICLE_LICENSE_STATE, False, FooBarDate), Convert.ToDouble(DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).AGENCY_DAILY_RATE), DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).IMPOUND_END) * (DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).TAX_RATE / 100) + (((Convert.ToSingle(DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).PICKUP_RATE) * DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).PICKUP_DISTANCE) + (Convert.ToSingle(DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).DROP_RATE) * DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).DROP_DISTANCE)) * (DS_qry_IMPOUND_PRINT_DATA2.qry_IMPOUND_PRINT_DATA.Item(x).TAX_RATE / 100))
@@ -341,7 +341,7 @@ Partial Public Class ReceivePayments
                     ' on the mileage computed above. With TOTAL_TAX 0, a base of 100 and a 7
                     ' percent rate, the base adds 7.00, and 45 of mileage at 7 percent adds 3.15,
                     ' so the figure is 10.15.
-                    TaxesTotal = DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).TOTAL_TAX + (Convert.ToSingle(DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).TRANSPORT_BASE_RATE) * (DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).TRANSPORT_TAX_RATE / 100)) + (VehicleMileageRate * (DS_qry_TRANSPORT_PRINT_DATA3.qry_TRANSPORT_PRINT_DATA.Item(x).TRANSPORT_TAX_RATE / 100))
+                    TaxesTotal = DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).TOTAL_TAX + (Convert.ToSingle(DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).TRANSPORT_BASE_RATE) * (DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).TRANSPORT_TAX_RATE / 100)) + (VehicleMileageRate * (DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).TRANSPORT_TAX_RATE / 100))
                     TotalTaxesPaid = Convert.ToDouble(DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).PAYMENT_TAX_PAID)
                     STDlvwInvoiceList.Items.Add(DS_qry_TRANSPORT_PRINT_DATA2.qry_TRANSPORT_PRINT_DATA.Item(x).INVOICE_NUMBER.ToString)
                     ' TOW_END is shown as the tow date, parsed the same way as the impound date

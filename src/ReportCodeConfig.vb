@@ -34,10 +34,10 @@ Public Partial Class ReportCodeConfig
         OleDbConnection1.ConnectionString = TowAdminGlobal.SetConnectionString(TowAdminGlobal.SQL_DatabaseType, TowAdminGlobal.SQL_ServerName, TowAdminGlobal.SQL_ComputerName, TowAdminGlobal.gvUseArchive)
         TowAdminGlobal.SplashProgress = 50
         Load_tbl_REPORT_CODES()
-        Load_tbl_COMMISSION_RATE()
+        If TowAdminGlobal.DBLockedProceed = True Then Load_tbl_COMMISSION_RATE()
         TowAdminGlobal.SplashProgress = 70
-        ' Both loaders reset DBLockedProceed to True on entry. This test therefore reflects
-        ' Load_tbl_COMMISSION_RATE, the later of the two calls.
+        ' Both loaders reset DBLockedProceed to True on entry. The commission load runs only
+        ' after a successful report-code load, so this test reflects whichever load ran last.
         If TowAdminGlobal.DBLockedProceed = True Then
             FillARCListView()
             FillDRCListView()

@@ -37,11 +37,19 @@ Public Partial Class ReportCodeDelete
                     ReportCodeTypes.RC_Tow
                     ' Only row 0 is shown, and only row 0 is deleted by btnYes. ReportCodeSQL is
                     ' expected to select the single row in question. If the query returns no rows,
-                    ' indexing row 0 throws.
-                    lblInvoiceNumber.Text = DS_tbl_REPORT_CODES1.tbl_REPORT_CODES(0).REPORT_CODES_DESCRIPTION.ToString
+                    ' the form closes at the end of Load.
+                    If DS_tbl_REPORT_CODES1.tbl_REPORT_CODES.Count > 0 Then
+                        lblInvoiceNumber.Text = DS_tbl_REPORT_CODES1.tbl_REPORT_CODES(0).REPORT_CODES_DESCRIPTION.ToString
+                    Else
+                        DBLockedFail = True
+                    End If
                 Case ReportCodeTypes.RC_Commission
                     lblWarning.Text = "YOU ARE ABOUT TO DELETE THIS RATE:"
-                    lblInvoiceNumber.Text = DS_tbl_COMMISSION_RATE1.tbl_COMMISSION_RATE(0).COMMISSION_RATE_DESCRIPTION.ToString
+                    If DS_tbl_COMMISSION_RATE1.tbl_COMMISSION_RATE.Count > 0 Then
+                        lblInvoiceNumber.Text = DS_tbl_COMMISSION_RATE1.tbl_COMMISSION_RATE(0).COMMISSION_RATE_DESCRIPTION.ToString
+                    Else
+                        DBLockedFail = True
+                    End If
             End Select
         Else
             ProcessingPause = True

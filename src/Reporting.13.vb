@@ -59,8 +59,9 @@ Partial Public Class Reporting
                 DA_tbl_IMPOUNDS.SelectCommand.CommandText = ImpoundSelect
                 DS_tbl_IMPOUNDS1.Clear()
                 ' The connection is opened only if it is closed, so a connection left open by
-                ' KeepDBConnectionOpen is reused. Open and Fill run before the Try, so their
-                ' exceptions go to the caller and skip the Finally close.
+                ' KeepDBConnectionOpen is reused. Open and Fill run before the main Try, so their
+                ' exceptions go to the caller, after the connection is closed as in the Finally.
+                Try
                 If OleDbConnection1.State = ConnectionState.Closed Then
                     OleDbConnection1.Open()
                 End If
@@ -87,6 +88,12 @@ Partial Public Class Reporting
                     Case Else  'IL, LA, NC, OR, SC
 
                 End Select
+                Catch
+                    If KeepDBConnectionOpen = False Then
+                        OleDbConnection1.Close()
+                    End If
+                    Throw
+                End Try
 
                 Try
                     AppendSB("Scanning Impound Invoice - Retrieving Charges")
@@ -171,9 +178,9 @@ Partial Public Class Reporting
                         Select Case StateName
                             Case "CA"
 
-                                If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+                                If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
                                     DS_tbl_LIEN_CA2.Clear()
-                                    DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER.ToString & "'")(0))
+                                    DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 
                                     ' In Santa Cruz county storage time is counted from
                                     ' IMPOUND_END. Everywhere else in CA it is counted from
@@ -214,9 +221,9 @@ Partial Public Class Reporting
 
                                 ' Same pattern as CA: the first matching lien row is copied into
                                 ' the cleared DS_tbl_LIEN_IN2 before storage time is computed.
-                                If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+                                If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
                                     DS_tbl_LIEN_IN2.Clear()
-                                    DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER.ToString & "'")(0))
+                                    DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 
                                     ioStorageTotalTime = IN_StorageTime(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).INVOICE_NUMBER, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).IMPOUND_START, CDbl(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).SALVAGE_VALUE), 0, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).RELEASE_DATE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).AUCTION_DATE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).VEHICLE_LICENSE_STATE, False, #1/1/1901#)
                                     ioAbandonedStorageRate = CDbl(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS.Item(Load_tbl_IMPOUNDS).AGENCY_DAILY_RATE)
@@ -358,10 +365,17 @@ Partial Public Class Reporting
                 TransportSelect = "SELECT " & FieldList_tbl_TRANSPORTS() & " FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'" & " ORDER BY TOW_START ASC"
                 DA_tbl_TRANSPORTS.SelectCommand.CommandText = TransportSelect
                 DS_tbl_TRANSPORTS1.Clear()
+                Try
                 If OleDbConnection1.State = ConnectionState.Closed Then
                     OleDbConnection1.Open()
                 End If
                 DA_tbl_TRANSPORTS.Fill(DS_tbl_TRANSPORTS1)
+                Catch
+                    If KeepDBConnectionOpen = False Then
+                        OleDbConnection1.Close()
+                    End If
+                    Throw
+                End Try
 
                 Try
                     AppendSB("Scanning Transport Invoice - Retrieving Charges")

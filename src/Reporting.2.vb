@@ -207,6 +207,7 @@ Partial Public Class Reporting
                 parPONumber = DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).PO_NUMBER.ToString
             End If
         End If
+        parAuctionLoc = ""
         If DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_STREET.ToString = "" Then
             parAuctionLoc = ""
         Else
@@ -216,23 +217,11 @@ Partial Public Class Reporting
                 parAuctionLoc = parAuctionLoc & ", " & DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_STREET.ToString
             End If
         End If
-        If DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_CITY.ToString = "" Then
-            parAuctionLoc = ""
-        Else
-            If DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_CITY.ToString = "." Then
-                parAuctionLoc = ""
-            Else
-                parAuctionLoc = parAuctionLoc & ", " & DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_CITY.ToString
-            End If
+        If DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_CITY.ToString <> "" AndAlso DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_CITY.ToString <> "." Then
+            parAuctionLoc = parAuctionLoc & ", " & DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_CITY.ToString
         End If
-        If DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_STATE.ToString = "" Then
-            parAuctionLoc = ""
-        Else
-            If DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_STATE.ToString = "." Then
-                parAuctionLoc = ""
-            Else
-                parAuctionLoc = parAuctionLoc & ", " & DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_STATE.ToString
-            End If
+        If DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_STATE.ToString <> "" AndAlso DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_STATE.ToString <> "." Then
+            parAuctionLoc = parAuctionLoc & ", " & DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_NAME_STATE.ToString
         End If
         If DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).VEHICLE_VIN.ToString = "" Then
             parVIN = "N/A"
@@ -467,18 +456,18 @@ Partial Public Class Reporting
                     ' invoice, and every later lookup reads row (0) again. With no such row,
                     ' #1/1/1901# is passed as the 1126 print date, and the lien status is
                     ' "*Unknown".
-                    If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'").Length > 0 Then
+                    If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'").Length > 0 Then
                         If CountyName = "SANTA CRUZ" Then
                             ' Santa Cruz passes the impound end date where every other California
                             ' county passes the impound start. CA_StorageTime therefore gets a
                             ' different reference date for that county, and the county check has
                             ' to stay ahead of the shared call.
-                            StorageDays = CA_StorageTime(parInvoiceNumber, parImpoundEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_INF1126_PRINT"), Storageamount, ReleaseDate, Auctiondate, VehicleLicenseState, True, parEffectiveReleaseDate)
+                            StorageDays = CA_StorageTime(parInvoiceNumber, parImpoundEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_INF1126_PRINT"), Storageamount, ReleaseDate, Auctiondate, VehicleLicenseState, True, parEffectiveReleaseDate)
                         Else
-                            StorageDays = CA_StorageTime(parInvoiceNumber, ImpoundStart, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_INF1126_PRINT"), Storageamount, ReleaseDate, Auctiondate, VehicleLicenseState, True, parEffectiveReleaseDate)
+                            StorageDays = CA_StorageTime(parInvoiceNumber, ImpoundStart, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_INF1126_PRINT"), Storageamount, ReleaseDate, Auctiondate, VehicleLicenseState, True, parEffectiveReleaseDate)
                         End If
-                        CAstatus = CA_LienStatus(DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, parInvoiceNumber, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_INF1126_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_INF1126_RETURN"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_STOP"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_LSU_CONTACTED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_STOP_CLEARED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_DMV_RECORD"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_REG6xx_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_LIEN_SALE_APPROVED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_LSA_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_ADVERTISE_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPPOSITION"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPPOSITION_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_COURT_ACTION_FILED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_COURT_FILE_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPPOSITION_CLEARED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPP_CLEAR_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPP_CLEAR_RELEASE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPP_CLEAR_COURT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPP_CLEAR_CVC22851"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPP_REQUEST_LS"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPP_REQUEST_LS_DATE"), Auctiondate)
-                        parLienStatus = CA_LienStatusText(CAstatus, 1, Auctiondate, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_REG6xx_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_DMV_RECORD"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("CA_OPP_CLEAR_DATE"))
+                        CAstatus = CA_LienStatus(DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, parInvoiceNumber, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_INF1126_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_INF1126_RETURN"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_STOP"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_LSU_CONTACTED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_STOP_CLEARED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_DMV_RECORD"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_REG6xx_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_LIEN_SALE_APPROVED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_LSA_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_ADVERTISE_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPPOSITION"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPPOSITION_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_COURT_ACTION_FILED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_COURT_FILE_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPPOSITION_CLEARED"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPP_CLEAR_DATE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPP_CLEAR_RELEASE"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPP_CLEAR_COURT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPP_CLEAR_CVC22851"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPP_REQUEST_LS"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPP_REQUEST_LS_DATE"), Auctiondate)
+                        parLienStatus = CA_LienStatusText(CAstatus, 1, Auctiondate, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_REG6xx_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_DMV_RECORD"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("CA_OPP_CLEAR_DATE"))
                     Else
                         If CountyName = "SANTA CRUZ" Then
                             StorageDays = CA_StorageTime(parInvoiceNumber, parImpoundEnd, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, #1/1/1901#, Storageamount, ReleaseDate, Auctiondate, VehicleLicenseState, True, parEffectiveReleaseDate)
@@ -496,13 +485,13 @@ Partial Public Class Reporting
                 Case "IN"
                     ' For Indiana, the lien row decides only the status text. Storage days are
                     ' computed the same way whether or not the row exists.
-                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'").Length > 0 Then
+                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'").Length > 0 Then
                         StorageDays = IN_StorageTime(parInvoiceNumber, ImpoundStart, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, Storageamount, ReleaseDate, Auctiondate, VehicleLicenseState, True, parEffectiveReleaseDate)
                         ' The Indiana status is held in CAstatus; only the variable is shared with
                         ' California. IN_LienStatus reads the row's raw IMPOUND_END and
                         ' AUCTION_DATE columns, not the defaulted copies made above.
-                        CAstatus = IN_LienStatus(DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).IMPOUND_END, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_DATE, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_ADVERTISED, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).JUNK, DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_BMV_OWNER_INFO_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_BMV_RESPONSE_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_OWNER_NOTIFY_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_AUCTION_NOTIFY_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_NO_IN_RECORD"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_SEARCH_OTHER_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_NO_OTHER_RECORD"))
-                        parLienStatus = IN_LienStatusText(CAstatus, 1, parImpoundEnd, Auctiondate, DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_BMV_OWNER_INFO_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + parInvoiceNumber + "'")(0)("IN_OWNER_NOTIFY_DATE"))
+                        CAstatus = IN_LienStatus(DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).IMPOUND_END, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_DATE, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).AUCTION_ADVERTISED, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).JUNK, DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_BMV_OWNER_INFO_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_BMV_RESPONSE_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_OWNER_NOTIFY_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_AUCTION_NOTIFY_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_NO_IN_RECORD"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_SEARCH_OTHER_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_NO_OTHER_RECORD"))
+                        parLienStatus = IN_LienStatusText(CAstatus, 1, parImpoundEnd, Auctiondate, DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_BMV_OWNER_INFO_DATE"), DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" + Replace(parInvoiceNumber, "'", "''") + "'")(0)("IN_OWNER_NOTIFY_DATE"))
                     Else
                         StorageDays = IN_StorageTime(parInvoiceNumber, ImpoundStart, DS_IMP_Find_Results1.qry_IMPOUND_INFO(parRowCount).SALVAGE_VALUE.ToString, Storageamount, ReleaseDate, Auctiondate, VehicleLicenseState, True, parEffectiveReleaseDate)
                         parLienStatus = "*Unknown"
@@ -524,6 +513,8 @@ Partial Public Class Reporting
                     StorageDays = Default_StorageTime(parInvoiceNumber, parImpoundEnd, Storageamount, ReleaseDate, Auctiondate, True, parEffectiveReleaseDate)
                     parLienStatus = Default_LienStatusText(Default_LienStatus, 1)
             End Select
+            ' Storage days are shown as text, for example 3 becomes "3 Days".
+            parInventoryText = StorageDays.ToString & " Days"
         Catch ex As Exception
             ' A failure in the state rules is logged with its message and stack trace, and the row
             ' still gets a balance. That balance uses whatever StorageDays held when the error was
@@ -534,8 +525,6 @@ Partial Public Class Reporting
             LogGSB()
             parInventoryText = "Unknown"
         End Try
-        ' Storage days are shown as text, for example 3 becomes "3 Days".
-        parInventoryText = StorageDays.ToString & " Days"
         ' The balance is AmountOfLien plus tax on three parts: the hourly charge, storage and
         ' mileage. TaxRate is a percentage and is divided by 100. For example, with TaxRate 8,
         ' HourlyRate 100 and HourDue 2, the hourly tax is 200 * 8 / 100 = 16. With 10 pickup miles

@@ -98,7 +98,7 @@ Partial Public Class Reporting
                 AppendSB("Scan Complete, Printing Results")
                 Try
                     If printLong Then
-                        Dim view As New CR_XI_CDR_INCOME
+                        Using view As New CR_XI_CDR_INCOME
                         view.SetDataSource(DS_cds_INCOME1)
                         view.PrintOptions.PrinterName = p_default_printer
                         ' A tray of 7 leaves the report's own paper source in place. Any other
@@ -112,8 +112,9 @@ Partial Public Class Reporting
                         ' This prints one collated copy. Start and end pages of 0 print the whole
                         ' report.
                         view.PrintToPrinter(1, True, 0, 0)
+                        End Using
                     Else
-                        Dim view As New CR_XI_CDR_INCOME1
+                        Using view As New CR_XI_CDR_INCOME1
                         view.SetDataSource(DS_cds_INCOME1)
                         view.PrintOptions.PrinterName = p_default_printer
                         If Not p_default_tray = 7 Then
@@ -121,6 +122,7 @@ Partial Public Class Reporting
                         End If
                         view.PrintOptions.PaperOrientation = PaperOrientation.Landscape
                         view.PrintToPrinter(1, True, 0, 0)
+                        End Using
                     End If
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": Print (3)")
@@ -214,7 +216,7 @@ Partial Public Class Reporting
             If dataFound Then
                 AppendSB("Scan Complete, Printing Results")
                 Try
-                    Dim view As New CR_XI_CDR_ACTIVITY_SALES
+                    Using view As New CR_XI_CDR_ACTIVITY_SALES
                     view.SetDataSource(DS_cds_INCOME1)
                     view.PrintOptions.PrinterName = p_default_printer
                     ' A tray of 7 leaves the report's paper source untouched.
@@ -223,6 +225,7 @@ Partial Public Class Reporting
                     End If
                     view.PrintOptions.PaperOrientation = PaperOrientation.Landscape
                     view.PrintToPrinter(1, True, 0, 0)
+                    End Using
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": PrintActivitySales (3)")
                     AppendSB("Message: " & ex.Message)
@@ -310,7 +313,7 @@ Partial Public Class Reporting
             If dataFound Then
                 AppendSB("Scan Complete, Printing Results")
                 Try
-                    Dim view As New CR_XI_CDR_ACTIVITY_SALES
+                    Using view As New CR_XI_CDR_ACTIVITY_SALES
                     view.SetDataSource(DS_cds_INCOME1)
                     view.PrintOptions.PrinterName = p_default_printer
                     ' A tray of 7 leaves the report's paper source untouched.
@@ -319,6 +322,7 @@ Partial Public Class Reporting
                     End If
                     view.PrintOptions.PaperOrientation = PaperOrientation.Landscape
                     view.PrintToPrinter(1, True, 0, 0)
+                    End Using
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": PrintChargeSales (3)")
                     AppendSB("Message: " & ex.Message)
@@ -408,7 +412,7 @@ Partial Public Class Reporting
                 AppendSB("Scan Complete, Printing Results")
                 Try
 
-                    Dim view As New CR_XI_CDR_DISPATCH
+                    Using view As New CR_XI_CDR_DISPATCH
                     view.SetDataSource(DS_tbl_DISPATCH1)
                     view.PrintOptions.PrinterName = p_default_printer
                     ' A tray of 7 leaves the report's paper source untouched.
@@ -417,6 +421,7 @@ Partial Public Class Reporting
                     End If
                     view.PrintOptions.PaperOrientation = PaperOrientation.Landscape
                     view.PrintToPrinter(1, True, 0, 0)
+                    End Using
 
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": PrintDispatchReport (2)")

@@ -135,8 +135,9 @@ Partial Public Class Reporting
                 While i < numrows
                     GetDSPFindData(i, CallNumber, tsib, ttbt, ttac, ttsa, ttwp, ttdi, RequestedPickupTime, SceneArrivalTime, DropTime, SceneDepartureTime, CallReceived, CallDispatched, rnum, df, dz, tt, _dbtrxdd, ttdc, DriverName, PickupLocation, DropLocation, AgencyName, ExtraInfo)
 
-                    ' Fields are written without quotes, so a comma inside any value splits it
-                    ' into an extra column and shifts every later column on that row.
+                    ' Fields are written without quotes. The pickup and drop locations have their
+                    ' commas removed, but a comma inside any other value splits it into an extra
+                    ' column and shifts every later column on that row.
                     sb.Append(CallNumber)
                     sb.Append(",")
                     ' VB date literals are always month/day/year, so this is 1 January 2001
@@ -199,9 +200,9 @@ Partial Public Class Reporting
                     sb.Append(",")
                     sb.Append(_dbtrxdd)
                     sb.Append(",")
-                    sb.Append(PickupLocation)
+                    sb.Append(RemoveComma(PickupLocation))
                     sb.Append(",")
-                    sb.Append(DropLocation)
+                    sb.Append(RemoveComma(DropLocation))
                     sb.Append(",")
                     sb.Append(tsib)
                     sb.Append(",")

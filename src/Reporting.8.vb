@@ -198,7 +198,7 @@ Partial Public Class Reporting
                     End If
                     sb.Append(",")
                     'REQUESTED TIME 
-                    If xScene_TimeOn < #1/1/2001# Then
+                    If xScene_Requested < #1/1/2001# Then
                         sb.Append("NONE")
                     Else
                         sb.Append(xScene_Requested)
@@ -212,24 +212,24 @@ Partial Public Class Reporting
                     End If
                     sb.Append(",")
                     'SCENE DEPATURE TIME
-                    If xScene_TimeOn < #1/1/2001# Then
+                    If xScene_Depature < #1/1/2001# Then
                         sb.Append("NONE")
                     Else
                         sb.Append(xScene_Depature)
                     End If
                     sb.Append(",")
                     'IMPOUND LOT DROP TIME
-                    If xScene_TimeOn < #1/1/2001# Then
+                    If xImpound_Depature < #1/1/2001# Then
                         sb.Append("NONE")
                     Else
                         sb.Append(xImpound_Depature)
                     End If
                     sb.Append(",")
                     'SCENE REQUESTED LOCATION
-                    sb.Append(xDSP_REQUESTED_LOCATION)
+                    sb.Append(Chr(34) & Replace(xDSP_REQUESTED_LOCATION, Chr(34), Chr(34) & Chr(34)) & Chr(34))
                     sb.Append(",")
                     'SCENE REQUESTED ADDRESS
-                    sb.Append(xDSP_REQUESTED_ADDRESS)
+                    sb.Append(Chr(34) & Replace(xDSP_REQUESTED_ADDRESS, Chr(34), Chr(34) & Chr(34)) & Chr(34))
                     sb.Append(",")
                     'RESPONSE TIME   
                     Select Case parReportName

@@ -88,6 +88,9 @@ Partial Public Class ResourceThreads
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": RegisterTowAdmin")
             AppendSB("QueryType: " & MyQueryType)
+            AppendSB("Message: " & ex.Message)
+            AppendSB("Stack: " & ex.StackTrace)
+            LogGSB()
         End Try
     End Sub
 
@@ -458,8 +461,9 @@ Partial Public Class ResourceThreads
                             End While
                             ' After the wait, the pause flag is set back so the next lock failure
                             ' enters the wait loop again. The wait spins until MyLoopCount reaches
-                            ' 100000, and MyLoopCount is set to 0 only when the form loads.
+                            ' 100000, and MyLoopCount is set back to 0 after each wait.
                             MyDBLockedPause = True
+                            MyLoopCount = 0
                         End If
                     Else
                         AppendSB(Me.Name.ToString & ": " & MyQueryType.ToString)

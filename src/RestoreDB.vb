@@ -42,7 +42,7 @@ Public Partial Class RestoreDB
     Friend Sub ReadRegistry(ByVal CoName As String)
         ' This Sub reads the information from the registry and fills out on the window the date and time of the last known backup
 
-        Dim objRegKey As Microsoft.Win32.RegistryKey
+        Dim objRegKey As Microsoft.Win32.RegistryKey = Nothing
         Dim strbackupfile() As String
         Dim strfilename As String
         Dim datefile As Date
@@ -95,6 +95,8 @@ Public Partial Class RestoreDB
             RESradLastKnown.Checked = False
             MsgBox("There was an error trying to load backup information:" & vbCrLf & vbCrLf & Ex.Message, , "Error Loading Information")
             SplashPause = False
+        Finally
+            If Not IsNothing(objRegKey) Then objRegKey.Close()
         End Try
 
     End Sub
@@ -106,7 +108,7 @@ Public Partial Class RestoreDB
     Friend Sub FillKnownBackups(ByVal CoName As String)
         ' This sub will load all of the files backup files in to the list view show the file name and time
 
-        Dim objRegKey As Microsoft.Win32.RegistryKey
+        Dim objRegKey As Microsoft.Win32.RegistryKey = Nothing
         Dim strbackupfile() As String
         Dim strfilename As String
         Dim intfilenumber As Integer = 0
@@ -169,6 +171,8 @@ Public Partial Class RestoreDB
             RESlvwFileList.Items.Add("No backup DB found")
             MsgBox("There was an error trying to load backup information:" & vbCrLf & vbCrLf & Ex.Message, , "Error Loading Information")
             SplashPause = False
+        Finally
+            If Not IsNothing(objRegKey) Then objRegKey.Close()
         End Try
     End Sub
 
@@ -290,7 +294,7 @@ Public Partial Class RestoreDB
     ''' </summary>
     Private Sub RESbtnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RESbtnStart.Click
 
-        Dim objRegKey As Microsoft.Win32.RegistryKey
+        Dim objRegKey As Microsoft.Win32.RegistryKey = Nothing
         Dim strUndoFile As String
         Dim strfullUndoFile As String
         Dim boolContinue As Boolean = True
@@ -381,13 +385,14 @@ Public Partial Class RestoreDB
                                     ' This first attempt to put the undo copy back is outside any
                                     ' inner Try. If it throws, the Finally still runs its retries,
                                     ' and the exception then reaches the outer Catch of this Sub.
-                                    File.Copy(strfullUndoFile, DBLocation & "\TowAdmin.mde")
+                                    File.Copy(strfullUndoFile, DBLocation & "\TowAdmin.mde", True)
+                                    boolContinue = True
                                 Finally
                                     Dim intCounter As Integer = 0
                                     ' Since we already copied over the DB and then deleted it, we should put it back!
                                     While boolContinue = False And intCounter < 100
                                         Try
-                                            File.Copy(strfullUndoFile, DBLocation & "\TowAdmin.mde")
+                                            File.Copy(strfullUndoFile, DBLocation & "\TowAdmin.mde", True)
                                             boolContinue = True
                                             ' Setting the counter past the limit ends the loop.
                                             ' The message below is shown only on the hundredth
@@ -469,13 +474,14 @@ Public Partial Class RestoreDB
                             LogGSB()
                             boolContinue = False
                             MsgBox("Unable to create Undo DB - Step 3", , "Restore DB Failed")
-                            File.Copy(strfullUndoFile, DBLocation & "\TowAdmin.mde")
+                            File.Copy(strfullUndoFile, DBLocation & "\TowAdmin.mde", True)
+                            boolContinue = True
                         Finally
                             Dim intCounter As Integer = 0
                             ' Since we already copied over the DB and then deleted it, we should put it back!
                             While boolContinue = False And intCounter < 100
                                 Try
-                                    File.Copy(strfullUndoFile, DBLocation & "\TowAdmin.mde")
+                                    File.Copy(strfullUndoFile, DBLocation & "\TowAdmin.mde", True)
                                     boolContinue = True
                                     intCounter = 101
                                 Catch Ex As Exception
@@ -515,6 +521,8 @@ Public Partial Class RestoreDB
             MsgBox("An error has been detected: " & vbCrLf & vbCrLf & Ex.Message & vbCrLf & Ex.StackTrace, , Me.Text.ToString & " Error")
             SplashPause = False
             ProcessingPause = False
+        Finally
+            If Not IsNothing(objRegKey) Then objRegKey.Close()
         End Try
 
     End Sub

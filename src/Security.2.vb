@@ -258,6 +258,13 @@ Partial Public Class Security
                     GlobalAdd_tbl_SECLOG(TowAdminGlobal.Security_Alias, Now.ToString, "SECURITY_ACTIVATE", "TRUE", "FALSE", "tbl_SECURITY", TowAdminGlobal.Security_Alias)
 
                     Save_tbl_SECURITY()
+
+                    Dim strAdminAdvanced As String = lblSECAdvanced.Text
+                    Security_Alias = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECAlias.Text)))
+                    Security_First = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECFirst.Text)))
+                    Security_Last = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECLast.Text)))
+                    Security_Password = DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_PASSWORD
+
                     ' FillListView clears and reloads tbl_SECURITY in alias order. After this call
                     ' the dataset holds all users, not only the admin row.
                     FillListView()
@@ -270,7 +277,7 @@ Partial Public Class Security
                     ' NoEvents is raised around the programmatic changes to the radio buttons and
                     ' lowered straight after. Keep the pair together.
                     NoEvents = True
-                    If lblSECAdvanced.Text = "True" Then
+                    If strAdminAdvanced = "True" Then
                         radAdvanced.Checked = True
                         SetAdvanced(True)
                     Else
@@ -280,11 +287,6 @@ Partial Public Class Security
                     NoEvents = False
 
                     Security_Activate = True
-
-                    Security_Alias = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECAlias.Text)))
-                    Security_First = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECFirst.Text)))
-                    Security_Last = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECLast.Text)))
-                    Security_Password = DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_PASSWORD
 
                 Else
                     TowAdminGlobal.AppendSB("DisableSecurity: " & TowAdminGlobal.Security_Alias)

@@ -479,9 +479,20 @@ Partial Public Class SecurityAdd
 
             NoEvents = True
 
+            Dim localRowCount As Integer = DS_tbl_SECURITY1.tbl_SECURITY.Rows.Count
+
             NewUser()
 
             NoEvents = False
+
+            If DS_tbl_SECURITY1.tbl_SECURITY.Rows.Count = localRowCount Then
+
+                NoEvents = True
+                DecryptText()
+                NoEvents = False
+                Exit Sub
+
+            End If
 
             Try
 
@@ -495,6 +506,12 @@ Partial Public Class SecurityAdd
 
                     MsgBox("This Alias already exists in the Database", MsgBoxStyle.OkOnly, "Duplicate User Alias")
 
+                    DS_tbl_SECURITY1.tbl_SECURITY.RejectChanges()
+                    NoEvents = True
+                    DecryptText()
+                    NoEvents = False
+                    Exit Sub
+
                 Else
 
                     AppendSB(Me.Name.ToString & ": Update")
@@ -507,6 +524,12 @@ Partial Public Class SecurityAdd
                     MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
                     SplashPause = False
                     ProcessingPause = False
+
+                    DS_tbl_SECURITY1.tbl_SECURITY.RejectChanges()
+                    NoEvents = True
+                    DecryptText()
+                    NoEvents = False
+                    Exit Sub
 
                 End If
 

@@ -110,7 +110,15 @@ Public Partial Class SecurityDelete
         Save_tbl_SECLOG()
         DeleteRow()
         Save_tbl_SECLOG()
-        UpdateDataSet()
+        Try
+            UpdateDataSet()
+        Catch exception_err As Exception
+            ProcessingPause = True
+            SplashPause = True
+            MsgBox("An error has been detected: " & vbCrLf & vbCrLf & exception_err.Message & vbCrLf & exception_err.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+            SplashPause = False
+            ProcessingPause = False
+        End Try
         Me.Close()
 
     End Sub

@@ -30,8 +30,8 @@ Partial Public Class SecurityEdit
         SecurityOldValue3 = txtAlias.Text
         If txtAlias.Text = "ADMIN" Then
             txtAlias.Enabled = False
-            txtPassword.Text = lblSECPassword.Text
-            txtConfirmPassword.Text = lblSECPassword.Text
+            txtPassword.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECPassword.Text)))
+            txtConfirmPassword.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECPassword.Text)))
             txtFirst.Enabled = False
             txtLast.Enabled = False
             chkImpoundAdd.Enabled = False
@@ -148,10 +148,10 @@ Partial Public Class SecurityEdit
                         txtLast.Visible = False
                         EncryptText = False
                         MsgBox("You are using Advanced Security settings. A Security Level is required", MsgBoxStyle.OkOnly, "Add New User")
-                        txtAlias.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(txtAlias.Text)))
-                        txtPassword.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(txtPassword.Text)))
-                        txtFirst.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(txtFirst.Text)))
-                        txtLast.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(txtLast.Text)))
+                        txtAlias.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECAlias.Text)))
+                        txtPassword.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECPassword.Text)))
+                        txtFirst.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECFirst.Text)))
+                        txtLast.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECLast.Text)))
                         txtAlias.Visible = True
                         txtFirst.Visible = True
                         txtLast.Visible = True
@@ -166,10 +166,10 @@ Partial Public Class SecurityEdit
     End Function
 
     Private Sub DecryptText()
-        txtAlias.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(txtAlias.Text)))
-        txtPassword.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(txtPassword.Text)))
-        txtFirst.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(txtFirst.Text)))
-        txtLast.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(txtLast.Text)))
+        txtAlias.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECAlias.Text)))
+        txtPassword.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECPassword.Text)))
+        txtFirst.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECFirst.Text)))
+        txtLast.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblSECLast.Text)))
         lblDataAdvancedLevel.Text = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(lblDataAdvancedLevel.Text)))
     End Sub
 
@@ -366,7 +366,7 @@ Partial Public Class SecurityEdit
             x2 = EncryptText()
             If x2 Then
                 x2 = NoNulls(Proceed)
-                If Not x2 Then
+                If Not x2 Or Not Proceed Then
                     DecryptText()
                 End If
             End If
@@ -392,7 +392,7 @@ Partial Public Class SecurityEdit
                     End If
                 End Try
             Else
-                If Not Proceed Then
+                If x2 And Not Proceed Then
                     MsgBox("First and Last Names are Required", MsgBoxStyle.OkOnly, "No Names Entered")
                 End If
             End If

@@ -553,6 +553,7 @@ Partial Public Class SecurityEdit
                     Call GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString,
                                               "SECURITY_LEVEL", SecurityNewValue,
                                               SecurityOldValue2, "tbl_SECURITY", SecurityOldValue3)
+                    SecurityOldValue2 = SecurityNewValue
                 End If
             End If
         End If

@@ -22,7 +22,7 @@ Partial Public Class SecurityEdit
             Dim HasNoNulls As Boolean
             If ENCRYPTED = True Then
                 Call NoNulls(HasNoNulls)
-                If ENCRYPTED = False Then Call DecryptText()
+                If HasNoNulls = False Then Call DecryptText()
             Else
                 HasNoNulls = False
                 Call DecryptText()

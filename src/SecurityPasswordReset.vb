@@ -177,7 +177,7 @@ Public Partial Class SecurityPasswordReset
                                     Proceed = False
                                     ReturnValue = MsgBox("This password was recently used. You must use " & History_Qty_Limit.ToString & " new passwords between repeat passwords.", MsgBoxStyle.OkOnly, "Change Password")
                                 Else
-                                    History_Date = SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_PWD_HISTORY1.tbl_PWD_HISTORY(i).PWD_HISTORY_DATE)))
+                                    History_Date = DS_tbl_PWD_HISTORY1.tbl_PWD_HISTORY(i).PWD_HISTORY_DATE
                                     If History_Date > DateAdd(DateInterval.Day, (History_Days_Limit * -1), Now) Then
                                         Proceed = False
                                         ReturnValue = MsgBox("This password was recently used. There must be more than " & History_Days_Limit.ToString & " days between repeat passwords.", MsgBoxStyle.OkOnly, "Change Password")
@@ -201,11 +201,11 @@ Public Partial Class SecurityPasswordReset
                 If Security_Activate Then
                     'GLOBAL LOG
                     GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "SECURITY_PASSWORD", "ENCRYPTED", "ENCRYPTED", "tbl_SECURITY", SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_ALIAS))))
-                    GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "SECURITY_EXPIRATION", (Now.Date).ToString, SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_EXPIRATION.ToString))), "tbl_SECURITY", SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_ALIAS))))
+                    GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "SECURITY_EXPIRATION", DateAdd(DateInterval.Day, DS_tbl_COMPANY_INFO1.tbl_COMPANY_INFO(0).SECURITY_PWD_RESET, Now.Date).ToString, SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_EXPIRATION.ToString))), "tbl_SECURITY", SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_ALIAS))))
                 Else
                     'LOG
                     Add_tbl_SECLOG(Security_Alias, Now.ToString, "SECURITY_PASSWORD", "ENCRYPTED", "ENCRYPTED", "tbl_SECURITY", SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_ALIAS))))
-                    Add_tbl_SECLOG(Security_Alias, Now.ToString, "SECURITY_EXPIRATION", (Now.Date).ToString, SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_EXPIRATION.ToString))), "tbl_SECURITY", SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_ALIAS))))
+                    Add_tbl_SECLOG(Security_Alias, Now.ToString, "SECURITY_EXPIRATION", DateAdd(DateInterval.Day, DS_tbl_COMPANY_INFO1.tbl_COMPANY_INFO(0).SECURITY_PWD_RESET, Now.Date).ToString, SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_EXPIRATION.ToString))), "tbl_SECURITY", SecurityDecryptText(SecurityDecryptText(SecurityDecryptText(DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_ALIAS))))
                 End If
                 
                 DS_tbl_SECURITY1.tbl_SECURITY(0).SECURITY_PASSWORD = SecurityEncryptText(SecurityEncryptText(SecurityEncryptText(LogonPassword)))
@@ -213,16 +213,22 @@ Public Partial Class SecurityPasswordReset
                 If Save_tbl_SECURITY() Then
                     Proceed = True
                     DS_tbl_PWD_HISTORY1.tbl_PWD_HISTORY.Addtbl_PWD_HISTORYRow(Now.Date.ToString, SecurityEncryptText(SecurityEncryptText(SecurityEncryptText(LogonAlias))), SecurityEncryptText(SecurityEncryptText(SecurityEncryptText(LogonPassword))))
-                    Save_tbl_PWD_HISTORY()
+                    Dim HistorySaved As Boolean = Save_tbl_PWD_HISTORY()
                     If Security_Activate Then
                         Save_GDS_tbl_SECLOG()
                     Else
                         Save_tbl_SECLOG()
                     End If
                     SplashPause = True
-                    ReturnValue = MsgBox("Password Successfully Changed", MsgBoxStyle.OkOnly, "Change Password")
+                    If HistorySaved Then
+                        ReturnValue = MsgBox("Password Successfully Changed", MsgBoxStyle.OkOnly, "Change Password")
+                    Else
+                        ReturnValue = MsgBox("Password Changed, but the Password History could not be saved.", MsgBoxStyle.OkOnly, "Change Password")
+                    End If
                 Else
                     Proceed = False
+                    LogonPassword = OldPassword
+                    DS_tbl_SECURITY1.RejectChanges()
                     SplashPause = True
                     ReturnValue = MsgBox("There was a problem saving your new password, please try again.", MsgBoxStyle.OkOnly, "Change Password")
                 End If

@@ -635,11 +635,17 @@ Public Partial Class SecurityPasswordRules
 
     End Sub
 
+    Private Sub txtPasswordExpiration_Leave(sender As Object, e As EventArgs) Handles txtPasswordExpiration.Leave
+
+        txtPasswordExpiration_KeyUp(sender, Nothing)
+
+    End Sub
+
     ''' <summary>
-    ''' Unlike the other two boxes, this one compares on key release, not on Leave. Every key
-    ''' release that leaves the text different from its value at Enter queues a log row.
+    ''' Called from the Leave handler, so like the other two boxes it queues at most one row per
+    ''' visit, and only when the text differs from its value at Enter.
     ''' </summary>
-    Private Sub txtPasswordExpiration_KeyUp(sender As Object, e As KeyEventArgs) Handles txtPasswordExpiration.KeyUp
+    Private Sub txtPasswordExpiration_KeyUp(sender As Object, e As KeyEventArgs)
 
         If SubFormLoading Then
             Exit Sub

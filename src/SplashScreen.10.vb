@@ -221,9 +221,10 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' Reached on any exception from the CREATE or the ALTERs above. No exception text is
-            ' appended here.
+            ' Reached on any exception from the CREATE or the ALTERs above. The exception text is
+            ' appended unless the table already exists.
             AppendSB("DBUEx: 4.154.27 (4) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -440,6 +441,7 @@ Partial Public Class SplashScreen
 
             AppendSB("Create Attributes...")
             LocalLogGSB()
+            Try
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_DEFAULT_SETTINGS ALTER COLUMN DEFAULT_AUTOGEN_SEQ_IMP YESNO DEFAULT FALSE"
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_DEFAULT_SETTINGS ALTER COLUMN DEFAULT_AUTOGEN_SEQ_TRN YESNO DEFAULT FALSE"
@@ -470,6 +472,12 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_DEFAULT_SETTINGS ALTER COLUMN DEFAULT_MAP_USE_MAPPOINT YESNO DEFAULT FALSE"
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
+            Catch ex As Exception
+                AppendSB("DBUEx: 4.153.26 (2) Attributes")
+                AppendSB("Message: " & ex.Message)
+                AppendSB("Stack: " & ex.StackTrace)
+                LocalLogGSB()
+            End Try
 
             AppendSB("Create Data...")
             LocalLogGSB()
@@ -489,9 +497,10 @@ Partial Public Class SplashScreen
             End Try
 
         Catch ex As Exception
-            ' Reached on any exception from the CREATE or the ALTERs above. No exception text is
-            ' appended here.
+            ' Reached when the CREATE above throws. The exception text is appended unless the
+            ' table already exists.
             AppendSB("DBUEx: 4.153.26 (2) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 

@@ -160,9 +160,10 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_TEMPLATE_PRINT_SET ALTER COLUMN PRINT_SET_QTY INT DEFAULT 0"
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            ' Any exception in this block lands here. It is logged with this fixed text alone,
-            ' without ex.Message.
+            ' Any exception in this block lands here. Its message and stack are logged unless the
+            ' table already exists.
             AppendSB("DBUEx: 4.148.20 (1) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -208,8 +209,9 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_WS_AUCTION_HISTORY ALTER COLUMN WS_AUCTION_HISTORY_YEAR TEXT(4) DEFAULT "".""" 'YEAR
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            ' As in step 1, every exception in this block is logged with this same fixed text.
+            ' As in step 1, the message and stack are logged unless the table already exists.
             AppendSB("DBUEx: 4.148.20 (2) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
         Try
@@ -257,6 +259,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.148.20 (3) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
         Try

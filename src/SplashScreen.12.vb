@@ -68,9 +68,10 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_PRINT_MGR ALTER COLUMN PRINT_MGR_DATE DATETIME DEFAULT #1/1/1901#"
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            ' This Catch logs the same fixed text for any exception, without ex.Message or
-            ' ex.StackTrace, unlike steps 1, 6 and 7.
+            ' This Catch logs ex.Message and ex.StackTrace, like steps 1, 6 and 7, unless the
+            ' table already exists.
             AppendSB("DBUEx: 4.147.19 (2) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -102,6 +103,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.147.19 (3) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -157,6 +159,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.147.19 (4) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -186,6 +189,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.147.19 (5) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 

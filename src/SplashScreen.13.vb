@@ -76,10 +76,11 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_DLSDATA ALTER COLUMN DLSDATA_PLATETYPE TEXT(10) DEFAULT "".""" ' DEFAULT "."
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            ' Every exception from this block ends up here, not only a duplicate table, and only
-            ' this fixed text is written. The exception message and stack are not logged, unlike
-            ' steps 2 and 8.
+            ' Every exception from this block ends up here, not only a duplicate table. The
+            ' exception message and stack are logged, as in steps 2 and 8, unless the table
+            ' already exists.
             AppendSB("DBUEx: 4.146.18 (1) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -91,7 +92,11 @@ Partial Public Class SplashScreen
             LocalLogGSB()
             ' CERTIFIED_MAIL is added to tbl_IMPOUNDS with the same type and size it gets in
             ' tbl_TEMPLATE_IMPOUNDS in step 6. The two definitions must stay alike.
-            DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_IMPOUNDS ADD COLUMN CERTIFIED_MAIL TEXT(50) NOT NULL"
+            DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_IMPOUNDS ADD COLUMN CERTIFIED_MAIL TEXT(50)"
+            DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
+            DA_tbl_VERSIONS.SelectCommand.CommandText = "UPDATE tbl_IMPOUNDS SET CERTIFIED_MAIL = ""."" WHERE CERTIFIED_MAIL IS NULL"
+            DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
+            DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_IMPOUNDS ALTER COLUMN CERTIFIED_MAIL TEXT(50) NOT NULL"
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
 
             AppendSB("Create Attributes...")
@@ -142,6 +147,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.146.18 (3) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -172,6 +178,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.146.18 (4) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -304,6 +311,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.146.18 (5) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -517,6 +525,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.146.18 (6) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -624,6 +633,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.146.18 (7) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 

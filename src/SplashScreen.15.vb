@@ -54,9 +54,10 @@ Partial Public Class SplashScreen
                 LocalLogGSB()
             End Try
         Catch ex As Exception
-            ' Any failure in this block, not only an existing table, is logged with this text, and
-            ' the exception message is not written here.
+            ' Any failure in this block other than an existing table is logged here with the
+            ' exception message.
             TowAdminGlobal.AppendSB("DBUEx: 4.145.15 (1) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then TowAdminGlobal.AppendSB("Message: " & ex.Message) : TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
         ' The version is written whether or not step 1 succeeded, because step 1's Try catches its
@@ -246,9 +247,10 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_INTERESTED_PARTIES ALTER COLUMN IP_INVOICE_NUMBER TEXT(50) DEFAULT "".""" 'W00t!
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            ' As in the other create steps, any failure here is logged with this text and no
-            ' exception message, and step 3 still runs.
+            ' Any failure here other than an existing table is logged with the exception message,
+            ' and step 3 still runs.
             TowAdminGlobal.AppendSB("DBUEx: 4.141.12 (2) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then TowAdminGlobal.AppendSB("Message: " & ex.Message) : TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
         'Created New Table
@@ -316,6 +318,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             TowAdminGlobal.AppendSB("DBUEx: 4.141.12 (3) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then TowAdminGlobal.AppendSB("Message: " & ex.Message) : TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
         Try

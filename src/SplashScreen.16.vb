@@ -24,8 +24,8 @@ Partial Public Class SplashScreen
             LocalLogGSB()
 
             ' The catch below logs the same "already exists" text for any failure in this block,
-            ' with no exception message. That includes a default failing after the CREATE
-            ' succeeded.
+            ' with the exception message unless the table already exists. That includes a default
+            ' failing after the CREATE succeeded.
             Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "CREATE TABLE tbl_LINKED_FILES (LINKED_FILE_ID COUNTER PRIMARY KEY, LINKED_FILE_INVOICE_NUMBER TEXT(50) NOT NULL, LINKED_FILE_NAME TEXT(255) NOT NULL, LINKED_FILE_LOCATION TEXT(255) NOT NULL, LINKED_FILE_TYPE TEXT(20) NOT NULL)"
             Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
 
@@ -45,6 +45,7 @@ Partial Public Class SplashScreen
             Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             TowAdminGlobal.AppendSB("DBUEx: 4.140.9 (1) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then TowAdminGlobal.AppendSB("Message: " & ex.Message) : TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -142,20 +143,44 @@ Partial Public Class SplashScreen
         TowAdminGlobal.AppendSB("Updating Database: 4.138.7 to 4.139.8")
         LocalLogGSB()
 
-        ' The statements in one Try stop at the first failure. If COMPANY_STATE already exists,
-        ' the later columns and all the defaults in this block are skipped.
+        ' Each added column has its own Try, so a column that already exists does not stop the
+        ' later columns or the defaults in this block.
         Try
             TowAdminGlobal.AppendSB("Step 1 of 3")
             TowAdminGlobal.AppendSB("Create Additions...")
             LocalLogGSB()
-            Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ADD COLUMN COMPANY_STATE TEXT(2) NOT NULL"
-            Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
-            Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ADD COLUMN COMPANY_COUNTY TEXT(50) NOT NULL"
-            Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
-            Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ADD COLUMN FINANCE_CHARGE NUMBER NOT NULL"
-            Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
-            Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ADD COLUMN LATE_FEE NUMBER NOT NULL"
-            Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
+            Try
+                Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ADD COLUMN COMPANY_STATE TEXT(2) NOT NULL"
+                Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
+            Catch exAdd As Exception
+                TowAdminGlobal.AppendSB("DBUEx: 4.138.7 (1)")
+                TowAdminGlobal.AppendSB("Message: " & exAdd.Message)
+                LocalLogGSB()
+            End Try
+            Try
+                Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ADD COLUMN COMPANY_COUNTY TEXT(50) NOT NULL"
+                Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
+            Catch exAdd As Exception
+                TowAdminGlobal.AppendSB("DBUEx: 4.138.7 (1)")
+                TowAdminGlobal.AppendSB("Message: " & exAdd.Message)
+                LocalLogGSB()
+            End Try
+            Try
+                Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ADD COLUMN FINANCE_CHARGE NUMBER NOT NULL"
+                Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
+            Catch exAdd As Exception
+                TowAdminGlobal.AppendSB("DBUEx: 4.138.7 (1)")
+                TowAdminGlobal.AppendSB("Message: " & exAdd.Message)
+                LocalLogGSB()
+            End Try
+            Try
+                Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ADD COLUMN LATE_FEE NUMBER NOT NULL"
+                Me.DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
+            Catch exAdd As Exception
+                TowAdminGlobal.AppendSB("DBUEx: 4.138.7 (1)")
+                TowAdminGlobal.AppendSB("Message: " & exAdd.Message)
+                LocalLogGSB()
+            End Try
             TowAdminGlobal.AppendSB("Create Attributes...")
             LocalLogGSB()
             Me.DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_COMPANY_INFO ALTER COLUMN COMPANY_STATE TEXT(2) DEFAULT ""CA"""
@@ -209,7 +234,7 @@ Partial Public Class SplashScreen
 
             ' This is the first row in a new COUNTER table, so it gets VERSION_ID 1, the row every
             ' later upgrade updates. VERSION_MAJOR is only set here.
-            Me.DA_tbl_VERSIONS.UpdateCommand.CommandText = "INSERT INTO tbl_VERSIONS (VERSION_MAJOR, VERSION_DB, VERSION_BUILD, VERSION_4_162_35) VALUES (4, 139, 8, #" & FormatDateTime(Now(), DateFormat.GeneralDate).ToString & "#)"
+            Me.DA_tbl_VERSIONS.UpdateCommand.CommandText = "INSERT INTO tbl_VERSIONS (VERSION_MAJOR, VERSION_DB, VERSION_BUILD, VERSION_4_162_35) VALUES (4, 139, 8, #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)"
             Me.DA_tbl_VERSIONS.UpdateCommand.ExecuteNonQuery()
 
             TowAdminGlobal.AppendSB("Database Updated to 4.139.8")

@@ -490,6 +490,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "UPDATE tbl_SECLOG SET SECLOG_ALIAS = IIf(IsNull([SECLOG_ALIAS]), 'Rx5gPx4PmQINHDFsr6XnYz1zDh3P9TQ617dFsfOUarQ=',[SECLOG_ALIAS]), " & _
                 "SECLOG_DATE = IIf(IsNull([SECLOG_DATE]), 'Rx5gPx4PmQINHDFsr6XnYz1zDh3P9TQ617dFsfOUarQ=',[SECLOG_DATE]), SECLOG_FIELD = IIf(IsNull([SECLOG_FIELD]), 'Rx5gPx4PmQINHDFsr6XnYz1zDh3P9TQ617dFsfOUarQ=',[SECLOG_FIELD]), SECLOG_NEWVALUE = IIf(IsNull([SECLOG_NEWVALUE]), 'Rx5gPx4PmQINHDFsr6XnYz1zDh3P9TQ617dFsfOUarQ=',[SECLOG_NEWVALUE])," & _
                 " SECLOG_OLDVALUE = IIf(IsNull([SECLOG_OLDVALUE]), 'Rx5gPx4PmQINHDFsr6XnYz1zDh3P9TQ617dFsfOUarQ=',[SECLOG_OLDVALUE]), SECLOG_TABLE = IIf(IsNull([SECLOG_TABLE]), 'Rx5gPx4PmQINHDFsr6XnYz1zDh3P9TQ617dFsfOUarQ=',[SECLOG_TABLE]), SECLOG_ROWID = IIf(IsNull([SECLOG_ROWID]), 'Rx5gPx4PmQINHDFsr6XnYz1zDh3P9TQ617dFsfOUarQ=',[SECLOG_ROWID])"
+            DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch exE As Exception
             ' The step name, message and stack trace go to the startup log, and the exception is
             ' not rethrown. Startup carries on, with every step after the failing one left undone.

@@ -60,6 +60,7 @@ Partial Public Class SplashScreen
             ' never shows complete early.
             If SplashProgress > 100 Then
                 If Not MainWindowLoading Then
+                    SplashProgress = 100
                 Else
                     SplashProgress = 98
                 End If
@@ -90,6 +91,9 @@ Partial Public Class SplashScreen
                         End If
                         CleanData_SQL()
                     Catch ex As Exception
+                        AppendSB("Error Data Cleanup")
+                        AppendSB(ex.Message)
+                        AppendSB(ex.StackTrace)
                     Finally
                         ' Cleared even when cleanup fails, so cleanup is tried only once and the
                         ' connection is always closed.

@@ -305,9 +305,9 @@ Partial Public Class SplashScreen
             ' The upgrade time is written only on the run that created VERSION_4_162_35. A
             ' database that already had the column keeps its stored value.
             If bLimited = True Then
-                ' The timestamp comes from FormatDateTime with GeneralDate and is wrapped in # as
+                ' The timestamp is written in month-first invariant format and is wrapped in # as
                 ' an Access date literal.
-                DA_tbl_VERSIONS.UpdateCommand.CommandText = "UPDATE tbl_VERSIONS SET VERSION_BUILD = 35, VERSION_DB = 162, VERSION_4_162_35 = #" & FormatDateTime(Now, DateFormat.GeneralDate).ToString & "# WHERE (VERSION_ID = 1)"
+                DA_tbl_VERSIONS.UpdateCommand.CommandText = "UPDATE tbl_VERSIONS SET VERSION_BUILD = 35, VERSION_DB = 162, VERSION_4_162_35 = #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# WHERE (VERSION_ID = 1)"
             Else
                 DA_tbl_VERSIONS.UpdateCommand.CommandText = "UPDATE tbl_VERSIONS SET VERSION_BUILD = 35, VERSION_DB = 162 WHERE (VERSION_ID = 1)"
             End If

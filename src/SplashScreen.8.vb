@@ -250,9 +250,10 @@ Partial Public Class SplashScreen
 
         Catch ex As Exception
             ' This text is logged for any exception in this step, including one thrown by a
-            ' default statement after the table was created. The message and stack are not
-            ' recorded.
+            ' default statement after the table was created. The message and stack are
+            ' recorded after it unless the table already exists.
             AppendSB("DBUEx: 4.157.30 (6) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -279,6 +280,7 @@ Partial Public Class SplashScreen
 
         Catch ex As Exception
             AppendSB("DBUEx: 4.157.30 (7) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -309,6 +311,7 @@ Partial Public Class SplashScreen
 
         Catch ex As Exception
             AppendSB("DBUEx: 4.157.30 (8) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -441,9 +444,11 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' This text is logged for any failure in this step, not only an existing table. If the
-            ' table already existed, its default statements below are not run.
+            ' This text is logged for any failure in this step, with the message and stack unless
+            ' the table already exists. If the table already existed, its default statements
+            ' below are not run.
             AppendSB("DBUEx: 4.156.29 (1) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 

@@ -151,9 +151,11 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_REPORT_CODES ALTER COLUMN REPORT_CODES_INACTIVE YESNO DEFAULT FALSE"
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            ' This handler writes one fixed message and no exception message or stack, so every
-            ' failure in step 4 is logged with the same text.
-            AppendSB("DBUEx: 4.155.28 (4) Table Already Exists") : LocalLogGSB()
+            ' Unless the table already exists, this handler writes the exception message and
+            ' stack, as the other steps do, so any other failure in step 4 can be told apart.
+            AppendSB("DBUEx: 4.155.28 (4) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
+            LocalLogGSB()
         End Try
         Try
             AppendSB("Step 5 of 10")

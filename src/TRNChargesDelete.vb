@@ -230,6 +230,13 @@ Public Partial Class TRNChargesDelete
         ' pending deletions instead of marking them again.
         DeleteRow()
 
+        ' CDate(Now.ToString) drops fractional seconds, so 14:05:33.718 becomes 14:05:33.
+        ' The round trip goes through the current culture's date format.
+        ' The audit entry is queued and saved once, before the retry loop. Save_tbl_SECLOG
+        ' catches its own exceptions and uses the shared lock flags, which are set again below.
+        TowAdminData.GlobalAdd_tbl_SECLOG(TowAdminGlobal.Security_Alias, CDate(Now.ToString), "DELETE STD TOW CHARGE", "DELETED", "EXISTING", "tbl_CHARGES_TRANSPORT", TowAdminGlobal.TRNSQLCriteria)
+        Save_tbl_SECLOG()
+
         TowAdminGlobal.DBLockedRetry = 0
         TowAdminGlobal.DBLockedProceed = True
         TowAdminGlobal.DBLocked = True
@@ -237,14 +244,9 @@ Public Partial Class TRNChargesDelete
         While TowAdminGlobal.DBLocked = True
             Try
 
-                ' CDate(Now.ToString) drops fractional seconds, so 14:05:33.718 becomes 14:05:33.
-                ' The round trip goes through the current culture's date format.
-                TowAdminData.GlobalAdd_tbl_SECLOG(TowAdminGlobal.Security_Alias, CDate(Now.ToString), "DELETE STD TOW CHARGE", "DELETED", "EXISTING", "tbl_CHARGES_TRANSPORT", TowAdminGlobal.TRNSQLCriteria)
-                ' Save_tbl_SECLOG and Save_tbl_COMMISSION catch their own exceptions and reset
-                ' DBLockedProceed on entry. Only UpdateDataSet rethrows into this loop, so the
-                ' check after the loop sees the outcome of Save_tbl_COMMISSION or of this loop.
-                Save_tbl_SECLOG()
-
+                ' Save_tbl_COMMISSION catches its own exceptions and resets DBLockedProceed on
+                ' entry. Only UpdateDataSet rethrows into this loop, so the check after the loop
+                ' sees the outcome of Save_tbl_COMMISSION or of this loop.
                 UpdateDataSet()
 
                 Save_tbl_COMMISSION()
@@ -745,9 +747,11 @@ Public Partial Class TRNChargesDelete
 
         Try
             If Not ChangedRows Is Nothing Then
-                ' The connection must be closed on entry; Open on an already open connection
-                ' throws.
-                OleDbConnection1.Open()
+                ' The connection may already be open when KeepDBConnectionOpen is set, so it is
+                ' opened only when closed.
+                If OleDbConnection1.State = ConnectionState.Closed Then
+                    OleDbConnection1.Open()
+                End If
                 DA_Charges_Delete.Update(ChangedRows)
             End If
         Catch ex As Exception

@@ -74,14 +74,16 @@ Public Partial Class TRNChargesEdit
             While DBLocked = True 'database lock retry checker
                 Try 'Load
                     Load_tbl_CHARGES_TRANSPORT() 'INPUT
+                    DS_Charge_List1.Clear()
                     DA_Charge_List.Fill(DS_Charge_List1)
-                    If thisCoName = "" Then
+                    If thisCoName = "" OrElse DA_Tax_Rate.SelectCommand.CommandText.Contains(" WHERE COMPANY_NAME = ") Then
                     Else
                         ' This is appended to the designer query, which has no WHERE clause. With
                         ' the parameterless constructor thisCoName stays empty and every company
                         ' row is loaded; ComboSelect then picks the one matching CurrentCo.
                         DA_Tax_Rate.SelectCommand.CommandText &= " WHERE COMPANY_NAME = '" & SQLStringPrepSQL(thisCoName) & "'"
                     End If
+                    DS_Tax_Rate1.Clear()
                     DA_Tax_Rate.Fill(DS_Tax_Rate1)
                     If DBLockedRetry > 0 Then
                         AppendSB("Lock Resolved, Access Success")
@@ -305,7 +307,7 @@ Public Partial Class TRNChargesEdit
                 If XC1 = 0 Then
                     MSCradRateDefault.Checked() = True
                 Else
-                    Dim e As Integer = 0
+                    Dim e As Integer = 1
                     ' A negative index means the rate list is empty, so the radio buttons are left
                     ' as they are.
                     If MSCcboRateSelect.SelectedIndex < 0 Then
@@ -1422,7 +1424,7 @@ Public Partial Class TRNChargesEdit
         ' For this one company name negative values are flipped positive, e.g. −25 becomes 25. The
         ' check runs before the SubFormLoading test, so it applies whenever the box loses focus.
         If CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
-            If CDbl(txtBaseCharge.Text) < 0 Then
+            If IsNumeric(txtBaseCharge.Text) AndAlso CDbl(txtBaseCharge.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed",, "Municipal Business Rules")
                 ProcessingPause = False
@@ -1456,7 +1458,7 @@ Public Partial Class TRNChargesEdit
     End Sub
     Private Sub txtTaxRate_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTaxRate.Leave
         If CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
-            If CDbl(txtTaxRate.Text) < 0 Then
+            If IsNumeric(txtTaxRate.Text) AndAlso CDbl(txtTaxRate.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed",, "Municipal Business Rules")
                 ProcessingPause = False
@@ -1488,7 +1490,7 @@ Public Partial Class TRNChargesEdit
     End Sub
     Private Sub txtQTY_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQTY.Leave
         If CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
-            If CDbl(txtQTY.Text) < 0 Then
+            If IsNumeric(txtQTY.Text) AndAlso CDbl(txtQTY.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed",, "Municipal Business Rules")
                 ProcessingPause = False

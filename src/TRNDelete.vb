@@ -36,8 +36,8 @@ Public Partial Class TRNDelete
                 Try
                     LoadDataSet()
                     Load_tbl_CHARGES_TRANSPORT()
-                    Load_tbl_PAYMENTS_TRANSPORT()
-                    Load_tbl_COMMISSION()
+                    If DBLockedFail = False Then Load_tbl_PAYMENTS_TRANSPORT()
+                    If DBLockedFail = False Then Load_tbl_COMMISSION()
                     If DBLockedRetry > 0 Then
                         AppendSB("Lock Resolved, Access Success")
                     End If
@@ -166,6 +166,8 @@ Public Partial Class TRNDelete
         End If
 
         DeleteRow()
+        Dim LogSaved As Boolean = False
+        Dim SavesOK As Boolean = True
         DBLockedRetry = 0
         DBLockedProceed = True
         DBLocked = True
@@ -175,14 +177,19 @@ Public Partial Class TRNDelete
                 ' The log row is queued and saved before any deletion is written, so it is stored
                 ' even if a later step fails. The date goes through Now.ToString, so only what
                 ' that text format holds survives the CDate round trip.
-                GlobalAdd_tbl_SECLOG(Security_Alias, CDate(Now.ToString), "DELETE STD TOW INVOICE", "DELETED", "EXISTING", "tbl_TRANSPORTS", TRNSQLCriteria)
-                Save_tbl_SECLOG()
+                If LogSaved = False Then
+                    GlobalAdd_tbl_SECLOG(Security_Alias, CDate(Now.ToString), "DELETE STD TOW INVOICE", "DELETED", "EXISTING", "tbl_TRANSPORTS", TRNSQLCriteria)
+                    Save_tbl_SECLOG()
+                    LogSaved = True
+                End If
                 ' Each Save_ method runs its own retry loop and shows its own error box without
                 ' rethrowing. Only failures from the log entry or UpdateDataSet reach the catch
                 ' below.
                 UpdateDataSet()
                 Save_tbl_CHARGES_TRANSPORT()
+                SavesOK = SavesOK And DBLockedProceed
                 Save_tbl_PAYMENTS_TRANSPORT()
+                SavesOK = SavesOK And DBLockedProceed
                 Save_tbl_COMMISSION()
                 If DBLockedRetry > 0 Then
                     AppendSB("Lock Resolved, Access Success")
@@ -225,9 +232,9 @@ Public Partial Class TRNDelete
         DBLockedPause = True
         DBLockedRetry = 0
 
-        ' Each Save_ method sets DBLockedProceed back to True on entry. When no exception reaches
-        ' this loop, this test therefore reflects only Save_tbl_COMMISSION, the last step.
-        If DBLockedProceed = True Then
+        ' Each Save_ method sets DBLockedProceed back to True on entry, so the result of each
+        ' earlier child save is collected in SavesOK before the next one runs.
+        If DBLockedProceed = True And SavesOK = True Then
         Else
             ProcessingPause = True
             MsgBox("A Database Lock was Encountered While Updating the Database, Database Updates may NOT have been Saved.", MsgBoxStyle.OkOnly, "Update Database Failed")
@@ -495,16 +502,18 @@ Public Partial Class TRNDelete
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
+            ' Taken once: a retry resends the same copy, in which rows already deleted are no
+            ' longer pending.
+            Dim ChangedRows As DS_tbl_CHARGES_TRANSPORT = Nothing
             While DBLocked = True
                 Try
                     ' Commits any edit in progress so that GetChanges sees it.
                     BindingContext(DS_tbl_CHARGES_TRANSPORT1, "tbl_CHARGES_TRANSPORT").EndCurrentEdit()
 
-                    Dim ChangedRows As New DS_tbl_CHARGES_TRANSPORT
                     ' GetChanges returns Nothing when no row changed, and the database is then
                     ' skipped. Here it returns the rows DeleteRow marked Deleted. AcceptChanges
                     ' afterwards removes them from the local set.
-                    ChangedRows = DS_tbl_CHARGES_TRANSPORT1.GetChanges
+                    If ChangedRows Is Nothing Then ChangedRows = DS_tbl_CHARGES_TRANSPORT1.GetChanges
                     If ChangedRows Is Nothing Then
                     Else
                         Try
@@ -583,12 +592,14 @@ Public Partial Class TRNDelete
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
+            ' Taken once: a retry resends the same copy, in which rows already deleted are no
+            ' longer pending.
+            Dim ChangedRows As DS_tbl_PAYMENTS_TRANSPORT = Nothing
             While DBLocked = True
                 Try
                     BindingContext(DS_tbl_PAYMENTS_TRANSPORT1, "tbl_PAYMENTS_TRANSPORT").EndCurrentEdit()
 
-                    Dim ChangedRows As New DS_tbl_PAYMENTS_TRANSPORT
-                    ChangedRows = DS_tbl_PAYMENTS_TRANSPORT1.GetChanges
+                    If ChangedRows Is Nothing Then ChangedRows = DS_tbl_PAYMENTS_TRANSPORT1.GetChanges
                     If ChangedRows Is Nothing Then
                     Else
                         Try
@@ -667,12 +678,14 @@ Public Partial Class TRNDelete
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
+            ' Taken once: a retry resends the same copy, in which rows already deleted are no
+            ' longer pending.
+            Dim ChangedRows As DS_tbl_COMMISSION = Nothing
             While DBLocked = True
                 Try
                     BindingContext(DS_tbl_COMMISSION1, "tbl_COMMISSION").EndCurrentEdit()
 
-                    Dim ChangedRows As New DS_tbl_COMMISSION
-                    ChangedRows = DS_tbl_COMMISSION1.GetChanges
+                    If ChangedRows Is Nothing Then ChangedRows = DS_tbl_COMMISSION1.GetChanges
                     If ChangedRows Is Nothing Then
                     Else
                         Try
@@ -905,7 +918,9 @@ Public Partial Class TRNDelete
         Try
             If ChangedRows Is Nothing Then
             Else
-                OleDbConnection1.Open()
+                If OleDbConnection1.State = ConnectionState.Closed Then
+                    OleDbConnection1.Open()
+                End If
                 OleDbDataAdapter1.Update(ChangedRows)
             End If
         Catch exp As Exception

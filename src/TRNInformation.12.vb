@@ -147,7 +147,7 @@ Partial Public Class TRNInformation
         If SecurityNoEvents = True Then Exit Sub
 
         ' only log if the control is not the focused one
-        If SecurityOldValue6 = Nothing Then Exit Sub
+        If SecurityOldValue6 Is Nothing Then Exit Sub
 
         ' Typing in this box keeps focus on it, so it is never logged here. Only changes made
         ' while focus is elsewhere, such as a rate being picked, get past this check.
@@ -169,7 +169,7 @@ Partial Public Class TRNInformation
         If SecurityNoEvents = True Then Exit Sub
 
         ' only log if the control is not the focused one
-        If SecurityOldValue7 = Nothing Then Exit Sub
+        If SecurityOldValue7 Is Nothing Then Exit Sub
         ' Keystrokes in the mileage box are skipped here while it has focus.
         If MSCtxtCommissionMileage.Focused = True Then Exit Sub
 

@@ -137,12 +137,21 @@ Partial Public Class TRNInformation
             If IO.File.Exists(TAFiles(True, "TRANSPORT", "", True, ActivityNumber) & TRNSQLCriteria & "\Comments.txt") Then
                 ' Comments.txt already exists, so the new file gets a day-of-month, hour, minute
                 ' and second prefix. For example, the 14th at 09:32:05 gives
-                ' 14093205_Comments.txt. The stamp holds no month or year.
+                ' 14093205_Comments.txt. The stamp holds no month or year, so a name already in
+                ' use gets a number added, such as 14093205_2_Comments.txt.
                 Dim sb As New Text.StringBuilder : Dim dt As DateTime = Now : sb.Insert(0, Format(dt, "dd")) : sb.Append(Format(dt, "HH")) : sb.Append(Format(dt, "mm")) : sb.Append(Format(dt, "ss"))
-                Dim sw As New IO.StreamWriter(TAFiles(True, "TRANSPORT", "", True, ActivityNumber) & TRNSQLCriteria & "\" & sb.ToString & "_Comments.txt", False) : sw.Write(MSCtxtComments.Text.ToString) : sw.Close()
+                Dim Stamp As String = sb.ToString : Dim CopyNumber As Integer = 1
+                Do While IO.File.Exists(TAFiles(True, "TRANSPORT", "", True, ActivityNumber) & TRNSQLCriteria & "\" & sb.ToString & "_Comments.txt")
+                    CopyNumber += 1 : sb.Length = 0 : sb.Append(Stamp & "_" & CopyNumber.ToString)
+                Loop
+                Using sw As New IO.StreamWriter(TAFiles(True, "TRANSPORT", "", True, ActivityNumber) & TRNSQLCriteria & "\" & sb.ToString & "_Comments.txt", False)
+                    sw.Write(MSCtxtComments.Text.ToString)
+                End Using
                 MSClblLinkedFileNameData.Text = sb.ToString & "_Comments.txt"
             Else
-                Dim sw As New IO.StreamWriter(TAFiles(True, "TRANSPORT", "", True, ActivityNumber) & TRNSQLCriteria & "\Comments.txt", False) : sw.Write(MSCtxtComments.Text.ToString) : sw.Close()
+                Using sw As New IO.StreamWriter(TAFiles(True, "TRANSPORT", "", True, ActivityNumber) & TRNSQLCriteria & "\Comments.txt", False)
+                    sw.Write(MSCtxtComments.Text.ToString)
+                End Using
                 MSClblLinkedFileNameData.Text = "Comments.txt"
             End If
 

@@ -351,19 +351,25 @@ Partial Public Class TRNInformation
             DBLocked = True
             DBLockedFail = False
 
+            ' This will alter create a COPY of the Dataset with only the UPDATES in it. This
+            ' avoids issues with RowError.
+            Dim tmpDS_tbl_COMMISSION As New DS_tbl_COMMISSION
+            Dim tmpChangesTaken As Boolean = False
+
             ' Try to save the information, but, the database can be in use. If it is, prompt to retry a few moments later
             While DBLocked
                 Try
                     ' This should be called to stop the current edit if the user is still in EDIT mode. 
                     BindingContext(DS_tbl_COMMISSION1, "tbl_COMMISSION").EndCurrentEdit()
 
-                    ' This will alter create a COPY of the Dataset with only the UPDATES in it. This
-                    ' avoids issues with RowError.
-                    Dim tmpDS_tbl_COMMISSION As New DS_tbl_COMMISSION
                     ' EndCurrentEdit above has to run first, or a row still being edited in a
                     ' bound control is missing from GetChanges. GetChanges returns Nothing when
-                    ' nothing is pending, and is recomputed on every retry.
-                    tmpDS_tbl_COMMISSION = DS_tbl_COMMISSION1.GetChanges()
+                    ' nothing is pending. It is taken once, and retries reuse the same copy so
+                    ' rows already written there are not sent again.
+                    If Not tmpChangesTaken Then
+                        tmpDS_tbl_COMMISSION = DS_tbl_COMMISSION1.GetChanges()
+                        tmpChangesTaken = True
+                    End If
 
                     ' Only save to the database if there is an update to be made
                     If Not tmpDS_tbl_COMMISSION Is Nothing Then
@@ -473,18 +479,23 @@ Partial Public Class TRNInformation
             DBLocked = True
             DBLockedFail = False
 
+            ' This will alter create a COPY of the Dataset with only the UPDATES in it. This
+            ' avoids issues with RowError.
+            Dim tmpDS_tbl_COMMISSION_RATE As New DS_tbl_COMMISSION_RATE
+            Dim tmpChangesTaken As Boolean = False
+
             ' Try to save the information, but, the database can be in use. If it is, prompt to retry a few moments later
             While DBLocked
                 Try
                     ' This should be called to stop the current edit if the user is still in EDIT mode. 
                     BindingContext(DS_tbl_COMMISSION_RATE1, "tbl_COMMISSION_RATE").EndCurrentEdit()
 
-                    ' This will alter create a COPY of the Dataset with only the UPDATES in it. This
-                    ' avoids issues with RowError.
-                    Dim tmpDS_tbl_COMMISSION_RATE As New DS_tbl_COMMISSION_RATE
-                    ' Runs after EndCurrentEdit and is recomputed on each retry. Nothing means
-                    ' there is nothing to save.
-                    tmpDS_tbl_COMMISSION_RATE = DS_tbl_COMMISSION_RATE1.GetChanges()
+                    ' Runs after EndCurrentEdit and is taken once; retries reuse the same copy.
+                    ' Nothing means there is nothing to save.
+                    If Not tmpChangesTaken Then
+                        tmpDS_tbl_COMMISSION_RATE = DS_tbl_COMMISSION_RATE1.GetChanges()
+                        tmpChangesTaken = True
+                    End If
 
                     ' Only save to the database if there is an update to be made
                     If Not tmpDS_tbl_COMMISSION_RATE Is Nothing Then

@@ -256,6 +256,7 @@ Partial Public Class TRNInformation
                         Me.DS_IMP_Court_Info1.Clear()
                         Me.DS_TRN_Charges1.Clear()
                         Me.DS_TRN_Payments1.Clear()
+                        Me.DS_Linked_Files1.Clear()
 
                         Me.DA_tbl_TRANSPORTS.Fill(Me.DS_tbl_TRANSPORTS1)
 
@@ -410,6 +411,9 @@ Partial Public Class TRNInformation
                     TowAdminGlobal.ProcessingPause = True
                     MsgBox("Your changes were not saved due to the following reason:" & vbCrLf & ex.Message, vbOKOnly, "Save Changes")
                     TowAdminGlobal.ProcessingPause = False
+                    TowAdminGlobal.DBLockedProceed = False
+                    TowAdminGlobal.DBLocked = False
+                    TowAdminGlobal.DBLockedFail = True
                     Me.Close()
                 End If
             End Try
@@ -461,6 +465,11 @@ Partial Public Class TRNInformation
                 TowAdminGlobal.AppendSB("Message: " & ex.Message)
                 TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
                 TowAdminGlobal.LogGSB()
+                TowAdminGlobal.XProcessCount -= 1
+                If TowAdminGlobal.XProcessCount <= 0 Then
+                    TowAdminGlobal.XProcessCount = 0
+                    TowAdminGlobal.WorkingBit = False
+                End If
                 Throw ex
             End Try
         End If
@@ -522,6 +531,11 @@ Partial Public Class TRNInformation
                 TowAdminGlobal.AppendSB("Message: " & ex.Message)
                 TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
                 TowAdminGlobal.LogGSB()
+                TowAdminGlobal.XProcessCount -= 1
+                If TowAdminGlobal.XProcessCount <= 0 Then
+                    TowAdminGlobal.XProcessCount = 0
+                    TowAdminGlobal.WorkingBit = False
+                End If
                 Throw ex
 
             End Try

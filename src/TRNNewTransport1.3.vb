@@ -79,6 +79,8 @@ Partial Public Class TRNNewTransport1
             ProcessingPause = True
             MsgBox("Invoice # " & TRNInvoiceNumber.ToString & " already exists", MsgBoxStyle.OkOnly, "Create New Invoice")
             ProcessingPause = False
+        ElseIf Not DBLockedProceed Then
+            CreateOK = False
         Else
             ' The archive is checked only when it can exist: on SQL, or when the archive file is
             ' present. This keeps a number from being reused after its invoice was archived.
@@ -89,6 +91,8 @@ Partial Public Class TRNNewTransport1
                     ProcessingPause = True
                     MsgBox("Invoice # " & TRNInvoiceNumber.ToString & " already exists in the Archive Database", MsgBoxStyle.OkOnly, "Create New Invoice")
                     ProcessingPause = False
+                ElseIf Not DBLockedProceed Then
+                    CreateOK = False
                 Else
                     CreateOK = True
                 End If
@@ -178,6 +182,8 @@ Partial Public Class TRNNewTransport1
                         GC.Collect()
                     End If
                     Me.Close()
+                    LogGSB()
+                    Exit Sub
                 End If
             Else
                 ShowNext = False
@@ -191,6 +197,8 @@ Partial Public Class TRNNewTransport1
                     GC.Collect()
                 End If
                 Me.Close()
+                LogGSB()
+                Exit Sub
             End If
         Else
             ShowNext = False

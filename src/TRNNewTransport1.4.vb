@@ -422,6 +422,9 @@ Partial Public Class TRNNewTransport1
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
+            ' Taken once: a retry resends the same copy, in which rows already written are no
+            ' longer pending.
+            Dim SaveData As DS_tbl_CHARGES_TRANSPORT = Nothing
 
             While DBLocked
                 ' This loop has no outer Finally. The inner Finally closes the connection, and
@@ -429,9 +432,8 @@ Partial Public Class TRNNewTransport1
                 Try
                     ' Accept Edits in Progress
                     Me.BindingContext(DS_tbl_CHARGES_TRANSPORT1, "tbl_CHARGES_TRANSPORT").EndCurrentEdit()
-                    Dim SaveData As New DS_tbl_CHARGES_TRANSPORT
                     ' If there are Edits to save
-                    SaveData = DS_tbl_CHARGES_TRANSPORT1.GetChanges
+                    If SaveData Is Nothing Then SaveData = DS_tbl_CHARGES_TRANSPORT1.GetChanges
                     If Not (SaveData Is Nothing) Then
                         ' While there is data to save, try to save dataset
                         Try

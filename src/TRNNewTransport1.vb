@@ -57,14 +57,14 @@ Partial Public Class TRNNewTransport1
             End If
         End If
 
-        ' Close does not end this method, so the steps below still run.
+        ' Close does not end this method, so the auto-create below also checks DBLockedFail.
         If DBLockedFail Then
             LogGSB()
             ShowNext = False
             Me.Close()
         End If
 
-        If DEFByPassTRN Then
+        If DEFByPassTRN AndAlso Not DBLockedFail Then
             Try
                 Dim IX As New System.Text.StringBuilder
                 Dim DX As Date = Now

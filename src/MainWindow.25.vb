@@ -212,6 +212,8 @@ Partial Public Class MainWindow
                     AppendSB("Load Dataset Failed - MainWindow_IMPDetails")
                 End If
             Catch ex As Exception
+                KeepDBConnectionOpen = False
+                oConnTowAdmin.Close()
                 AppendSB(Me.Name.ToString + ": FNDIMP Details")
                 AppendSB("Message: " + ex.Message)
                 AppendSB("Stack: " + ex.StackTrace)

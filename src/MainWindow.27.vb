@@ -328,6 +328,8 @@ Partial Public Class MainWindow
             End If
 
         Catch ex As Exception
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
             ' The error is written to the status buffer and logged before the message box, so the
             ' log is kept even if the user never dismisses the box.
             AppendSB(Name.ToString & ": FNDIMP Inventory")

@@ -637,6 +637,7 @@ Partial Public Class MainWindow
                     FNDDSPtxtQuickFind.Text = DSPSQLCriteria.ToString
                 End If
             Catch ex As Exception
+                TimerBypass = False
                 AppendSB(Me.Name.ToString & ": mnuNewDispatch")
                 AppendSB("Message: " & ex.Message)
                 AppendSB("Stack: " & ex.StackTrace)
@@ -651,6 +652,8 @@ Partial Public Class MainWindow
             ' The queue views are refilled after the wizard whether or not an error occurred.
             DSPFillQueueTreeView()
             DSPFillQueueListView()
+        Else
+            DispatchQueueRefresh = x
         End If
         AppendSB("End Click New Dispatch")
         LogGSB()

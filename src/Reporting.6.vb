@@ -468,6 +468,8 @@ Partial Public Class Reporting
                 SB.Remove(0, SB.Length)
                 SB = Nothing
             Catch ex As Exception
+                KeepDBConnectionOpen = False
+                If OleDbConnection1.State = ConnectionState.Open Then OleDbConnection1.Close()
                 ' The exception is logged in full before any dialog appears, so the log is written
                 ' even if the user dismisses the message.
                 AppendSB(Me.Name.ToString & ": FNDIMP PrintReport")

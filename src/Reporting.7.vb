@@ -325,6 +325,8 @@ Partial Public Class Reporting
                 strSHEET.Remove(0, strSHEET.Length)
                 strSHEET = Nothing
             Catch ex As Exception
+                TowAdminGlobal.KeepDBConnectionOpen = False
+                If OleDbConnection1.State = ConnectionState.Open Then OleDbConnection1.Close()
                 TowAdminGlobal.AppendSB(Name.ToString & ": FNDIMP PrintReport")
                 TowAdminGlobal.AppendSB("Message: " & ex.Message)
                 TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)

@@ -226,7 +226,7 @@ Partial Public Class BillingSoA
                 myString.Append(LO_ADDR_ZIP_current)
                 myString.Append(",")
 
-                myString.Append(TOTAL_DUE_current)
+                myString.Append(TOTAL_DUE_current.ToString(System.Globalization.CultureInfo.InvariantCulture))
                 myString.Append(",")
                 myString.Append(LIEN_STATUS_current)
                 myString.Append(",")
@@ -327,7 +327,7 @@ Partial Public Class BillingSoA
                 myString.Append("N/A")
                 myString.Append(",")
 
-                myString.Append(TOTAL_DUE_current)
+                myString.Append(TOTAL_DUE_current.ToString(System.Globalization.CultureInfo.InvariantCulture))
                 myString.Append(",")
                 myString.Append(LIEN_STATUS_current)
                 myString.Append(",")

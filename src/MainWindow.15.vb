@@ -53,10 +53,13 @@ Partial Public Class MainWindow
             AppendSB("Call LoadDataset")
 
             KeepDBConnectionOpen = True
-            LoadDataSet()
-            StateFillDataSet()
-            KeepDBConnectionOpen = False
-            oConnTowAdmin.Close()
+            Try
+                LoadDataSet()
+                StateFillDataSet()
+            Finally
+                KeepDBConnectionOpen = False
+                oConnTowAdmin.Close()
+            End Try
 
             If DBLockedProceed Then
                 If BindingContext.Item(DS_Impound_Info1, "qry_IMPOUND_INFO").Count > 0 Then

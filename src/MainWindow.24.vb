@@ -46,12 +46,13 @@ Partial Public Class MainWindow
 
         'this is to keep from locking the database while we still need it open
         KeepDBConnectionOpen = True
-
-        LoadDataSet()
-        StateFillDataSet()
-
-        KeepDBConnectionOpen = False
-        oConnTowAdmin.Close()
+        Try
+            LoadDataSet()
+            StateFillDataSet()
+        Finally
+            KeepDBConnectionOpen = False
+            oConnTowAdmin.Close()
+        End Try
 
 
         If DBLockedProceed = True Then

@@ -132,9 +132,9 @@ Partial Module TowAdminGlobal_NoObfuscate
                 Case "Time of impoundment 3"
                     If Not IsDBNull(parPCore.RowData("IMPOUND_END")) _
                         AndAlso parPCore.RowData.IMPOUND_END > "1/2/1901" Then
-                        ' "h" is a 12-hour clock and there is no AM/PM marker, so 14:30 and 2:30
-                        ' both print as "2:30".
-                        Return parPCore.RowData.IMPOUND_END.ToString("h:mm")
+                        ' "h:mm tt" is a 12-hour clock with an AM/PM marker, so under en-US 14:30
+                        ' prints "2:30 PM" and 2:30 prints "2:30 AM".
+                        Return parPCore.RowData.IMPOUND_END.ToString("h:mm tt")
                     End If
                     Return "-"
                 Case "By authorization of 3"

@@ -184,9 +184,8 @@ Public Partial Class ClearPrintQueue
         ' This must follow AddNew, so the invoice labels point at the new print row.
         ' lblInvoiceData still shows the impound row being looped over.
         lblNOIInvoice.Text = lblInvoiceData.Text
-        ' Format then CDate drops the time of day: 14:35 on 03/07/2024 becomes midnight of
-        ' 03/07/2024. Parsing "MM/dd/yyyy" back assumes the current culture reads month first.
-        lblNOIDate.Text = CDate(Format(Now, "MM/dd/yyyy"))
+        ' Now.Date drops the time of day: 14:35 on 03/07/2024 becomes midnight of 03/07/2024.
+        lblNOIDate.Text = Now.Date
 
         ' Each print row is saved as soon as it is added, one insert per impound row. The impound
         ' flags are saved only once, after the loop. If that later save fails, print rows already
@@ -214,7 +213,7 @@ Public Partial Class ClearPrintQueue
             ProcessingPause = False
         End Try
         lblNOCASInvoice.Text = lblInvoiceData.Text
-        lblNOCASDate.Text = CDate(Format(Now, "MM/dd/yyyy"))
+        lblNOCASDate.Text = Now.Date
 
         UpdateNOCAS()
 
@@ -238,10 +237,10 @@ Public Partial Class ClearPrintQueue
             ProcessingPause = False
         End Try
         lblAVRInvoice.Text = lblInvoiceData.Text
-        lblAVRDate.Text = CDate(Format(Now, "MM/dd/yyyy"))
+        lblAVRDate.Text = Now.Date
         ' lblAVRReturnData is bound to the current impound row, not the new print row. Once this
         ' date is saved, the row falls inside the BETWEEN range of the CR_WA_NOCAS query.
-        lblAVRReturnData.Text = CDate(Format(Now, "MM/dd/yyyy"))
+        lblAVRReturnData.Text = Now.Date
 
         UpdateAVR()
 

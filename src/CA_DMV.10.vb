@@ -365,6 +365,7 @@ Partial Public Class CA_DMV
             '  We only add this charge if there is an auto lein fee listed in the charges
             '    table to begin with.  Tow yards may not want one listed
             MaxLienFees = Load_tbl_CHARGES_IMPOUND(" WHERE (INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "') AND (CHARGE_DESCRIPTION = 'LIEN FEE')")
+            If DBLockedFail Then Exit Sub
 
             ' MaxLienFees is the value returned by Load_tbl_CHARGES_IMPOUND for the LIEN FEE rows
             ' on this invoice, not the parMaxCount limit.

@@ -82,12 +82,19 @@ Partial Public Class CA_DMV
             Dim MyAppendID As New Text.StringBuilder
             Dim MyDateTimeNow As Date = Now
             ' The suffix is day-of-month plus time to the second, e.g. the 5th at 14:03:09 gives
-            ' "05140309_Comments.txt". Two saves in the same second of the same day-of-month get
-            ' the same name, and the writer opened with False overwrites that file.
+            ' "05140309_Comments.txt". If that name is already in use, a number is added, such as
+            ' "05140309_2_Comments.txt", so no earlier file is replaced.
             MyAppendID.Insert(0, Format(MyDateTimeNow, "dd"))
             MyAppendID.Append(Format(MyDateTimeNow, "HH"))
             MyAppendID.Append(Format(MyDateTimeNow, "mm"))
             MyAppendID.Append(Format(MyDateTimeNow, "ss"))
+            Dim MyStamp As String = MyAppendID.ToString
+            Dim MyCopyNumber As Integer = 1
+            Do While File.Exists(TAFiles(True, "IMPOUND", "", True, MyAutoNumber) & MyInvoice & "\" & MyAppendID.ToString & "_Comments.txt")
+                MyCopyNumber += 1
+                MyAppendID.Length = 0
+                MyAppendID.Append(MyStamp & "_" & MyCopyNumber.ToString)
+            Loop
             Dim TextFileOutput As New IO.StreamWriter(TAFiles(True, "IMPOUND", "", True, MyAutoNumber) & MyInvoice & "\" & MyAppendID.ToString & "_Comments.txt", False)
             TextFileOutput.Write(MyText)
             TextFileOutput.Close()

@@ -501,6 +501,11 @@ Partial Public Class DSPInformation
             CheckInvoiceDir("DSP", DSPSQLCriteria, SupportID)
             Dim FileName As String = "Comments.txt"
             If System.IO.File.Exists(TAFiles(True, "DSP", "", True, SupportID) & DSPSQLCriteria & "\" & FileName) Then FileName = Format(Now, "ddHHmmss") & "_Comments.txt"
+            Dim CopyNumber As Integer = 1
+            Do While FileName <> "Comments.txt" AndAlso System.IO.File.Exists(TAFiles(True, "DSP", "", True, SupportID) & DSPSQLCriteria & "\" & FileName)
+                CopyNumber += 1
+                FileName = FileName.Substring(0, 8) & "_" & CopyNumber.ToString & "_Comments.txt"
+            Loop
             System.IO.File.WriteAllText(TAFiles(True, "DSP", "", True, SupportID) & DSPSQLCriteria & "\" & FileName, TOWtxtComments.Text)
             DS_tbl_LINKED_FILES1.tbl_LINKED_FILES.Addtbl_LINKED_FILESRow(DSPSQLCriteria, TAFiles(False, "DSP", "", True, SupportID) & DSPSQLCriteria & "\", FileName, "DSP")
             Save_tbl_LINKED_FILES()

@@ -383,6 +383,11 @@ Partial Public Class IMPInformation
             Dim lclDir As String = TAFiles(True, "IMPOUND", "", True, ActivityNumber) & IMPSQLCriteria & "\"
             Dim lclName As String = "Comments.txt"
             If IO.File.Exists(lclDir & lclName) Then lclName = Format(Now, "ddHHmmss") & "_Comments.txt"
+            Dim lclCopy As Integer = 1
+            Do While lclName <> "Comments.txt" AndAlso IO.File.Exists(lclDir & lclName)
+                lclCopy += 1
+                lclName = lclName.Substring(0, 8) & "_" & lclCopy.ToString & "_Comments.txt"
+            Loop
             IO.File.WriteAllText(lclDir & lclName, MSCtxtComments.Text)
             BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").EndCurrentEdit()
             BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").AddNew()

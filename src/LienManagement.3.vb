@@ -50,6 +50,13 @@ Partial Public Class LienManagement
             MyFileName.Append(Format(MyNow, "HH"))
             MyFileName.Append(Format(MyNow, "mm"))
             MyFileName.Append(Format(MyNow, "ss"))
+            Dim MyStamp As String = MyFileName.ToString
+            Dim MyCopyNumber As Integer = 1
+            Do While IO.File.Exists(TAFiles(True, "IMPOUND", "", True) & MyInvoice & "\" & MyFileName.ToString & "_Comments.txt")
+                MyCopyNumber += 1
+                MyFileName.Length = 0
+                MyFileName.Append(MyStamp & "_" & MyCopyNumber.ToString)
+            Loop
             Dim DMVRep As New IO.StreamWriter(TAFiles(True, "IMPOUND", "", True) & MyInvoice & "\" & MyFileName.ToString & "_Comments.txt", False)
             DMVRep.Write(MyText)
             DMVRep.Close()

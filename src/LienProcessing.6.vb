@@ -141,7 +141,7 @@ Partial Public Class LienProcessing
                                 Try
                                     'Record the action in the tbl_WS_AUCTION_HISTORY table for this impound
                                     If Me.BindingContext.Item(DS_tbl_WS_AUCTION_HISTORY1, "tbl_WS_AUCTION_HISTORY").Count <= 0 Then
-                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY.Addtbl_WS_AUCTION_HISTORYRow(DS_IMP_Information1.tbl_IMPOUNDS.Item(0).AUCTION_DATE.ToString, sAuctionID, sVIN, DS_IMP_Information1.tbl_IMPOUNDS.Item(0).INVOICE_NUMBER.ToString, sMake, sModel, 1, Format(Now(), "MM/dd/yyyy"), sVINLast5, sYear, ".")
+                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY.Addtbl_WS_AUCTION_HISTORYRow(DS_IMP_Information1.tbl_IMPOUNDS.Item(0).AUCTION_DATE.ToString, sAuctionID, sVIN, DS_IMP_Information1.tbl_IMPOUNDS.Item(0).INVOICE_NUMBER.ToString, sMake, sModel, 1, Now.Date, sVINLast5, sYear, ".")
                                     Else
                                         DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY.Item(0).WS_AUCTION_HISTORY_AUCTION_ID = sAuctionID
                                     End If

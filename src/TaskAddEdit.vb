@@ -128,7 +128,7 @@ Public Partial Class TaskAddEdit
             ' The reminder time is the start time plus a negative offset. It is formatted to the
             ' minute and parsed back, so seconds are dropped and LoadRemindTime sees whole
             ' minutes. For example, start 14:30:45 with "2 Hours Prior" is stored as 12:30.
-            DS_Tasks1.tbl_TASKS(0).TASK_REMINDER_TIME = CDate(Format(DateAdd(DateInterval.Minute, RemindMeTime(cboReminder.Text), dtpStart.Value), "MM/dd/yyyy HH:mm"))
+            DS_Tasks1.tbl_TASKS(0).TASK_REMINDER_TIME = Date.ParseExact(Format(DateAdd(DateInterval.Minute, RemindMeTime(cboReminder.Text), dtpStart.Value), "MM/dd/yyyy HH:mm"), "MM/dd/yyyy HH:mm", Nothing)
             DS_Tasks1.tbl_TASKS(0).TASK_REMINDER = True
         Else
             DS_Tasks1.tbl_TASKS(0).TASK_REMINDER_TIME = #1/1/1901#

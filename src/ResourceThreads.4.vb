@@ -66,9 +66,8 @@ Partial Public Class ResourceThreads
                                 TowAdminGlobal.AppendSB("Database is Locked, Retry " & MyDBLockedRetry + 1 & " of 5 in One Moment...")
                                 MyDBLockedRetry += 1
                                 ' The pause spins on MyLoopCount without sleeping or yielding.
-                                ' MyLoopCount is reset only in LOAD_tbl_TASKS and SAVE_tbl_TASKS,
-                                ' so once it has reached 100000, each later pause ends after one
-                                ' pass until one of those two runs again.
+                                ' MyLoopCount is set back to 0 after each pause, so every later
+                                ' pause spins the full count again.
                                 Do While MyDBLockedPause
                                     If MyLoopCount < 100000 Then
                                         MyLoopCount += 1
@@ -77,6 +76,7 @@ Partial Public Class ResourceThreads
                                     End If
                                 Loop
                                 MyDBLockedPause = True
+                                MyLoopCount = 0
                             End If
                         Else
                             TowAdminGlobal.AppendSB(Me.Name.ToString & ": " & MyQueryType.ToString)
@@ -187,6 +187,7 @@ Partial Public Class ResourceThreads
                                     End If
                                 Loop
                                 MyDBLockedPause = True
+                                MyLoopCount = 0
                             End If
                         Else
                             TowAdminGlobal.AppendSB(Me.Name.ToString & ": ResourceThreads: TXTMSG (1)")
@@ -276,6 +277,7 @@ Partial Public Class ResourceThreads
                                     End If
                                 Loop
                                 MyDBLockedPause = True
+                                MyLoopCount = 0
                             End If
                         Else
                             TowAdminGlobal.AppendSB(Me.Name.ToString & ": DBCHECK (1)")
@@ -341,6 +343,7 @@ Partial Public Class ResourceThreads
                                     End If
                                 Loop
                                 MyDBLockedPause = True
+                                MyLoopCount = 0
                             End If
                         Else
                             TowAdminGlobal.AppendSB(Me.Name.ToString & ": ResourceThreads: SENDSEC (1)")
@@ -436,6 +439,7 @@ Partial Public Class ResourceThreads
                                     End If
                                 Loop
                                 MyDBLockedPause = True
+                                MyLoopCount = 0
                             End If
                         Else
                             TowAdminGlobal.AppendSB(Me.Name.ToString & ": LOAD_tbl_TASKS (1)")
@@ -537,6 +541,7 @@ Partial Public Class ResourceThreads
                                 End If
                             Loop
                             MyDBLockedPause = True
+                            MyLoopCount = 0
                         End If
                     Else
                         TowAdminGlobal.AppendSB(Me.Name.ToString & ": SAVE_tbl_TASKS (1)")

@@ -16,6 +16,7 @@ Partial Public Class BackupDB
                 BAKtxtBackupLoc.Text = TAFiles(True, "BACKUP", "", True).TrimEnd("\"c)
                 BAKlblLastBackup.Text = "No backup DB found"
             End If
+            If objRegKey IsNot Nothing Then objRegKey.Close()
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": Load")
             AppendSB("Message: " & ex.Message)

@@ -54,11 +54,13 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 ' Any exception from the CREATE or from any ALTER lands here, and the message
-                ' always says the table already exists. If CREATE succeeded but an ALTER failed,
+                ' always says the table already exists; unless the table already exists, the
+                ' exception message and stack follow it. If CREATE succeeded but an ALTER failed,
                 ' the table keeps only the defaults applied before the failure. Later starts will
                 ' not finish them, because CREATE then throws first. The label before the message
                 ' is different in every block, so a log line shows which table was skipped.
                 AppendSB("DBUEx: 4.165.38 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -97,6 +99,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.159.32 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -129,6 +132,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.158.31 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -153,6 +157,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.158.31 (2) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -183,6 +188,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.158.31 (3) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -218,6 +224,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.158.31 (4) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -262,6 +269,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.157.30 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -284,6 +292,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.157.30 (2) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -308,6 +317,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.157.30 (3) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -345,6 +355,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.156.29 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -373,6 +384,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.155.28 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -419,6 +431,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.154.27 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -497,6 +510,7 @@ Partial Public Class SplashScreen
                 ' Reached when the CREATE or one of the ALTERs fails. A failed seed INSERT never
                 ' gets here, because the nested Try above handles it first.
                 AppendSB("DBUEx: 4.153.26 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -521,6 +535,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.148.20 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -559,6 +574,7 @@ Partial Public Class SplashScreen
 
             Catch ex As Exception
                 AppendSB("DBUEx: 4.148.20 (2) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -598,6 +614,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.148.20 (3) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -627,6 +644,7 @@ Partial Public Class SplashScreen
 
             Catch ex As Exception
                 AppendSB("DBUEx: 4.147.19 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -658,6 +676,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.147.19 (2) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -714,6 +733,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.147.19 (3) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -742,6 +762,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.147.19 (4) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -790,6 +811,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.146.18 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -824,6 +846,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.146.18 (2) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -854,6 +877,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.146.18 (3) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -983,6 +1007,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.146.18 (4) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1199,6 +1224,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.146.18 (5) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1306,6 +1332,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.146.18 (6) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1355,6 +1382,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.145.17 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1418,6 +1446,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.145.17 (2) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1457,6 +1486,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.145.17 (3) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1487,6 +1517,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.145.17 (4) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1535,6 +1566,7 @@ Partial Public Class SplashScreen
 
             Catch ex As Exception
                 AppendSB("DBUEx: 4.145.15 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1571,6 +1603,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.141.12 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1642,6 +1675,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.141.12 (2) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 
@@ -1669,6 +1703,7 @@ Partial Public Class SplashScreen
                 DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             Catch ex As Exception
                 AppendSB("DBUEx: 4.140.9 (1) Table Already Exists")
+                If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
                 LocalLogGSB()
             End Try
 

@@ -55,8 +55,9 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             ' This message is written for any exception in the block, not only when the table
-            ' already exists, and no exception text is logged.
+            ' already exists; unless the table already exists, the exception text follows it.
             AppendSB("DBUEx: 4.159.32 (2) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -162,6 +163,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.158.31 (1) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -181,6 +183,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.158.31 (2) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -209,6 +212,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.158.31 (3) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 
@@ -238,6 +242,7 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             AppendSB("DBUEx: 4.158.31 (4) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
             LocalLogGSB()
         End Try
 

@@ -44,9 +44,11 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_DLSCONFIG ALTER COLUMN DLSCONFIG_SAVEPASS YESNO DEFAULT FALSE" : DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
             ' Any exception in this block is logged with this fixed text, and its message and
-            ' stack are not recorded. This includes a failed ALTER after the CREATE succeeded,
-            ' where some columns may be left without a default.
-            AppendSB("DBUEx: 4.145.17 (1) Table Already Exists") : LocalLogGSB()
+            ' stack follow unless the table already exists. This includes a failed ALTER after
+            ' the CREATE succeeded, where some columns may be left without a default.
+            AppendSB("DBUEx: 4.145.17 (1) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
+            LocalLogGSB()
         End Try
         'Step 2 (V:4.146 B:18)
         Try
@@ -122,7 +124,9 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_LIEN_CA ALTER COLUMN CA_OPP_REQUEST_LS YESNO DEFAULT FALSE" : DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_LIEN_CA ALTER COLUMN CA_OPP_REQUEST_LS_DATE DATETIME DEFAULT #1/1/1901#" : DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            AppendSB("DBUEx: 4.145.17 (4) Table Already Exists") : LocalLogGSB()
+            AppendSB("DBUEx: 4.145.17 (4) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
+            LocalLogGSB()
         End Try
         'Step 5 (V:4.146 B:18)
         Try
@@ -161,7 +165,9 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_TASKS ALTER COLUMN TASK_TYPE TEXT(20) DEFAULT "".""" : DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_TASKS ALTER COLUMN TASK_COMPLETE YESNO DEFAULT FALSE" : DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            AppendSB("DBUEx: 4.145.17 (6) Table Already Exists") : LocalLogGSB()
+            AppendSB("DBUEx: 4.145.17 (6) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
+            LocalLogGSB()
         End Try
         'Step 7 (V:4.146 B:18)
         Try
@@ -181,7 +187,9 @@ Partial Public Class SplashScreen
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_TXTMSGS ALTER COLUMN TXTMSG_BODY2 TEXT(255) DEFAULT "".""" : DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
             DA_tbl_VERSIONS.SelectCommand.CommandText = "ALTER TABLE tbl_TXTMSGS ALTER COLUMN TXTMSG_STATUS INT DEFAULT 0" : DA_tbl_VERSIONS.SelectCommand.ExecuteNonQuery()
         Catch ex As Exception
-            AppendSB("DBUEx: 4.145.17 (7) Table Already Exists") : LocalLogGSB()
+            AppendSB("DBUEx: 4.145.17 (7) Table Already Exists")
+            If Not ex.Message.Contains("already exists") Then AppendSB("Message: " & ex.Message) : AppendSB("Stack: " & ex.StackTrace)
+            LocalLogGSB()
         End Try
         'Step 8 (Set V:4.146 B:18)
         Try

@@ -164,7 +164,7 @@ Partial Module TowAdminGlobal
 
             Case "MDE"
 
-                ActiveTasks = "SELECT " & FieldList_tbl_TASKS() & " WHERE (TASK_COMPLETE = FALSE) AND (TASK_REMINDER = TRUE) AND (TASK_REMINDER_TIME <= #" & Now() & "#)"
+                ActiveTasks = "SELECT " & FieldList_tbl_TASKS() & " WHERE (TASK_COMPLETE = FALSE) AND (TASK_REMINDER = TRUE) AND (TASK_REMINDER_TIME <= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)"
 
             Case "SQL"
 
@@ -172,7 +172,7 @@ Partial Module TowAdminGlobal
 
             Case Else
 
-                ActiveTasks = "SELECT " & FieldList_tbl_TASKS() & " WHERE (TASK_COMPLETE = FALSE) AND (TASK_REMINDER = TRUE) AND (TASK_REMINDER_TIME <= #" & Now() & "#)"
+                ActiveTasks = "SELECT " & FieldList_tbl_TASKS() & " WHERE (TASK_COMPLETE = FALSE) AND (TASK_REMINDER = TRUE) AND (TASK_REMINDER_TIME <= #" & Now().ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)"
 
         End Select
 

@@ -619,31 +619,35 @@ Public Partial Class TRN3060Over
 
             'print reports
             Dim CrReport As New CR_XI_3060
-            CrReport.SetDataSource(DS_306090_Over1)
-            ' The report gets an empty printer name when no printer is configured or the stored
-            ' name is ".".
-            CrReport.PrintOptions.PrinterName = sPrint
+            Try
+                CrReport.SetDataSource(DS_306090_Over1)
+                ' The report gets an empty printer name when no printer is configured or the stored
+                ' name is ".".
+                CrReport.PrintOptions.PrinterName = sPrint
 
-            If xPaperSource <> PaperSource.Auto Then
-                ' PrintOptions.PaperSource is a property, so VB passes it ByRef by copying it in
-                ' and writing the result back when SetTray returns. That write-back is what
-                ' changes the report's tray. For Auto the call is skipped and the report keeps its
-                ' own tray setting.
-                SetTray(CrReport.PrintOptions.PaperSource, xPaperSource)
-            End If
+                If xPaperSource <> PaperSource.Auto Then
+                    ' PrintOptions.PaperSource is a property, so VB passes it ByRef by copying it in
+                    ' and writing the result back when SetTray returns. That write-back is what
+                    ' changes the report's tray. For Auto the call is skipped and the report keeps its
+                    ' own tray setting.
+                    SetTray(CrReport.PrintOptions.PaperSource, xPaperSource)
+                End If
 
-            ' Prints one copy, collated. Start and end page 0 mean every page.
-            CrReport.PrintToPrinter(1, True, 0, 0)
+                ' Prints one copy, collated. Start and end page 0 mean every page.
+                CrReport.PrintToPrinter(1, True, 0, 0)
+            Finally
+                CrReport.Dispose()
 
-            ' Pairs with the increment above. Reaching 0 means no other counted operation is still
-            ' running.
-            XProcessCount = XProcessCount - 1
-            If XProcessCount <= 0 Then
-                XProcessCount = 0
-                WorkingBit = False
-                nThreadA = Nothing
-                System.GC.Collect()
-            End If
+                ' Pairs with the increment above. Reaching 0 means no other counted operation is still
+                ' running.
+                XProcessCount = XProcessCount - 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                    nThreadA = Nothing
+                    System.GC.Collect()
+                End If
+            End Try
         Else
             DBLockedFail = True
             AppendSB(Me.Name.ToString & ": No Printer Detected")
@@ -737,13 +741,13 @@ Public Partial Class TRN3060Over
             End If
             'Print Code Here
             Dim ssYear90 As String = DatePart(DateInterval.Year, DateAdd(DateInterval.Day, -89, Now))
-            ' The 60-90 report takes tows started from 89 days ago through 59 days ago, both days
+            ' The 60-90 report takes tows started from 89 days ago through 60 days ago, both days
             ' included. Padding and key format are the same as in the 30-60 report.
             Dim ssMonth90 As String = DatePart(DateInterval.Month, DateAdd(DateInterval.Day, -89, Now))
             Dim ssDay90 As String = DatePart(DateInterval.Day, DateAdd(DateInterval.Day, -89, Now))
-            Dim ssYear60 As String = DatePart(DateInterval.Year, DateAdd(DateInterval.Day, -59, Now))
-            Dim ssMonth60 As String = DatePart(DateInterval.Month, DateAdd(DateInterval.Day, -59, Now))
-            Dim ssDay60 As String = DatePart(DateInterval.Day, DateAdd(DateInterval.Day, -59, Now))
+            Dim ssYear60 As String = DatePart(DateInterval.Year, DateAdd(DateInterval.Day, -60, Now))
+            Dim ssMonth60 As String = DatePart(DateInterval.Month, DateAdd(DateInterval.Day, -60, Now))
+            Dim ssDay60 As String = DatePart(DateInterval.Day, DateAdd(DateInterval.Day, -60, Now))
             Dim sMonth90 As String
             Dim sDay90 As String
             Dim sMonth60 As String
@@ -772,7 +776,7 @@ Public Partial Class TRN3060Over
             Select Case SQL_DatabaseType
                 Case "MDE" 'MS Access
                     ' BETWEEN needs the earlier key first, so the 89-day key comes before the
-                    ' 59-day key. The balance condition is the same as in the other reports.
+                    ' 60-day key. The balance condition is the same as in the other reports.
                     OleDbSelectCommand1.CommandText = "SELECT qry_TRANSPORT_PRINT_DATA.AUCTION_ADDRESS, " & _
                      "qry_TRANSPORT_PRINT_DATA.AUCTION_CITY, " & _
                      "qry_TRANSPORT_PRINT_DATA.AUCTION_STATE, " & _
@@ -1126,25 +1130,29 @@ Public Partial Class TRN3060Over
 
             'print reports
             Dim CrReport As New CR_XI_6090
-            CrReport.SetDataSource(DS_306090_Over1)
-            CrReport.PrintOptions.PrinterName = sPrint
+            Try
+                CrReport.SetDataSource(DS_306090_Over1)
+                CrReport.PrintOptions.PrinterName = sPrint
 
-            ' The property is written back after SetTray returns. For Auto the report keeps its
-            ' own tray.
-            If xPaperSource <> PaperSource.Auto Then
-                SetTray(CrReport.PrintOptions.PaperSource, xPaperSource)
-            End If
+                ' The property is written back after SetTray returns. For Auto the report keeps its
+                ' own tray.
+                If xPaperSource <> PaperSource.Auto Then
+                    SetTray(CrReport.PrintOptions.PaperSource, xPaperSource)
+                End If
 
-            ' Prints one copy, collated. Start and end page 0 mean every page.
-            CrReport.PrintToPrinter(1, True, 0, 0)
+                ' Prints one copy, collated. Start and end page 0 mean every page.
+                CrReport.PrintToPrinter(1, True, 0, 0)
+            Finally
+                CrReport.Dispose()
 
-            XProcessCount = XProcessCount - 1
-            If XProcessCount <= 0 Then
-                XProcessCount = 0
-                WorkingBit = False
-                nThreadA = Nothing
-                System.GC.Collect()
-            End If
+                XProcessCount = XProcessCount - 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                    nThreadA = Nothing
+                    System.GC.Collect()
+                End If
+            End Try
         Else
             DBLockedFail = True
             AppendSB(Me.Name.ToString & ": No Printer Detected")
@@ -1612,25 +1620,29 @@ Public Partial Class TRN3060Over
 
             'print reports
             Dim CrReport As New CR_XI_90
-            CrReport.SetDataSource(DS_306090_Over1)
-            CrReport.PrintOptions.PrinterName = sPrint
+            Try
+                CrReport.SetDataSource(DS_306090_Over1)
+                CrReport.PrintOptions.PrinterName = sPrint
 
-            ' The property is written back after SetTray returns. For Auto the report keeps its
-            ' own tray.
-            If xPaperSource <> PaperSource.Auto Then
-                SetTray(CrReport.PrintOptions.PaperSource, xPaperSource)
-            End If
+                ' The property is written back after SetTray returns. For Auto the report keeps its
+                ' own tray.
+                If xPaperSource <> PaperSource.Auto Then
+                    SetTray(CrReport.PrintOptions.PaperSource, xPaperSource)
+                End If
 
-            ' Prints one copy, collated. Start and end page 0 mean every page.
-            CrReport.PrintToPrinter(1, True, 0, 0)
+                ' Prints one copy, collated. Start and end page 0 mean every page.
+                CrReport.PrintToPrinter(1, True, 0, 0)
+            Finally
+                CrReport.Dispose()
 
-            XProcessCount = XProcessCount - 1
-            If XProcessCount <= 0 Then
-                XProcessCount = 0
-                WorkingBit = False
-                nThreadA = Nothing
-                System.GC.Collect()
-            End If
+                XProcessCount = XProcessCount - 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                    nThreadA = Nothing
+                    System.GC.Collect()
+                End If
+            End Try
         Else
             DBLockedFail = True
             AppendSB(Me.Name.ToString & ": No Printer Detected")

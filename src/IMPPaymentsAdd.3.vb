@@ -29,12 +29,14 @@ Partial Public Class IMPPaymentsAdd
                 ' Resets the shared lock state before each save loop. DBLockedProceed ends as True
                 ' only if the save succeeded.
                 DBLockedRetry = 0 : DBLockedProceed = True : DBLocked = True : DBLockedFail = False
+                Dim SecLogSaved As Boolean = False
                 While DBLocked
                     Try
                         KeepDBConnectionOpen = False
 
                         'Update tbl_SECLOG
-                        Save_tbl_SECLOG()
+                        ' Saved on the first pass only, so a lock retry does not reset the retry count.
+                        If Not SecLogSaved Then Save_tbl_SECLOG() : SecLogSaved = True
 
                         UpdateDataSet()
                         If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")

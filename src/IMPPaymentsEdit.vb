@@ -249,16 +249,16 @@ Partial Public Class IMPPaymentsEdit
 
         Try
             DBLockedRetry = 0 : DBLockedProceed = True : DBLocked = True : DBLockedFail = False
+            Dim SecLogSaved As Boolean = False
             Do While DBLocked
                 Try
 
                     KeepDBConnectionOpen = False
 
                     'SECLOG
-                    Save_tbl_SECLOG()
+                    ' Saved on the first pass only, so a lock retry does not reset the retry count.
+                    If Not SecLogSaved Then Save_tbl_SECLOG() : SecLogSaved = True
 
-                    ' SECLOG is saved inside the retry loop, so each lock retry saves it again
-                    ' before the payment update.
                     UpdateDataSet()
                     If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
                     DBLocked = False

@@ -404,6 +404,7 @@ Public Partial Class TRNPaymentsAdd
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
+            Dim SecLogSaved As Boolean = False
             Do While DBLocked
                 Try
                     ' With this flag False, UpdateDataSource and Save_tbl_SECLOG close the
@@ -412,8 +413,12 @@ Public Partial Class TRNPaymentsAdd
                     ' The audit queue is saved before the payment row. This call and the loop
                     ' around it share the same global DBLocked flags. If the user gives up waiting
                     ' in here, DBLockedProceed stays False, the export step below is skipped, and
-                    ' the failure message is shown.
-                    Save_tbl_SECLOG()
+                    ' the failure message is shown. It runs on the first pass only, so a lock retry
+                    ' does not reset the retry count.
+                    If Not SecLogSaved Then
+                        Save_tbl_SECLOG()
+                        SecLogSaved = True
+                    End If
                     UpdateDataSet()
                     If DBLockedRetry > 0 Then
                         AppendSB("Lock Resolved, Access Success")

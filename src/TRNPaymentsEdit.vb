@@ -474,6 +474,7 @@ Partial Public Class TRNPaymentsEdit
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
+            Dim SecLogSaved As Boolean = False
             While DBLocked = True
                 ' The audit entries are written before the payment row. If UpdateDataSet hits a
                 ' lock and the loop retries, GDS_tbl_SECLOG has already been cleared, so those
@@ -484,13 +485,17 @@ Partial Public Class TRNPaymentsEdit
                     KeepDBConnectionOpen = False
 
                     'Update History
-                    Call Save_tbl_SECLOG()
+                    ' On the first pass only, so a lock retry does not reset the retry count.
+                    If Not SecLogSaved Then
+                        Call Save_tbl_SECLOG()
+                        SecLogSaved = True
+                    End If
                     'Update Dataset
                     Call UpdateDataSet()
 
                     ' Save_tbl_SECLOG runs its own retry loop on the same shared DBLocked flags
-                    ' and resets DBLocked and DBLockedRetry when it ends. This loop sets DBLocked
-                    ' False only after both calls succeed.
+                    ' and resets DBLocked and DBLockedRetry when it ends, so it runs on the first
+                    ' pass only. This loop sets DBLocked False only after both calls succeed.
                     If DBLockedRetry > 0 Then
                         AppendSB("Lock Resolved, Access Success")
                     End If

@@ -215,12 +215,17 @@ Public Partial Class TRNPaymentsDelete
         DBLockedProceed = True
         DBLocked = True
         DBLockedFail = False
+        Dim SecLogSaved As Boolean = False
         While DBLocked
             Try
                 ' Save_tbl_SECLOG runs its own retry loop on the same shared DBLocked flags and
-                ' resets them before it returns. It reports its own errors instead of throwing, so
-                ' DBLockedProceed after this loop also carries the outcome of the audit save.
-                Save_tbl_SECLOG()
+                ' resets them before it returns, so it runs on the first pass only. It reports its
+                ' own errors instead of throwing, so DBLockedProceed after this loop also carries
+                ' the outcome of the audit save.
+                If Not SecLogSaved Then
+                    Save_tbl_SECLOG()
+                    SecLogSaved = True
+                End If
                 UpdateDataSet()
                 If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
                 DBLocked = False
@@ -378,8 +383,11 @@ Public Partial Class TRNPaymentsDelete
         Try
             '//Update the Parameter Table Through the OleDbDataAdapter
             If ChangedRows IsNot Nothing Then
-                ' The connection is opened here and closed in Finally on both success and failure.
-                OleDbConnection1.Open()
+                ' The connection is opened here unless the audit save left it open, and closed in
+                ' Finally on both success and failure.
+                If OleDbConnection1.State = ConnectionState.Closed Then
+                    OleDbConnection1.Open()
+                End If
                 OleDbDataAdapter1.Update(ChangedRows)
             End If
         Catch ex As Exception

@@ -80,13 +80,15 @@ Public Partial Class TRNChargesAdd
                     ' returns with DBLockedProceed False. This loop then still fills the lists and
                     ' ends, and the setup after the loop is skipped.
                     Load_tbl_CHARGES_TRANSPORT()
+                    DS_Charge_List1.Clear()
                     DA_Charge_List.Fill(DS_Charge_List1)
-                    If thisCoName <> "" Then
+                    If thisCoName <> "" AndAlso Not DA_Tax_Rate.SelectCommand.CommandText.Contains(" WHERE COMPANY_NAME = ") Then
                         ' The filter is appended to the command text set in InitializeComponent.
                         ' The company name passes through SQLStringPrepSQL and is then placed
                         ' inside single quotes.
                         DA_Tax_Rate.SelectCommand.CommandText = DA_Tax_Rate.SelectCommand.CommandText & " WHERE COMPANY_NAME = '" & SQLStringPrepSQL(thisCoName) & "'"
                     End If
+                    DS_Tax_Rate1.Clear()
                     DA_Tax_Rate.Fill(DS_Tax_Rate1)
                     If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
                     DBLocked = False
@@ -1246,10 +1248,10 @@ Public Partial Class TRNChargesAdd
     End Sub
     Private Sub txtBaseCharge_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBaseCharge.Leave
         ' For this one company name, negative values are turned positive rather than rejected.
-        ' This check runs before the loading guards, so it also applies during load. CDbl throws
-        ' on empty or non-numeric text.
+        ' This check runs before the loading guards, so it also applies during load. Empty or
+        ' non-numeric text is left as it is.
         If TowAdminCo.CompanyName1 = "CITY OF ALRODEX, TOWING OPERATIONS" Then
-            If CDbl(txtBaseCharge.Text) < 0 Then
+            If IsNumeric(txtBaseCharge.Text) AndAlso CDbl(txtBaseCharge.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed", MsgBoxStyle.OkOnly, "VELSANIA Business Rules")
                 ProcessingPause = False
@@ -1279,7 +1281,7 @@ Public Partial Class TRNChargesAdd
     End Sub
     Private Sub txtTaxRate_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTaxRate.Leave
         If TowAdminCo.CompanyName1 = "CITY OF ALRODEX, TOWING OPERATIONS" Then
-            If CDbl(txtTaxRate.Text) < 0 Then
+            If IsNumeric(txtTaxRate.Text) AndAlso CDbl(txtTaxRate.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed", MsgBoxStyle.OkOnly, "VELSANIA Business Rules")
                 ProcessingPause = False
@@ -1307,7 +1309,7 @@ Public Partial Class TRNChargesAdd
     End Sub
     Private Sub txtQTY_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQTY.Leave
         If TowAdminCo.CompanyName1 = "CITY OF ALRODEX, TOWING OPERATIONS" Then
-            If CDbl(txtQTY.Text) < 0 Then
+            If IsNumeric(txtQTY.Text) AndAlso CDbl(txtQTY.Text) < 0 Then
                 ProcessingPause = True
                 MsgBox("Negative numbers are not allowed", MsgBoxStyle.OkOnly, "VELSANIA Business Rules")
                 ProcessingPause = False

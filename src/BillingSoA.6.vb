@@ -311,10 +311,10 @@ Partial Public Class BillingSoA
         ' Hours are derived from impound start and end together with the agency flat flag. Either
         ' date may be the 1/1/1901 placeholder when it is missing.
         removeHours = HoursWorked(impoundStart, parImpoundEnd, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).AGENCY_FLAT)
-        ' Only the state-specific storage and lien calls are inside this Try. If a storage-time
-        ' call throws, StorageTime stays 0, so the day count and storage charge below use zero
-        ' days. A throw after that call keeps the computed days and leaves parLienStatus at the
-        ' caller's value.
+        ' Only the state-specific storage and lien calls are inside this Try. Any throw shows the
+        ' day count as "Unknown". If a storage-time call throws, StorageTime stays 0, so the
+        ' storage charge below uses zero days. A throw after that call keeps the computed days
+        ' for the charge and leaves parLienStatus at the caller's value.
         Try
             Select Case StateName
                 Case "CA"
@@ -420,6 +420,7 @@ Partial Public Class BillingSoA
                     StorageTime = Default_StorageTime(parInvoiceNumber, parImpoundEnd, removeFee, releaseDate, auctionDate, True, parEffectiveReleaseDate)
                     parLienStatus = (Default_LienStatusText(Default_LienStatus, 1))
             End Select
+            parInventoryText = StorageTime.ToString & " Days"
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": FillIMPFindView (2)")
             AppendSB("Message: " & ex.Message)
@@ -427,7 +428,6 @@ Partial Public Class BillingSoA
             LogGSB()
             parInventoryText = "Unknown"
         End Try
-        parInventoryText = StorageTime.ToString & " Days"
 
         ' AmountOfLien gets labor, storage and mileage before tax, plus the tax rate. Tax on those
         ' three is then added outside the call. TAX_RATE is a percentage. Example: 100/hour for 2

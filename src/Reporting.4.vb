@@ -101,7 +101,7 @@ Partial Public Class Reporting
             If blnOKToPrint Then
                 AppendSB("Scan Complete, Printing Results")
                 Try
-                    Dim report As CR_XI_CDR_SALES = New CR_XI_CDR_SALES
+                    Using report As CR_XI_CDR_SALES = New CR_XI_CDR_SALES
                     report.SetDataSource(DS_cds_INCOME1)
                     report.PrintOptions.PrinterName = parDefaultPrinter
                     ' The tray is overridden only when one is configured. Otherwise the report
@@ -112,6 +112,7 @@ Partial Public Class Reporting
                     report.PrintOptions.PaperOrientation = PaperOrientation.Landscape
                     ' One copy, collated. Start and end page 0 print every page.
                     report.PrintToPrinter(1, True, 0, 0)
+                    End Using
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": " & "Print (3)")
                     AppendSB("Message: " & ex.Message)
@@ -210,7 +211,7 @@ Partial Public Class Reporting
                     ' value still runs LWOReport but prints nothing and shows no message.
                     Select Case parReport
                         Case "LIEN SALE WRITE-OFF - REASON"
-                            Dim report As CR_XI_IMP_LOG_LWO = New CR_XI_IMP_LOG_LWO
+                            Using report As CR_XI_IMP_LOG_LWO = New CR_XI_IMP_LOG_LWO
                             report.SetDataSource(DS_tbl_LIEN_SALE1)
                             report.PrintOptions.PrinterName = parDefaultPrinter
                             If Not parDefaultTray = PaperSource.Auto Then
@@ -220,8 +221,9 @@ Partial Public Class Reporting
                             ' landscape.
                             report.PrintOptions.PaperOrientation = PaperOrientation.Portrait
                             report.PrintToPrinter(1, True, 0, 0)
+                            End Using
                         Case "LIEN SALE WRITE-OFF - PD CODE"
-                            Dim report As CR_XI_IMP_LOG_LWO_PDCODE = New CR_XI_IMP_LOG_LWO_PDCODE
+                            Using report As CR_XI_IMP_LOG_LWO_PDCODE = New CR_XI_IMP_LOG_LWO_PDCODE
                             report.SetDataSource(DS_tbl_LIEN_SALE1)
                             report.PrintOptions.PrinterName = parDefaultPrinter
                             If Not parDefaultTray = PaperSource.Auto Then
@@ -229,6 +231,7 @@ Partial Public Class Reporting
                             End If
                             report.PrintOptions.PaperOrientation = PaperOrientation.Portrait
                             report.PrintToPrinter(1, True, 0, 0)
+                            End Using
                     End Select
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": " & "PrintLWOReport (3)")

@@ -96,8 +96,8 @@ Partial Public Class BillingSoA
                         ' number makes the expression invalid, and the Catch handles that row.
                         ' Only the first match is used, so when invoice numbers are duplicated,
                         ' the price comes from whichever row Select returns first.
-                        If DS_IMP_Print_Data3.Tables("qry_IMPOUND_PRINT_DATA").Select("INVOICE_NUMBER = '" & DS_tbl_RC_DATA1.tbl_RC_DATA(loopit).RC_DATA_IMP_INVOICE.ToString & "'").Length > 0 Then
-                            DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA.ImportRow(DS_IMP_Print_Data3.Tables("qry_IMPOUND_PRINT_DATA").Select("INVOICE_NUMBER = '" & DS_tbl_RC_DATA1.tbl_RC_DATA(loopit).RC_DATA_IMP_INVOICE.ToString & "'")(0))
+                        If DS_IMP_Print_Data3.Tables("qry_IMPOUND_PRINT_DATA").Select("INVOICE_NUMBER = '" & Replace(DS_tbl_RC_DATA1.tbl_RC_DATA(loopit).RC_DATA_IMP_INVOICE.ToString, "'", "''") & "'").Length > 0 Then
+                            DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA.ImportRow(DS_IMP_Print_Data3.Tables("qry_IMPOUND_PRINT_DATA").Select("INVOICE_NUMBER = '" & Replace(DS_tbl_RC_DATA1.tbl_RC_DATA(loopit).RC_DATA_IMP_INVOICE.ToString, "'", "''") & "'")(0))
                             ' Each state's line gives AmountOfLien the same inputs: TOTAL_CHARGE,
                             ' the tax, the hourly charge (AGENCY_HOURLY_RATE times HoursWorked),
                             ' the storage charge, the mileage and TAX_RATE. BalanceDue then
@@ -113,9 +113,9 @@ Partial Public Class BillingSoA
                                     ' CA_INF1126_PRINT to both storage calls. DS_tbl_LIEN_CA2 is
                                     ' cleared first so that its index 0 is this invoice's lien
                                     ' row.
-                                    If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+                                    If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
                                         DS_tbl_LIEN_CA2.Clear()
-                                        DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER.ToString & "'")(0))
+                                        DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & Replace(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
                                         If CountyName = "SANTA CRUZ" Then
                                             ' Santa Cruz differs from the other California line in
                                             ' one place only: the first CA_StorageTime call, whose
@@ -150,9 +150,9 @@ Partial Public Class BillingSoA
                                     ' The Indiana lien row goes into DS_tbl_LIEN_IN2 the same way:
                                     ' the table is cleared, then this invoice's row is imported at
                                     ' index 0.
-                                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+                                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
                                         DS_tbl_LIEN_IN2.Clear()
-                                        DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER.ToString & "'")(0))
+                                        DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & Replace(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 
                                         COLlvwInvoiceList.Items(loopit).SubItems.Add(FormatCurrency(BalanceDue(AmountOfLien(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).TOTAL_CHARGE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).TOTAL_TAX + DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).AGENCY_HOURLY_RATE * HoursWorked(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).IMPOUND_START, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).IMPOUND_END, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).AGENCY_FLAT) * (DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).TAX_RATE / 100) + StorageDue(IN_StorageTime(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).IMPOUND_START, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).SALVAGE_VALUE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).REMOVE_STORAGE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).RELEASE_DATE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).AUCTION_DATE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).VEHICLE_LICENSE_STATE, False, FooBarDate), DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).AGENCY_DAILY_RATE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).IMPOUND_END) * (DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).TAX_RATE / 100) + (DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).PICKUP_RATE * DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).PICKUP_DISTANCE + DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).DROP_RATE * DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).DROP_DISTANCE) * (DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).TAX_RATE / 100), DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).AGENCY_HOURLY_RATE * HoursWorked(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).IMPOUND_START, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).IMPOUND_END, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).AGENCY_FLAT), StorageDue(IN_StorageTime(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).INVOICE_NUMBER, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).IMPOUND_START, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).SALVAGE_VALUE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).REMOVE_STORAGE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).RELEASE_DATE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).AUCTION_DATE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).VEHICLE_LICENSE_STATE, False, FooBarDate), DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).AGENCY_DAILY_RATE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).IMPOUND_END), DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).PICKUP_RATE * DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).PICKUP_DISTANCE + DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).DROP_RATE * DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).DROP_DISTANCE, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).TAX_RATE), DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).PAYMENTS_TOTAL, DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(0).COLLECTIONS), 2, , , ))
                                     Else
@@ -186,9 +186,9 @@ Partial Public Class BillingSoA
 
                     Else
 
-                        If DS_TRN_Print_Data3.Tables("qry_TRANSPORT_PRINT_DATA").Select("INVOICE_NUMBER = '" & DS_tbl_RC_DATA1.tbl_RC_DATA(loopit).RC_DATA_STD_INVOICE.ToString & "'").Length > 0 Then
+                        If DS_TRN_Print_Data3.Tables("qry_TRANSPORT_PRINT_DATA").Select("INVOICE_NUMBER = '" & Replace(DS_tbl_RC_DATA1.tbl_RC_DATA(loopit).RC_DATA_STD_INVOICE.ToString, "'", "''") & "'").Length > 0 Then
 
-                            DS_TRN_Print_Data2.qry_TRANSPORT_PRINT_DATA.ImportRow(DS_TRN_Print_Data3.Tables("qry_TRANSPORT_PRINT_DATA").Select("INVOICE_NUMBER = '" & DS_tbl_RC_DATA1.tbl_RC_DATA(loopit).RC_DATA_STD_INVOICE.ToString & "'")(0))
+                            DS_TRN_Print_Data2.qry_TRANSPORT_PRINT_DATA.ImportRow(DS_TRN_Print_Data3.Tables("qry_TRANSPORT_PRINT_DATA").Select("INVOICE_NUMBER = '" & Replace(DS_tbl_RC_DATA1.tbl_RC_DATA(loopit).RC_DATA_STD_INVOICE.ToString, "'", "''") & "'")(0))
                             ' Standard tows pass 0 in the storage position. The tax here is
                             ' TOTAL_TAX plus TRANSPORT_TAX_RATE percent of the base rate and of
                             ' the mileage, while the rate passed last is COMPANY_TAX_RATE. Mileage

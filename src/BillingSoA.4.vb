@@ -261,7 +261,7 @@ Partial Public Class BillingSoA
         Try
             Select Case parType
                 Case "IMP"
-                    If DS_tbl_RC_DATA1.Tables("tbl_RC_DATA").Select("RC_DATA_IMP_INVOICE = '" & parInvoiceNumber & "'").Length > 0 Then
+                    If DS_tbl_RC_DATA1.Tables("tbl_RC_DATA").Select("RC_DATA_IMP_INVOICE = '" & Replace(parInvoiceNumber, "'", "''") & "'").Length > 0 Then
                         'RCData exists
                     Else
                         ' Arguments are positional, in the table's column order. The invoice
@@ -287,7 +287,7 @@ Partial Public Class BillingSoA
                     End If
 
                 Case "STD"
-                    If DS_tbl_RC_DATA1.Tables("tbl_RC_DATA").Select("RC_DATA_STD_INVOICE = '" & parInvoiceNumber & "'").Length > 0 Then
+                    If DS_tbl_RC_DATA1.Tables("tbl_RC_DATA").Select("RC_DATA_STD_INVOICE = '" & Replace(parInvoiceNumber, "'", "''") & "'").Length > 0 Then
                         'RCData exists
                     Else
                         DS_tbl_RC_DATA1.tbl_RC_DATA.Addtbl_RC_DATARow(".", _

@@ -320,40 +320,40 @@ Partial Public Class BillingSoA
                 Case "CA"
                     ' Lien rows are found by a string filter on the invoice number. Only the first
                     ' match is read, and every field is looked up again with the same filter.
-                    If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'").GetLength(0) > 0 Then
+                    If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'").GetLength(0) > 0 Then
                         ' Santa Cruz county counts storage from the impound end. All other
                         ' California counties count from the impound start.
                         If CountyName = "SANTA CRUZ" Then
-                            StorageTime = CA_StorageTime(parInvoiceNumber, parImpoundEnd, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_INF1126_PRINT")), removeFee, releaseDate, auctionDate, vLicState, True, parEffectiveReleaseDate)
+                            StorageTime = CA_StorageTime(parInvoiceNumber, parImpoundEnd, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_INF1126_PRINT")), removeFee, releaseDate, auctionDate, vLicState, True, parEffectiveReleaseDate)
                         Else
 
-                            StorageTime = CA_StorageTime(parInvoiceNumber, impoundStart, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_INF1126_PRINT")), removeFee, releaseDate, auctionDate, vLicState, True, parEffectiveReleaseDate)
+                            StorageTime = CA_StorageTime(parInvoiceNumber, impoundStart, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_INF1126_PRINT")), removeFee, releaseDate, auctionDate, vLicState, True, parEffectiveReleaseDate)
                         End If
                         ' CDate and CBool convert each lien field in turn. A field that cannot be
                         ' converted throws here, after StorageTime is already set.
-                        lienStatus = CA_LienStatus(DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, parInvoiceNumber, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_INF1126_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_INF1126_RETURN"),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_STOP")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_LSU_CONTACTED")),
-                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_STOP_CLEARED")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_DMV_RECORD")),
-                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_REG6xx_PRINT")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_LIEN_SALE_APPROVED")),
-                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_LSA_DATE")),
-                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_ADVERTISE_DATE")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPPOSITION")),
-                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPPOSITION_DATE")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_COURT_ACTION_FILED")),
-                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_COURT_FILE_DATE")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPPOSITION_CLEARED")),
-                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_CLEAR_DATE")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_CLEAR_RELEASE")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_CLEAR_COURT")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_CLEAR_CVC22851")),
-                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_REQUEST_LS")),
-                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_REQUEST_LS_DATE")), auctionDate)
+                        lienStatus = CA_LienStatus(DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, parInvoiceNumber, DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_INF1126_PRINT"), DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_INF1126_RETURN"),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_STOP")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_LSU_CONTACTED")),
+                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_STOP_CLEARED")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_DMV_RECORD")),
+                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_REG6xx_PRINT")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_LIEN_SALE_APPROVED")),
+                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_LSA_DATE")),
+                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_ADVERTISE_DATE")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPPOSITION")),
+                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPPOSITION_DATE")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_COURT_ACTION_FILED")),
+                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_COURT_FILE_DATE")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPPOSITION_CLEARED")),
+                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPP_CLEAR_DATE")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPP_CLEAR_RELEASE")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPP_CLEAR_COURT")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPP_CLEAR_CVC22851")),
+                                CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPP_REQUEST_LS")),
+                                CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPP_REQUEST_LS_DATE")), auctionDate)
                         ' The status text takes CA_REG6xx_PRINT, CA_DMV_RECORD and
                         ' CA_OPP_CLEAR_DATE from the row matched by invoice number above.
-                        parLienStatus = CA_LienStatusText(CInt(lienStatus), 1, auctionDate, CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_REG6xx_PRINT")), CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_DMV_RECORD")), CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("CA_OPP_CLEAR_DATE")))
+                        parLienStatus = CA_LienStatusText(CInt(lienStatus), 1, auctionDate, CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_REG6xx_PRINT")), CBool(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_DMV_RECORD")), CDate(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("CA_OPP_CLEAR_DATE")))
                     Else
                         If CountyName = "SANTA CRUZ" Then
                             ' Without a California lien row, the missing-date value stands in for
@@ -372,22 +372,22 @@ Partial Public Class BillingSoA
 
                 Case "IN"
 
-                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'").GetLength(0) > 0 Then
+                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'").GetLength(0) > 0 Then
                         StorageTime = IN_StorageTime(parInvoiceNumber, impoundStart, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, removeFee, releaseDate, auctionDate, vLicState, True, parEffectiveReleaseDate)
                         lienStatus = IN_LienStatus(DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).IMPOUND_END, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).AUCTION_DATE, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).AUCTION_ADVERTISED, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).JUNK,
-                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_BMV_OWNER_INFO_DATE")),
-                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_BMV_RESPONSE_DATE")),
-                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_OWNER_NOTIFY_DATE")),
-                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_AUCTION_NOTIFY_DATE")),
-                              CBool(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_NO_IN_RECORD")),
-                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_SEARCH_OTHER_DATE")),
-                              CBool(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_NO_OTHER_RECORD")))
+                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_BMV_OWNER_INFO_DATE")),
+                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_BMV_RESPONSE_DATE")),
+                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_OWNER_NOTIFY_DATE")),
+                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_AUCTION_NOTIFY_DATE")),
+                              CBool(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_NO_IN_RECORD")),
+                              CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_SEARCH_OTHER_DATE")),
+                              CBool(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_NO_OTHER_RECORD")))
                         ' The BMV owner info date and owner notify date come from the row matched
                         ' by invoice number.
                         parLienStatus = IN_LienStatusText(CInt(lienStatus), 1, parImpoundEnd,
                                                              auctionDate,
-                                                             CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_BMV_OWNER_INFO_DATE")),
-                                                             CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & parInvoiceNumber & "'")(0)("IN_OWNER_NOTIFY_DATE")))
+                                                             CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_BMV_OWNER_INFO_DATE")),
+                                                             CDate(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(parInvoiceNumber, "'", "''") & "'")(0)("IN_OWNER_NOTIFY_DATE")))
                     Else
                         StorageTime = IN_StorageTime(parInvoiceNumber, impoundStart, DS_IMP_Print_Data3.qry_IMPOUND_PRINT_DATA(parRowCount).SALVAGE_VALUE.ToString, removeFee, releaseDate, auctionDate, vLicState, True, parEffectiveReleaseDate)
                         parLienStatus = "*Unknown"

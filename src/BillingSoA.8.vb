@@ -291,7 +291,7 @@ Partial Public Class BillingSoA
                                             ' list. The match decides whether CA_INF1126_PRINT
                                             ' comes from the lien row or from a fixed date
                                             ' literal.
-                                            If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+                                            If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
 
                                                 ' Make Separate Balance Due calculation differences equal to InforceCalc.vb SI
                                                 DS_tbl_LIEN_CA2.Clear()
@@ -300,7 +300,7 @@ Partial Public Class BillingSoA
                                                 ' therefore holds exactly one row, and the Item(0)
                                                 ' reads below see this invoice's CA_INF1126_PRINT
                                                 ' rather than an earlier invoice's.
-                                                DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).INVOICE_NUMBER.ToString & "'")(0))
+                                                DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & Replace(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 
                                                 ' The Santa Cruz expression differs from the one in
                                                 ' the Else branch in one place only. Its
@@ -404,14 +404,14 @@ Partial Public Class BillingSoA
                                             ' The filter follows the same rule as CA: the invoice
                                             ' number sits between single quotes, and a quote
                                             ' inside it makes Select throw into the IMP2 handler.
-                                            If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+                                            If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
 
                                                 ' Make Separate Balance Due calculation differences equal to InforceCalc.vb SI
                                                 DS_tbl_LIEN_IN2.Clear()
                                                 ' The table is emptied first and only the first
                                                 ' matching lien row is copied in, so DS_tbl_LIEN_IN2
                                                 ' holds exactly one row for this invoice.
-                                                DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).INVOICE_NUMBER.ToString & "'")(0))
+                                                DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & Replace(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 
                                                 runBalance += TowAdminWA.BalanceDue(TowAdminWA.AmountOfLien(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).TOTAL_CHARGE, DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).TOTAL_TAX _
                                                     + CDbl(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).AGENCY_HOURLY_RATE) * TowAdminWA.HoursWorked(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).IMPOUND_START, DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).IMPOUND_END, DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).AGENCY_FLAT) * (DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA.Item(IMP2Position).TAX_RATE / 100) _

@@ -107,7 +107,7 @@ Partial Public Class CA_DMV
                     ' A row is listed only when no tbl_DLSDATA row carries its invoice number, so
                     ' invoices already sent for the record search drop out. The invoice number is
                     ' placed inside single quotes in the filter expression.
-                    If DS_DLSData2.Tables("tbl_DLSDATA").Select("DLSDATA_INVOICE = '" & DS_IMP_Information1.tbl_IMPOUNDS(IMCount).INVOICE_NUMBER & "'").Length <= 0 Then
+                    If DS_DLSData2.Tables("tbl_DLSDATA").Select("DLSDATA_INVOICE = '" & Replace(DS_IMP_Information1.tbl_IMPOUNDS(IMCount).INVOICE_NUMBER, "'", "''") & "'").Length <= 0 Then
                         Me.NEWlvwImpoundList.Items.Add("")
                         ' Items(XCount) addresses the item just added. This holds only because the
                         ' list was cleared before the loop and XCount is incremented exactly once
@@ -306,7 +306,7 @@ Partial Public Class CA_DMV
                 NEWbtnCheckToggle.Text = "Uncheck All"
                 Me.NEWlvwImpoundList.Items.Clear()
                 Do While IMCount < RecordCount
-                    If DS_DLSData2.Tables("tbl_DLSDATA").Select("DLSDATA_INVOICE = '" & DS_IMP_Information1.tbl_IMPOUNDS(IMCount).INVOICE_NUMBER & "'").Length <= 0 Then
+                    If DS_DLSData2.Tables("tbl_DLSDATA").Select("DLSDATA_INVOICE = '" & Replace(DS_IMP_Information1.tbl_IMPOUNDS(IMCount).INVOICE_NUMBER, "'", "''") & "'").Length <= 0 Then
                         Me.NEWlvwImpoundList.Items.Add("")
                         Me.NEWlvwImpoundList.Items(XCount).SubItems.Add(FormatDateTime(DS_IMP_Information1.tbl_IMPOUNDS(IMCount).IMPOUND_START, DateFormat.ShortDate))
                         Me.NEWlvwImpoundList.Items(XCount).SubItems.Add(DS_IMP_Information1.tbl_IMPOUNDS(IMCount).INVOICE_NUMBER)

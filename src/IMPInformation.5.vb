@@ -240,7 +240,7 @@ Partial Public Class IMPInformation
                 Case "CA"
                     ' A matching California lien row supplies its CA_INF1126_PRINT date. Without
                     ' one, #1/1/1901# is passed in its place.
-                    Dim lclFoundCount As Integer = DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & IMPSQLCriteria & "'").Length
+                    Dim lclFoundCount As Integer = DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(IMPSQLCriteria, "'", "''") & "'").Length
                     If lclFoundCount > 0 Then
                         ' For Santa Cruz the storage count starts from IMPOUND_END. Every other
                         ' California county starts from IMPOUND_START.
@@ -248,7 +248,7 @@ Partial Public Class IMPInformation
                             lclStorageDays = CA_StorageTime(IMPSQLCriteria,
                                                             DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).IMPOUND_END,
                                                             CType(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).SALVAGE_VALUE, Double),
-                                                            CType(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & IMPSQLCriteria & "'")(0)("CA_INF1126_PRINT"), DateTime),
+                                                            CType(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(IMPSQLCriteria, "'", "''") & "'")(0)("CA_INF1126_PRINT"), DateTime),
                                                             DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).REMOVE_STORAGE,
                                                             DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).RELEASE_DATE,
                                                             DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).AUCTION_DATE,
@@ -258,7 +258,7 @@ Partial Public Class IMPInformation
                             lclStorageDays = CA_StorageTime(IMPSQLCriteria,
                                                             DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).IMPOUND_START,
                                                             CType(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).SALVAGE_VALUE, Double),
-                                                            CType(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & IMPSQLCriteria & "'")(0)("CA_INF1126_PRINT"), DateTime),
+                                                            CType(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(IMPSQLCriteria, "'", "''") & "'")(0)("CA_INF1126_PRINT"), DateTime),
                                                             DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).REMOVE_STORAGE,
                                                             DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).RELEASE_DATE,
                                                             DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).AUCTION_DATE,
@@ -299,7 +299,7 @@ Partial Public Class IMPInformation
                                                     True, FooBarDate)
                 Case "IN"
                     ' An Indiana lien row is looked up, but both branches make the same call.
-                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & IMPSQLCriteria & "'").Length > 0 Then
+                    If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(IMPSQLCriteria, "'", "''") & "'").Length > 0 Then
                         lclStorageDays = IN_StorageTime(IMPSQLCriteria,
                                                         DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).IMPOUND_START,
                                                         CType(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).SALVAGE_VALUE, Double),

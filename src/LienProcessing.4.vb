@@ -33,7 +33,7 @@ Partial Public Class LienProcessing
             ' being the first row of that table. The status code takes its impound fields from
             ' DS_IMP_Information1, while the labels below show dates from DS_tbl_IMPOUNDS1, so
             ' both must hold the same impound.
-            If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & IMPSQLCriteria & "'").Length > 0 Then
+            If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(IMPSQLCriteria, "'", "''") & "'").Length > 0 Then
                 IN_Requirements = IN_LienStatus(DS_IMP_Information1.tbl_IMPOUNDS(0).IMPOUND_END, DS_IMP_Information1.tbl_IMPOUNDS(0).AUCTION_DATE, DS_IMP_Information1.tbl_IMPOUNDS(0).AUCTION_ADVERTISED, DS_IMP_Information1.tbl_IMPOUNDS(0).JUNK, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_BMV_OWNER_INFO_DATE, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_BMV_RESPONSE_DATE, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_OWNER_NOTIFY_DATE, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_AUCTION_NOTIFY_DATE, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_NO_IN_RECORD, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_SEARCH_OTHER_DATE, DS_tbl_LIEN_IN1.tbl_LIEN_IN(0).IN_NO_OTHER_RECORD)
             Else
                 ' 0 is the "no lien history" code, which sends the Select below to the Missing

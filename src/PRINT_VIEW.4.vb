@@ -64,7 +64,7 @@ Partial Public Class PRINT_VIEW
                     'If lien was generated, get lien info
                     'Otherwise get information from relevant DataSources tables
                     If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & _
-                                                         DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(i).INVOICE_NUMBER.ToString & _
+                                                         Replace(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(i).INVOICE_NUMBER.ToString, "'", "''") & _
                                                          "'").Length > 0 Then
 
                         'GET Associated lien info
@@ -77,7 +77,7 @@ Partial Public Class PRINT_VIEW
                         ' exists.
                         DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow _
                             (DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & _
-                                                      DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(i).INVOICE_NUMBER.ToString & _
+                                                      Replace(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(i).INVOICE_NUMBER.ToString, "'", "''") & _
                                                       "'")(0))
 
                         ' In the Santa Cruz branches the first (taxed) CA_StorageTime call gets
@@ -345,7 +345,7 @@ Partial Public Class PRINT_VIEW
                     'If lien was generated, get lien info
                     'Otherwise get information from relevant DataSources tables
                     If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & _
-                                                          DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(i).INVOICE_NUMBER.ToString & _
+                                                          Replace(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(i).INVOICE_NUMBER.ToString, "'", "''") & _
                                                           "'").Length > 0 Then
 
                         'GET Associated lien
@@ -354,7 +354,7 @@ Partial Public Class PRINT_VIEW
                         ' invoice's lien. With duplicate invoice numbers only the first Select
                         ' match is used.
                         DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & _
-                                                                                       DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(i).INVOICE_NUMBER.ToString & _
+                                                                                       Replace(DS_IMP_Print_Data2.qry_IMPOUND_PRINT_DATA(i).INVOICE_NUMBER.ToString, "'", "''") & _
                                                                                        "'")(0))
                         If TowAdminWA.BalanceDue( _
                                             TowAdminWA.AmountOfLien( _

@@ -119,11 +119,11 @@ Partial Public Class ReceivePayments
                         ' A CA lien row is looked up by invoice number in the table loaded before
                         ' the loop. Which of the two formula sets runs depends on whether a row is
                         ' found.
-                        If (DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER.ToString & "'").Length > 0) Then
+                        If (DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0) Then
                             DS_tbl_LIEN_CA2.Clear()
                             ' DS_tbl_LIEN_CA2 is cleared first, so tbl_LIEN_CA(0) below is this
                             ' invoice's row. If several rows match, only the first is used.
-                            DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER.ToString & "'")(0))
+                            DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.tbl_LIEN_CA.Select("CA_INVOICE_NUMBER = '" & Replace(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
                             ' For Santa Cruz, CA storage time is counted from IMPOUND_END;
                             ' everywhere else in CA it is counted from IMPOUND_START. taxDue and
                             ' grandScythe must pass the same date, or the storage tax will not
@@ -213,9 +213,9 @@ Partial Public Class ReceivePayments
                         ' IN lien rows come from the table loaded before the loop. A matching row
                         ' is copied into DS_tbl_LIEN_IN2, and both branches then work out the
                         ' charges with the same IN_StorageTime and StorageDue formula.
-                        If (DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER.ToString & "'").Length > 0) Then
+                        If (DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0) Then
                             DS_tbl_LIEN_IN2.Clear()
-                            DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER.ToString & "'")(0))
+                            DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.tbl_LIEN_IN.Select("IN_INVOICE_NUMBER = '" & Replace(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
                             taxDue = DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).TOTAL_TAX + Convert.ToDouble(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).AGENCY_HOURLY_RATE) * HoursWorked(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).IMPOUND_START, DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).IMPOUND_END, DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).AGENCY_FLAT) * (DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).TAX_RATE / 100) + StorageDue(IN_StorageTime(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).INVOICE_NUMBER, DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).IMPOUND_START, Convert.ToDouble(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).SALVAGE_VALUE), DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).REMOVE_STORAGE, DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).RELEASE_DATE, DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).AUCTION_DATE, DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).VEHICLE_LICENSE_STATE, False, FooBarDate), Convert.ToDouble(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).AGENCY_DAILY_RATE), DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).IMPOUND_END) * (DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).TAX_RATE / 100) + ((Convert.ToSingle(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).PICKUP_RATE) * DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).PICKUP_DISTANCE) + (Convert.ToSingle(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).DROP_RATE) * DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).DROP_DISTANCE)) * (DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).TAX_RATE / 100)
 
                             episodeDue = Convert.ToDouble(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).AGENCY_HOURLY_RATE) * HoursWorked(DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).IMPOUND_START, DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).IMPOUND_END, DS_qry_IMPOUND_PRINT_DATA3.qry_IMPOUND_PRINT_DATA(intX).AGENCY_FLAT)

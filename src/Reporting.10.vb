@@ -189,12 +189,12 @@ Partial Public Class Reporting
 
 					Select Case StateName
 						Case "CA"
-							If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+							If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
 								' The second lien set is cleared and then holds only the one
 								' matched row, so index 0 below is always that invoice's lien
 								' record.
 								DS_tbl_LIEN_CA2.Clear()
-								DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER.ToString & "'")(0))
+								DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 								' In Santa Cruz storage is counted from IMPOUND_END. Other CA
 								' counties count from IMPOUND_START.
 								If CountyName = "SANTA CRUZ" Then
@@ -218,9 +218,9 @@ Partial Public Class Reporting
 							StorageCharge = StorageCharge + (StorageCharge * (DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).TAX_RATE / 100))
 							DS_cds_INCOME1.cds_INCOME.Addcds_INCOMERow(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).AGENCY_DAILY_RATE, False, False, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).CALL_NUMBER, "", False, "", "STORAGE CHARGE", DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).IMPOUND_START, 0, NewStorageDays, StorageCharge)
 						Case "IN"
-							If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+							If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
 								DS_tbl_LIEN_IN2.Clear()
-								DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER.ToString & "'")(0))
+								DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 								NewStorageDays = IN_StorageTime(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).INVOICE_NUMBER, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).IMPOUND_START, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).SALVAGE_VALUE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).REMOVE_STORAGE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).RELEASE_DATE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).AUCTION_DATE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).VEHICLE_LICENSE_STATE, False, #1/1/1901#)
 								StorageCharge = NewStorageDays * DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).AGENCY_DAILY_RATE
 								StorageCharge = StorageCharge + (StorageCharge * (DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(TowRowCounter).TAX_RATE / 100))

@@ -200,10 +200,10 @@ Partial Public Class Reporting
 							' CA storage is charged only when a lien row exists for the invoice;
 							' otherwise storage is zero. The matching row is copied into the
 							' emptied second set, so row 0 is always this invoice's lien record.
-							If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+							If DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
 
 								DS_tbl_LIEN_CA2.Clear()
-								DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER.ToString & "'")(0))
+								DS_tbl_LIEN_CA2.tbl_LIEN_CA.ImportRow(DS_tbl_LIEN_CA1.Tables("tbl_LIEN_CA").Select("CA_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 
 								' For this county, storage is counted from IMPOUND_END; other CA
 								' invoices count from IMPOUND_START.
@@ -224,9 +224,9 @@ Partial Public Class Reporting
 							stor = stor * CDbl(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).AGENCY_DAILY_RATE)
 						Case "IN"
 							' IN follows the same rule: no lien row means no storage.
-							If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER.ToString & "'").Length > 0 Then
+							If DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER.ToString, "'", "''") & "'").Length > 0 Then
 								DS_tbl_LIEN_IN2.Clear()
-								DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER.ToString & "'")(0))
+								DS_tbl_LIEN_IN2.tbl_LIEN_IN.ImportRow(DS_tbl_LIEN_IN1.Tables("tbl_LIEN_IN").Select("IN_INVOICE_NUMBER = '" & Replace(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER.ToString, "'", "''") & "'")(0))
 								stor = IN_StorageTime(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).INVOICE_NUMBER, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).IMPOUND_START, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).SALVAGE_VALUE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).REMOVE_STORAGE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).RELEASE_DATE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).AUCTION_DATE, DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).VEHICLE_LICENSE_STATE, False, FooBarDate)
 								stor = stor * CDbl(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(i).AGENCY_DAILY_RATE)
 							Else

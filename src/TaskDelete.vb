@@ -85,7 +85,15 @@ Public Partial Class TaskDelete
 
     Private Sub btnYes_Click(sender As System.Object, e As System.EventArgs) Handles btnYes.Click
         DeleteRow()
-        UpdateDataSet()
+        Try
+            UpdateDataSet()
+        Catch exception_err As Exception
+            ProcessingPause = True
+            SplashPause = True
+            MsgBox("An error has been detected: " & vbCrLf & vbCrLf & exception_err.Message & vbCrLf & exception_err.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+            SplashPause = False
+            ProcessingPause = False
+        End Try
         Me.Close()
     End Sub
 

@@ -416,6 +416,7 @@ Partial Public Class SecurityAdd
         End If
         TowAdminGlobal.SecurityNewValue = lblDataAdvancedLevel.Text
         TowAdminData.GlobalAdd_tbl_SECLOG(TowAdminGlobal.Security_Alias, Now.ToString, "LEVEL", TowAdminGlobal.SecurityNewValue, TowAdminGlobal.SecurityOldValue2, "tbl_SECURITY", TowAdminGlobal.SecurityOldValue3)
+        TowAdminGlobal.SecurityOldValue2 = TowAdminGlobal.SecurityNewValue
     End Sub
 
     Private Sub txtAlias_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAlias.Enter

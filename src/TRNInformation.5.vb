@@ -270,28 +270,49 @@ Partial Public Class TRNInformation
             ' If a file with the same name is already in the invoice folder, it is reused only
             ' when the chosen file is itself in that folder. Otherwise the copy gets a time
             ' prefix.
-            If File.Exists(TAFiles(True, "TRANSPORT", "", True, AutoNumberResult) & TRNSQLCriteria & "\" & GetFileName(openFile1.FileName)) Then
-                If TAFiles(True, "TRANSPORT", "", False, AutoNumberResult) & TRNSQLCriteria & "\" = GetDir(openFile1.FileName) Then
-                    FileSelect = GetFileName(openFile1.FileName)
-                    MSClblLinkedFileNameData.Text = FileSelect
+            Try
+                If File.Exists(TAFiles(True, "TRANSPORT", "", True, AutoNumberResult) & TRNSQLCriteria & "\" & GetFileName(openFile1.FileName)) Then
+                    If TAFiles(True, "TRANSPORT", "", False, AutoNumberResult) & TRNSQLCriteria & "\" = GetDir(openFile1.FileName) Then
+                        FileSelect = GetFileName(openFile1.FileName)
+                        MSClblLinkedFileNameData.Text = FileSelect
+                    Else
+                        'another file already has the same name
+                        Dim AutoNumberTime As New StringBuilder
+                        ' The prefix is hours, minutes and seconds. A file report.pdf picked at
+                        ' 14:05:09 is stored as 140509_report.pdf.
+                        AutoNumberTime.Insert(0, Format(Now(), "HH"))
+                        AutoNumberTime.Append(Format(Now(), "mm"))
+                        AutoNumberTime.Append(Format(Now(), "ss"))
+                        FileSelect = AutoNumberTime.ToString & "_" & GetFileName(openFile1.FileName)
+                        File.Copy(openFile1.FileName, TAFiles(True, "TRANSPORT", "", True, AutoNumberResult) & TRNSQLCriteria & "\" & AutoNumberTime.ToString & "_" & GetFileName(openFile1.FileName))
+                        MSClblLinkedFileNameData.Text = AutoNumberTime.ToString & "_" & GetFileName(openFile1.FileName)
+                    End If
                 Else
-                    'another file already has the same name
-                    Dim AutoNumberTime As New StringBuilder
-                    ' The prefix is hours, minutes and seconds. A file report.pdf picked at
-                    ' 14:05:09 is stored as 140509_report.pdf.
-                    AutoNumberTime.Insert(0, Format(Now(), "HH"))
-                    AutoNumberTime.Append(Format(Now(), "mm"))
-                    AutoNumberTime.Append(Format(Now(), "ss"))
-                    FileSelect = AutoNumberTime.ToString & "_" & GetFileName(openFile1.FileName)
-                    File.Copy(openFile1.FileName, TAFiles(True, "TRANSPORT", "", True, AutoNumberResult) & TRNSQLCriteria & "\" & AutoNumberTime.ToString & "_" & GetFileName(openFile1.FileName))
-                    MSClblLinkedFileNameData.Text = AutoNumberTime.ToString & "_" & GetFileName(openFile1.FileName)
+                    'file name is not already in use
+                    FileSelect = GetFileName(openFile1.FileName)
+                    File.Copy(openFile1.FileName, TAFiles(True, "TRANSPORT", "", True, AutoNumberResult) & TRNSQLCriteria & "\" & GetFileName(openFile1.FileName))
+                    MSClblLinkedFileNameData.Text = FileSelect
                 End If
-            Else
-                'file name is not already in use
-                FileSelect = GetFileName(openFile1.FileName)
-                File.Copy(openFile1.FileName, TAFiles(True, "TRANSPORT", "", True, AutoNumberResult) & TRNSQLCriteria & "\" & GetFileName(openFile1.FileName))
-                MSClblLinkedFileNameData.Text = FileSelect
-            End If
+            Catch ex As Exception
+                AppendSB(Me.Name.ToString + ": MSC Add (3)")
+                AppendSB("Message: " & ex.Message)
+                AppendSB("Stack: " & ex.StackTrace)
+                LogGSB()
+                ProcessingPause = True
+                SplashPause = True
+                MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                SplashPause = False
+                ProcessingPause = False
+                Me.BindingContext(DS_Linked_Files1, "tbl_LINKED_FILES").CancelCurrentEdit()
+                XProcessCount -= 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                    XPTrans = Nothing
+                    GC.Collect()
+                End If
+                Exit Sub
+            End Try
             MSClblLinkedFileLocationData.Text = TAFiles(False, "TRANSPORT", "", True, AutoNumberResult) & TRNSQLCriteria & "\"
             MSClblLinkedFileInvoiceNumberData.Text = TRNSQLCriteria
             MSClblLinkedFileTypeData.Text = "TRANSPORT"

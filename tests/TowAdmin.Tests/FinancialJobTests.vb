@@ -142,6 +142,7 @@ Public Class FinancialJobTests
     <Fact>
     Public Sub QuickBooksExportListsTheInvoiceAndPayment()
         Dim w As TowAdmin.MainWindow = StartWithInvoices()
+        Exec("INSERT INTO tbl_CHARGES_TRANSPORT (INVOICE_NUMBER, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_BASE_RATE, CHARGE_QTY, CHARGE_TAX_RATE) VALUES (?, ?, ?, ?, ?, ?)", "T-1", ".", "DOLLY", 12.35D, 3.0F, 0F)
         Dim dir As String = NewFolder()
         Dim history As New List(Of String)
         WhenShown("QBMain", Sub(f)
@@ -181,7 +182,9 @@ Public Class FinancialJobTests
         Assert.Equal(1, files.Length)
         Dim iif As String = IO.File.ReadAllText(files(0))
         Assert.Contains("ACCNT" & vbTab & "Towing Income" & vbTab & "INC", iif)
-        Assert.Contains(vbTab & "INVOICE" & vbTab & "03/02/24" & vbTab & "Accounts Receivable" & vbTab & "ACME" & vbTab & "132.00" & vbTab & "T-1", iif)
+        Assert.Contains(vbTab & "INVOICE" & vbTab & "03/02/24" & vbTab & "Accounts Receivable" & vbTab & "ACME" & vbTab & "169.05" & vbTab & "T-1", iif)
+        ' A charge's amount is its rate times its quantity, to the cent.
+        Assert.Contains(vbTab & "-37.05" & vbTab, iif)
         Assert.Contains(vbTab & "PAYMENT" & vbTab & "03/02/24" & vbTab & "Undeposited Funds" & vbTab & "ACME" & vbTab & "50.00" & vbTab & "T-1", iif)
         Assert.Contains("INV-T T-1", history)
         w.MdiParent.Close()

@@ -4,6 +4,11 @@ Public Class PrintingJobTests
 
     ' Whether the PDF printer wrote, in the last minutes, a file that holds each text (waits for CUPS to write it).
     Private Shared Function Printed(ParamArray texts() As String) As Boolean
+        Return PrintedText(texts) <> ""
+    End Function
+
+    ' The text of the first recent PDF that holds all the texts, or "" after 30 seconds.
+    Private Shared Function PrintedText(ParamArray texts() As String) As String
         Dim dir As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim until As Date = Now.AddSeconds(30)
         Do
@@ -12,12 +17,12 @@ Public Class PrintingJobTests
                     Dim txt As String = IO.Path.GetTempFileName()
                     Process.Start("pdftotext", "-layout """ & f & """ " & txt).WaitForExit()
                     Dim s As String = IO.File.ReadAllText(txt)
-                    If texts.All(Function(x) s.Contains(x)) Then Return True
+                    If texts.All(Function(x) s.Contains(x)) Then Return s
                 End If
             Next
             Threading.Thread.Sleep(500)
         Loop While Now < until
-        Return False
+        Return ""
     End Function
 
     ' Clicks a menu item that asks for an invoice number and opens the print view; returns what the view shows
@@ -63,13 +68,13 @@ Public Class PrintingJobTests
     End Function
 
     ' A standard tow by the company TOWCO for the billing account ACME, towed 40 days ago, with a base rate and no tax.
-    Private Shared Sub NewTow(ByVal inv As String, ByVal rate As Decimal)
+    Private Shared Sub NewTow(ByVal inv As String, ByVal rate As Decimal, Optional ByVal daysAgo As Integer = 40)
         If Query("SELECT COUNT(*) FROM tbl_COMPANY_INFO").Rows(0)(0) = 0 Then
             Query("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('TOWCO', 0, 0, 0)")
             Query("INSERT INTO tbl_BILLING (BILLING_CODE, BILLING_NAME, BILLING_ADDRESS, BILLING_CITY, BILLING_STATE, BILLING_ZIP, BILLING_PHONE, BILLING_BASE, BILLING_RATE, BILLING_COMPANY) VALUES ('ACME', 'ACME', '1 MAIN ST', 'SALEM', 'OR', '97301', '555-0100', 0, 0, 'TOWCO')")
         End If
         Query("INSERT INTO tbl_TRANSPORTS (INVOICE_NUMBER, OWNER_NAME, COMPANY_NAME, BILLING_NAME, BASE_RATE, TAX_RATE, EXTRA_MILES, EXTRA_MILES_RATE, PICKUP_DISTANCE, PICKUP_RATE, DROP_DISTANCE, DROP_RATE, COLLECTIONS, TOW_START, TOW_END) VALUES (?, ?, 'TOWCO', 'ACME', ?, 0, 0, 0, 0, 0, 0, 0, 0, ?, ?)",
-              inv, "OWNER " & inv, rate, Today.AddDays(-40), Today.AddDays(-40))
+              inv, "OWNER " & inv, rate, Today.AddDays(-daysAgo), Today.AddDays(-daysAgo))
         Dots("tbl_TRANSPORTS")
     End Sub
 
@@ -152,18 +157,25 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
-    ''' <summary>J30: the 30-60 days overdue report prints the unpaid standard tow of 40 days ago.</summary>
+    ''' <summary>J30: the 30-60 days overdue report prints the unpaid standard tows of 40 and 59 days ago, the 60-90 report the one of
+    ''' 75 days ago and not the one of 59.</summary>
     <Fact>
     Public Sub OverdueReportPrintsTheUnpaidTow()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Dim inv As String = "O" & Now.ToString("HHmmssfff")
         NewTow(inv, 75)
+        ' A tow 59 days old is in the 30-60 report alone; the 60-90 report starts at 60 days.
+        NewTow(inv & "B", 75, 59) : NewTow(inv & "C", 75, 75)
         WhenShown("TRN3060Over", Sub(f)
                                      Run(f, "btn3060Over_Click")
+                                     Run(f, "btn6090Over_Click")
                                      f.Close()
                                  End Sub)
         Run(w.mnu306090Over, "PerformClick")
-        Assert.True(Printed("Report CR_XI_3060", inv))
+        Assert.True(Printed("Report CR_XI_3060", inv, inv & "B"))
+        Dim sixty As String = PrintedText("Report CR_XI_6090", inv & "C")
+        Assert.NotEqual("", sixty)
+        Assert.DoesNotContain(inv & "B", sixty)
         w.MdiParent.Close()
     End Sub
 

@@ -373,6 +373,10 @@ Public Class ToolsJobTests
                                                                     Answer(ed, "btnUpdate_Click")
                                                                 End Sub)
                                       Answer(f, "btnEdit_Click")
+                                      ' ADMIN is opened and saved as it is.
+                                      .lvwViewUsers.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = "ADMIN").Selected = True
+                                      WhenOpen("SecurityEdit", Sub(ed) Answer(ed, "btnUpdate_Click"))
+                                      Answer(f, "btnEdit_Click")
                                       .lvwViewUsers.Items.Cast(Of Windows.Forms.ListViewItem).First(Function(i) i.Text = "TEMP").Selected = True
                                       WhenOpen("SecurityDelete", Sub(d) Answer(d, "btnYes_Click"))
                                       Answer(f, "btnDelete_Click")
@@ -404,6 +408,7 @@ Public Class ToolsJobTests
         Assert.Equal(audited + 1, IO.File.ReadAllLines("AUDIT.csv").Length)
         Dim enc As Func(Of String, String) = Function(s) TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(TowAdmin.TowAdminGlobal.SecurityEncryptText(s)))
         Assert.Equal(True, CBool(Execute("SELECT SECURITY_ACTIVATE FROM tbl_SECURITY WHERE SECURITY_ALIAS = '" & enc("ADMIN") & "'")))
+        Assert.Equal(enc("adminpw"), Execute("SELECT SECURITY_PASSWORD FROM tbl_SECURITY WHERE SECURITY_ALIAS = '" & enc("ADMIN") & "'"))
 
         ' At the next start the logon is asked for: a wrong password is refused; a new user's password has expired,
         ' and is changed at the first logon by the rules set above (a weak one is refused).

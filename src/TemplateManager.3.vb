@@ -257,6 +257,7 @@ Partial Public Class TemplateManager
                 If InvoiceFlag Then
                     Dim MyForm As New IMPInformation
                     MyForm.ShowDialog(Me)
+                    MyForm.Dispose()
                 Else
                     AppendSB(Me.Name.ToString & ": IMPbtnAdd (1.1)")
                     LogGSB()
@@ -399,6 +400,7 @@ Partial Public Class TemplateManager
             NoEvents = True
             Dim MyForm As New IMPInformation
             MyForm.ShowDialog(Me)
+            MyForm.Dispose()
 
             'Scrub the invoice data tables after edit.
 
@@ -486,6 +488,7 @@ Partial Public Class TemplateManager
             Dim MyCount As Integer
             Dim TemplateFlag As Boolean = False
 
+            Try
             Load_tbl_TEMPLATE_IMPOUNDS(" WHERE TEMPLATE_NAME = '" & Replace(TemplateName, "'", "''") & "'")
 
             MyCount = Me.BindingContext(DS_tbl_TEMPLATE_IMPOUNDS1, "tbl_TEMPLATE_IMPOUNDS").Count
@@ -523,6 +526,17 @@ Partial Public Class TemplateManager
             ProcessingPause = False
 
             FillIMPTemplates()
+            Catch ex As Exception
+                AppendSB(Me.Name.ToString & ": IMPbtnDelete (1)")
+                AppendSB("Message: " & ex.Message)
+                AppendSB("Stack: " & ex.StackTrace)
+                LogGSB()
+                ProcessingPause = True
+                SplashPause = True
+                MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                SplashPause = False
+                ProcessingPause = False
+            End Try
 
             XProcessCount = XProcessCount - 1
             If XProcessCount <= 0 Then

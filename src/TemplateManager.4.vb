@@ -223,11 +223,14 @@ TRNbtnAddExit:
             TowAdminGlobal.TRNSQLCriteria = TowAdminGlobal.TemplateName
             ' The template goes into the working transport first and is saved before the charges
             ' are applied. Each save is separate, so a failure in the charge step leaves the
-            ' transport already written.
-            ApplyTRNTemplate(TowAdminGlobal.TemplateName)
+            ' transport already written. The apply and save steps report their own errors and do
+            ' not throw, so XResult takes their results: the dialog opens only if all succeeded.
+            XResult = ApplyTRNTemplate(TowAdminGlobal.TemplateName)
             Save_tbl_TRANSPORTS()
-            ApplyTRNCharges(TowAdminGlobal.TemplateName)
+            XResult = XResult And Not TowAdminGlobal.DBLockedFail
+            XResult = ApplyTRNCharges(TowAdminGlobal.TemplateName) And XResult
             Save_tbl_CHARGES_TRANSPORT()
+            XResult = XResult And Not TowAdminGlobal.DBLockedFail
         Catch ex As Exception
             TowAdminGlobal.AppendSB(Me.Name.ToString & ": TRNbtnEdit (1)")
             TowAdminGlobal.AppendSB("Message: " & ex.Message)
@@ -251,11 +254,13 @@ TRNbtnAddExit:
 
 
         'Edit template
-        TowAdminGlobal.SubTPIndex = 0
-        TowAdminGlobal.SubFormLoading = True
-        TowAdminGlobal.NoEvents = True
-        TRNInfo = New TRNInformation
-        TRNInfo.ShowDialog(Me)
+        If XResult = True Then
+            TowAdminGlobal.SubTPIndex = 0
+            TowAdminGlobal.SubFormLoading = True
+            TowAdminGlobal.NoEvents = True
+            TRNInfo = New TRNInformation
+            TRNInfo.ShowDialog(Me)
+        End If
 
         TowAdminGlobal.WorkingBit = True
         TowAdminGlobal.XProcessCount += 1

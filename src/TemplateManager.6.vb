@@ -336,8 +336,9 @@ Partial Public Class TemplateManager
                                 OleDbConnection1.Open()
                                 ' Update runs on the change copy. The Merge then brings into the
                                 ' bound dataset any values the adapter wrote into that copy.
-                                ' AcceptChanges comes last, so a failed Update leaves the rows
-                                ' pending for the next attempt.
+                                ' AcceptChanges comes last. After a failed Update the rows already
+                                ' written are merged back as well, so only the rest stay pending
+                                ' for the next attempt.
                                 DA_tbl_IMPOUNDS.Update(tempDS)
 
                                 'Merge Changes
@@ -355,6 +356,7 @@ Partial Public Class TemplateManager
                                 LogGSB()
                                 ' Every failed attempt, lock or not, is logged here as (1) before
                                 ' the outer Catch decides whether to retry.
+                                DS_tbl_IMPOUNDS1.Merge(tempDS)
                                 Throw ex
 
                             Finally

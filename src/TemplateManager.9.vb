@@ -23,7 +23,7 @@ Partial Public Class TemplateManager
                         Select Case SQL_DatabaseType
                             Case "MDE"
                                 If MyIsDate = True Then
-                                    DA_tbl_TEMPLATE_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_DISPATCH SET " & AffectedField & " = #" & CDate(NewValue) & "# " & WhereClause
+                                    DA_tbl_TEMPLATE_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_DISPATCH SET " & AffectedField & " = #" & CDate(NewValue).ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "# " & WhereClause
                                 Else
                                     DA_tbl_TEMPLATE_DISPATCH.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_DISPATCH SET " & AffectedField & " = " & NewValue & WhereClause
                                 End If

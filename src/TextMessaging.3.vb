@@ -73,10 +73,14 @@ Partial Public Class TextMessaging
                         ' below is that message.
                         Me.DS_TXTMSG1.Clear()
 
-                        If Me.OleDbConnection1.State = ConnectionState.Closed Then
-                            Me.OleDbConnection1.Open()
-                        End If
-                        Me.DA_tbl_TXTMSGS.Fill(Me.DS_TXTMSG1)
+                        Try
+                            If Me.OleDbConnection1.State = ConnectionState.Closed Then
+                                Me.OleDbConnection1.Open()
+                            End If
+                            Me.DA_tbl_TXTMSGS.Fill(Me.DS_TXTMSG1)
+                        Finally
+                            Me.OleDbConnection1.Close()
+                        End Try
 
                         Dim tmpPointer As Integer = 0
 

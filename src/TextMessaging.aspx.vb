@@ -341,15 +341,17 @@ Partial Public Class TextMessaging
                     ' A send call that throws is recorded with code -1.
                     ReturnCode = -1
                 End Try
-                ' The save result replaces ReturnBool. When notices are shown, a return code of 1
-                ' then forces True and any other code leaves the save result in place. When
-                ' notices are suppressed, only a code of 1 gives True.
+                ' The save result replaces ReturnBool. A return code of 1 then forces True and any
+                ' other code gives False, with a notice when notices are shown.
                 ReturnBool = SaveMessage(COMessage, ReturnCode, FormatDateTime(Now, DateFormat.GeneralDate), parRecipient, parSubject)
                 If Not SuppressNotification Then
                     ProcessingPause = True
                     If ReturnCode = 1 Then
                         MsgBox("Message was successfully routed through the communication server!", MsgBoxStyle.OkOnly, "Text Messaging Success")
                         ReturnBool = True
+                    Else
+                        MsgBox("The message could not be sent through the communication server.", MsgBoxStyle.OkOnly, "Text Messaging Failed")
+                        ReturnBool = False
                     End If
                     ProcessingPause = False
                 Else

@@ -97,7 +97,7 @@ Module TowAdminData
 		If Security_Activate = False Then Exit Sub
 		If Security_Alias = "TALVETIA" Then Exit Sub	                                    'Exit if DEVELOPER
 
-		' The date parts are built before parDate is touched below.
+		' The date parts are built from parDate; an unset date is logged as "NOTHING" below.
 		Day_ = CStr(DatePart(DateInterval.Day, parDate))
 		Month_ = CStr(DatePart(DateInterval.Month, parDate))
 		Year_ = CStr(DatePart(DateInterval.Year, parDate))
@@ -114,7 +114,7 @@ Module TowAdminData
 			If parAlias.Length > 80 Then parAlias = parAlias.Remove(80) & "..."
 		End If
 		If parDate = Nothing Then
-			parDate = "NOTHING"
+			Date_ = "NOTHING"
 		End If
 		If parField = vbNullString Then
 			parField = "NOTHING"
@@ -143,7 +143,7 @@ Module TowAdminData
 		End If
 
 		Alias_ = parAlias
-		Date_ = parDate
+		If parDate <> Nothing Then Date_ = parDate
 		Field_ = parField
 		NewValue_ = parNewValue
 		OldValue_ = parOldValue

@@ -743,16 +743,16 @@ Partial Module TowAdminGlobal
                     "ODOMETER_START, " &
                     "IS_PAID"
 
-            ' Taken only when SQL_DatabaseType is the text "SQL". Apart from the four rate
-            ' entries, this list matches the other two branches name for name and in the same
-            ' order. A column added to one branch belongs in all three, or the print data will
-            ' differ by database type.
+            ' Taken only when SQL_DatabaseType is the text "SQL". This list matches the other
+            ' two branches name for name and in the same order. A column added to one branch
+            ' belongs in all three, or the print data will differ by database type.
             Case "SQL"
-                ' Both rate pairs here use the bare names BASE_RATE and TAX_RATE, without a table
-                ' name. The aliases still produce the same four output names as the other
-                ' branches: COMPANY_BASE_RATE, COMPANY_TAX_RATE, TRANSPORT_BASE_RATE and
-                ' TRANSPORT_TAX_RATE. Code that reads the result by those names therefore does not
-                ' depend on the database type.
+                ' Both rate pairs here use the bracketed table-qualified names of the view's
+                ' columns, as the other branches do, so the company and transport rates stay
+                ' apart. The aliases produce the same four output names as the other branches:
+                ' COMPANY_BASE_RATE, COMPANY_TAX_RATE, TRANSPORT_BASE_RATE and TRANSPORT_TAX_RATE.
+                ' Code that reads the result by those names therefore does not depend on the
+                ' database type.
                 Return "" &
                     "AUCTION_ADDRESS, " &
                     "AUCTION_CITY, " &
@@ -772,11 +772,11 @@ Partial Module TowAdminGlobal
                     "COMBINED_CHARGES, " &
                     "COMMENTS, " &
                     "COMMISSION, " &
-                    "BASE_RATE AS COMPANY_BASE_RATE, " &
+                    "[tbl_COMPANY_INFO.BASE_RATE] AS COMPANY_BASE_RATE, " &
                     "COMPANY_FAX, " &
                     "COMPANY_NAME, " &
                     "COMPANY_PHONE, " &
-                    "TAX_RATE AS COMPANY_TAX_RATE, " &
+                    "[tbl_COMPANY_INFO.TAX_RATE] AS COMPANY_TAX_RATE, " &
                     "CONTACT_NAME, " &
                     "CONTACT_PHONE, " &
                     "DROP_ADDRESS, " &
@@ -819,8 +819,8 @@ Partial Module TowAdminGlobal
                     "TOTAL_TAX, " &
                     "TOW_END, " &
                     "TOW_START, " &
-                    "BASE_RATE AS TRANSPORT_BASE_RATE, " &
-                    "TAX_RATE AS TRANSPORT_TAX_RATE, " &
+                    "[tbl_TRANSPORTS.BASE_RATE] AS TRANSPORT_BASE_RATE, " &
+                    "[tbl_TRANSPORTS.TAX_RATE] AS TRANSPORT_TAX_RATE, " &
                     "TRUCK_NUMBER, " &
                     "VEHICLE_BODY, " &
                     "VEHICLE_COLOR, " &

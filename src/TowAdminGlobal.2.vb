@@ -307,7 +307,7 @@ Partial Module TowAdminGlobal
             AppendSB("Message: " & ex.Message)
             AppendSB("Stack: " & ex.StackTrace)
             LogGSB()
-            Return Input
+            Throw
         End Try
     End Function
 

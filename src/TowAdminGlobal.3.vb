@@ -104,15 +104,17 @@ Partial Module TowAdminGlobal
                     AppendSB("Begin Repair Database Operations")
                     AppendSB("This may take a couple minutes, one moment please...")
                     'True execution of the repair
-                    Process.Start(CurDir.ToString & "\JETCOMP.exe", RepairSQLString)
+                    Dim jetProc As Process = Process.Start(CurDir.ToString & "\JETCOMP.exe", RepairSQLString)
 
                     'Monitor the creation of the file stopping until it appears
                     Dim exists As Boolean = File.Exists(RePath)
-                    ' No time limit applies here; the loop ends only once RePath exists.
+                    ' No time limit applies here; the loop ends once RePath exists, or throws if JETCOMP exits without creating it.
                     Do While Not exists
                         GSBTickTock(False) 'prevent timeout
                         System.Threading.Thread.Sleep(1000)
+                        Dim procDone As Boolean = jetProc IsNot Nothing AndAlso jetProc.HasExited
                         exists = File.Exists(RePath)
+                        If Not exists AndAlso procDone Then Throw New IOException("JETCOMP ended without creating the repaired database.")
                     Loop
 
                     'Wait until the file has not been written for 20 seconds to ensure the file is complete before proceeding.
@@ -216,8 +218,8 @@ Partial Module TowAdminGlobal
                         ' database folder is not left without a TowAdmin .mde.
                         File.Move("c:\XTemp\TowAdmin" & parArchiveString & DateSQLString & "_Error.mde", parDBFolderLoc & "\TowAdmin" & parArchiveString & ".mde")
                     Catch ex2 As Exception
-                        AppendSB(e.Message)
-                        AppendSB(e.StackTrace)
+                        AppendSB(ex2.Message)
+                        AppendSB(ex2.StackTrace)
                         LogGSB()
                         SplashPause = True
                         ProcessingPause = True
@@ -327,9 +329,9 @@ Partial Module TowAdminGlobal
                 DBFilePath = DBLocation & "\TowAdmin_Test.mde"
 
                 ' The test file is made from the live file only when it is missing, so later calls
-                ' never refresh it. This runs for every DBType, including SQL, and the copy throws
+                ' never refresh it. This runs only for MDE, and the copy throws
                 ' if TowAdmin.mde is not in DBLocation.
-                If File.Exists(DBFilePath) = False Then File.Copy(DBLocation & "\TowAdmin.mde", DBLocation & "\TowAdmin_Test.mde")
+                If DBType = "MDE" AndAlso File.Exists(DBFilePath) = False Then File.Copy(DBLocation & "\TowAdmin.mde", DBLocation & "\TowAdmin_Test.mde")
 
                 ' The counter starts at 0 and counts up to 20 across calls, so the reminder
                 ' appears on the 21st call and then every 21 calls.
@@ -590,6 +592,7 @@ Partial Module TowAdminGlobal
 
         'Major and Minor
         NTKey = GenericRegistryAccess("HKLM", "Software\Microsoft\Windows NT\CurrentVersion", "CurrentVersion", NTDetermine, NTKeyPassed)
+        If NTKey IsNot Nothing Then NTKey.Close()
         If NTKeyPassed Then
             NTSeperator = (Split(NTDetermine, ".", , CompareMethod.Binary))
             parMajorOSNumber = NTSeperator(0)
@@ -603,6 +606,7 @@ Partial Module TowAdminGlobal
 
         'Build
         NTKey = GenericRegistryAccess("HKLM", "Software\Microsoft\Windows NT\CurrentVersion", "CurrentBuildNumber", BDetermine, NTKeyPassed)
+        If NTKey IsNot Nothing Then NTKey.Close()
         If NTKeyPassed Then
             parOSBuildNumber = BDetermine
             AppendSB("OS Build Number: " & parOSBuildNumber)

@@ -889,13 +889,15 @@ Partial Module TowAdminGlobal
                     BackupName = "ExentLog_" & SBZ.ToString
 
                     'Renames the Security Log to Security Log w/ Time Stamp only if the date is 1 day or older
-                    File.Copy(CurDir().ToString & "\sel.txt", CurDir().ToString & TAFiles(False, "BACKUP\AUTO", "", False) & BackupName)
+                    File.Move(CurDir().ToString & "\sel.txt", CurDir().ToString & TAFiles(False, "BACKUP\AUTO", "", False) & BackupName)
 
                     'DeleteBackups
                     'Deletes Security Log files older than 1 week/7 days
-                    If File.GetCreationTime(CurDir.ToString & "\sel.txt") < DateAdd(DateInterval.Day, -7, Now) Then
-                        File.Delete(CurDir().ToString & "\sel.txt")
-                    End If
+                    For Each OldLog As String In Directory.GetFiles(CurDir().ToString & TAFiles(False, "BACKUP\AUTO", "", False), "ExentLog_*")
+                        If File.GetLastWriteTime(OldLog) < DateAdd(DateInterval.Day, -7, Now) Then
+                            File.Delete(OldLog)
+                        End If
+                    Next
 
                 End If
             End If

@@ -580,7 +580,7 @@ Partial Module TowAdminGlobal
             "ORDER BY INVOICE_NUMBER"
 
 		SQLWhereClause = "INVOICE_NUMBER BETWEEN '" & BeginInvoiceNumber &
-        "' AND '" & EndInvoiceNumber & "'" & SQLWhereClause
+        "' AND '" & EndInvoiceNumber & "'"
 
 		Select Case TowAdminWA.StateName
 			Case "FL", "TX", "WA"

@@ -16,14 +16,8 @@ Partial Module TowAdminGlobal_Alt
         ' Under Option Compare Text these matches ignore case, so a lowercase "e" decodes the same
         ' as "E".
         Select Case POS5.ToString
-            ' A one-character match here wins over any two-character code below that starts with
-            ' the same letter. The inner Select is reached only through Case Else.
-            Case "E"
-                MyModel = "300M"
-            Case "L"
-                MyModel = "SEBRING"
-            Case "S"
-                MyModel = "NEON"
+            ' The one-character matches for E, L and S are tried only after the two-character
+            ' codes below. The inner Select is reached only through Case Else.
             Case "V"
                 MyModel = "NEON"
             Case Else
@@ -213,8 +207,17 @@ Partial Module TowAdminGlobal_Alt
                     ' Unlisted codes give "UNKNOWN" and clear ModelIsOk, so a caller can test
                     ' either one.
                     Case Else
-                        ModelIsOk = False
-                        MyModel = "UNKNOWN"
+                        Select Case POS5.ToString
+                            Case "E"
+                                MyModel = "300M"
+                            Case "L"
+                                MyModel = "SEBRING"
+                            Case "S"
+                                MyModel = "NEON"
+                            Case Else
+                                ModelIsOk = False
+                                MyModel = "UNKNOWN"
+                        End Select
                 End Select
         End Select
         ' The body is decoded whatever happened to the model, so BodyIsOK can be True while

@@ -28,8 +28,8 @@ Partial Module TowAdminGlobal_Alt
         Select Case POS6.ToString
             Case "2" : MyBody = "2 DR HATCH" 'HATCHBACK (Lanos)
             Case "5" : MyBody = "4 DR SEDAN" 'SEDAN 1.5L (Nubira)
-            Case 8 : MyBody = "4 DR SW" 'STATION WAGON (Nubira)
-            Case 6 : MyBody = "4 DR SEDAN" 'SEDAN (Nubira,Leganza)
+            Case "8" : MyBody = "4 DR SW" 'STATION WAGON (Nubira)
+            Case "6" : MyBody = "4 DR SEDAN" 'SEDAN (Nubira,Leganza)
             Case Else : BodyIsOK = False : MyBody = ""
         End Select
 
@@ -76,7 +76,7 @@ Partial Module TowAdminGlobal_Alt
             Case "3L5" : MyModel = "STRATUS ES"
             Case "3L7" : MyModel = "STRATUS R/T"
             Case "3R6" : Select Case MyYear.ToString
-                    Case "2002", "03" : MyModel = "VIPER SRT-10"
+                    Case "2003", "03" : MyModel = "VIPER SRT-10"
                     Case Else : MyModel = "VIPER"
                 End Select
             Case "3S1" : MyModel = "NEON"

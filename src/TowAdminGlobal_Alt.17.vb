@@ -11,7 +11,7 @@ Partial Module TowAdminGlobal_Alt
 
         ModelIsOk = True : BodyIsOK = True
 
-        Select Case (POS5 & POS6 & POS7 & POS8).ToString
+        Select Case (POS5 & POS6 & POS7).ToString
             Case ("M75") : MyModel = "GRAND MARQUIS LS" : MyBody = "4 DR SEDAN"
             Case ("M75") : MyModel = "MARAUDER" : MyBody = "4 DR SEDAN"
             Case Else

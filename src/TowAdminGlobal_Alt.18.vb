@@ -309,9 +309,8 @@ Partial Module TowAdminGlobal_Alt
                 MyBody = "4 DR SEDAN"
 
             Case "RF64"
-                ' The four-digit range covers 2002 to 2005, but the two-digit range starts at
-                ' "04". So "2002" and "2003" give C230W, while "02" and "03" reach Case Else and
-                ' give C320. Keep both forms in mind when changing these ranges.
+                ' The four-digit and two-digit ranges both cover 2002 to 2005, so "2002" and "02"
+                ' alike give C230W. Keep both forms in mind when changing these ranges.
                 Select Case MyYear.ToString
 
                     ' "2001" and "01" are listed before the ranges. Select Case tests them first,
@@ -320,7 +319,7 @@ Partial Module TowAdminGlobal_Alt
                         MyModel = "C320"
                         MyBody = "4 DR SEDAN"
 
-                    Case "2002" To "2005", "04" To "05"
+                    Case "2002" To "2005", "02" To "05"
                         MyModel = "C230W"
                         MyBody = "4 DR SEDAN"
 
@@ -397,7 +396,7 @@ Partial Module TowAdminGlobal_Alt
                         MyBody = "2 DR COUPE"
 
                     Case "2004" To "2005", "04" To "05"
-                        MyModel = "SL600 "
+                        MyModel = "SL600"
                         MyBody = "2 DR CONV"
 
                     ' Years other than 2004 to 2006, in either form, land here. That includes an

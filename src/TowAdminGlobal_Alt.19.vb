@@ -24,7 +24,7 @@ Partial Module TowAdminGlobal_Alt
 
             Case "RE33" : MyModel = "COOPER S" : MyBody = "2 DR HATCH"
 
-            Case "RF33" : MyModel = "COOPER " : MyBody = "2 DR CONV"
+            Case "RF33" : MyModel = "COOPER" : MyBody = "2 DR CONV"
 
             Case "RH33" : MyModel = "COOPER S" : MyBody = "2 DR CONV"
 
@@ -82,7 +82,7 @@ Partial Module TowAdminGlobal_Alt
 
             Case "E4" : MyModel = "ECLIPSE SPYDER GS"
 
-            Case "E5" : MyModel = "ECLIPSE  GT"
+            Case "E5" : MyModel = "ECLIPSE SPYDER GT"
 
             Case "E7" : MyModel = "ECLIPSE SPYDER GTS"
 

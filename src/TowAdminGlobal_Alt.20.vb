@@ -109,7 +109,7 @@ Partial Module TowAdminGlobal_Alt
             'ALERO GLS or CUTLASS CALAIS 
             '1999-2003 V6 - ALERO GLS
             Cstr2 = MyYear.ToString()
-            If (Cstr2 >= "1995" And Cstr2 <= "2003") Or (Cstr2 >= "95" And Cstr2 <= "99") Or (Cstr2 >= "00" And Cstr2 <= "03") Then
+            If (Cstr2 >= "1999" And Cstr2 <= "2003") Or (Cstr2 = "99") Or (Cstr2 >= "00" And Cstr2 <= "03") Then
                 MyModel = "ALERO GLS"
             Else
                 MyModel = "CUTLASS CALAIS"
@@ -119,7 +119,7 @@ Partial Module TowAdminGlobal_Alt
             'ALERO or CUTLASS CALAIS INT'L 
             '1999-2004 V6 - ALERO
             Cstr2 = MyYear.ToString()
-            If (Cstr2 >= "1999" And Cstr2 <= "2003") Or (Cstr2 = "99") Or (Cstr2 >= "00" And Cstr2 <= "04") Then
+            If (Cstr2 >= "1999" And Cstr2 <= "2004") Or (Cstr2 = "99") Or (Cstr2 >= "00" And Cstr2 <= "04") Then
                 MyModel = "ALERO"
             Else
                 MyModel = "CUTLASS CALAIS INT'L"
@@ -129,7 +129,7 @@ Partial Module TowAdminGlobal_Alt
             'ALERO or CUTLASS CALAIS 
             '1999-2003 V6 - ALERO
             Cstr2 = MyYear.ToString()
-            If (Cstr2 >= "1999" And Cstr2 <= "2003") Or (Cstr2 = "99") Or (Cstr2 >= "00" And Cstr2 <= "04") Then
+            If (Cstr2 >= "1999" And Cstr2 <= "2003") Or (Cstr2 = "99") Or (Cstr2 >= "00" And Cstr2 <= "03") Then
                 MyModel = "ALERO"
             Else
                 MyModel = "CUTLASS CALAIS"

@@ -36,12 +36,11 @@ Partial Module TowAdminGlobal_Alt
 
             Case "1"
 
-                ' Years up to 1984 give RABBIT and years from 1986 give CABRIOLET; 1985 itself
-                ' falls through to UNKNOWN.
+                ' Years up to 1984 give RABBIT and years from 1985 give CABRIOLET.
                 If POS8 = "5" Then       'RABBITS CONVERT
                     If tmpYear <= 1984 Then
                         VINModel = "RABBIT"
-                    ElseIf tmpYear > 1985 Then
+                    ElseIf tmpYear > 1984 Then
                         VINModel = "CABRIOLET"
                     Else
                         VINModel = "UNKNOWN"
@@ -243,11 +242,10 @@ Partial Module TowAdminGlobal_Alt
 
             Case "L", "l"
 
-                ' 1997 and earlier give 850 and 1999 and later give S70; 1998 itself yields
-                ' UNKNOWN.
+                ' 1997 and earlier give 850 and 1998 and later give S70.
                 If tmpYear <= 1997 Then
                     VINModel = "850"
-                ElseIf tmpYear > 1998 Then
+                ElseIf tmpYear > 1997 Then
                     VINModel = "S70"
                 Else
                     VINModel = "UNKNOWN"

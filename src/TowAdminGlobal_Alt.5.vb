@@ -22,7 +22,8 @@ Partial Module TowAdminGlobal_Alt
 
         ' The three-character code is tried first. For example, POS4 "D", POS5 "A" and POS6 "1"
         ' give "DA1", which is INTEGRA 5 DR HATCH. A match here wins over any five-character code
-        ' that begins with the same three characters.
+        ' that begins with the same three characters, so NA1 itself tells the NA126 convertible
+        ' from the coupe.
         Select Case (POS4 + POS5 + POS6).ToString
             Case "DA1" 'INTEGRA 5 DR HATCH
                 MyModel = "INTEGRA" : MyBody = "5 DR HATCH"
@@ -43,7 +44,7 @@ Partial Module TowAdminGlobal_Alt
             Case "KA8" 'LEGEND 2 DR CPE
                 MyModel = "LEGEND" : MyBody = "2 DR CPE"
             Case "NA1"
-                MyModel = "NSX" : MyBody = "2 DR CPE"
+                MyModel = "NSX" : MyBody = If((POS4 + POS5 + POS6 + POS7 + POS8).ToString = "NA126", "2 DR CONV", "2 DR CPE")
 
             Case Else
                 ' The five-character code is read only when no three-character code matched. For

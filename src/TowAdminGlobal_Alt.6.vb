@@ -118,7 +118,7 @@ Partial Module TowAdminGlobal_Alt
                         ' Four-digit and two-digit years are listed separately, so that "1999"
                         ' falls in the first range and "1999" never falls in "82" To "99".
                         Select Case MyYear.ToString
-                            Case "1982" To "2001", "00", "01", "82" To "99"
+                            Case "1982" To "1999", "2000", "2001", "00", "01", "82" To "99"
                                 MyModel = "A6 AVANT QUAT"
                                 MyBody = "4 DR WAGON"
                             Case "2002" To "2020", "02" To "20"

@@ -38,7 +38,7 @@ Partial Module TowAdminGlobal_Alt
                         ' above "20" and falls to Case Else, so two-digit years need a leading
                         ' zero.
                         Select Case MyYear.ToString
-                            Case "2003" To "2020", "03" To "20"
+                            Case "2003" To "2020", "03" To "09", "10" To "19", "20"
                                 MyModel = "ARNAGE R"
                                 MyBody = ""
                             Case "1982" To "2002", "00" To "02", "82" To "99"
@@ -51,7 +51,7 @@ Partial Module TowAdminGlobal_Alt
                         End Select
                     Case "LE"
                         Select Case MyYear.ToString
-                            Case "1982" To "2002", "00" To "02", "82" To "99"
+                            Case "1982" To "1999", "2000" To "2002", "00" To "02", "82" To "99"
                                 MyModel = "ARNAGE LWB"
                                 MyBody = "4 DR"
                             Case "2003" To "2020", "03" To "20"

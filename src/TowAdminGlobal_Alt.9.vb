@@ -27,7 +27,7 @@ Partial Module TowAdminGlobal_Alt
                     ' Year ranges here compare strings, not numbers. "1995" falls in "1982" To
                     ' "2003" because it is compared one character at a time. Two-digit years are
                     ' matched separately.
-                    Case "1982" To "2003", "00", "03", "82" To "99"
+                    Case "1982" To "2003", "00" To "03", "82" To "99"
                         MyModel = "LE SABRE CUSTOM"
                     Case "2006", "06"
                         MyModel = "LUCERNE CX"
@@ -37,7 +37,7 @@ Partial Module TowAdminGlobal_Alt
                 End Select
             Case "HR"
                 Select Case MyYear.ToString
-                    Case "1982" To "2003", "00", "03", "82" To "99"
+                    Case "1982" To "2003", "00" To "03", "82" To "99"
                         MyModel = "LE SABRE LIMITED"
                     Case "2006", "06"
                         MyModel = "LUCERNE CXL"

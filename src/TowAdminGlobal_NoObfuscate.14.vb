@@ -317,10 +317,10 @@ Partial Module TowAdminGlobal_NoObfuscate
                 Case "redeem Date"
                     'will be calculated based upon datetime.now
                     Return Now.ToShortDateString
-                ' "h:mm" is a 12-hour clock with no AM/PM marker, so 14:05 prints as "2:05".
+                ' "h:mm tt" is a 12-hour clock with an AM/PM marker, so 14:05 prints as "2:05 PM".
                 Case "redeem Time"
                     'will be calculated based upon datetime.now
-                    Return Now.ToString("h:mm")
+                    Return Now.ToString("h:mm tt")
                 Case "Scheduled Hearing Date"
                     'needs to be blanked
                     Return STRING_EMPTY

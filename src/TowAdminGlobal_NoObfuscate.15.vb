@@ -226,9 +226,11 @@ Partial Module TowAdminGlobal_NoObfuscate
             Select Case parRadioButtonField.Name
                 Case "Time am pm"
 
-                    ' Unlike the checkbox handler for this form, this reads AUCTION_DATE directly,
-                    ' with no DBNull or 1901 test before it.
-                    If parPCore.RowData.AUCTION_DATE.Hour > 11 Then
+                    ' As in the checkbox handler for this form, a DBNull or 1901 AUCTION_DATE
+                    ' leaves the choice empty.
+                    If IsDBNull(parPCore.RowData("AUCTION_DATE")) OrElse Not (parPCore.RowData.AUCTION_DATE > CDate("1/2/1901")) Then
+                        Return (From x In parRadioButtonField.Options Where x.Value = "").FirstOrDefault
+                    ElseIf parPCore.RowData.AUCTION_DATE.Hour > 11 Then
                         Return (From x In parRadioButtonField.Options Where x.Value = "p.m.").FirstOrDefault
                     Else
                         Return (From x In parRadioButtonField.Options Where x.Value = "a.m.").FirstOrDefault

@@ -45,11 +45,11 @@ Partial Module TowAdminGlobal_NoObfuscate
                         ' port 8080. Only the first two parts after the split are used.
                         Parts = gvProxyAddress.Split(cc)
                         If Parts.Count > 1 Then
-                            Dim port As Short = 0
-                            ' If the port does not parse as a Short, no proxy is assigned and the
+                            Dim port As UShort = 0
+                            ' If the port does not parse as a UShort, no proxy is assigned and the
                             ' request uses the client's default settings.
-                            If Short.TryParse(Parts.ElementAt(1), port) Then
-                                _wc.Proxy = New System.Net.WebProxy(Parts.ElementAt(0), CInt(Parts.ElementAt(1)))
+                            If UShort.TryParse(Parts.ElementAt(1), port) Then
+                                _wc.Proxy = New System.Net.WebProxy(Parts.ElementAt(0), CInt(port))
                                 ' The proxy is authenticated with the Windows credentials of the
                                 ' current user.
                                 _wc.Proxy.Credentials = System.Net.CredentialCache.DefaultCredentials
@@ -96,10 +96,10 @@ Partial Module TowAdminGlobal_NoObfuscate
                                                          New kvpStringString With {.Key = "AuctionId", .Value = parAuctionId}}
                     Dim jss As New System.Web.Script.Serialization.JavaScriptSerializer
                     Dim qquery As String = jss.Serialize(postData)
-                    ' The body bytes use Encoding.Default, the machine's ANSI code page, so
-                    ' non-ASCII characters depend on that setting. UploadData throws on a
+                    ' The body bytes use UTF-8, so non-ASCII characters do not depend on the
+                    ' machine's code page. UploadData throws on a
                     ' non-success HTTP status, and that lands in the Catch.
-                    Dim _layoutData As Byte() = _wc.UploadData(New System.Uri(restUriProtocol & restUriAddress & restSuffix), "POST", System.Text.Encoding.Default.GetBytes(qquery))
+                    Dim _layoutData As Byte() = _wc.UploadData(New System.Uri(restUriProtocol & restUriAddress & restSuffix), "POST", System.Text.Encoding.UTF8.GetBytes(qquery))
                     TRet = RemoveQuotes(BytesToString(_layoutData))
                     HasError = True
                 End Using

@@ -386,7 +386,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                         New kvpStringString() With {.Key = "VehicleYear", .Value = parVehicleYear}}
                     Dim jsonSerializer As System.Web.Script.Serialization.JavaScriptSerializer = New System.Web.Script.Serialization.JavaScriptSerializer()
                     Dim jsonPostdata As String = jsonSerializer.Serialize(arrayOfKvp)
-                    Dim resData() As Byte = client.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/8b88c328-e234-42e0-be33-673fa8665fb6"), "POST", Encoding.Default.GetBytes(jsonPostdata))
+                    Dim resData() As Byte = client.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/8b88c328-e234-42e0-be33-673fa8665fb6"), "POST", Encoding.UTF8.GetBytes(jsonPostdata))
 
                     VehicleInventoryAddGuid = BytesToString(resData).Replace("""", "")
                     If (VehicleInventoryAddGuid.StartsWith("No matching")) Then

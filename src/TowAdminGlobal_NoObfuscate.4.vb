@@ -266,7 +266,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                                 '-----Versions------
                                 If filename.Contains("WA_DLR420550") And filename.Contains("_v2") Then
                                     WA_DLR420550_v2 = filename
-                                ElseIf filename.Contains("WA_TD420550") Then
+                                ElseIf filename.Contains("WA_DLR420550") Then
                                     WA_DLR420550 = filename
                                 End If
                                 If filename.Contains("WA_DLR430503") Then WA_DLR430503 = filename

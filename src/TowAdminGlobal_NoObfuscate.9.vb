@@ -208,8 +208,12 @@ Partial Module TowAdminGlobal_NoObfuscate
                     End If
                 Case "dateAbandoned"
 
-                    ' The three raw column values go straight to WA_AbandonedDate with no null or
-                    ' "." test here. Whatever that function returns is printed as is.
+                    ' A null in any of the three columns prints a dash. Otherwise the raw values go
+                    ' to WA_AbandonedDate with no "." test here. Whatever that function returns is
+                    ' printed as is.
+                    If IsDBNull(parPCore.RowData("IMPOUND_END")) OrElse IsDBNull(parPCore.RowData("HOLD_TIME")) OrElse IsDBNull(parPCore.RowData("PAYMENT_DEPOSIT")) Then
+                        Return "-"
+                    End If
                     Return WA_AbandonedDate(parPCore.RowData.IMPOUND_END, parPCore.RowData.HOLD_TIME, parPCore.RowData.PAYMENT_DEPOSIT)
                 Case "reportDate"
                     ' This is the date the form is filled, not a stored value. Filling the same

@@ -17,7 +17,7 @@ Partial Module TowAdminGlobal_NoObfuscate
     Partial Public Class AzureServices
 
         Friend Function BytesToString(ByVal returnBytes As Byte()) As String
-            Return System.Text.Encoding.Default.GetString(returnBytes)
+            Return System.Text.Encoding.UTF8.GetString(returnBytes)
         End Function
 
 #Region "Legacy Functions"
@@ -48,8 +48,8 @@ Partial Module TowAdminGlobal_NoObfuscate
                         Dim splitter As Char = ":"
                         Dim ar1 As String() = gvProxyAddress.Split(splitter)
                         If ar1.Count > 1 Then
-                            Dim tShort As Short
-                            If Short.TryParse(ar1.ElementAt(1), tShort) Then
+                            Dim tShort As UShort
+                            If UShort.TryParse(ar1.ElementAt(1), tShort) Then
                                 Dim proxyObject As New Net.WebProxy(ar1.ElementAt(0), CInt(ar1.ElementAt(1)))
                                 proxyObject.Credentials = System.Net.CredentialCache.DefaultCredentials
                                 webClient.Proxy = proxyObject
@@ -124,8 +124,8 @@ Partial Module TowAdminGlobal_NoObfuscate
                         Dim splitter As Char = ":"
                         Dim ar1 As String() = gvProxyAddress.Split(splitter)
                         If ar1.Count > 1 Then
-                            Dim tShort As Short
-                            If Short.TryParse(ar1.ElementAt(1), tShort) Then
+                            Dim tShort As UShort
+                            If UShort.TryParse(ar1.ElementAt(1), tShort) Then
                                 Dim proxyObject As New Net.WebProxy(ar1.ElementAt(0), CInt(ar1.ElementAt(1)))
                                 proxyObject.Credentials = System.Net.CredentialCache.DefaultCredentials
                                 webClient.Proxy = proxyObject
@@ -160,7 +160,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                     Dim serializedString = serializer.Serialize(parms)
                     Dim returnBytes As Byte()
 
-                    returnBytes = webClient.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/3f855bbf-282e-4920-a371-0d4e80ae014f"), "POST", System.Text.Encoding.Default.GetBytes(serializedString))
+                    returnBytes = webClient.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/3f855bbf-282e-4920-a371-0d4e80ae014f"), "POST", System.Text.Encoding.UTF8.GetBytes(serializedString))
                     retString = BytesToString(returnBytes).Replace("""", "").Replace("{", "").Replace("}", "")
                     If retString.StartsWith("No matching") Then
                         isOK = False
@@ -358,8 +358,8 @@ Partial Module TowAdminGlobal_NoObfuscate
                         Dim splitter As Char = ":"
                         Dim ar1 As String() = gvProxyAddress.Split(splitter)
                         If ar1.Count > 1 Then
-                            Dim tShort As Short
-                            If Short.TryParse(ar1.ElementAt(1), tShort) Then
+                            Dim tShort As UShort
+                            If UShort.TryParse(ar1.ElementAt(1), tShort) Then
                                 Dim proxyObject As New Net.WebProxy(ar1.ElementAt(0), CInt(ar1.ElementAt(1)))
                                 proxyObject.Credentials = System.Net.CredentialCache.DefaultCredentials
                                 webClient.Proxy = proxyObject
@@ -400,7 +400,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                     Dim serializedString = serializer.Serialize(parms)
                     Dim returnBytes As Byte()
 
-                    returnBytes = webClient.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/43368a0e-6254-4e25-8d90-bf791de20d32"), "POST", System.Text.Encoding.Default.GetBytes(serializedString))
+                    returnBytes = webClient.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/43368a0e-6254-4e25-8d90-bf791de20d32"), "POST", System.Text.Encoding.UTF8.GetBytes(serializedString))
                     retString = RemoveQuotes(BytesToString(returnBytes))
                     If retString.StartsWith("Invalid") Then
                         Dim strs = retString.Split("(")

@@ -237,7 +237,7 @@ Module TowAdminWA
             Case "CA", "FL", "IN", "TX"
                 RemoveStorage = RemoveStorage * 1440
 
-                dblStorageTime = DateDiff(DateInterval.Day, dtmStartImpoundDate, dtmEndImpoundDate, vbSunday, FirstWeekOfYear.Jan1) - RemoveStorage + 1
+                dblStorageTime = DateDiff(DateInterval.Day, dtmStartImpoundDate, dtmEndImpoundDate, vbSunday, FirstWeekOfYear.Jan1) - (RemoveStorage / 1440) + 1
             Case "WA"
                 RemoveStorage = RemoveStorage * 1440
 
@@ -255,7 +255,7 @@ Module TowAdminWA
                 End Select
             Case Else
                 RemoveStorage = RemoveStorage * 1440
-                dblStorageTime = DateDiff(DateInterval.Day, dtmStartImpoundDate, dtmEndImpoundDate, vbSunday, FirstWeekOfYear.Jan1) - RemoveStorage + 1
+                dblStorageTime = DateDiff(DateInterval.Day, dtmStartImpoundDate, dtmEndImpoundDate, vbSunday, FirstWeekOfYear.Jan1) - (RemoveStorage / 1440) + 1
         End Select
 
         Return dblStorageTime
@@ -3192,7 +3192,7 @@ Module TowAdminWA
 
         End If
 
-        Return (TempData_TotalTowAndStorage + parPCore.StorageChargesAuction + pcalc_CALienFeeFull(parPCore.RowData.Item("SALVAGE_VALUE").ToString)).ToString("c")
+        Return (TempData_TotalTowAndStorage + parPCore.StorageChargesAuction + TempData_FullLienFee).ToString("c")
 
     End Function
 
@@ -3225,7 +3225,7 @@ Module TowAdminWA
 
         End If
 
-        TempData_TotalLienFees = TempData_TotalTowAndStorage + parPCore.StorageChargesAuction + pcalc_CALienFeeFull(parPCore.RowData.Item("SALVAGE_VALUE").ToString)
+        TempData_TotalLienFees = TempData_TotalTowAndStorage + parPCore.StorageChargesAuction + TempData_FullLienFee
 
         Return (TempData_TotalLienFees - CSng(parPCore.RowData.PAYMENT_BASE_AMOUNT)).ToString("c")
 

@@ -20,6 +20,7 @@ Partial Public Class MainWindow
         ' step is skipped when QuickCreate is set.
         Dim tmpSQLCommand As String
         Dim oXproc As ClassXProcessing
+        Dim tmpCounted As Boolean = False
         AppendSB("Main Menu - Click New Impound")
         TimerBypass = True
         ' TimerBypass is raised just before each modal dialog opens and lowered after it closes.
@@ -51,6 +52,7 @@ Partial Public Class MainWindow
                 ' ClassXProcessing. A nested caller builds one but never starts it. Example: a
                 ' count of 1 on entry becomes 2, so no second start happens.
                 XProcessCount += 1
+                tmpCounted = True
                 oXproc = New ClassXProcessing(10)
                 If XProcessCount <= 1 Then
                     XProcessCount = 1
@@ -118,6 +120,16 @@ Partial Public Class MainWindow
 
                 LogGSB()
             Catch ex As Exception
+                If tmpCounted Then
+                    KeepDBConnectionOpen = False
+                    oConnTowAdmin.Close()
+                    XProcessCount = XProcessCount - 1
+                    If XProcessCount <= 0 Then
+                        XProcessCount = 0
+                        WorkingBit = False
+                        oXproc = Nothing
+                    End If
+                End If
                 ' An exception is logged with the form name, message and stack. It is then shown
                 ' with both pause flags raised only while the box is open.
                 AppendSB(Me.Name.ToString & ": mnuNewImpound")

@@ -119,6 +119,9 @@ Partial Module TowAdminGlobal_Alt
                     MyModel = "I35"
                 ElseIf TEST0 >= "02" And TEST0 <= "04" Then
                     MyModel = "I35"
+                Else
+                    ModelIsOk = False
+                    MyModel = "UNKNOWN"
                 End If
             Case "A0"
                 MyModel = "QX56"
@@ -266,6 +269,11 @@ Partial Module TowAdminGlobal_Alt
                 ElseIf TEST0 >= "05" And TEST0 <= "06" Then
                     MyModel = "XK / XKR"
                     MyBody = "COUPE"
+                Else
+                    ModelIsOk = False
+                    BodyIsOK = False
+                    MyModel = "UNKNOWN"
+                    MyBody = ""
                 End If
             Case "42"
                 TEST0 = MyYear.ToString
@@ -281,6 +289,11 @@ Partial Module TowAdminGlobal_Alt
                 ElseIf TEST0 >= "05" And TEST0 <= "06" Then
                     MyModel = "XK / XKR"
                     MyBody = "CONV"
+                Else
+                    ModelIsOk = False
+                    BodyIsOK = False
+                    MyModel = "UNKNOWN"
+                    MyBody = ""
                 End If
 
             Case "51"

@@ -84,6 +84,7 @@ Public Partial Class WS_TowWeb
                             ' The local history is saved only when the service reports that the
                             ' removal succeeded.
                             If TowWebs.Auction_RemoveVehicle_Legacy(SQLTowWebAuctionID) Then
+                                DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_STATUS = CInt(TowWebNewValue)
                                 Save_tbl_WS_AUCTION_HISTORY()
                             End If
                         End If
@@ -198,8 +199,9 @@ Public Partial Class WS_TowWeb
                 End If
                 Dim CheckData As New System.Text.StringBuilder
                 CheckData.Insert(0, "Validation failed, reason(s):")
-                If WorkVIN = "." Then
+                If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).VEHICLE_VIN.ToString = "." Then
                     WorkVIN = "UNKNOWN"
+                    CheckData.Append(" VIN is required;")
                 Else
                     ' 17 characters is the longest VIN accepted; a longer value blocks the upload.
                     If WorkVIN.Length > 17 Then
@@ -207,11 +209,11 @@ Public Partial Class WS_TowWeb
                         CheckData.Append(" VIN is too long;")
                     End If
                 End If
-                If WorkMake = "." Then
+                If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).VEHICLE_MAKE.ToString = "." Then
                     ValidBit = False
                     CheckData.Append(" Vehicle Make is required;")
                 End If
-                If WorkModel = "." Then
+                If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).VEHICLE_MODEL.ToString = "." Then
                     ValidBit = False
                     CheckData.Append(" Vehicle Model is required;")
                 End If

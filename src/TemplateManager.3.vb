@@ -369,11 +369,14 @@ Partial Public Class TemplateManager
                 TemplateName = IMPlvwTemplateList.SelectedItems(0).Text.ToString
                 IMPSQLCriteria = TemplateName
                 ' Each table is saved right after it is filled: the impound row first, then its
-                ' charges.
-                ApplyIMPTemplate(TemplateName)
+                ' charges. These steps report their own errors and do not throw, so InvoiceFlag
+                ' takes their results: the dialog opens only if all succeeded.
+                InvoiceFlag = ApplyIMPTemplate(TemplateName)
                 Save_tbl_IMPOUNDS()
-                ApplyIMPCharges(TemplateName)
+                InvoiceFlag = InvoiceFlag And Not DBLockedFail
+                InvoiceFlag = ApplyIMPCharges(TemplateName) And InvoiceFlag
                 Save_tbl_CHARGES_IMPOUND()
+                InvoiceFlag = InvoiceFlag And Not DBLockedFail
             Catch ex As Exception
                 AppendSB(Me.Name.ToString & ": IMPbtnEdit (1)")
                 AppendSB("Message: " & ex.Message)
@@ -394,13 +397,14 @@ Partial Public Class TemplateManager
                 System.GC.Collect()
             End If
 
-            ' The dialog opens even if the Try above failed and logged an error.
-            SubTPIndex = 0
-            SubFormLoading = True
-            NoEvents = True
-            Dim MyForm As New IMPInformation
-            MyForm.ShowDialog(Me)
-            MyForm.Dispose()
+            If InvoiceFlag Then
+                SubTPIndex = 0
+                SubFormLoading = True
+                NoEvents = True
+                Dim MyForm As New IMPInformation
+                MyForm.ShowDialog(Me)
+                MyForm.Dispose()
+            End If
 
             'Scrub the invoice data tables after edit.
 

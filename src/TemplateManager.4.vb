@@ -321,7 +321,7 @@ TRNbtnEditExit:
 
     ''' <summary>
     ''' Deletes the template's transport rows and then its charge rows. Each table is saved on its
-    ''' own. Nothing here catches errors, so a failure skips the counter release below.
+    ''' own. An error is logged and shown, and the counter is still released below.
     ''' </summary>
     Private Sub TRNbtnDelete_Click(sender As Object, e As EventArgs) Handles TRNbtnDelete.Click
         Dim i As Integer
@@ -350,33 +350,45 @@ TRNbtnEditExit:
         'Delete Template...
         i = 0
         Dim XResult As Boolean = False
-        Load_tbl_TEMPLATE_TRANSPORTS(" WHERE TEMPLATE_NAME = '" & Replace(TowAdminGlobal.TemplateName, "'", "''") & "'")
-        ' x is captured before the loop because the bound count shrinks as rows are marked
-        ' Deleted. If x is 0, the loop does nothing.
-        x = Me.BindingContext(DS_tbl_TEMPLATE_TRANSPORTS1, "tbl_TEMPLATE_TRANSPORTS").Count
-        Do Until i >= x
-            DS_tbl_TEMPLATE_TRANSPORTS1.tbl_TEMPLATE_TRANSPORTS(i).Delete()
-            i += 1
-        Loop
-        Save_tbl_TEMPLATE_TRANSPORTS()
+        Try
+            Load_tbl_TEMPLATE_TRANSPORTS(" WHERE TEMPLATE_NAME = '" & Replace(TowAdminGlobal.TemplateName, "'", "''") & "'")
+            ' x is captured before the loop because the bound count shrinks as rows are marked
+            ' Deleted. If x is 0, the loop does nothing.
+            x = Me.BindingContext(DS_tbl_TEMPLATE_TRANSPORTS1, "tbl_TEMPLATE_TRANSPORTS").Count
+            Do Until i >= x
+                DS_tbl_TEMPLATE_TRANSPORTS1.tbl_TEMPLATE_TRANSPORTS(i).Delete()
+                i += 1
+            Loop
+            Save_tbl_TEMPLATE_TRANSPORTS()
 
-        i = 0
-        ' The charges are removed by the same TEMPLATE_NAME, after the transport rows have already
-        ' been saved as deleted.
-        Load_tbl_TEMPLATE_CHARGES_TRANSPORT(" WHERE TEMPLATE_NAME = '" & Replace(TowAdminGlobal.TemplateName, "'", "''") & "'")
-        x = Me.BindingContext(DS_tbl_TEMPLATE_CHARGES_TRANSPORT1, "tbl_TEMPLATE_CHARGES_TRANSPORT").Count
-        Do Until i >= x
-            DS_tbl_TEMPLATE_CHARGES_TRANSPORT1.tbl_TEMPLATE_CHARGES_TRANSPORT(i).Delete()
-            i += 1
-        Loop
-        Save_tbl_TEMPLATE_CHARGES_TRANSPORT()
+            i = 0
+            ' The charges are removed by the same TEMPLATE_NAME, after the transport rows have already
+            ' been saved as deleted.
+            Load_tbl_TEMPLATE_CHARGES_TRANSPORT(" WHERE TEMPLATE_NAME = '" & Replace(TowAdminGlobal.TemplateName, "'", "''") & "'")
+            x = Me.BindingContext(DS_tbl_TEMPLATE_CHARGES_TRANSPORT1, "tbl_TEMPLATE_CHARGES_TRANSPORT").Count
+            Do Until i >= x
+                DS_tbl_TEMPLATE_CHARGES_TRANSPORT1.tbl_TEMPLATE_CHARGES_TRANSPORT(i).Delete()
+                i += 1
+            Loop
+            Save_tbl_TEMPLATE_CHARGES_TRANSPORT()
 
-        ' The success message shows regardless of how many rows matched.
-        TowAdminGlobal.ProcessingPause = True
-        MsgBox("Template Successfully Deleted.", vbOKOnly, "Delete Template")
-        TowAdminGlobal.ProcessingPause = False
+            ' The success message shows regardless of how many rows matched.
+            TowAdminGlobal.ProcessingPause = True
+            MsgBox("Template Successfully Deleted.", vbOKOnly, "Delete Template")
+            TowAdminGlobal.ProcessingPause = False
 
-        FillTRNTemplates()
+            FillTRNTemplates()
+        Catch ex As Exception
+            TowAdminGlobal.AppendSB(Me.Name.ToString & ": TRNbtnDelete (1)")
+            TowAdminGlobal.AppendSB("Message: " & ex.Message)
+            TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
+            TowAdminGlobal.LogGSB()
+            TowAdminGlobal.ProcessingPause = True
+            TowAdminGlobal.SplashPause = True
+            MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, vbOKOnly, Text.ToString & " Error")
+            TowAdminGlobal.SplashPause = False
+            TowAdminGlobal.ProcessingPause = False
+        End Try
 
 
         TowAdminGlobal.XProcessCount -= 1
@@ -491,19 +503,31 @@ TRNbtnDeleteExit:
         'Delete Template...
         i = 0
         Dim XResult As Boolean = False
-        Load_tbl_TEMPLATE_DISPATCH(" WHERE TEMPLATE_NAME = '" & Replace(TowAdminGlobal.TemplateName, "'", "''") & "'")
-        x = Me.BindingContext(DS_tbl_TEMPLATE_DISPATCH1, "tbl_TEMPLATE_DISPATCH").Count
-        Do Until i >= x
-            DS_tbl_TEMPLATE_DISPATCH1.tbl_TEMPLATE_DISPATCH(i).Delete()
-            i += 1
-        Loop
-        Save_tbl_TEMPLATE_DISPATCH()
+        Try
+            Load_tbl_TEMPLATE_DISPATCH(" WHERE TEMPLATE_NAME = '" & Replace(TowAdminGlobal.TemplateName, "'", "''") & "'")
+            x = Me.BindingContext(DS_tbl_TEMPLATE_DISPATCH1, "tbl_TEMPLATE_DISPATCH").Count
+            Do Until i >= x
+                DS_tbl_TEMPLATE_DISPATCH1.tbl_TEMPLATE_DISPATCH(i).Delete()
+                i += 1
+            Loop
+            Save_tbl_TEMPLATE_DISPATCH()
 
-        TowAdminGlobal.ProcessingPause = True
-        MsgBox("Template Successfully Deleted.", vbOKOnly, "Delete Template")
-        TowAdminGlobal.ProcessingPause = False
+            TowAdminGlobal.ProcessingPause = True
+            MsgBox("Template Successfully Deleted.", vbOKOnly, "Delete Template")
+            TowAdminGlobal.ProcessingPause = False
 
-        FillDSPTemplates()
+            FillDSPTemplates()
+        Catch ex As Exception
+            TowAdminGlobal.AppendSB(Me.Name.ToString & ": DSPbtnDelete (1)")
+            TowAdminGlobal.AppendSB("Message: " & ex.Message)
+            TowAdminGlobal.AppendSB("Stack: " & ex.StackTrace)
+            TowAdminGlobal.LogGSB()
+            TowAdminGlobal.ProcessingPause = True
+            TowAdminGlobal.SplashPause = True
+            MsgBox("An error has been detected: " & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, vbOKOnly, Text.ToString & " Error")
+            TowAdminGlobal.SplashPause = False
+            TowAdminGlobal.ProcessingPause = False
+        End Try
 
         TowAdminGlobal.XProcessCount -= 1
         If TowAdminGlobal.XProcessCount <= 0 Then

@@ -98,6 +98,7 @@ Partial Public Class TemplateManager
             If XResult = True Then
                 Dim TRNInfo As New TRNInformation
                 TRNInfo.ShowDialog(Me)
+                TRNInfo.Dispose()
 
             Else
                 TowAdminGlobal.AppendSB(Me.Name.ToString & ": TRNbtnAdd (1.5)")
@@ -260,6 +261,7 @@ TRNbtnAddExit:
             TowAdminGlobal.NoEvents = True
             TRNInfo = New TRNInformation
             TRNInfo.ShowDialog(Me)
+            TRNInfo.Dispose()
         End If
 
         TowAdminGlobal.WorkingBit = True

@@ -500,8 +500,9 @@ Partial Public Class TemplateManager
 
                                 'Save Changes
                                 OleDbConnection1.Open()
-                                ' AcceptChanges follows only a successful Update and Merge, so
-                                ' changes stay pending after a failure.
+                                ' AcceptChanges follows only a successful Update and Merge. After a
+                                ' failed Update the rows already written are merged back as well, so
+                                ' only the rest stay pending.
                                 DA_tbl_TRANSPORTS.Update(tempDS)
 
                                 'Merge Changes
@@ -517,6 +518,7 @@ Partial Public Class TemplateManager
                                 AppendSB("Message: " & ex.Message)
                                 AppendSB("Stack: " & ex.StackTrace)
                                 LogGSB()
+                                DS_tbl_TRANSPORTS1.Merge(tempDS)
                                 Throw ex
 
                             Finally
@@ -658,8 +660,9 @@ Partial Public Class TemplateManager
 
                                 'Save Changes
                                 OleDbConnection1.Open()
-                                ' AcceptChanges follows only a successful Update and Merge, so
-                                ' changes stay pending after a failure.
+                                ' AcceptChanges follows only a successful Update and Merge. After a
+                                ' failed Update the rows already written are merged back as well, so
+                                ' only the rest stay pending.
                                 DA_tbl_DISPATCH.Update(tempDS)
 
                                 'Merge Changes
@@ -675,6 +678,7 @@ Partial Public Class TemplateManager
                                 AppendSB("Message: " & ex.Message)
                                 AppendSB("Stack: " & ex.StackTrace)
                                 LogGSB()
+                                DS_tbl_DISPATCH1.Merge(tempDS)
                                 Throw ex
 
                             Finally

@@ -299,7 +299,7 @@ Public Partial Class SecurityPasswordReset
         End If
 
         If parDate = Nothing Then
-            parDate = "NOTHING"
+            FieldDate = "NOTHING"
         End If
 
         If parField = Nothing Then
@@ -343,7 +343,7 @@ Public Partial Class SecurityPasswordReset
         End If
 
         FieldAlias = parAlias
-        FieldDate = parDate
+        If parDate <> Nothing Then FieldDate = parDate
         FieldField = parField
         FieldNewValue = parNewValue
         FieldOldValue = parOldValue

@@ -345,8 +345,8 @@ Partial Module TowAdminGlobal_NoObfuscate
                         Dim ProxySplit As Char = ":"
                         Dim ProxyString As String() = gvProxyAddress.Split(ProxySplit)
                         If (ProxyString.Count > 1) Then
-                            Dim ParseResult As Short
-                            If Short.TryParse(ProxyString.ElementAt(1), ParseResult) Then
+                            Dim ParseResult As UShort
+                            If UShort.TryParse(ProxyString.ElementAt(1), ParseResult) Then
                                 Dim Proxy As New WebProxy(ProxyString.ElementAt(0), CInt(ProxyString.ElementAt(1)))
                                 Proxy.Credentials = CredentialCache.DefaultCredentials
                                 client.Proxy = Proxy

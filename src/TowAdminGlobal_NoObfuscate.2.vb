@@ -159,8 +159,8 @@ Partial Module TowAdminGlobal_NoObfuscate
                         Dim cc As Char = ":"c
                         Parts = gvProxyAddress.Split(cc)
                         If Parts.Count > 1 Then
-                            Dim port As Short = 0
-                            If Short.TryParse(Parts.ElementAt(1), port) Then
+                            Dim port As UShort = 0
+                            If UShort.TryParse(Parts.ElementAt(1), port) Then
                                 _wc.Proxy = New System.Net.WebProxy(Parts.ElementAt(0), CInt(Parts.ElementAt(1)))
                                 _wc.Proxy.Credentials = System.Net.CredentialCache.DefaultCredentials
                             End If
@@ -190,7 +190,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                                                          New kvpStringString With {.Key = "AuctionDate_Minute", .Value = parAuctionDate_Minute}}
                     Dim jss As New System.Web.Script.Serialization.JavaScriptSerializer
                     Dim qquery As String = jss.Serialize(postData)
-                    Dim _layoutData As Byte() = _wc.UploadData(New System.Uri(restUriProtocol & restUriAddress & restSuffix), "POST", System.Text.Encoding.Default.GetBytes(qquery))
+                    Dim _layoutData As Byte() = _wc.UploadData(New System.Uri(restUriProtocol & restUriAddress & restSuffix), "POST", System.Text.Encoding.UTF8.GetBytes(qquery))
                     ' Boolean.Parse throws on any other reply text, so an unexpected body is
                     ' logged as an error rather than quietly read as False.
                     TRet = Boolean.Parse(RemoveQuotes(BytesToString(_layoutData)))
@@ -246,8 +246,8 @@ Partial Module TowAdminGlobal_NoObfuscate
                         Dim cc As Char = ":"c
                         Parts = gvProxyAddress.Split(cc)
                         If Parts.Count > 1 Then
-                            Dim port As Short = 0
-                            If Short.TryParse(Parts.ElementAt(1), port) Then
+                            Dim port As UShort = 0
+                            If UShort.TryParse(Parts.ElementAt(1), port) Then
                                 _wc.Proxy = New System.Net.WebProxy(Parts.ElementAt(0), CInt(Parts.ElementAt(1)))
                                 _wc.Proxy.Credentials = System.Net.CredentialCache.DefaultCredentials
                             End If
@@ -272,7 +272,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                                                          New kvpStringString With {.Key = "AuctionId", .Value = parAuctionId}}
                     Dim jss As New System.Web.Script.Serialization.JavaScriptSerializer
                     Dim qquery As String = jss.Serialize(postData)
-                    Dim _layoutData As Byte() = _wc.UploadData(New System.Uri(restUriProtocol & restUriAddress & restSuffix), "POST", System.Text.Encoding.Default.GetBytes(qquery))
+                    Dim _layoutData As Byte() = _wc.UploadData(New System.Uri(restUriProtocol & restUriAddress & restSuffix), "POST", System.Text.Encoding.UTF8.GetBytes(qquery))
                     Dim res As Boolean
                     ' Unlike the update call, an unparseable reply is not logged. TryParse fails,
                     ' parsed is False, and that False is returned.
@@ -334,8 +334,8 @@ Partial Module TowAdminGlobal_NoObfuscate
                         Dim cc As Char = ":"c
                         Parts = gvProxyAddress.Split(cc)
                         If Parts.Count > 1 Then
-                            Dim port As Short = 0
-                            If Short.TryParse(Parts.ElementAt(1), port) Then
+                            Dim port As UShort = 0
+                            If UShort.TryParse(Parts.ElementAt(1), port) Then
                                 _wc.Proxy = New System.Net.WebProxy(Parts.ElementAt(0), CInt(Parts.ElementAt(1)))
                                 _wc.Proxy.Credentials = System.Net.CredentialCache.DefaultCredentials
                             End If
@@ -362,7 +362,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                                                          New kvpStringString With {.Key = "Id", .Value = parAuctionId}}
                     Dim jss As New System.Web.Script.Serialization.JavaScriptSerializer
                     Dim qquery As String = jss.Serialize(postData)
-                    Dim _layoutData As Byte() = _wc.UploadData(New System.Uri(restUriProtocol & restUriAddress & restSuffix), "POST", System.Text.Encoding.Default.GetBytes(qquery))
+                    Dim _layoutData As Byte() = _wc.UploadData(New System.Uri(restUriProtocol & restUriAddress & restSuffix), "POST", System.Text.Encoding.UTF8.GetBytes(qquery))
                     Dim A As String = BytesToString(_layoutData)
                     ' The reply is deserialized as JSON without removing quotes, unlike the other
                     ' calls. Property names in the body must match ViewmodelAuctionBidFull.

@@ -41,12 +41,12 @@ Partial Module TowAdminGlobal_NoObfuscate
                     If gvProxyAddress = "." Or gvProxyAddress = "" Then
                     Else
                         Dim proxyAuth() As String = gvProxyAddress.Split(":"c)
-                        ' "host:port" needs a port that parses as a Short, otherwise no proxy
+                        ' "host:port" needs a port that parses as a UShort, otherwise no proxy
                         ' is set. A value without a colon always reaches the ElseIf, because
                         ' Split returns at least one element.
                         If proxyAuth.Count > 1 Then
-                            Dim proxyPort As Short
-                            If Short.TryParse(proxyAuth.ElementAt(1), proxyPort) Then
+                            Dim proxyPort As UShort
+                            If UShort.TryParse(proxyAuth.ElementAt(1), proxyPort) Then
                                 Dim wp As WebProxy = New WebProxy(proxyAuth.ElementAt(0), CInt(proxyAuth.ElementAt(1)))
                                 wp.Credentials = CredentialCache.DefaultCredentials
                                 client.Proxy = wp
@@ -79,9 +79,9 @@ Partial Module TowAdminGlobal_NoObfuscate
                     Dim jsErr As New Script.Serialization.JavaScriptSerializer
                     Dim jsRslt As String = jsErr.Serialize(lst)
 
-                    ' The body is encoded with the machine's ANSI code page, so non-ASCII
-                    ' values depend on system settings.
-                    retBytes = client.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/174924a2-e439-4caf-8a77-de1c6e3e30a0"), "POST", Encoding.Default.GetBytes(jsRslt))
+                    ' The body is encoded as UTF-8, so non-ASCII values do not depend on the
+                    ' machine's code page.
+                    retBytes = client.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/174924a2-e439-4caf-8a77-de1c6e3e30a0"), "POST", Encoding.UTF8.GetBytes(jsRslt))
 
                     retStr = BytesToString(retBytes).Replace("""", "")
                     ' A reply starting with "No matching" is the only failure the server
@@ -160,8 +160,8 @@ Partial Module TowAdminGlobal_NoObfuscate
                     Else
                         Dim proxyAuth() As String = gvProxyAddress.Split(":"c)
                         If proxyAuth.Count > 1 Then
-                            Dim proxyPort As Short
-                            If Short.TryParse(proxyAuth.ElementAt(1), proxyPort) Then
+                            Dim proxyPort As UShort
+                            If UShort.TryParse(proxyAuth.ElementAt(1), proxyPort) Then
                                 Dim wp As WebProxy = New WebProxy(proxyAuth.ElementAt(0), CInt(proxyAuth.ElementAt(1)))
                                 wp.Credentials = CredentialCache.DefaultCredentials
                                 client.Proxy = wp
@@ -193,7 +193,7 @@ Partial Module TowAdminGlobal_NoObfuscate
                     Dim jsRslt As String = jsErr.Serialize(lst)
 
                     AppendSB("Checking for updated forms...")
-                    retBytes = client.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/98453077-25b0-4730-8350-82df63d45fcc"), "POST", Encoding.Default.GetBytes(jsRslt))
+                    retBytes = client.UploadData(New Uri(restUriProtocol & restUriAddress & "/api/legacy/98453077-25b0-4730-8350-82df63d45fcc"), "POST", Encoding.UTF8.GetBytes(jsRslt))
 
                     ' Quotes and braces are stripped so the JSON reply can be parsed as plain
                     ' text below.

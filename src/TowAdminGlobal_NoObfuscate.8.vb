@@ -133,7 +133,10 @@ Partial Module TowAdminGlobal_NoObfuscate
                     End If
                 Case "dateAbandoned"
                     ' This is the only computed date. It comes from the impound end, hold time and
-                    ' payment deposit, and has no DBNull or placeholder check of its own here.
+                    ' payment deposit; a null in any of the three prints a dash.
+                    If IsDBNull(parPCore.RowData("IMPOUND_END")) OrElse IsDBNull(parPCore.RowData("HOLD_TIME")) OrElse IsDBNull(parPCore.RowData("PAYMENT_DEPOSIT")) Then
+                        Return "-"
+                    End If
                     Return TowAdminWA.WA_AbandonedDate(parPCore.RowData.IMPOUND_END, parPCore.RowData.HOLD_TIME, parPCore.RowData.PAYMENT_DEPOSIT)
                 Case "reportDate"
                     ' This is the local date at the moment the form is filled, so filling it again

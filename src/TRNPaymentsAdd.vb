@@ -404,21 +404,19 @@ Public Partial Class TRNPaymentsAdd
             DBLockedProceed = True
             DBLocked = True
             DBLockedFail = False
-            Dim SecLogSaved As Boolean = False
+            KeepDBConnectionOpen = False
+            ' The audit queue is saved before the payment row, outside the loop below, since
+            ' both share the same global DBLocked flags. If the user gives up waiting in there,
+            ' DBLockedProceed stays False, the payment row is not written, the export step below
+            ' is skipped, and the failure message is shown.
+            Save_tbl_SECLOG()
+            DBLockedRetry = 0
+            DBLocked = DBLockedProceed
             Do While DBLocked
                 Try
                     ' With this flag False, UpdateDataSource and Save_tbl_SECLOG close the
                     ' connection after each attempt.
                     KeepDBConnectionOpen = False
-                    ' The audit queue is saved before the payment row. This call and the loop
-                    ' around it share the same global DBLocked flags. If the user gives up waiting
-                    ' in here, DBLockedProceed stays False, the export step below is skipped, and
-                    ' the failure message is shown. It runs on the first pass only, so a lock retry
-                    ' does not reset the retry count.
-                    If Not SecLogSaved Then
-                        Save_tbl_SECLOG()
-                        SecLogSaved = True
-                    End If
                     UpdateDataSet()
                     If DBLockedRetry > 0 Then
                         AppendSB("Lock Resolved, Access Success")
@@ -623,19 +621,20 @@ Public Partial Class TRNPaymentsAdd
                     Select Case SQL_DatabaseType
                         Case "MDE"
                             ' Re-reads the payment just inserted by invoice and exact PAYMENT_DATE
-                            ' to learn the PAYMENT_ID the database assigned. The date is spliced
-                            ' in as text, in # delimiters for MDE and in quotes for SQL.
-                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, PAYMENT_CREDIT_CARD_NAME, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = ? AND PAYMENT_DATE = #" & DS_TRN_Payments_Add1.tbl_PAYMENTS_TRANSPORT.Item(0).PAYMENT_DATE & "#"
+                            ' to learn the PAYMENT_ID the database assigned. The date is passed
+                            ' as a parameter, and the newest matching PAYMENT_ID comes first.
+                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, PAYMENT_CREDIT_CARD_NAME, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = ? AND PAYMENT_DATE = ? ORDER BY PAYMENT_ID DESC"
                         Case "SQL"
-                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, PAYMENT_CREDIT_CARD_NAME, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = ? AND PAYMENT_DATE = '" & DS_TRN_Payments_Add1.tbl_PAYMENTS_TRANSPORT.Item(0).PAYMENT_DATE & "'"
+                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, PAYMENT_CREDIT_CARD_NAME, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = ? AND PAYMENT_DATE = ? ORDER BY PAYMENT_ID DESC"
                         Case Else
-                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, PAYMENT_CREDIT_CARD_NAME, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = ? AND PAYMENT_DATE = #" & DS_TRN_Payments_Add1.tbl_PAYMENTS_TRANSPORT.Item(0).PAYMENT_DATE & "#"
+                            OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, PAYMENT_CREDIT_CARD_NAME, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = ? AND PAYMENT_DATE = ? ORDER BY PAYMENT_ID DESC"
                     End Select
                     OleDbSelectCommand1.Parameters.Clear()
                     OleDbSelectCommand1.Parameters.AddWithValue("INVOICE_NUMBER", If(TRNSQLCriteria, ""))
+                    OleDbSelectCommand1.Parameters.AddWithValue("PAYMENT_DATE", DS_TRN_Payments_Add1.tbl_PAYMENTS_TRANSPORT.Item(0).PAYMENT_DATE)
 
                     ' LoadDataSet clears DS_TRN_Payments_Add1 and refills it from the query above.
-                    ' Row 0 is therefore the first matching payment.
+                    ' Row 0 is therefore the newest matching payment.
                     LoadDataSet()
                     ' If the re-read finds no matching payment, nothing is queued and no error is
                     ' raised.

@@ -109,13 +109,17 @@ Public Partial Class TRNPaymentsDelete
         '// This is a Data Display Form : DataStringBuilder Routine Necessary
         If DBLockedProceed Then
             ' DataStringBuilder reads the bound label texts, so it must run after a successful
-            ' LoadDataSet. The export lookup below also reads row 0 and throws
-            ' IndexOutOfRangeException when RowID matched no payment.
+            ' LoadDataSet. The export lookup below also reads row 0, so when RowID matched no
+            ' payment it is skipped and the form closes at the end of Load.
             DataStringBuilder()
 
             '// Load Relevant Tables
-            Load_tbl_QB_PPE(" WHERE QB_PPE_INVOICE = '" & Replace(DS_TRN_Payments_Delete1.tbl_PAYMENTS_TRANSPORT.Item(0).INVOICE_NUMBER.ToString, "'", "''") &
-                            "' AND QB_PPE_PAYMENT_ID = " & DS_TRN_Payments_Delete1.tbl_PAYMENTS_TRANSPORT.Item(0).PAYMENT_ID)
+            If DS_TRN_Payments_Delete1.tbl_PAYMENTS_TRANSPORT.Count = 0 Then
+                DBLockedFail = True
+            Else
+                Load_tbl_QB_PPE(" WHERE QB_PPE_INVOICE = '" & Replace(DS_TRN_Payments_Delete1.tbl_PAYMENTS_TRANSPORT.Item(0).INVOICE_NUMBER.ToString, "'", "''") &
+                                "' AND QB_PPE_PAYMENT_ID = " & DS_TRN_Payments_Delete1.tbl_PAYMENTS_TRANSPORT.Item(0).PAYMENT_ID)
+            End If
 
             '// Verify User Permissions
             If Security_Activate Then
@@ -188,8 +192,8 @@ Public Partial Class TRNPaymentsDelete
     End Sub
 
     ''' <summary>
-    ''' Queues the audit entry, marks the payment deleted, then saves the audit log and the payment
-    ''' delete in one retry loop. The export entry is deleted only after that.
+    ''' Queues the audit entry, marks the payment deleted, then saves the audit log and, only when
+    ''' that succeeds, the payment delete in a retry loop. The export entry is deleted only after that.
     ''' </summary>
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
 
@@ -211,21 +215,17 @@ Public Partial Class TRNPaymentsDelete
 
         DeleteRow()
 
+        ' Save_tbl_SECLOG runs its own retry loop on the same shared DBLocked flags and
+        ' resets them before it returns. It reports its own errors instead of throwing, so
+        ' DBLockedProceed after it carries the outcome of the audit save, and the payment
+        ' delete below runs only when that save succeeded.
+        Save_tbl_SECLOG()
+
         DBLockedRetry = 0
-        DBLockedProceed = True
-        DBLocked = True
-        DBLockedFail = False
-        Dim SecLogSaved As Boolean = False
+        DBLocked = DBLockedProceed
+        DBLockedFail = Not DBLockedProceed
         While DBLocked
             Try
-                ' Save_tbl_SECLOG runs its own retry loop on the same shared DBLocked flags and
-                ' resets them before it returns, so it runs on the first pass only. It reports its
-                ' own errors instead of throwing, so DBLockedProceed after this loop also carries
-                ' the outcome of the audit save.
-                If Not SecLogSaved Then
-                    Save_tbl_SECLOG()
-                    SecLogSaved = True
-                End If
                 UpdateDataSet()
                 If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")
                 DBLocked = False

@@ -257,7 +257,9 @@ Partial Public Class IMPPaymentsEdit
 
                     'SECLOG
                     ' Saved on the first pass only, so a lock retry does not reset the retry count.
+                    ' The payment is written only when that save was not abandoned.
                     If Not SecLogSaved Then Save_tbl_SECLOG() : SecLogSaved = True
+                    If Not DBLockedProceed Then Exit Do
 
                     UpdateDataSet()
                     If DBLockedRetry > 0 Then AppendSB("Lock Resolved, Access Success")

@@ -102,9 +102,11 @@ Public Partial Class IMPPaymentsDelete
             ProcessingPause = False
         End Try
 
-        ' Skipped when the load was abandoned or failed. Otherwise it expects the load to have
-        ' returned a row for RowID, because index 0 is read directly.
-        If DBLockedProceed = True Then
+        ' Skipped when the load was abandoned or failed, or when RowID matched no payment (the
+        ' form then closes below), because index 0 is read directly.
+        If DBLockedProceed = True And DS_IMP_Payments_Delete1.tbl_PAYMENTS_IMPOUND.Count = 0 Then
+            DBLockedFail = True
+        ElseIf DBLockedProceed = True Then
             ' Reads the data-bound labels, so it has to run after LoadDataSet has filled the
             ' dataset.
             DataStringBuilder()

@@ -31,6 +31,11 @@ Public Partial Class TaskAddEdit
             MsgBox("An error has been detected: " & vbNewLine & vbNewLine & ex.Message & vbNewLine & ex.StackTrace, , Me.Text.ToString & " Error")
             SplashPause = False
             ProcessingPause = False
+            ' Edit mode has no task row to show, so the form closes.
+            If Not AddTask Then
+                Close()
+                Exit Sub
+            End If
         Finally
             OleDbConnection1.Close()
         End Try
@@ -139,17 +144,19 @@ Public Partial Class TaskAddEdit
 
     Private Sub ComboSelect(ByVal TypedValue As String)
         Dim j As Integer = 1
-        cboAssignTo.SelectedIndex = 0
-        ' Steps through the items until one matches the typed text exactly or the last item is
-        ' reached.
-        Do While Not (cboAssignTo.Text = TypedValue Or j = cboAssignTo.Items.Count)
-            cboAssignTo.SelectedIndex += 1
-            j += 1
-        Loop
+        If cboAssignTo.Items.Count > 0 Then
+            cboAssignTo.SelectedIndex = 0
+            ' Steps through the items until one matches the typed text exactly or the last item is
+            ' reached.
+            Do While Not (cboAssignTo.Text = TypedValue Or j = cboAssignTo.Items.Count)
+                cboAssignTo.SelectedIndex += 1
+                j += 1
+            Loop
+        End If
         j = 1
-        ' When nothing matches, the combo and TASK_ASSIGNED_TO are cleared, so NoNulls later
-        ' stores "Unassigned".
-        If cboAssignTo.Text <> TypedValue Then
+        ' When nothing matches (or the list is empty), the combo and TASK_ASSIGNED_TO are
+        ' cleared, so NoNulls later stores "Unassigned".
+        If cboAssignTo.Items.Count = 0 OrElse cboAssignTo.Text <> TypedValue Then
             cboAssignTo.SelectedIndex = -1
             cboAssignTo.Text = ""
             DS_Tasks1.tbl_TASKS(0).TASK_ASSIGNED_TO = ""
@@ -367,7 +374,11 @@ Public Partial Class TaskAddEdit
 #Region "Field Updates"
     Private Sub cboPriority_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPriority.TextChanged
         If SubFormLoading = False Then
-            DS_Tasks1.tbl_TASKS(0).TASK_PRIORITY = CInt(cboPriority.Text)
+            ' Empty or non-numeric text leaves the priority as it was.
+            Dim NewPriority As Integer
+            If Integer.TryParse(cboPriority.Text, NewPriority) Then
+                DS_Tasks1.tbl_TASKS(0).TASK_PRIORITY = NewPriority
+            End If
         End If
     End Sub
 

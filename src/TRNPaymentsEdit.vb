@@ -33,10 +33,12 @@ Partial Public Class TRNPaymentsEdit
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
         '### Dataset Load Procedures ###
         Me.OleDbSelectCommand1.CommandText = "SELECT PAYMENT_ID, PAYMENT_CREDIT_CARD_NAME, INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_CASH, PAYMENT_CHECK, PAYMENT_CHECK_NAME, PAYMENT_CHECK_NUMBER, PAYMENT_CREDIT_CARD, PAYMENT_CREDIT_CARD_TYPE FROM tbl_PAYMENTS_TRANSPORT WHERE PAYMENT_ID = " & RowID
+        Dim loadFailed As Boolean = False
         Try
             'Fill Dataset
             LoadDataSet()
         Catch exLoad As Exception
+            loadFailed = True
             AppendSB(Me.Name.ToString & ": Load (1)")
             AppendSB("Message: " & exLoad.Message)
             AppendSB("Stack: " & exLoad.StackTrace)
@@ -142,12 +144,16 @@ Partial Public Class TRNPaymentsEdit
         End Try
 
         '### Database Load Procedures
-        If DBLockedProceed Then
+        ' No payment row was loaded when the fill failed, so the controls are not filled.
+        If DBLockedProceed AndAlso Not loadFailed Then
             'Combo Boxes
             Call ComboSelect()
 
             'Controls
             Call FillControls()
+            ' A failed tax-rate refill in FillControls sets DBLockedFail, which the export-queue
+            ' load below resets, so it is kept here.
+            loadFailed = DBLockedFail
 
             ' A payment row must have loaded, because row 0 is read here. The invoice number has
             ' its quotes doubled so it can sit inside the SQL literal.
@@ -195,7 +201,7 @@ Partial Public Class TRNPaymentsEdit
         SubFormLoading = False
 
         ' A lock the user gave up on, or a load error, closes the form once loading has finished.
-        If DBLockedFail Then
+        If DBLockedFail OrElse loadFailed Then
             Me.Close()
         End If
     End Sub
@@ -1114,9 +1120,13 @@ Partial Public Class TRNPaymentsEdit
             Else
                 'Does Not Exist
                 If Me.chkQBExport.Checked = True Then
-                    ' A new queue row takes the amount from txtAmountPaid. Empty or non-numeric
-                    ' text makes CSng throw here.
-                    Me.DS_tbl_QB_PPE1.tbl_QB_PPE.Addtbl_QB_PPERow(CSng(Me.txtAmountPaid.Text), TRNSQLCriteria, Me.DS_TRN_Payments_Edit1.tbl_PAYMENTS_TRANSPORT(0).PAYMENT_ID, 0, "T")
+                    ' A new queue row takes the amount from txtAmountPaid. Empty text counts as 0;
+                    ' non-numeric text makes CSng throw here.
+                    Dim qbAmount As Single = 0
+                    If Me.txtAmountPaid.Text <> "" Then
+                        qbAmount = CSng(Me.txtAmountPaid.Text)
+                    End If
+                    Me.DS_tbl_QB_PPE1.tbl_QB_PPE.Addtbl_QB_PPERow(qbAmount, TRNSQLCriteria, Me.DS_TRN_Payments_Edit1.tbl_PAYMENTS_TRANSPORT(0).PAYMENT_ID, 0, "T")
                 End If
             End If
         End If

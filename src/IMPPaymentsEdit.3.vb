@@ -182,9 +182,12 @@ Partial Public Class IMPPaymentsEdit
             Else
                 If chkQBExport.Checked = True Then
                     ' The amount is converted straight to Decimal, so all its digits are kept.
-                    ' Text that is not a number throws
-                    ' here.
-                    DS_tbl_QB_PPE1.tbl_QB_PPE.Addtbl_QB_PPERow(CDec(txtAmountPaid.Text), IMPSQLCriteria, DS_IMP_Payments_Edit1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_ID, 0, "I")
+                    ' Empty text counts as 0; other text that is not a number throws here.
+                    Dim qbAmount As Decimal = 0
+                    If txtAmountPaid.Text <> "" Then
+                        qbAmount = CDec(txtAmountPaid.Text)
+                    End If
+                    DS_tbl_QB_PPE1.tbl_QB_PPE.Addtbl_QB_PPERow(qbAmount, IMPSQLCriteria, DS_IMP_Payments_Edit1.tbl_PAYMENTS_IMPOUND(0).PAYMENT_ID, 0, "I")
                 End If
             End If
         End If

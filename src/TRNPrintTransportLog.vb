@@ -43,6 +43,12 @@ Public Partial Class TRNPrintTransportLog
             AppendSB("Message: " & myException.Message)
             AppendSB("Stack: " & myException.StackTrace)
             LogGSB()
+            XProcessCount = XProcessCount - 1
+            If XProcessCount <= 0 Then
+                XProcessCount = 0
+                WorkingBit = False
+                XProcess = Nothing
+            End If
             Throw myException
         End Try
 
@@ -236,68 +242,84 @@ Public Partial Class TRNPrintTransportLog
             ' The impound log reads qry_IMPOUND_PRINT_DATA and tbl_VERSIONS through
             ' DS_IMP_Print_Data1. The standard log reads qry_TRANSPORT_PRINT_DATA through
             ' DS_TRN_Print_Data1.
-            If radImpound.Checked Then
-                Dim mySelection As String
-                If chkLienReport.Checked Then
-                    ' Starts with a space and AND so it can follow an existing condition. It
-                    ' limits the impound log to rows with COLLECTIONS above zero.
-                    mySelection = " AND COLLECTIONS > 0"
+            ' A failed print is shown and ends the click; the busy count is released either way.
+            Try
+                If radImpound.Checked Then
+                    Dim mySelection As String
+                    If chkLienReport.Checked Then
+                        ' Starts with a space and AND so it can follow an existing condition. It
+                        ' limits the impound log to rows with COLLECTIONS above zero.
+                        mySelection = " AND COLLECTIONS > 0"
+                    Else
+                        mySelection = ""
+                    End If
+                    SQLSelectClause = PrintCompanyDateRangeSQL(iStartDay, iStartMonth, iStartYear, iEndDay, iEndMonth, iEndYear, iCompany, mySelection, "")
+                    OleDbDataAdapter1.SelectCommand.CommandText = SQLSelectClause
+                    FillDSImp()
+
+                    Using oRPT As New CR_XI_IMP_LOG()
+                        oRPT.SetDataSource(DS_IMP_Print_Data1)
+
+                        oRPT.PrintOptions.PrinterName = DefaultPrinter
+
+                        ' The tray is set only when it is not Auto; otherwise the report's own paper
+                        ' source is left as is.
+                        If oPaperSourceDefault <> PaperSource.Auto Then
+                            With oRPT.PrintOptions
+                                ' PrintOptions.PaperSource is passed ByRef, so Visual Basic writes
+                                ' SetTray's result back into the property on return. The enum value goes
+                                ' in as its integer code and is mapped again.
+                                SetTray(.PaperSource, oPaperSourceDefault)
+                            End With
+                        End If
+
+                        ' Both logs always print landscape, whatever the saved printer settings.
+                        oRPT.PrintOptions.PaperOrientation = PaperOrientation.Landscape
+
+                        ' Prints one collated copy. Start and end page 0 print all pages.
+                        oRPT.PrintToPrinter(1, True, 0, 0)
+                    End Using
                 Else
-                    mySelection = ""
+                    SQLSelectClause = TRNPrintDateRange(iStartDay, iStartMonth, iStartYear, iEndDay, iEndMonth, iEndYear, iCompany)
+                    DA_qry_TRANSPORT_PRINT_DATA.SelectCommand.CommandText = SQLSelectClause
+                    FillDS()
+
+                    Using oRPT As New CR_XI_TRANSPORT_LOG()
+                        oRPT.SetDataSource(DS_TRN_Print_Data1)
+
+                        oRPT.PrintOptions.PrinterName = DefaultPrinter
+
+                        If oPaperSourceDefault <> PaperSource.Auto Then
+                            With oRPT.PrintOptions
+                                SetTray(.PaperSource, oPaperSourceDefault)
+                            End With
+                        End If
+
+                        oRPT.PrintOptions.PaperOrientation = PaperOrientation.Landscape
+
+                        oRPT.PrintToPrinter(1, True, 0, 0)
+                    End Using
                 End If
-                SQLSelectClause = PrintCompanyDateRangeSQL(iStartDay, iStartMonth, iStartYear, iEndDay, iEndMonth, iEndYear, iCompany, mySelection, "")
-                OleDbDataAdapter1.SelectCommand.CommandText = SQLSelectClause
-                FillDSImp()
-
-                Dim oRPT As New CR_XI_IMP_LOG()
-                oRPT.SetDataSource(DS_IMP_Print_Data1)
-
-                oRPT.PrintOptions.PrinterName = DefaultPrinter
-
-                ' The tray is set only when it is not Auto; otherwise the report's own paper
-                ' source is left as is.
-                If oPaperSourceDefault <> PaperSource.Auto Then
-                    With oRPT.PrintOptions
-                        ' PrintOptions.PaperSource is passed ByRef, so Visual Basic writes
-                        ' SetTray's result back into the property on return. The enum value goes
-                        ' in as its integer code and is mapped again.
-                        SetTray(.PaperSource, oPaperSourceDefault)
-                    End With
+            Catch myException As Exception
+                AppendSB(Me.Name.ToString & ": Print (1)")
+                AppendSB("Message: " & myException.Message)
+                AppendSB("Stack: " & myException.StackTrace)
+                LogGSB()
+                ProcessingPause = True
+                SplashPause = True
+                MsgBox("An error has been detected: " & vbNewLine & vbNewLine & myException.Message & vbNewLine & myException.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                SplashPause = False
+                ProcessingPause = False
+                Exit Sub
+            Finally
+                XProcessCount = XProcessCount - 1
+                If XProcessCount <= 0 Then
+                    XProcessCount = 0
+                    WorkingBit = False
+                    XProcess = Nothing
+                    GC.Collect()
                 End If
-
-                ' Both logs always print landscape, whatever the saved printer settings.
-                oRPT.PrintOptions.PaperOrientation = PaperOrientation.Landscape
-
-                ' Prints one collated copy. Start and end page 0 print all pages.
-                oRPT.PrintToPrinter(1, True, 0, 0)
-            Else
-                SQLSelectClause = TRNPrintDateRange(iStartDay, iStartMonth, iStartYear, iEndDay, iEndMonth, iEndYear, iCompany)
-                DA_qry_TRANSPORT_PRINT_DATA.SelectCommand.CommandText = SQLSelectClause
-                FillDS()
-
-                Dim oRPT As New CR_XI_TRANSPORT_LOG()
-                oRPT.SetDataSource(DS_TRN_Print_Data1)
-
-                oRPT.PrintOptions.PrinterName = DefaultPrinter
-
-                If oPaperSourceDefault <> PaperSource.Auto Then
-                    With oRPT.PrintOptions
-                        SetTray(.PaperSource, oPaperSourceDefault)
-                    End With
-                End If
-
-                oRPT.PrintOptions.PaperOrientation = PaperOrientation.Landscape
-
-                oRPT.PrintToPrinter(1, True, 0, 0)
-            End If
-
-            XProcessCount = XProcessCount - 1
-            If XProcessCount <= 0 Then
-                XProcessCount = 0
-                WorkingBit = False
-                XProcess = Nothing
-                GC.Collect()
-            End If
+            End Try
 
             ' Both pause flags stay raised only while the message box is open.
             ProcessingPause = True

@@ -496,6 +496,8 @@ Partial Public Class TRNPaymentsEdit
                         Call Save_tbl_SECLOG()
                         SecLogSaved = True
                     End If
+                    ' The payment is written only when that save was not abandoned.
+                    If Not DBLockedProceed Then Exit While
                     'Update Dataset
                     Call UpdateDataSet()
 

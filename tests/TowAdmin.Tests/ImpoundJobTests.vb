@@ -291,8 +291,8 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J46: Tools > Impound Calculator opens with the values handed in (storage from a minute ago up to now)
-    ' and closes; the program goes on.
+    ' J46: Tools > Impound Calculator opens with the values handed in (storage from a minute ago up to now),
+    ' counts one day of storage at 10.00 with that one day removed as nothing, and closes; the program goes on.
     <Fact>
     Public Sub ImpoundCalculatorOpensAndCloses()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -300,10 +300,14 @@ Public Class ImpoundJobTests
         WhenLoaded("CalculatorStorage", Sub(f)
                                            Dim c As TowAdmin.CalculatorStorage = CType(f, TowAdmin.CalculatorStorage)
                                            got = Math.Round((c.dtpEndTime.Value - c.dtpStartTime.Value).TotalMinutes) & " " & c.txtStorageRate.Text
+                                           c.txtStorageRate.Text = "10"
+                                           c.txtRemoveStorage.Text = "1"
+                                           Run(c.btnCalculate, "PerformClick")
+                                           got &= " " & c.lblResults.Text
                                            Run(c.btnClose, "PerformClick")
                                        End Sub)
         Run(w.mnuImpoundCalculator, "PerformClick")
-        Assert.Equal("1 0", got)
+        Assert.Equal("1 0 $0.00", got)
         Assert.False(Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.CalculatorStorage).Any)
         w.MdiParent.Close()
     End Sub

@@ -85,7 +85,8 @@ Public Class PdfFormTests
                                                     End Sub)
     End Sub
 
-    ' J24 in King County, WA: Print > Additional Forms offers the county's hearing request, which holds the plate;
+    ' J24 in King County, WA: Print > Additional Forms offers the county's hearing request, which holds the plate
+    ' and a redeem time with its AM or PM;
     ' the UVIR with address, viewed from the Print menu, holds the plate and VIN, its time of call (which the
     ' program leaves empty) no text.
     ' The company, with its state and county, is in the database before the start reads it (WhileStarting); as the
@@ -105,6 +106,7 @@ Public Class PdfFormTests
         Dim fields = Viewed("PDF_WA_CO_KING_IVHR_R0326.pdf", "F24", Sub() Run(w.mnuAdditionalForms, "PerformClick"))
         Assert.True(king)
         Assert.Equal("7F24", fields("License number"))
+        Assert.Matches("^\d{1,2}:\d{2} [AP]M$", fields("redeem Time"))
         fields = Viewed("PDF_WA_DLR430503_R1114.pdf", "U24", Sub() Run(w.mnuUVIR, "PerformClick"))
         Assert.Equal({"7U24", "1FTRX18W1XKA12345", ""}, {fields("license"), fields("vin"), fields("Time of call")})
         w.MdiParent.Close()

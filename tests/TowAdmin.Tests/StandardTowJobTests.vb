@@ -135,7 +135,8 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J09: payments added, edited and deleted from the billing tab against a charge of 50; the balance follows.
+    ' J09: payments added, edited and deleted from the billing tab against a charge of 50; the balance follows;
+    ' two more of the same day queued for QuickBooks.
     <Fact>
     Public Sub PaymentsAddEditDelete()
         Dim w As TowAdmin.MainWindow = Start()
@@ -164,23 +165,35 @@ Public Class StandardTowJobTests
                                         WhenReady("TRNPaymentsDelete", Sub(c) Run(CType(c, TowAdmin.TRNPaymentsDelete).btnYes, "PerformClick"))
                                         Run(t.BILbtnPaymentDelete, "PerformClick")
                                         seen.Add(t.BILlvwPayments.Items.Count & " " & t.BILlblPaymentNet.Text & " " & t.TRNlblBalanceDue.Text)
+                                        For Each amount As String In {"30", "20"}
+                                            WhenReady("TRNPaymentsAdd", Sub(c)
+                                                                            Dim a As TowAdmin.TRNPaymentsAdd = CType(c, TowAdmin.TRNPaymentsAdd)
+                                                                            Type(a.txtAmountPaid, amount)
+                                                                            a.chkQBExport.Checked = True
+                                                                            Run(a.btnUpdate, "PerformClick")
+                                                                        End Sub)
+                                            Run(t.BILbtnPaymentAdd, "PerformClick")
+                                        Next
                                         Run(t.IMPbtnApply, "PerformClick")
                                     End Sub)
         Click(w, w.TRNPayments)
         Assert.Equal({"1 " & FormatCurrency(30) & " " & FormatCurrency(20), "1 " & FormatCurrency(40) & " " & FormatCurrency(10), "0 " & FormatCurrency(0) & " " & FormatCurrency(50)}, seen)
-        Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = 'T-300'")))
+        Assert.Equal(2, CInt(Saved("SELECT COUNT(*) FROM tbl_PAYMENTS_TRANSPORT WHERE INVOICE_NUMBER = 'T-300'")))
+        ' Two payments of the same day queued for QuickBooks: each queue row holds its own payment.
+        Assert.Equal(2, CInt(Saved("SELECT COUNT(DISTINCT p.PAYMENT_ID) FROM tbl_QB_PPE q JOIN tbl_PAYMENTS_TRANSPORT p ON p.PAYMENT_ID = q.QB_PPE_PAYMENT_ID WHERE q.QB_PPE_INVOICE = 'T-300'")))
         Assert.Empty(Messages)
         w.MdiParent.Close()
     End Sub
 
     ' J09: the tow, vehicle, billing and misc tabs edited, a discount applied and collections set; all read back
-    ' on reopening.
+    ' on reopening. A Mercury VIN decoded on the vehicle tab gives its model and body.
     <Fact>
     Public Sub EditTabsDiscountAndCollections()
         Dim w As TowAdmin.MainWindow = Start()
         NewInvoice(w, "T-500")
         Saved("INSERT INTO tbl_CHARGES_TRANSPORT (CHARGE_BASE_RATE, CHARGE_CODE, CHARGE_DESCRIPTION, CHARGE_QTY, CHARGE_TAX_RATE, INVOICE_NUMBER) VALUES (25, 'WINCH', 'WINCHING', 2, 0, 'T-500')")
         Saved("INSERT INTO tbl_EMPLOYEE (EMPLOYEE_CODE, EMPLOYEE_NAME, INACTIVE) VALUES ('DRV1', 'DRIVER ONE', 0)")
+        Dim decoded As String = ""
         WhenReady("TRNInformation", Sub(f)
                                         Dim t As TowAdmin.TRNInformation = CType(f, TowAdmin.TRNInformation)
                                         Type(t.TOWtxtContactName, "JANE")
@@ -188,6 +201,9 @@ Public Class StandardTowJobTests
                                         Run(t, "TOWcboDriver_SelectionChangeCommitted")
                                         Type(t.TOWcboCondition, "RUNS")
                                         t.IMPtbcMain.SelectedIndex = 1
+                                        t.VEHtxtVINDecode.Text = "1MEFM75W8YA000000"
+                                        Run(t.VEHbtnDecodeVIN, "PerformClick")
+                                        decoded = t.VEHlblVINDecodeModelInfo.Text & " " & t.VEHlblVINDecodeBodyInfo.Text
                                         Type(t.VEHtxtMake, "FORD")
                                         t.IMPtbcMain.SelectedIndex = 2
                                         Type(t.BILtxtPONumber, "PO-7")
@@ -209,6 +225,7 @@ Public Class StandardTowJobTests
                                     End Sub)
         Click(w, w.TRNVehicleInformation)
         Assert.Equal("JANE DRV1 RUNS FORD PO-7 5 " & FormatCurrency(45) & " True True CALLED OWNER", seen)
+        Assert.Equal("GRAND MARQUIS LS 4 DR SEDAN", decoded)
         Assert.Equal("DRV1", Saved("SELECT EMPLOYEE_CODE FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-500'"))
         Assert.Empty(Messages)
         w.MdiParent.Close()

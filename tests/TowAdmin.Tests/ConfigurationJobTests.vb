@@ -1,4 +1,4 @@
-' Configuration (J37-J43), each job run from the main window's Configuration and Administration menus on a
+' Configuration, each job run from the main window's Configuration and Administration menus on a
 ' copy of the upgraded database (TestDatabase.StartProgram), reading back what was saved.
 Public Class ConfigurationJobTests
 
@@ -17,7 +17,7 @@ Public Class ConfigurationJobTests
         Scalar("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME, COMPANY_PHONE, COMPANY_FAX, STREET_ADDRESS, STREET_CITY, STREET_STATE, STREET_ZIP, MAILING_ADDRESS, MAILING_CITY, MAILING_STATE, MAILING_ZIP, TAX_ID, AUTHORIZED_AGENT, RTTO, AUCTION_ADDRESS, AUCTION_CITY, AUCTION_STATE, AUCTION_ZIP, AUCTION_TIME, TAX_RATE, BASE_RATE, MILEAGE_RATE) VALUES ('Licensed Co', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', '.', 0, 0, 0)")
     End Sub
 
-    ' J37: Configuration Manager adds an employee, a truck, an agency and a court, and edits the truck and the
+    ' Configuration Manager adds an employee, a truck, an agency and a court, and edits the truck and the
     ' company; an inactive employee is listed only with Show Inactive; a column click sorts the list; a new
     ' impound offers the new truck and driver.
     <Fact>
@@ -136,7 +136,7 @@ Public Class ConfigurationJobTests
                                 End Sub)
     End Sub
 
-    ' J38: a customer account with an authorized agent and a linked file; the companies are offered.
+    ' A customer account with an authorized agent and a linked file; the companies are offered.
     <Fact>
     Public Sub CustomerAccountWithAgentAndLinkedFile()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -174,7 +174,7 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J39: a private-property account, of the company.
+    ' A private-property account, of the company.
     <Fact>
     Public Sub PropertyAccountIsSaved()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -196,7 +196,7 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J40: a miscellaneous charge (another one added and deleted), a report code and a commission rate.
+    ' A miscellaneous charge (another one added and deleted), a report code and a commission rate.
     <Fact>
     Public Sub ChargeReportCodeAndCommissionRateAreSaved()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -272,7 +272,7 @@ Public Class ConfigurationJobTests
         c.FindForm().SelectNextControl(c, True, True, True, True)
     End Sub
 
-    ' J41: an impound and a tow template made in Template Manager (each invoice edited in its details form, saved as the
+    ' An impound and a tow template made in Template Manager (each invoice edited in its details form, saved as the
     ' template) keep their values; the templates' invoices are removed after; a new impound takes its values.
     <Fact>
     Public Sub ImpoundAndTowTemplatesAreSaved()
@@ -323,7 +323,7 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J42: Program Parameters saves the default settings; the licence service gives no new code, and a key
+    ' Program Parameters saves the default settings; the licence service gives no new code, and a key
     ' code that does not validate is refused and not saved.
     <Fact>
     Public Sub ProgramParametersSaveDefaultsAndRefuseABadKeyCode()
@@ -373,7 +373,7 @@ Public Class ConfigurationJobTests
                                                      End Sub)
     End Sub
 
-    ' J43: the configuration wizard from its first page to the last adds an employee, a truck, a property
+    ' The configuration wizard from its first page to the last adds an employee, a truck, a property
     ' account, a billing account and a court, and is not shown again at start-up.
     <Fact>
     Public Sub ConfigurationWizardRunsToTheEnd()
@@ -429,7 +429,7 @@ Public Class ConfigurationJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' Rule (J37, J38): an employee without a name and a customer account without a code are refused with the
+    ' Rule: an employee without a name and a customer account without a code are refused with the
     ' program's message, and nothing of them is saved.
     <Fact>
     Public Sub EmptyRequiredFieldsAreRefused()

@@ -1,4 +1,4 @@
-' Dispatch and messaging jobs (J13-J20), each run from the main window as its user does it.
+' Dispatch and messaging jobs, each run from the main window as its user does it.
 Public Class DispatchJobTests
 
     ' The first value of a SELECT on the test's database (Query runs any SQL).
@@ -65,7 +65,7 @@ Public Class DispatchJobTests
         Return IO.Directory.GetFiles("/tmp/towadmin-services/outbox").Count(Function(f) IO.File.ReadAllText(f).Contains(text))
     End Function
 
-    ' J13: a call taken from the Main Menu, the File menu and the Dispatch Summary.
+    ' A call taken from the Main Menu, the File menu and the Dispatch Summary.
     <Fact>
     Public Sub J13_NewDispatchCall()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -85,7 +85,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J14: Take Action > Assign To opens the call; a truck, a driver and the reporting codes are chosen, the VIN
+    ' Take Action > Assign To opens the call; a truck, a driver and the reporting codes are chosen, the VIN
     ' decoded, and saved.
     <Fact>
     Public Sub J14_AssignTruckAndDriver()
@@ -123,7 +123,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J18: Dispatch (send text express) texts the call to its driver through the relay; Send Text Message
+    ' Dispatch (send text express) texts the call to its driver through the relay; Send Text Message
     ' sends one by hand and schedules one; its history lists them and cancels the scheduled one;
     ' Send Dispatch on the call's form sends it again.
     <Fact>
@@ -187,7 +187,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J19: Generate Map sends the route of the call to the embedded browser on the Mapping page; Driving Directions on the
+    ' Generate Map sends the route of the call to the embedded browser on the Mapping page; Driving Directions on the
     ' call's details writes the directions text the code has and opens it, with no error box.
     <Fact>
     Public Sub J19_MapAndDirections()
@@ -217,7 +217,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J20: Change View (active, complete, all, by truck, alerts, refresh) is kept as the default; Show Legend; Edit Default
+    ' Change View (active, complete, all, by truck, alerts, refresh) is kept as the default; Show Legend; Edit Default
     ' Dispatch Settings shows the view chosen as the default and saves the next call number.
     <Fact>
     Public Sub J20_ViewsLegendAndDefaults()
@@ -279,7 +279,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J15: Take Action > Change Status moves the call through its statuses.
+    ' Take Action > Change Status moves the call through its statuses.
     <Fact>
     Public Sub J15_StatusChanges()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -321,7 +321,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J16: Complete and Create Impound Invoice makes an impound that carries the call's tow data, shown in
+    ' Complete and Create Impound Invoice makes an impound that carries the call's tow data, shown in
     ' Impound Details; Complete and Create Standard Tow Invoice makes a standard tow invoice.
     <Fact>
     Public Sub J16_CompleteIntoImpoundAndStandardTow()
@@ -365,7 +365,7 @@ Public Class DispatchJobTests
         End Try
     End Sub
 
-    ' J17: Quick Find opens the call in Dispatch Details (its links edit it); Delete, Yes removes it.
+    ' Quick Find opens the call in Dispatch Details (its links edit it); Delete, Yes removes it.
     <Fact>
     Public Sub J17_DeleteCall()
         Dim w As TowAdmin.MainWindow = StartProgram()

@@ -1,4 +1,4 @@
-' The Financial jobs (J32-J36), each run from the main window's menu on invoices and payments of the test's own.
+' The Financial jobs, each run from the main window's menu on invoices and payments of the test's own.
 Public Class FinancialJobTests
 
     Private Shared Sub Exec(ByVal sql As String, ParamArray values() As Object)

@@ -1,4 +1,4 @@
-' Impounds (J01-J07, J12), each run from the main window on a new database as its user does it.
+' Impounds, each run from the main window on a new database as its user does it.
 Public Class ImpoundJobTests
 
     Private Shared Function Scalar(ByVal sql As String) As Object
@@ -53,7 +53,7 @@ Public Class ImpoundJobTests
         Return c.Text
     End Function
 
-    ' J01: New Impound Invoice, the wizard's first page, then IMPInformation; the invoice is stored.
+    ' New Impound Invoice, the wizard's first page, then IMPInformation; the invoice is stored.
     Private Shared Sub NewImpound(ByVal w As TowAdmin.MainWindow, ByVal invoice As String)
         WhenLoaded("IMPNewImpound1", Sub(f)
                                         WhenLoaded("IMPInformation", Sub(i)
@@ -74,7 +74,7 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J02: the Impound Details links open IMPInformation on their tabs; edits on the tow, vehicle, owner and
+    ' The Impound Details links open IMPInformation on their tabs; edits on the tow, vehicle, owner and
     ' misc tabs, a new interested party and a linked file are saved and shown again when the invoice is
     ' reopened, and the linked file opens.
     <Fact>
@@ -126,7 +126,7 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J03: the Misc charges link opens the billing tab; a charge is added, edited and deleted there, and the
+    ' The Misc charges link opens the billing tab; a charge is added, edited and deleted there, and the
     ' charge list follows.
     <Fact>
     Public Sub AddEditDeleteCharge()
@@ -164,7 +164,7 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J04: the Total Payments link opens the billing tab; a cash payment is recorded, edited and deleted, and
+    ' The Total Payments link opens the billing tab; a cash payment is recorded, edited and deleted, and
     ' the payment total and the balance follow.
     <Fact>
     Public Sub RecordEditDeletePayment()
@@ -200,7 +200,7 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J05: Release to Owner opens the storage tab; removing the vehicle from inventory records the release
+    ' Release to Owner opens the storage tab; removing the vehicle from inventory records the release
     ' (date, name), and the release payment with "Write-Off Remaining Balance" records the lien sale and
     ' writes the balance off; on a second impound Sold at Auction records the auction sale.
     <Fact>
@@ -237,7 +237,7 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J06: Delete on Impound Details, confirmed, removes the impound and its charges.
+    ' Delete on Impound Details, confirmed, removes the impound and its charges.
     <Fact>
     Public Sub DeleteImpound()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -248,7 +248,7 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J07: Add Note on Impound Details stores the note, and the details show it.
+    ' Add Note on Impound Details stores the note, and the details show it.
     <Fact>
     Public Sub AddNote()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -263,7 +263,7 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J12: the Main Menu's inventory link shows the Inventory tab listing the impounds in storage; the
+    ' The Main Menu's inventory link shows the Inventory tab listing the impounds in storage; the
     ' filter by impound lot (offering the lots in inventory) narrows the list; Details opens the selected
     ' one on Impound Details, whose lines and links show.
     <Fact>
@@ -291,7 +291,7 @@ Public Class ImpoundJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J46: Tools > Impound Calculator opens with the values handed in (storage from a minute ago up to now),
+    ' Tools > Impound Calculator opens with the values handed in (storage from a minute ago up to now),
     ' counts one day of storage at 10.00 with that one day removed as nothing, and closes; the program goes on.
     <Fact>
     Public Sub ImpoundCalculatorOpensAndCloses()

@@ -1,4 +1,4 @@
-' Impounds (J01-J07): the impound forms are made, and every data binding of their controls (the designer
+' Impounds: the impound forms are made, and every data binding of their controls (the designer
 ' parts written for the port among them) finds its table and column in the form's typed DataSets.
 Public Class ImpoundTests
 

@@ -1,4 +1,4 @@
-' Liens and state forms (J21-J26), each job run from the main window on an impound of the test's own.
+' Liens and state forms, each job run from the main window on an impound of the test's own.
 Public Class LienJobTests
 
     ' An impound as the program's forms write one (TestDatabase.AddRow), started 30 days ago, with the values given.
@@ -85,7 +85,7 @@ Public Class LienJobTests
         Return w
     End Function
 
-    ' J21: the Lien Management Console loads the inventory, and a bulk update sets the auction date of the
+    ' The Lien Management Console loads the inventory, and a bulk update sets the auction date of the
     ' impound checked.
     <Fact>
     Public Sub LienConsoleSetsTheAuctionDateOfTheImpoundsChecked()
@@ -106,7 +106,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J22: a lien milestone (CA: INF 1126 printed) chosen in the lien dialog of the impound's details is saved.
+    ' A lien milestone (CA: INF 1126 printed) chosen in the lien dialog of the impound's details is saved.
     <Fact>
     Public Sub LienMilestoneIsSavedForTheImpound()
         Dbg(Sub()
@@ -127,7 +127,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J23: a state notice (IN impound notice to the registered owner) printed from the Print menu reaches the
+    ' A state notice (IN impound notice to the registered owner) printed from the Print menu reaches the
     ' printer with the impound's data.
     <Fact>
     Public Sub StateNoticePrintsWithTheImpoundsData()
@@ -142,7 +142,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J25: the DMV services queue the impound's vehicle, send the order to the DMV stand-in and write the
+    ' The DMV services queue the impound's vehicle, send the order to the DMV stand-in and write the
     ' registered owner it returns into the impound.
     <Fact>
     Public Sub DmvLookupWritesTheOwnerIntoTheImpound()
@@ -181,7 +181,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J26: with cloud auctions on, an auction date set in the lien dialog posts the vehicle to the cloud auction
+    ' With cloud auctions on, an auction date set in the lien dialog posts the vehicle to the cloud auction
     ' (the services stand-in), which keeps its record under the auction id the impound keeps.
     <Fact>
     Public Sub AuctionDatePostsTheVehicleToTheCloudAuction()
@@ -222,7 +222,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J24: the WSP release forms of an agency's impounds released in a date range print with the impound's data.
+    ' The WSP release forms of an agency's impounds released in a date range print with the impound's data.
     <Fact>
     Public Sub WspReleaseFormsPrintTheAgencysReleases()
         Dbg(Sub()
@@ -244,7 +244,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J24: the batch of WA notices of impound due fills the state form of each due impound in turn; each viewed,
+    ' The batch of WA notices of impound due fills the state form of each due impound in turn; each viewed,
     ' then printed from the viewer, or printed straight away, is marked printed, and the print history shows it.
     <Fact>
     Public Sub NoticeOfImpoundBatchPrintsTheDueNoticesAndMarksThem()
@@ -296,7 +296,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J22 in WA: the AVR return date entered in the impound's AVR dialog is saved with the impound.
+    ' In WA: the AVR return date entered in the impound's AVR dialog is saved with the impound.
     <Fact>
     Public Sub WashingtonAvrReturnDateIsSaved()
         Dbg(Sub()
@@ -315,7 +315,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J22 in IN: the BMV owner-request date chosen in the lien dialog is saved in the impound's IN lien history.
+    ' In IN: the BMV owner-request date chosen in the lien dialog is saved in the impound's IN lien history.
     <Fact>
     Public Sub IndianaBmvRequestDateIsSaved()
         Dbg(Sub()
@@ -336,7 +336,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J24: the RTTO master log of the company's impounds in a date range prints with the impound's data.
+    ' The RTTO master log of the company's impounds in a date range prints with the impound's data.
     <Fact>
     Public Sub RttoMasterLogPrintsTheCompanysImpounds()
         Dbg(Sub()
@@ -357,7 +357,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J26 in WA: an auction date saved in the AVR dialog posts the vehicle; a later date updates the same cloud record.
+    ' In WA: an auction date saved in the AVR dialog posts the vehicle; a later date updates the same cloud record.
     ' Resources > Cloud Auctions lists the vehicles posted; Remove takes one off the cloud, and deleting the other's
     ' impound takes that one off (the cloud account, there before the start, is read by the start).
     <Fact>
@@ -401,7 +401,7 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
-    ' J21: the console's auto-set auction date is the first chosen weekday 31 days or more ahead.
+    ' The console's auto-set auction date is the first chosen weekday 31 days or more ahead.
     <Fact>
     Public Sub LienConsoleAutoSetsTheAuctionWeekday()
         Dbg(Sub()

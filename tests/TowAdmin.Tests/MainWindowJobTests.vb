@@ -1,7 +1,7 @@
 ' The main window's own jobs: File > Test Mode keeps its choice in LocParam.txt for the next start, and the log
-' file opens with no error (J53); Administration > Tow Administrator Help and View > Resources > Internet open
+' file opens with no error; Administration > Tow Administrator Help and View > Resources > Internet open
 ' their addresses (OpenFileForViewing) and the program goes on; the configuration wizard that Configuration >
-' Launch Configuration Wizard opens ends (J43); File > Exit closes the program and logs it (J54).
+' Launch Configuration Wizard opens ends; File > Exit closes the program and logs it.
 Public Class MainWindowJobTests
 
     <Fact>

@@ -62,7 +62,7 @@ Public Class PdfFormTests
         Return doc.AcroForm.FormFields.OfType(Of Telerik.Windows.Documents.Fixed.Model.InteractiveForms.TextBoxField).ToDictionary(Function(x) x.Name, Function(x) x.Value)
     End Function
 
-    ' J23 in CA: the REG 168 of an impound, viewed from the Print menu, holds the impound's plate and VIN; the REG
+    ' In CA: the REG 168 of an impound, viewed from the Print menu, holds the impound's plate and VIN; the REG
     ' 256, whose template has no fields that the program fills, opens too.
     <Fact>
     Public Sub Reg168ViewedHoldsTheImpoundsPlateAndVin()
@@ -85,7 +85,7 @@ Public Class PdfFormTests
                                                     End Sub)
     End Sub
 
-    ' J24 in King County, WA: Print > Additional Forms offers the county's hearing request, which holds the plate
+    ' In King County, WA: Print > Additional Forms offers the county's hearing request, which holds the plate
     ' and a redeem time with its AM or PM;
     ' the UVIR with address, viewed from the Print menu, holds the plate and VIN, its time of call (which the
     ' program leaves empty) no text.

@@ -1,4 +1,4 @@
-' Printing and billing (J27-J31), each job run from the main window's menus on records that the test inserts;
+' Printing and billing, each job run from the main window's menus on records that the test inserts;
 ' printed reports end as PDFs of the PDF printer (stubs/printer.sh) in ~/PDF.
 Public Class PrintingJobTests
 
@@ -40,7 +40,7 @@ Public Class PrintingJobTests
         Return shown
     End Function
 
-    ''' <summary>J27: impound and standard tow invoices, a receipt, a notice and a summary viewed (the invoice printed
+    ''' <summary>Impound and standard tow invoices, a receipt, a notice and a summary viewed (the invoice printed
     ''' from the view); an envelope and an address label printed straight to the printer and logged.</summary>
     <Fact>
     Public Sub InvoicesReceiptsEnvelopesAndLabelsPrint()
@@ -85,7 +85,7 @@ Public Class PrintingJobTests
         Next
     End Sub
 
-    ''' <summary>J28: payments received from one billing account against two of its standard tow invoices, the second
+    ''' <summary>Payments received from one billing account against two of its standard tow invoices, the second
     ''' larger than owed (saved in full as the code does; the invoice leaves the list of balances due).</summary>
     <Fact>
     Public Sub PaymentsReceivedAgainstTheInvoicesOfAnAccount()
@@ -115,7 +115,7 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
-    ''' <summary>J29: the window opened from the Billing menu, past the database checks that its load runs; the billing
+    ''' <summary>The window opened from the Billing menu, past the database checks that its load runs; the billing
     ''' statement of an account printed; in the collections manager its unpaid invoice listed, marked ready for
     ''' collections with the amount due and exported to CSV (opened for viewing), with no error box.</summary>
     <Fact>
@@ -157,7 +157,7 @@ Public Class PrintingJobTests
         w.MdiParent.Close()
     End Sub
 
-    ''' <summary>J30: the 30-60 days overdue report prints the unpaid standard tows of 40 and 59 days ago, the 60-90 report the one of
+    ''' <summary>The 30-60 days overdue report prints the unpaid standard tows of 40 and 59 days ago, the 60-90 report the one of
     ''' 75 days ago and not the one of 59.</summary>
     <Fact>
     Public Sub OverdueReportPrintsTheUnpaidTow()
@@ -195,7 +195,7 @@ Public Class PrintingJobTests
         Run(New Waiter With {.Done = done}, "Wait")
     End Sub
 
-    ''' <summary>J31: the PDF printer chosen for reports, a print set made, the set queued in the print manager for an
+    ''' <summary>The PDF printer chosen for reports, a print set made, the set queued in the print manager for an
     ''' impound and printed by it; an envelope printed from the menu listed and certified in the certificate of mailing.</summary>
     <Fact>
     Public Sub PrintManagerPrintsTheQueueAndTheCertificateOfMailing()

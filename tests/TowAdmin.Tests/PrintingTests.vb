@@ -1,4 +1,4 @@
-' Printing and billing (J27-J31) through the program's own forms.
+' Printing and billing through the program's own forms.
 Public Class PrintingTests
 
     Private Shared ReadOnly Asm As System.Reflection.Assembly = GetType(TowAdmin.PRINT_VIEW).Assembly
@@ -20,7 +20,7 @@ Public Class PrintingTests
         cmd.ExecuteNonQuery()
     End Sub
 
-    ''' <summary>J27: a report the print view prints straight to a PDF file lists the records it was given.</summary>
+    ''' <summary>A report the print view prints straight to a PDF file lists the records it was given.</summary>
     <Fact>
     Public Sub PrintViewWritesTheReportOfTheSelectedRecords()
         Using cn = NewDatabase()

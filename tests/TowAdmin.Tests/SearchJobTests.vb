@@ -1,4 +1,4 @@
-' The Search tab (J11) from the main window, on records of its own: for impounds a date range, an invoice range
+' The Search tab from the main window, on records of its own: for impounds a date range, an invoice range
 ' (two input boxes), a custom criterion and a search that matches nothing, then the CSV export of the results;
 ' the standard tow date range; the dispatch custom search on a pickup date range.
 Public Class SearchJobTests

@@ -1,4 +1,4 @@
-' Standard tows (J08-J10), each run from the main window as its user does it.
+' Standard tows, each run from the main window as its user does it.
 Public Class StandardTowJobTests
 
     ' The first value that a SELECT reads from the test's database, or the SQL run.
@@ -53,7 +53,7 @@ Public Class StandardTowJobTests
         Run(w, link.Name & "_LinkClicked", link, New Windows.Forms.LinkLabelLinkClickedEventArgs(Nothing))
     End Sub
 
-    ' J08: the New Standard Tow Invoice wizard, then TRNInformation; the main window shows the new invoice.
+    ' The New Standard Tow Invoice wizard, then TRNInformation; the main window shows the new invoice.
     <Fact>
     Public Sub NewStandardTowInvoice()
         Dim w As TowAdmin.MainWindow = Start()
@@ -76,7 +76,7 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J08's rule: a number in use is refused (the wizard stays open) and no second invoice is made.
+    ' Rule: a number in use is refused (the wizard stays open) and no second invoice is made.
     <Fact>
     Public Sub InvoiceNumberInUseIsRefused()
         Dim w As TowAdmin.MainWindow = Start()
@@ -94,7 +94,7 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J09: charges added, edited and deleted from the billing tab; the totals and balance follow them.
+    ' Charges added, edited and deleted from the billing tab; the totals and balance follow them.
     <Fact>
     Public Sub ChargesAddEditDelete()
         Dim w As TowAdmin.MainWindow = Start()
@@ -135,7 +135,7 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J09: payments added, edited and deleted from the billing tab against a charge of 50; the balance follows;
+    ' Payments added, edited and deleted from the billing tab against a charge of 50; the balance follows;
     ' two more of the same day queued for QuickBooks.
     <Fact>
     Public Sub PaymentsAddEditDelete()
@@ -185,7 +185,7 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J09: the tow, vehicle, billing and misc tabs edited, a discount applied and collections set; all read back
+    ' The tow, vehicle, billing and misc tabs edited, a discount applied and collections set; all read back
     ' on reopening. A Mercury VIN decoded on the vehicle tab gives its model and body.
     <Fact>
     Public Sub EditTabsDiscountAndCollections()
@@ -231,7 +231,7 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J10 and navigation: the Active Std Tow link lists both invoices; the details tab's buttons move between
+    ' Navigation: the Active Std Tow link lists both invoices; the details tab's buttons move between
     ' them; Delete removes the shown invoice with its charges and payments.
     <Fact>
     Public Sub NavigateAndDelete()

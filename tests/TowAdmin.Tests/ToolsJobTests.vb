@@ -1,4 +1,4 @@
-' Jobs of the Tools, File and Administration menus and the Resources tab (J44-J52, J55), each run from the main
+' Jobs of the Tools, File and Administration menus and the Resources tab, each run from the main
 ' window on a database of its own, reading back what was saved or shown.
 Public Class ToolsJobTests
 
@@ -66,7 +66,7 @@ Public Class ToolsJobTests
         Return w
     End Function
 
-    ' J44: Tools > VIN Decoder asks the services stand-in and shows the make and year.
+    ' Tools > VIN Decoder asks the services stand-in and shows the make and year.
     <Fact>
     Public Sub VinDecoderShowsMakeAndYear()
         StartServices()
@@ -85,7 +85,7 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J46: Tools > Mileage Calculator totals the distances and shows the charge at the rates given.
+    ' Tools > Mileage Calculator totals the distances and shows the charge at the rates given.
     <Fact>
     Public Sub MileageCalculatorShowsTotalAndCharge()
         Dim w As TowAdmin.MainWindow = Start()
@@ -108,7 +108,7 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J45: Tools > Address Verification Tool scans the impounds in inventory and corrects them.
+    ' Tools > Address Verification Tool scans the impounds in inventory and corrects them.
     <Fact>
     Public Sub AddressVerificationScansAndCorrects()
         Dim w As TowAdmin.MainWindow = Start()
@@ -126,7 +126,7 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J47: Tools > Bulk Update Tool changes one field on the listed impound invoices only.
+    ' Tools > Bulk Update Tool changes one field on the listed impound invoices only.
     <Fact>
     Public Sub BulkUpdateChangesTheListedInvoices()
         Dim w As TowAdmin.MainWindow = Start()
@@ -153,7 +153,7 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J48: the Resources tab's calendar: a task is added with a reminder, edited and deleted.
+    ' The Resources tab's calendar: a task is added with a reminder, edited and deleted.
     <Fact>
     Public Sub CalendarTaskIsAddedEditedAndDeleted()
         Dim w As TowAdmin.MainWindow = Start()
@@ -192,7 +192,7 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J50: File > Backup Database copies the database; File > Restore Database brings it back over a later
+    ' File > Backup Database copies the database; File > Restore Database brings it back over a later
     ' change (the restart that follows is not run here).
     <Fact>
     Public Sub BackupIsRestoredOverALaterChange()
@@ -222,7 +222,7 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J51: File > Archive Data Screen answered No to the backup prompt closes and makes no archive database; answered
+    ' File > Archive Data Screen answered No to the backup prompt closes and makes no archive database; answered
     ' Yes, it moves an impound into the archive database; File > Connect to Archive Database then shows it.
     <Fact>
     Public Sub ArchivedImpoundIsShownFromTheArchive()
@@ -268,7 +268,7 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J52: File > Update Database imports a previous version's database; where there is none, the import stops
+    ' File > Update Database imports a previous version's database; where there is none, the import stops
     ' and the database stays as it was.
     <Fact>
     Public Sub UpdateDatabaseWithoutAPreviousVersionKeepsTheData()
@@ -287,7 +287,7 @@ Public Class ToolsJobTests
     End Sub
 
 
-    ' J55, J53: the renewal form opens from Print; the licence agreement closes only once accepted, which is
+    ' The renewal form opens from Print; the licence agreement closes only once accepted, which is
     ' saved; About opens; Upload Files copies the database and the event log into C:/XTemp, which the start made,
     ' and opens the upload page with no error.
     <Fact>
@@ -299,7 +299,7 @@ Public Class ToolsJobTests
                                    f.Close()
                                End Sub)
         Answer(w.mnuXRenew, "PerformClick")
-        ' The parameters row that the configuration (J42) made, the agreement not yet accepted.
+        ' The parameters row that the configuration made, the agreement not yet accepted.
         Execute("INSERT INTO tbl_DB_PARAMETERS (SHOW_HELP, SHOW_CONFIG_WIZ) VALUES (FALSE, FALSE)")
         Agreement()
         WhenOpen("TalvetiaHelpSystem", Sub(f)
@@ -326,14 +326,14 @@ Public Class ToolsJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' J49: Administration > Security: security is turned on (ADMIN made), a user is added with rights, logs
+    ' Administration > Security: security is turned on (ADMIN made), a user is added with rights, logs
     ' on with them; a wrong password is refused.
     <Fact>
     Public Sub SecurityUserIsAddedAndLogsOn()
         Dim w As TowAdmin.MainWindow = Start()
         ' The ADMIN that turning security on makes has no advanced levels (Start turns every Security_ flag on).
         TowAdmin.TowAdminGlobal.Security_Advanced = False
-        ' The company that the configuration (J37) made.
+        ' The company that the configuration made.
         TowAdmin.TowAdminCo.CompanyName1 = "TOOLS CO"
         Execute("INSERT INTO tbl_COMPANY_INFO (COMPANY_NAME) VALUES ('TOOLS CO')")
         Dim users, audited As Integer

@@ -1,4 +1,4 @@
-' J52 in a process of its own: File > Verify Database runs the program's full database update (several minutes
+' In a process of its own: File > Verify Database runs the program's full database update (several minutes
 ' here), then the Import40 clean, the printer check and the invoice clean of the bulk update tool.
 Public Class ToolsTests
 

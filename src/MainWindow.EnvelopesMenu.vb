@@ -27,11 +27,11 @@ Partial Public Class MainWindow
         Dim tmpsb As New Text.StringBuilder
         ' InputBox returns an empty string both when the user cancels and when the box is left
         ' blank, so the two cases cannot be told apart here.
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Legal Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Legal Owner")
 
         ' Only the empty string is rejected. Input made only of spaces passes the check and is
         ' used exactly as typed.
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             ' Insert at position 0 on an empty builder behaves like Append. For the input 12345
             ' the finished clause is " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '12345'", leading space
             ' included.
@@ -39,7 +39,7 @@ Partial Public Class MainWindow
             ' Doubling each single quote keeps the value inside the SQL string literal. For
             ' example, O'NEIL becomes 'O''NEIL' in the clause instead of ending the literal after
             ' the O.
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             ' This replaces any clause left from an earlier print, because every handler
             ' overwrites SQLWhereClause before the view opens.
@@ -47,9 +47,9 @@ Partial Public Class MainWindow
 
             ' RCReportNumber holds the raw typed number, not the quote-doubled copy used in the
             ' clause.
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             ' ShowDialog blocks until the view closes. TimerBypass is therefore True for the whole
             ' time the dialog is open and is reset on the line after it.
@@ -87,19 +87,19 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_SRO_x.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Seller's Report Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Seller's Report Owner")
 
         ' As in the other handlers, a cancelled prompt skips the query and the dialog but leaves
         ' the globals set above.
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -128,17 +128,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_BILLING_x_WORA.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -167,17 +167,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_RO_x_WORA.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -206,17 +206,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_LO_x_WORA.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Legal Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Legal Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -245,17 +245,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_SRO_x_WORA.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Seller's Report Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Seller's Report Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -289,17 +289,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_BILLING_LEFT_SM.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -328,17 +328,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_BILLING_CENTER_SM.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -367,17 +367,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_BILLING_RIGHT_SM.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -406,17 +406,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_BILLING_LEFT.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -445,17 +445,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_BILLING_CENTER.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -484,17 +484,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_BILLING_RIGHT.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Billing Recipient")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -523,17 +523,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_RO_LEFT_SM.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -562,17 +562,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_RO_CENTER_SM.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -601,17 +601,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_RO_RIGHT_SM.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -640,17 +640,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_RO_LEFT.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -679,17 +679,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_RO_CENTER.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -718,17 +718,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_RO_RIGHT.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Registered Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW
@@ -757,17 +757,17 @@ Partial Public Class MainWindow
         TowAdminGlobal.ReportSource = "CR_XI_ENVELOPE_LO_LEFT_SM.rpt"
 
         Dim tmpsb As New Text.StringBuilder
-        Dim inpuy As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Legal Owner")
+        Dim strInvoiceNumber As String = InputBox("Please Enter the Invoice Number", "Print Envelope to Legal Owner")
 
-        If inpuy <> "" Then
+        If strInvoiceNumber <> "" Then
             tmpsb.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-            tmpsb.Append(inpuy.Replace("'", "''"))
+            tmpsb.Append(strInvoiceNumber.Replace("'", "''"))
             tmpsb.Append("'")
             TowAdminGlobal.SQLWhereClause = tmpsb.ToString 'Send the where string to this global variable
 
-            TowAdminGlobal.RCReportNumber = inpuy
+            TowAdminGlobal.RCReportNumber = strInvoiceNumber
 
-            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(inpuy)
+            TowAdminGlobal.SQLSelectClause = TowAdminGlobal.IMPPrintInvoiceNumber(strInvoiceNumber)
 
             TowAdminGlobal.TimerBypass = True ' Allow for showing of the continue button
             Using PRINT_VIEW As New PRINT_VIEW

@@ -256,8 +256,8 @@ Partial Public Class MainWindow
                 ' Auction takes precedence over release. A real auction date gives the auctioned
                 ' wording even when a release date also exists. Any text containing "1901" counts
                 ' as no date.
-                If IMPlblAuctionDateData.Text = "" Or CStr(IMPlblAuctionDateData.Text) Like "*1901*" Then
-                    If IMPlblReleaseDateData.Text = "" Or CStr(IMPlblReleaseDateData.Text) Like "*1901*" Then
+                If IMPlblAuctionDateData.Text = "" Or IMPlblAuctionDateData.Text Like "*1901*" Then
+                    If IMPlblReleaseDateData.Text = "" Or IMPlblReleaseDateData.Text Like "*1901*" Then
                         ' "." is the placeholder this form uses for no value, so it means nobody
                         ' is recorded as removing the vehicle.
                         If IMPlblReleaseAliasData.Text <> "." Then
@@ -316,8 +316,8 @@ Partial Public Class MainWindow
 
                 End If
 
-                If IMPlblAuctionDateData.Text = "" Or CStr(IMPlblAuctionDateData.Text) Like "*1901*" Then
-                    If IMPlblReleaseDateData.Text = "" Or CStr(IMPlblReleaseDateData.Text) Like "*1901*" Then
+                If IMPlblAuctionDateData.Text = "" Or IMPlblAuctionDateData.Text Like "*1901*" Then
+                    If IMPlblReleaseDateData.Text = "" Or IMPlblReleaseDateData.Text Like "*1901*" Then
                         ISB.Insert(0, "This vehicle is still in the inventory")
                     Else
                         ISB.Insert(0, "This vehicle is still in the inventory, but storage was stopped on ")
@@ -715,7 +715,7 @@ Partial Public Class MainWindow
 
             ' Either phrase anywhere in the comments marks them in maroon as a warning. Otherwise
             ' they are reset to black, so a previous record's color does not carry over.
-            If CStr(IMPlblCommentsData.Text) Like "*DO NOT RELEASE VEHICLE*" Or CStr(IMPlblCommentsData.Text) Like "*DMV RECORD ALERT CONDITION*" Then
+            If IMPlblCommentsData.Text Like "*DO NOT RELEASE VEHICLE*" Or IMPlblCommentsData.Text Like "*DMV RECORD ALERT CONDITION*" Then
                 IMPlblCommentsData.ForeColor = Color.Maroon
             Else
                 IMPlblCommentsData.ForeColor = Color.Black

@@ -1,4 +1,0 @@
-Partial Class Import40
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -183,7 +183,7 @@ Partial Public Class ResourceThreads
                         ' COUNT without GROUP BY returns one row even when nothing matches, and
                         ' that row holds 0. The else branch covers a table with no rows at all.
                         If BindingContext(DS_COUNT_qry_IMPOUND_INFO1, "qry_IMPOUND_INFO").Count > 0 Then
-                            IMPCount = CType(DS_COUNT_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(0).MyCount, Integer)
+                            IMPCount = DS_COUNT_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(0).MyCount
                         Else
                             IMPCount = 0
                         End If
@@ -222,7 +222,7 @@ Partial Public Class ResourceThreads
                         DA_COUNT_qry_IMPOUND_INFO.Fill(Me.DS_COUNT_qry_IMPOUND_INFO1)
 
                         If DS_COUNT_qry_IMPOUND_INFO1.qry_IMPOUND_INFO.Count > 0 Then
-                            RELCount = CType(DS_COUNT_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(0).MyCount, Integer)
+                            RELCount = DS_COUNT_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(0).MyCount
                         Else
                             RELCount = 0
                         End If
@@ -258,7 +258,7 @@ Partial Public Class ResourceThreads
                         DA_COUNT_qry_IMPOUND_INFO.Fill(Me.DS_COUNT_qry_IMPOUND_INFO1)
 
                         If DS_COUNT_qry_IMPOUND_INFO1.qry_IMPOUND_INFO.Count > 0 Then
-                            AUCCount = CType(DS_COUNT_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(0).MyCount, Integer)
+                            AUCCount = DS_COUNT_qry_IMPOUND_INFO1.qry_IMPOUND_INFO(0).MyCount
                         Else
                             AUCCount = 0
                         End If
@@ -298,7 +298,7 @@ Partial Public Class ResourceThreads
                         DA_COUNT_qry_TRANSPORT_INFO.Fill(Me.DS_COUNT_qry_TRANSPORT_INFO1)
 
                         If DS_COUNT_qry_TRANSPORT_INFO1.qry_TRANSPORT_INFO.Count > 0 Then
-                            TRNCount = CType(DS_COUNT_qry_TRANSPORT_INFO1.qry_TRANSPORT_INFO(0).MyCount, Integer)
+                            TRNCount = DS_COUNT_qry_TRANSPORT_INFO1.qry_TRANSPORT_INFO(0).MyCount
                         Else
                             TRNCount = 0
                         End If
@@ -333,7 +333,7 @@ Partial Public Class ResourceThreads
                         AppendSB("Executing Dispatch Query...")
                         DA_COUNT_tbl_DISPATCH.Fill(Me.DS_COUNT_tbl_DISPATCH1)
                         If DS_COUNT_tbl_DISPATCH1.tbl_DISPATCH.Count > 0 Then
-                            DISCount = CType(DS_COUNT_tbl_DISPATCH1.tbl_DISPATCH(0).MyCount, Integer)
+                            DISCount = DS_COUNT_tbl_DISPATCH1.tbl_DISPATCH(0).MyCount
                         Else
                             DISCount = 0
                         End If
@@ -372,7 +372,7 @@ Partial Public Class ResourceThreads
                         AppendSB("Executing Appointment Query...")
                         DA_COUNT_tbl_TASKS.Fill(Me.DS_COUNT_tbl_TASKS1)
                         If DS_COUNT_tbl_TASKS1.tbl_TASKS.Count > 0 Then
-                            APPCount = CType(DS_COUNT_tbl_TASKS1.tbl_TASKS(0).MyCount, Integer)
+                            APPCount = DS_COUNT_tbl_TASKS1.tbl_TASKS(0).MyCount
                         Else
                             APPCount = 0
                         End If
@@ -414,7 +414,7 @@ Partial Public Class ResourceThreads
                         AppendSB("Executing Task Query...")
                         DA_COUNT_tbl_TASKS.Fill(Me.DS_COUNT_tbl_TASKS1)
                         If DS_COUNT_tbl_TASKS1.tbl_TASKS.Count > 0 Then
-                            TASCount = CType(DS_COUNT_tbl_TASKS1.tbl_TASKS(0).MyCount, Integer)
+                            TASCount = DS_COUNT_tbl_TASKS1.tbl_TASKS(0).MyCount
                         Else
                             TASCount = 0
                         End If

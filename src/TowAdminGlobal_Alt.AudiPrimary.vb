@@ -17,7 +17,7 @@ Partial Module TowAdminGlobal_Alt
         ' The two characters form the key, so POS7 = '4' and POS8 = 'C' give "4C". This check runs
         ' first, so these two keys win whatever POS4 holds. Under Option Compare Text every match
         ' in this routine ignores case.
-        Select Case CStr(POS7 & POS8).ToString
+        Select Case POS7 & POS8
             Case "44"
                 MyModel = "500 SERIES"
                 MyBody = ""
@@ -28,7 +28,7 @@ Partial Module TowAdminGlobal_Alt
 
                 ' The three-character key uses POS4, POS7 and POS8. For example, 'M', '4', 'B'
                 ' gives "M4B", which is then refined by year.
-                Select Case CStr(POS4 & POS7 & POS8).ToString
+                Select Case POS4 & POS7 & POS8
                     Case "A4F"
                         MyModel = "A6"
                         MyBody = "4 DR SEDAN"

@@ -23,11 +23,11 @@ Partial Module TowAdminGlobal_NoObfuscate
 
             Try
                 Dim boolReportGenerated As Boolean = False
-                Dim cls2error As New PDFDocumentProcessing()
+                Dim pdfProcessor As New PDFDocumentProcessing()
                 ' GetReportName takes parReportType ByRef. A ".pdf" file name comes back rewritten
                 ' to its CR_ code, and that rewritten value is what the Process* calls below
                 ' receive.
-                Dim reportName As String = cls2error.GetReportName(parReportType)
+                Dim reportName As String = pdfProcessor.GetReportName(parReportType)
                 Dim pc As New TowAdminWA.pcalc_Core
                 Dim DS_IMP_PRINT As DS_IMP_Print_Data = New DS_IMP_Print_Data()
                 ' This adds one row of default values so that pc.RowData has a row 0 to read. The
@@ -54,11 +54,11 @@ Partial Module TowAdminGlobal_NoObfuscate
                         For Each field In Document.AcroForm.FormFields
                             Select Case field.FieldType
                                 Case FormFieldType.TextBox
-                                    cls2error.ProcessTextBox(parReportType, field, pc)
+                                    pdfProcessor.ProcessTextBox(parReportType, field, pc)
                                 Case FormFieldType.RadioButton
-                                    cls2error.ProcessRadioButton(parReportType, field, pc)
+                                    pdfProcessor.ProcessRadioButton(parReportType, field, pc)
                                 Case FormFieldType.CheckBox
-                                    cls2error.ProcessCheckBox(parReportType, field, pc)
+                                    pdfProcessor.ProcessCheckBox(parReportType, field, pc)
                             End Select
                         Next field
 

@@ -403,9 +403,9 @@ Partial Module TowAdminGlobal_NoObfuscate
                     Return retVal
                 End If
 
-                Dim pcaly As Integer = 0
-                ' pcc is filled here, and pcai decides below whether any fields are written.
-                Dim pcai As Boolean = TowAdminWA.pcal_CoreInitialization(pcc, parData, pcaly)
+                Dim rowPosition As Integer = 0
+                ' pcc is filled here, and coreInitialized decides below whether any fields are written.
+                Dim coreInitialized As Boolean = TowAdminWA.pcal_CoreInitialization(pcc, parData, rowPosition)
 
                 '1. CREATING THE INITIAL DOCUMENT OBJECT AND PROVIDER
                 Using strm As System.IO.Stream = System.IO.File.OpenRead("TAFiles\" & reportName)
@@ -417,7 +417,7 @@ Partial Module TowAdminGlobal_NoObfuscate
 
                     ' If initialization fails, the form is exported with no fields filled
                     ' instead of being refused.
-                    If pcai Then
+                    If coreInitialized Then
                         For Each ff As FormField In document.AcroForm.FormFields
                             Select Case ff.FieldType
                                 Case FormFieldType.TextBox

@@ -27,8 +27,8 @@ Partial Module TowAdminGlobal_Alt
         BodyIsOK = True
         ' Joins the two characters into the lookup key, e.g. POS4 "W" and POS5 "X" give "WX".
         ' Option Compare Text makes the match case-insensitive, so "wx" finds the same entry.
-        Dim x8 = (POS4 & POS5).ToString
-        Select Case x8
+        Dim modelKey = (POS4 & POS5).ToString
+        Select Case modelKey
             Case Is = "AJ"
                 MyModel = "COBALT"
             Case Is = "AK"

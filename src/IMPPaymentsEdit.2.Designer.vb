@@ -1,4 +1,0 @@
-Partial Class IMPPaymentsEdit
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -299,8 +299,8 @@ Partial Public Class IMPInformation
 
         ' The old values are saved and restored rather than set back to False, so a caller that
         ' had them set keeps them.
-        Dim x As Boolean = SubFormLoading
-        Dim y As Boolean = NoEvents
+        Dim vSubFormLoadingHold As Boolean = SubFormLoading
+        Dim vNoEventsHold As Boolean = NoEvents
         SubFormLoading = True
         NoEvents = True
 
@@ -315,8 +315,8 @@ Partial Public Class IMPInformation
 
         End Using
 
-        SubFormLoading = x
-        NoEvents = y
+        SubFormLoading = vSubFormLoadingHold
+        NoEvents = vNoEventsHold
 
 
         WorkingBit = True
@@ -484,12 +484,12 @@ Partial Public Class IMPInformation
                 MSClblCustomRate.Visible = False
             End If
 
-            Dim y As Boolean = NoEvents
+            Dim vNoEventsHold As Boolean = NoEvents
             ' NoEvents is raised while the box is unchecked in code, then put back to its earlier
             ' value rather than cleared.
             NoEvents = True
             MSCchkCommissionModify.Checked = False
-            NoEvents = y
+            NoEvents = vNoEventsHold
 
 
         Catch ex As System.Exception

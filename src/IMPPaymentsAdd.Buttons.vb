@@ -17,10 +17,10 @@ Partial Public Class IMPPaymentsAdd
             btnUpdate.Focus()
             WorkingBit = True
             XProcessCount += 1
-            Dim XYZ As New ClassXProcessing(10)
+            Dim XProcessX As New ClassXProcessing(10)
             ' Only the outermost operation starts the progress splash. Nested work only raises the
             ' count.
-            If XProcessCount <= 1 Then XProcessCount = 1 : SplashProgressMax = 100 : SplashProgress = 1 : XYZ.Start()
+            If XProcessCount <= 1 Then XProcessCount = 1 : SplashProgressMax = 100 : SplashProgress = 1 : XProcessX.Start()
 
             NoNulls() : UpdateDBControls()
 
@@ -172,7 +172,7 @@ Partial Public Class IMPPaymentsAdd
 
             XProcessCount -= 1
             ' The last operation to finish clears WorkingBit and releases the splash object.
-            If XProcessCount <= 0 Then XProcessCount = 0 : WorkingBit = False : XYZ = Nothing : GC.Collect()
+            If XProcessCount <= 0 Then XProcessCount = 0 : WorkingBit = False : XProcessX = Nothing : GC.Collect()
 
             NoEvents = False
 
@@ -186,8 +186,8 @@ Partial Public Class IMPPaymentsAdd
             NoEvents = True
             WorkingBit = True
             XProcessCount += 1
-            Dim XYZ As New ClassXProcessing(10)
-            If XProcessCount <= 1 Then XProcessCount = 1 : SplashProgressMax = 100 : SplashProgress = 1 : XYZ.Start()
+            Dim XProcessX As New ClassXProcessing(10)
+            If XProcessCount <= 1 Then XProcessCount = 1 : SplashProgressMax = 100 : SplashProgress = 1 : XProcessX.Start()
 
             ' check to make sure payment for exists in tbl_payments_external and has this invoice number
             ' if yes fill dataset
@@ -255,7 +255,7 @@ Partial Public Class IMPPaymentsAdd
             End If
 
             XProcessCount -= 1
-            If XProcessCount <= 0 Then XProcessCount = 0 : WorkingBit = False : XYZ = Nothing : GC.Collect()
+            If XProcessCount <= 0 Then XProcessCount = 0 : WorkingBit = False : XProcessX = Nothing : GC.Collect()
 
             NoEvents = False
             If continue_but Then Me.Close()
@@ -265,8 +265,8 @@ Partial Public Class IMPPaymentsAdd
             btnUpdate.Focus()
             WorkingBit = True
             XProcessCount += 1
-            Dim XYZ As New ClassXProcessing(10)
-            If XProcessCount <= 1 Then XProcessCount = 1 : SplashProgressMax = 100 : SplashProgress = 1 : XYZ.Start()
+            Dim XProcessX As New ClassXProcessing(10)
+            If XProcessCount <= 1 Then XProcessCount = 1 : SplashProgressMax = 100 : SplashProgress = 1 : XProcessX.Start()
 
             NoNulls() : UpdateDBControls()
 
@@ -291,7 +291,7 @@ Partial Public Class IMPPaymentsAdd
             End If
 
             XProcessCount -= 1
-            If XProcessCount <= 0 Then XProcessCount = 0 : WorkingBit = False : XYZ = Nothing : GC.Collect()
+            If XProcessCount <= 0 Then XProcessCount = 0 : WorkingBit = False : XProcessX = Nothing : GC.Collect()
 
             NoEvents = False
         End If

@@ -172,7 +172,7 @@ Partial Public Class IMPInformation
                                         ' overwritten.
                                         GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "WRITEOFF", CStr(xBalanceDue), Me.STOlblDataCollections.Text, "tbl_IMPOUNDS", DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(0).INVOICE_NUMBER)
                                         Save_tbl_SECLOG()
-                                        Me.STOlblDataCollections.Text = CDbl(xBalanceDue)
+                                        Me.STOlblDataCollections.Text = xBalanceDue
                                     End If
                                 End If
                                 Save_tbl_SECLOG()

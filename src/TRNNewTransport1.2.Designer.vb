@@ -1,4 +1,0 @@
-Partial Class TRNNewTransport1
-    Inherits System.Windows.Forms.Form
-
-End Class

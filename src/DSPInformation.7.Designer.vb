@@ -1,4 +1,0 @@
-Partial Class DSPInformation
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class DSPNewImpound1
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -12,7 +12,7 @@ Partial Public Class DSPInformation
 		Dim SelLoc As Integer
 		Dim SelText As String = ""
 		Dim SelStart As Integer = 0
-		Dim SelTesxt As String = ""
+		Dim TypedText As String = ""
 		
 		' Skips while the form is being filled so loaded values do not trigger autocomplete.
 		If SubFormLoading = True Then
@@ -36,8 +36,8 @@ Partial Public Class DSPInformation
 		' the completion again.
 		NoEvents = True
 		SelText = ""
-		SelTesxt = ""
-		cboCAMPickup(SelLoc, SelText, SelStart, SelTesxt)
+		TypedText = ""
+		cboCAMPickup(SelLoc, SelText, SelStart, TypedText)
 		' A -2 result leaves the box untouched and returns with NoEvents still set, so further
 		' typing is ignored until the text is emptied or focus leaves.
 		If SelLoc = -2 Then
@@ -48,9 +48,9 @@ Partial Public Class DSPInformation
 		' NoEvents if the text it sees is empty.
 		NoEvents = True
 		TOWcboCAMPickup.Text = SelText
-		' When the completed text equals SelTesxt, the entry needs no more typing and focus moves
+		' When the completed text equals TypedText, the entry needs no more typing and focus moves
 		' to the next field.
-		If SelText = SelTesxt Then
+		If SelText = TypedText Then
 			TOWtxtPickupLocation.Focus()
 			Exit Sub
 		End If
@@ -125,7 +125,7 @@ Partial Public Class DSPInformation
 		Dim SelLoc As Integer
 		Dim SelText As String = ""
 		Dim SelStart As Integer = 0
-		Dim SelTesxt As String = ""
+		Dim TypedText As String = ""
 		
 		If SubFormLoading = True Then
 			Exit Sub
@@ -142,15 +142,15 @@ Partial Public Class DSPInformation
 		
 		NoEvents = True
 		SelText = ""
-		SelTesxt = ""
-		cboCAMDrop(SelLoc, SelText, SelStart, SelTesxt)
+		TypedText = ""
+		cboCAMDrop(SelLoc, SelText, SelStart, TypedText)
 		If SelLoc = -2 Then
 			Exit Sub
 		End If
 		TOWcboCAMDrop.SelectedIndex = SelLoc
 		NoEvents = True
 		TOWcboCAMDrop.Text = SelText
-		If SelText = SelTesxt Then
+		If SelText = TypedText Then
 			TOWtxtDropLocation.Focus()
 			Exit Sub
 		End If
@@ -214,7 +214,7 @@ Partial Public Class DSPInformation
 		Dim SelLoc As Integer
 		Dim SelText As String = ""
 		Dim SelStart As Integer = 0
-		Dim SelTesxt As String = ""
+		Dim TypedText As String = ""
 		
 		If SubFormLoading = True Then
 			Exit Sub
@@ -231,15 +231,15 @@ Partial Public Class DSPInformation
 		
 		NoEvents = True
 		SelText = ""
-		SelTesxt = ""
-		cboLoadCAM(SelLoc, SelText, SelStart, SelTesxt)
+		TypedText = ""
+		cboLoadCAM(SelLoc, SelText, SelStart, TypedText)
 		If SelLoc = -2 Then
 			Exit Sub
 		End If
 		TOWcboLoadCAM.SelectedIndex = SelLoc
 		NoEvents = True
 		TOWcboLoadCAM.Text = SelText
-		If SelText = SelTesxt Then
+		If SelText = TypedText Then
 			TOWbtnLoadLF.Focus()
 			Exit Sub
 		End If
@@ -264,7 +264,7 @@ Partial Public Class DSPInformation
 		Dim SelLoc As Integer
 		Dim SelText As String = ""
 		Dim SelStart As Integer = 0
-		Dim SelTesxt As String = ""
+		Dim TypedText As String = ""
 		
 		If SubFormLoading = True Then
 			Exit Sub
@@ -281,15 +281,15 @@ Partial Public Class DSPInformation
 		
 		NoEvents = True
 		SelText = ""
-		SelTesxt = ""
-		cboPAMPickup(SelLoc, SelText, SelStart, SelTesxt)
+		TypedText = ""
+		cboPAMPickup(SelLoc, SelText, SelStart, TypedText)
 		If SelLoc = -2 Then
 			Exit Sub
 		End If
 		TOWcboPAMPickup.SelectedIndex = SelLoc
 		NoEvents = True
 		TOWcboPAMPickup.Text = SelText
-		If SelText = SelTesxt Then
+		If SelText = TypedText Then
 			TOWtxtPickupLocation.Focus()
 			Exit Sub
 		End If
@@ -354,7 +354,7 @@ Partial Public Class DSPInformation
 		Dim SelLoc As Integer
 		Dim SelText As String = ""
 		Dim SelStart As Integer = 0
-		Dim SelTesxt As String = ""
+		Dim TypedText As String = ""
 		
 		If SubFormLoading = True Then
 			Exit Sub
@@ -371,15 +371,15 @@ Partial Public Class DSPInformation
 		
 		NoEvents = True
 		SelText = ""
-		SelTesxt = ""
-		cboPAMDrop(SelLoc, SelText, SelStart, SelTesxt)
+		TypedText = ""
+		cboPAMDrop(SelLoc, SelText, SelStart, TypedText)
 		If SelLoc = -2 Then
 			Exit Sub
 		End If
 		TOWcboPAMDrop.SelectedIndex = SelLoc
 		NoEvents = True
 		TOWcboPAMDrop.Text = SelText
-		If SelText = SelTesxt Then
+		If SelText = TypedText Then
 			TOWtxtDropLocation.Focus()
 			Exit Sub
 		End If
@@ -443,7 +443,7 @@ Partial Public Class DSPInformation
 		Dim SelLoc As Integer
 		Dim SelText As String = ""
 		Dim SelStart As Integer = 0
-		Dim SelTesxt As String = ""
+		Dim TypedText As String = ""
 		
 		If SubFormLoading = True Then
 			Exit Sub
@@ -460,15 +460,15 @@ Partial Public Class DSPInformation
 		
 		NoEvents = True
 		SelText = ""
-		SelTesxt = ""
-		cboLoadPAM(SelLoc, SelText, SelStart, SelTesxt)
+		TypedText = ""
+		cboLoadPAM(SelLoc, SelText, SelStart, TypedText)
 		If SelLoc = -2 Then
 			Exit Sub
 		End If
 		TOWcboLoadPAM.SelectedIndex = SelLoc
 		NoEvents = True
 		TOWcboLoadPAM.Text = SelText
-		If SelText = SelTesxt Then
+		If SelText = TypedText Then
 			TOWbtnLoadLF.Focus()
 			Exit Sub
 		End If
@@ -493,7 +493,7 @@ Partial Public Class DSPInformation
 		Dim SelLoc As Integer
 		Dim SelText As String = ""
 		Dim SelStart As Integer = 0
-		Dim SelTesxt As String = ""
+		Dim TypedText As String = ""
 		
 		If SubFormLoading = True Then
 			Exit Sub
@@ -510,15 +510,15 @@ Partial Public Class DSPInformation
 		
 		NoEvents = True
 		SelText = ""
-		SelTesxt = ""
-		cboTruck(SelLoc, SelText, SelStart, SelTesxt)
+		TypedText = ""
+		cboTruck(SelLoc, SelText, SelStart, TypedText)
 		If SelLoc = -2 Then
 			Exit Sub
 		End If
 		TOWcboTruck.SelectedIndex = SelLoc
 		NoEvents = True
 		TOWcboTruck.Text = SelText
-		If SelText = SelTesxt Then
+		If SelText = TypedText Then
 			TOWchkDriver.Focus()
 			Exit Sub
 		End If
@@ -571,7 +571,7 @@ Partial Public Class DSPInformation
 		Dim SelLoc As Integer
 		Dim SelText As String = ""
 		Dim SelStart As Integer = 0
-		Dim SelTesxt As String = ""
+		Dim TypedText As String = ""
 		
 		If SubFormLoading = True Then
 			Exit Sub
@@ -588,15 +588,15 @@ Partial Public Class DSPInformation
 		
 		NoEvents = True
 		SelText = ""
-		SelTesxt = ""
-		cboDriver(SelLoc, SelText, SelStart, SelTesxt)
+		TypedText = ""
+		cboDriver(SelLoc, SelText, SelStart, TypedText)
 		If SelLoc = -2 Then
 			Exit Sub
 		End If
 		TOWcboDriver.SelectedIndex = SelLoc
 		NoEvents = True
 		TOWcboDriver.Text = SelText
-		If SelText = SelTesxt Then
+		If SelText = TypedText Then
 			TOWchkTestMsg.Focus()
 			Exit Sub
 		End If

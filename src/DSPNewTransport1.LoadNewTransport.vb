@@ -158,12 +158,12 @@ Partial Public Class DSPNewTransport1
                 Dim DesignatedDateTime As New System.Text.StringBuilder
                 Dim TempDateTime As DateTime
                 TempDateTime = Now
-                DesignatedDateTime.Insert(0, Format$(CDate(TempDateTime), "yy"))
-                DesignatedDateTime.Append(Format$(CDate(TempDateTime), "MM"))
-                DesignatedDateTime.Append(Format$(CDate(TempDateTime), "dd"))
-                DesignatedDateTime.Append(Format$(CDate(TempDateTime), "HH"))
-                DesignatedDateTime.Append(Format$(CDate(TempDateTime), "mm"))
-                DesignatedDateTime.Append(Format$(CDate(TempDateTime), "ss"))
+                DesignatedDateTime.Insert(0, Format$(TempDateTime, "yy"))
+                DesignatedDateTime.Append(Format$(TempDateTime, "MM"))
+                DesignatedDateTime.Append(Format$(TempDateTime, "dd"))
+                DesignatedDateTime.Append(Format$(TempDateTime, "HH"))
+                DesignatedDateTime.Append(Format$(TempDateTime, "mm"))
+                DesignatedDateTime.Append(Format$(TempDateTime, "ss"))
                 txtInvoiceNumber.Text = DesignatedDateTime.ToString
             End If
         Catch ex As Exception

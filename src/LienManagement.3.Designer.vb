@@ -1,4 +1,0 @@
-Partial Class LienManagement
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class LienProcessing
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -35,9 +35,9 @@ Partial Public Class LienManagement
                 TowAdminGlobal.AppendSB(CStr(xCounter + 1) & " of " & CStr(MaxCount))
                 ' An empty list means this is the first code, so no leading "|" is written.
                 If TowAdminGlobal.PrintList_CA_280 = "" Then
-                    TowAdminGlobal.PrintList_CA_280 = CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                    TowAdminGlobal.PrintList_CA_280 = INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                 Else
-                    TowAdminGlobal.PrintList_CA_280 = TowAdminGlobal.PrintList_CA_280 & "|" & CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                    TowAdminGlobal.PrintList_CA_280 = TowAdminGlobal.PrintList_CA_280 & "|" & INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                 End If
                 xCounter = xCounter + 1
             Loop
@@ -111,7 +111,7 @@ Partial Public Class LienManagement
             '1. send all invoices to send to Print Manager.
             TowAdminGlobal.AppendSB(MaxCount.ToString & " Lien Sale Packets to Print")
             Do While xCounter < MaxCount
-                CurCode = CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                CurCode = INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                 ' Column 17 must hold a number and column 3 a date. Otherwise CDbl or CDate throws
                 ' outside any Try, the handler stops, and neither Save nor the counter release
                 ' runs.
@@ -175,7 +175,7 @@ Partial Public Class LienManagement
             ' The copies pass repeats the banding but leaves out the removal notice and the DMV
             ' report, so only the forms kept on file are queued again.
             Do While xCounter < MaxCount
-                CurCode = CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                CurCode = INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                 GrossAmount = CDbl(INVlvwImpoundList.CheckedItems(xCounter).SubItems(17).Text)
                 TowAdminGlobal.AppendSB("Printing Packet " & (xCounter + 1).ToString & " of " & MaxCount.ToString & " - " & CurCode)
 
@@ -259,7 +259,7 @@ Partial Public Class LienManagement
 
             TowAdminGlobal.AppendSB("Print Notice of Removal and Billing: " & MaxCount)
             Do While xCounter < MaxCount
-                CurCode = CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                CurCode = INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                 TowAdminGlobal.AppendSB("Printing " & (xCounter + 1).ToString & " of " & MaxCount.ToString & " - " & CurCode)
                 DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, CurCode, 1, "NOTICE OF REMOVAL AND BILLING", 0)
                 xCounter = xCounter + 1
@@ -326,9 +326,9 @@ Partial Public Class LienManagement
             Do While xCounter < MaxCount
                 TowAdminGlobal.AppendSB(CStr(xCounter + 1) & " of " & CStr(MaxCount))
                 If TowAdminGlobal.PrintList_CA_138 = "" Then
-                    TowAdminGlobal.PrintList_CA_138 = CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                    TowAdminGlobal.PrintList_CA_138 = INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                 Else
-                    TowAdminGlobal.PrintList_CA_138 = TowAdminGlobal.PrintList_CA_138 & "|" & CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                    TowAdminGlobal.PrintList_CA_138 = TowAdminGlobal.PrintList_CA_138 & "|" & INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                 End If
                 xCounter = xCounter + 1
             Loop
@@ -429,7 +429,7 @@ Partial Public Class LienManagement
 
                 Do While xCounter < xMaxCount
                     TowAdminGlobal.SplashProgress = xCounter + 1
-                    xCurCode = CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                    xCurCode = INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                     ' Mode 1 is passed here. The payment handlers pass 2 and 3 and otherwise write
                     ' the same report under the same file name prefix.
                     If GetBidData(xCurCode, 1) = True Then
@@ -514,7 +514,7 @@ Partial Public Class LienManagement
 
                 Do While xCounter < xMaxCount
                     TowAdminGlobal.SplashProgress = xCounter + 1
-                    xCurCode = CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                    xCurCode = INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                     ' Mode 2 is the only difference from the bid data handler above.
                     If GetBidData(xCurCode, 2) = True Then
                         BidUpFile.WriteLine(xCurCode & " : Success")
@@ -594,7 +594,7 @@ Partial Public Class LienManagement
 
                 Do While xCounter < xMaxCount
                     TowAdminGlobal.SplashProgress = xCounter + 1
-                    xCurCode = CStr(INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text)
+                    xCurCode = INVlvwImpoundList.CheckedItems(xCounter).SubItems(1).Text
                     ' Mode 3 is the only difference from the other two bid handlers.
                     If GetBidData(xCurCode, 3) = True Then
                         BidUpFile.WriteLine(xCurCode & " : Success")

@@ -354,7 +354,7 @@ Partial Public Class CA_DMV
         ' Requires a selected row. Its first column is the DLS row ID, the second the search ID
         ' and the third the invoice; both IDs must convert to Integer.
         Try
-            oWriteText.Write(ProcessDataFile_XML(CInt(FNDlvwSearchResults.SelectedItems(0).Text), CInt(FNDlvwSearchResults.SelectedItems(0).SubItems(1).Text), CStr(FNDlvwSearchResults.SelectedItems(0).SubItems(2).Text.ToString)))
+            oWriteText.Write(ProcessDataFile_XML(CInt(FNDlvwSearchResults.SelectedItems(0).Text), CInt(FNDlvwSearchResults.SelectedItems(0).SubItems(1).Text), FNDlvwSearchResults.SelectedItems(0).SubItems(2).Text))
         Catch exW As Exception
             AppendSB(Me.Name.ToString & ": XMLOutput") : AppendSB("Message: " & exW.Message) : AppendSB("Stack: " & exW.StackTrace) : LogGSB()
             ProcessingPause = True : SplashPause = True : MsgBox("An error has been detected: " & vbCrLf & vbCrLf & exW.Message, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error") : SplashPause = False : ProcessingPause = False

@@ -410,25 +410,25 @@ Partial Public Class CA_DMV
                 End If
 
                 newOrders.DL_Order = New DL_Orders.DL_OrdersDL_Order() {newOrder}
-                Dim ccsDtb_Origin_D30 As String
+                Dim loginPassword As String
                 ' An empty new password is passed so the send does not ask for a password change.
-                Dim Password As String = ""
-                Dim ccsDtb_Acct_D30 As String
-                Dim ccsDtb_User_D30 As String
+                Dim newPassword As String = ""
+                Dim loginAcctID As String
+                Dim loginUserID As String
                 Dim lAPIRetVal As Integer
 
                 If Not UseTestAlletix Then
-                    ccsDtb_Origin_D30 = DLXMLAuthorization.Password
-                    ccsDtb_Acct_D30 = DLXMLAuthorization.AcctID
-                    ccsDtb_User_D30 = DLXMLAuthorization.UserID
+                    loginPassword = DLXMLAuthorization.Password
+                    loginAcctID = DLXMLAuthorization.AcctID
+                    loginUserID = DLXMLAuthorization.UserID
                 Else
-                    ccsDtb_Origin_D30 = DLXMLAuthorizationQA.Password
-                    ccsDtb_Acct_D30 = DLXMLAuthorizationQA.AcctID
-                    ccsDtb_User_D30 = DLXMLAuthorizationQA.UserID
+                    loginPassword = DLXMLAuthorizationQA.Password
+                    loginAcctID = DLXMLAuthorizationQA.AcctID
+                    loginUserID = DLXMLAuthorizationQA.UserID
                 End If
 
                 Try
-                    lAPIRetVal = SendOrder(ccsDtb_Acct_D30, ccsDtb_User_D30, ccsDtb_Origin_D30, Password, newOrders, DLXMLDoc)
+                    lAPIRetVal = SendOrder(loginAcctID, loginUserID, loginPassword, newPassword, newOrders, DLXMLDoc)
                 Catch ex As Exception
                     AppendSB(Me.Name.ToString & ": TestDLinkConnection")
                     AppendSB("Message: " & ex.Message)

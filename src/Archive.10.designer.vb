@@ -1,4 +1,0 @@
-Partial Class Archive
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class CalculatorMileage
-    Inherits System.Windows.Forms.Form
-
-End Class

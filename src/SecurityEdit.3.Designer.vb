@@ -1,4 +1,0 @@
-Partial Class SecurityEdit
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class DB_Parameters
-    Inherits System.Windows.Forms.Form
-
-End Class

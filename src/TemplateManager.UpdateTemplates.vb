@@ -185,7 +185,7 @@ Partial Public Class TemplateManager
 #Region "Update"
 #Region "              tbl_TEMPLATE_IMPOUNDS"
     Private Function Update_tbl_TEMPLATE_IMPOUNDS(AffectedField As String, NewValue As String, WhereClause As String, MyIsDate As Boolean) As Integer
-        Dim NumberOfSmeggers As New Integer
+        Dim RowsAffected As New Integer
         'Function Purpose:      Updates tbl_TEMPLATE_IMPOUNDS Table
         Try
             DBLockedRetry = 0
@@ -215,8 +215,8 @@ Partial Public Class TemplateManager
                                 DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_IMPOUNDS " & "SET " & AffectedField & " = " & NewValue & WhereClause
                             End If
                     End Select
-                    NumberOfSmeggers = DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.ExecuteNonQuery()
-                    Return NumberOfSmeggers
+                    RowsAffected = DA_tbl_TEMPLATE_IMPOUNDS.UpdateCommand.ExecuteNonQuery()
+                    Return RowsAffected
                 Catch ex As Exception
                     If DBException(ex.Message.ToString) Then
                         If DBLockedRetry >= 5 Then
@@ -275,12 +275,12 @@ Partial Public Class TemplateManager
             ProcessingPause = False
             AppendSB("Load Dataset Failed")
         End If
-        Return NumberOfSmeggers
+        Return RowsAffected
     End Function
 #End Region
 #Region "              tbl_TEMPLATE_TRANSPORTS"
     Private Function Update_tbl_TEMPLATE_TRANSPORTS(AffectedField As String, NewValue As String, WhereClause As String, MyIsDate As Boolean) As Integer
-        Dim NumberOfSmeggers As New Integer
+        Dim RowsAffected As New Integer
         'Function Purpose:      Updates tbl_TEMPLATE_TRANSPORTS Table
         Try
             DBLockedRetry = 0
@@ -310,8 +310,8 @@ Partial Public Class TemplateManager
                                 DA_tbl_TEMPLATE_TRANSPORTS.UpdateCommand.CommandText = "UPDATE tbl_TEMPLATE_TRANSPORTS " & "SET " & AffectedField & " = " & NewValue & WhereClause
                             End If
                     End Select
-                    NumberOfSmeggers = DA_tbl_TEMPLATE_TRANSPORTS.UpdateCommand.ExecuteNonQuery()
-                    Return NumberOfSmeggers
+                    RowsAffected = DA_tbl_TEMPLATE_TRANSPORTS.UpdateCommand.ExecuteNonQuery()
+                    Return RowsAffected
                 Catch ex As Exception
                     If DBException(ex.Message.ToString) Then
                         If DBLockedRetry >= 5 Then
@@ -370,7 +370,7 @@ Partial Public Class TemplateManager
             ProcessingPause = False
             AppendSB("Load Dataset Failed")
         End If
-        Return NumberOfSmeggers
+        Return RowsAffected
     End Function
 #End Region
 #End Region

@@ -241,10 +241,10 @@ Partial Public Class Security
         GlobalSecSubject = "TA Security Log - Tow Administrator Security Change"
 
         'check security to make sure this is an adminstrator
-        Dim ThandleXExRe As New ClassResourceThreads(19, "SECURITY", #1/1/1901#)
-        ThandleXExRe.Start()
+        Dim SecurityLogThread As New ClassResourceThreads(19, "SECURITY", #1/1/1901#)
+        SecurityLogThread.Start()
         ' This only drops the local reference.
-        ThandleXExRe = Nothing
+        SecurityLogThread = Nothing
 
         Dim form As New SecurityAdd
         form.ShowDialog(Me)
@@ -270,9 +270,9 @@ Partial Public Class Security
             GlobalSecSubject = "TA Security Log - Tow Administrator Security Change"
 
             'check security to make sure this is an adminstrator
-            Dim ThandleXExRe As New ClassResourceThreads(19, "SECURITY", #1/1/1901#)
-            ThandleXExRe.Start()
-            ThandleXExRe = Nothing
+            Dim SecurityLogThread As New ClassResourceThreads(19, "SECURITY", #1/1/1901#)
+            SecurityLogThread.Start()
+            SecurityLogThread = Nothing
 
             Dim form As New SecurityEdit
             form.ShowDialog(Me)
@@ -296,9 +296,9 @@ Partial Public Class Security
             GlobalSecSubject = "TA Security Log - Tow Administrator Security Change"
 
             'check security to make sure this is an adminstrator
-            Dim ThandleXExRe As New ClassResourceThreads(19, "SECURITY", #1/1/1901#)
-            ThandleXExRe.Start()
-            ThandleXExRe = Nothing
+            Dim SecurityLogThread As New ClassResourceThreads(19, "SECURITY", #1/1/1901#)
+            SecurityLogThread.Start()
+            SecurityLogThread = Nothing
 
             Dim form As New SecurityDelete
             form.ShowDialog(Me)

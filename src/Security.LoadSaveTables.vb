@@ -117,7 +117,7 @@ Partial Public Class Security
         If DBLockedProceed Then
             ' Counts through the form's binding manager, so the result is the number of rows the
             ' bound list exposes, not a direct table count.
-            Return CInt(BindingContext.Item(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Count)
+            Return BindingContext.Item(DS_tbl_EMPLOYEE1, "tbl_EMPLOYEE").Count
         Else
             Return 0
         End If
@@ -224,7 +224,7 @@ Partial Public Class Security
 
         ' Returns the bound row count even when the user declined to wait. If the lock came from
         ' CheckDBConnection, Clear was never reached, so earlier rows are still counted.
-        Return CInt(BindingContext.Item(DS_tbl_COMPANY_INFO1, "tbl_COMPANY_INFO").Count)
+        Return BindingContext.Item(DS_tbl_COMPANY_INFO1, "tbl_COMPANY_INFO").Count
     End Function
 
 #End Region

@@ -23,7 +23,7 @@ Partial Public Class Security
 
         ' GlobalSecSB and GlobalSecSubject are filled before this thread is started. Keep them
         ' ahead of the Start call.
-        DirectCast(New ClassResourceThreads(19, "SECURITY", #1/1/1901#), ClassResourceThreads).Start()
+        Call New ClassResourceThreads(19, "SECURITY", #1/1/1901#).Start()
 
         Dim boolVerify As System.Boolean = True
 
@@ -251,7 +251,7 @@ Partial Public Class Security
                     TowAdminGlobal.GlobalSecSB.Append(TowAdminGlobal.Security_Alias & " has ACTIVATED Tow Administrator Security. Their current Administrative access level is: " & TowAdminGlobal.Security_Security.ToString)
                     TowAdminGlobal.GlobalSecSubject = "TA Security Log - Tow Administrator Security Activation Change"
 
-                    DirectCast(New ClassResourceThreads(19, "SECURITY", #1/1/1901#), ClassResourceThreads).Start()
+                    Call New ClassResourceThreads(19, "SECURITY", #1/1/1901#).Start()
 
                     ' The arguments are passed as new value "TRUE" and old value "FALSE". The
                     ' disable branch swaps them.
@@ -296,7 +296,7 @@ Partial Public Class Security
                     TowAdminGlobal.GlobalSecSB.Append(TowAdminGlobal.Security_Alias & " has DEACTIVATED Tow Administrator Security. Their current Administrative access level is: " & TowAdminGlobal.Security_Security.ToString)
                     TowAdminGlobal.GlobalSecSubject = "TA Security Log - Tow Administrator Security Activation Change"
 
-                    DirectCast(New ClassResourceThreads(19, "SECURITY", #1/1/1901#), ClassResourceThreads).Start()
+                    Call New ClassResourceThreads(19, "SECURITY", #1/1/1901#).Start()
 
                     GlobalAdd_tbl_SECLOG(TowAdminGlobal.Security_Alias, Now.ToString, "SECURITY_ACTIVATE", "FALSE", "TRUE", "tbl_SECURITY", TowAdminGlobal.Security_Alias)
 

@@ -193,8 +193,8 @@ Partial Public Class PropertyManager
             ' The list is then reloaded whatever the dialog did.
             RowID = PAMIPInvoice
             IPType = "PAM"
-            Dim Thing As New IPAdd
-            Thing.ShowDialog(Me)
+            Dim AgentDialog As New IPAdd
+            AgentDialog.ShowDialog(Me)
             ' Single quotes are doubled so the value stays one SQL string literal. For example,
             ' AB'1 becomes AB''1. Only rows of type PAM are listed.
             DA_IP.SelectCommand.CommandText = "SELECT IP_ADDRESS, IP_CITY, IP_ID, IP_NAME, IP_NOTES, IP_PHONE, IP_STATE, IP_TYPE, IP_ZIP, IP_INVOICE_NUMBER FROM tbl_INTERESTED_PARTIES WHERE IP_INVOICE_NUMBER = '" & Replace(PAMIPInvoice, "'", "''") & "' AND IP_TYPE = 'PAM'"
@@ -210,8 +210,8 @@ Partial Public Class PropertyManager
         IPType = "PAM"
         ' The first column of the selected item is passed on as the row id.
         RowID = PAMlvwIP.SelectedItems(0).Text
-        Dim Thing As New IPEdit
-        Thing.ShowDialog(Me)
+        Dim AgentDialog As New IPEdit
+        AgentDialog.ShowDialog(Me)
         DA_IP.SelectCommand.CommandText = "SELECT IP_ADDRESS, IP_CITY, IP_ID, IP_NAME, IP_NOTES, IP_PHONE, IP_STATE, IP_TYPE, IP_ZIP, IP_INVOICE_NUMBER FROM tbl_INTERESTED_PARTIES WHERE IP_INVOICE_NUMBER = '" & Replace(PAMIPInvoice, "'", "''") & "' AND IP_TYPE = 'PAM'"
         FillIPListView()
     End Sub
@@ -223,8 +223,8 @@ Partial Public Class PropertyManager
         End If
         IPType = "PAM"
         RowID = PAMlvwIP.SelectedItems(0).Text
-        Dim Thing As New IPDelete
-        Thing.ShowDialog(Me)
+        Dim AgentDialog As New IPDelete
+        AgentDialog.ShowDialog(Me)
         DA_IP.SelectCommand.CommandText = "SELECT IP_ADDRESS, IP_CITY, IP_ID, IP_NAME, IP_NOTES, IP_PHONE, IP_STATE, IP_TYPE, IP_ZIP, IP_INVOICE_NUMBER FROM tbl_INTERESTED_PARTIES WHERE IP_INVOICE_NUMBER = '" & Replace(PAMIPInvoice, "'", "''") & "' AND IP_TYPE = 'PAM'"
         FillIPListView()
     End Sub

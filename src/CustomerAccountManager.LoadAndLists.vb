@@ -228,26 +228,26 @@ Partial Public Class CustomerAccountManager
             End Try
             'Write Text
             If System.IO.File.Exists(TAFiles(True, "CAM", "", True) & CAMLFInvoice & "\Comments.txt") = True Then
-                Dim stringy As New System.Text.StringBuilder
+                Dim tempName As New System.Text.StringBuilder
                 Dim NowDateTime As DateTime = Now
                 ' The alternate name is day, hour, minute and second only. For example, the 14th
                 ' at 09:05:30 gives "14090530_Comments.txt". No month or year is included, so a
                 ' name already in use gets a number added, such as "14090530_2_Comments.txt".
-                stringy.Insert(0, Format(NowDateTime, "dd"))
-                stringy.Append(Format(NowDateTime, "HH"))
-                stringy.Append(Format(NowDateTime, "mm"))
-                stringy.Append(Format(NowDateTime, "ss"))
-                Dim StampName As String = stringy.ToString
+                tempName.Insert(0, Format(NowDateTime, "dd"))
+                tempName.Append(Format(NowDateTime, "HH"))
+                tempName.Append(Format(NowDateTime, "mm"))
+                tempName.Append(Format(NowDateTime, "ss"))
+                Dim StampName As String = tempName.ToString
                 Dim CopyNumber As Integer = 1
-                Do While System.IO.File.Exists(TAFiles(True, "CAM", "", True) & CAMLFInvoice & "\" & stringy.ToString & "_Comments.txt")
+                Do While System.IO.File.Exists(TAFiles(True, "CAM", "", True) & CAMLFInvoice & "\" & tempName.ToString & "_Comments.txt")
                     CopyNumber += 1
-                    stringy.Length = 0
-                    stringy.Append(StampName & "_" & CopyNumber.ToString)
+                    tempName.Length = 0
+                    tempName.Append(StampName & "_" & CopyNumber.ToString)
                 Loop
-                Dim SaveFile As New System.IO.StreamWriter(TAFiles(True, "CAM", "", True) & CAMLFInvoice & "\" & stringy.ToString & "_Comments.txt", False)
+                Dim SaveFile As New System.IO.StreamWriter(TAFiles(True, "CAM", "", True) & CAMLFInvoice & "\" & tempName.ToString & "_Comments.txt", False)
                 SaveFile.Write(CAMtxtComments.Text.ToString)
                 SaveFile.Close()
-                CAMlblLinkedFileNameData.Text = stringy.ToString & "_Comments.txt"
+                CAMlblLinkedFileNameData.Text = tempName.ToString & "_Comments.txt"
             Else
                 Dim SaveFile As New System.IO.StreamWriter(TAFiles(True, "CAM", "", True) & CAMLFInvoice & "\Comments.txt", False)
                 SaveFile.Write(CAMtxtComments.Text.ToString)

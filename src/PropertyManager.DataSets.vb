@@ -83,8 +83,8 @@ Partial Public Class PropertyManager
         If DBLockedProceed = True Then
             'Using Subform Item for pass through statements
             If PAMlblInactiveData.Text = "" Then PAMchkInactive.Checked = False Else PAMchkInactive.Checked = PAMlblInactiveData.Text
-            If PAMlblEffectiveDateData.Text = "" Then : ElseIf PAMlblEffectiveDateData.Text = #1/1/1901# Then : Else : PAMdtpEffective.Value = CDate(PAMlblEffectiveDateData.Text) : End If
-            If PAMlblRenewalDateData.Text = "" Then : ElseIf PAMlblRenewalDateData.Text = #1/1/1901# Then : Else : PAMdtpRenewal.Value = CDate(PAMlblRenewalDateData.Text) : End If
+            If PAMlblEffectiveDateData.Text = "" Then : ElseIf PAMlblEffectiveDateData.Text = NullDate Then : Else : PAMdtpEffective.Value = CDate(PAMlblEffectiveDateData.Text) : End If
+            If PAMlblRenewalDateData.Text = "" Then : ElseIf PAMlblRenewalDateData.Text = NullDate Then : Else : PAMdtpRenewal.Value = CDate(PAMlblRenewalDateData.Text) : End If
         End If
         LogGSB()
 
@@ -318,8 +318,8 @@ Partial Public Class PropertyManager
                 MsgBox("This Account Code/Number already exists.", MsgBoxStyle.OkOnly, "Account Code Already Exists")
                 ExitEdit()
                 If PAMlblInactiveData.Text = "" Then PAMchkInactive.Checked = False Else PAMchkInactive.Checked = PAMlblInactiveData.Text
-                If PAMlblEffectiveDateData.Text = "" Then : ElseIf PAMlblEffectiveDateData.Text = #1/1/1901# Then : Else : PAMdtpEffective.Value = CDate(PAMlblEffectiveDateData.Text) : End If
-                If PAMlblRenewalDateData.Text = "" Then : ElseIf PAMlblRenewalDateData.Text = #1/1/1901# Then : Else : PAMdtpRenewal.Value = CDate(PAMlblRenewalDateData.Text) : End If
+                If PAMlblEffectiveDateData.Text = "" Then : ElseIf PAMlblEffectiveDateData.Text = NullDate Then : Else : PAMdtpEffective.Value = CDate(PAMlblEffectiveDateData.Text) : End If
+                If PAMlblRenewalDateData.Text = "" Then : ElseIf PAMlblRenewalDateData.Text = NullDate Then : Else : PAMdtpRenewal.Value = CDate(PAMlblRenewalDateData.Text) : End If
                 DA_IP.SelectCommand.CommandText = "SELECT IP_ADDRESS, IP_CITY, IP_ID, IP_NAME, IP_NOTES, IP_PHONE, IP_STATE, IP_TYPE, IP_ZIP, IP_INVOICE_NUMBER FROM tbl_INTERESTED_PARTIES WHERE IP_INVOICE_NUMBER = '" & SQLStringPrepSQL(PAMIPInvoice) & "' AND IP_TYPE = 'PAM'"
                 FillIPListView()
                 DA_Linked_Files.SelectCommand.CommandText = "SELECT LINKED_FILE_ID, LINKED_FILE_INVOICE_NUMBER, LINKED_FILE_LOCATION, LINKED_FILE_NAME, LINKED_FILE_TYPE FROM tbl_LINKED_FILES WHERE LINKED_FILE_INVOICE_NUMBER = '" & SQLStringPrepSQL(PAMLFInvoice) & "' AND LINKED_FILE_TYPE = 'PAM'"

@@ -25,7 +25,7 @@ Partial Public Class PropertyManager
                 ListItemHouse.SubItems.Add(DS_tbl_PROPERTY1.tbl_PROPERTY(i).PROPERTY_BILLING_NAME.ToString())
                 ' 1/1/1901 marks an unset date, so it is shown as NONE rather than as a real date.
                 ' The renewal column below follows the same rule.
-                If LTStartDate = #1/1/1901# Then
+                If LTStartDate = NullDate Then
 
                     ListItemHouse.SubItems.Add("NONE")
 
@@ -34,7 +34,7 @@ Partial Public Class PropertyManager
                     ListItemHouse.SubItems.Add(FormatDateTime(CDate(DS_tbl_PROPERTY1.tbl_PROPERTY(i).PROPERTY_EFFECTIVE_DATE.ToString()), DateFormat.ShortDate))
 
                 End If
-                If LTRenewDate = #1/1/1901# Then
+                If LTRenewDate = NullDate Then
 
                     ListItemHouse.SubItems.Add("NONE")
 
@@ -453,13 +453,13 @@ Partial Public Class PropertyManager
                 ' branches leave the picker unchanged when the stored date is blank or the
                 ' 1/1/1901 marker.
                 If PAMlblEffectiveDateData.Text = "" Then
-                ElseIf CDate(PAMlblEffectiveDateData.Text) = #1/1/1901# Then
+                ElseIf CDate(PAMlblEffectiveDateData.Text) = NullDate Then
                 Else
                     PAMdtpEffective.Value = CDate(PAMlblEffectiveDateData.Text)
                 End If
 
                 If PAMlblRenewalDateData.Text = "" Then
-                ElseIf CDate(PAMlblRenewalDateData.Text) = #1/1/1901# Then
+                ElseIf CDate(PAMlblRenewalDateData.Text) = NullDate Then
                 Else
                     PAMdtpRenewal.Value = CDate(PAMlblRenewalDateData.Text)
                 End If

@@ -232,8 +232,8 @@ Partial Public Class PropertyManager
     Private Sub NoNulls()
         Dim tempValue As Boolean = TowAdminGlobal.NoEvents
         TowAdminGlobal.NoEvents = True
-        If PAMlblEffectiveDateData.Text = "" Then PAMlblEffectiveDateData.Text = #1/1/1901#
-        If PAMlblRenewalDateData.Text = "" Then PAMlblRenewalDateData.Text = #1/1/1901#
+        If PAMlblEffectiveDateData.Text = "" Then PAMlblEffectiveDateData.Text = NullDate
+        If PAMlblRenewalDateData.Text = "" Then PAMlblRenewalDateData.Text = NullDate
         If PAMlblInactiveData.Text = "" Then PAMlblInactiveData.Text = "False"
         If PAMtxtBaseRate.Text = "" Then PAMtxtBaseRate.Text = 0
         If PAMtxtDailyRate.Text = "" Then PAMtxtDailyRate.Text = 0

@@ -410,14 +410,14 @@ Partial Public Class PropertyManager
                 OutputSB.Append(DS_tbl_PROPERTY1.tbl_PROPERTY(AddCNT).PROPERTY_BILLING_NAME.ToString)
                 OutputSB.Append(",")
                 'Prevent any unfilled dates from showing [1/1/1901 12:00:00 AM]
-                If EffectiveDate = #1/1/1901# Then
+                If EffectiveDate = NullDate Then
                     OutputSB.Append("NONE")
                     OutputSB.Append(",")
                 Else
                     OutputSB.Append(FormatDateTime(CDate(DS_tbl_PROPERTY1.tbl_PROPERTY(AddCNT).PROPERTY_EFFECTIVE_DATE.ToString), DateFormat.ShortDate))
                     OutputSB.Append(",")
                 End If
-                If RenewalDate = #1/1/1901# Then
+                If RenewalDate = NullDate Then
                     OutputSB.Append("NONE")
                     OutputSB.Append(",")
                 Else
@@ -659,7 +659,7 @@ Partial Public Class PropertyManager
                         ' 1/1/1901 marks an unset date. For that value, or an empty label, the
                         ' picker keeps its current value. The empty check comes first because
                         ' CDate("") throws.
-                        If CDate(PAMlblEffectiveDateData.Text) = #1/1/1901# Then
+                        If CDate(PAMlblEffectiveDateData.Text) = NullDate Then
                         Else
                             PAMdtpEffective.Value = CDate(PAMlblEffectiveDateData.Text)
                         End If
@@ -667,7 +667,7 @@ Partial Public Class PropertyManager
 
                     If PAMlblRenewalDateData.Text = "" Then
                     Else
-                        If CDate(PAMlblRenewalDateData.Text) = #1/1/1901# Then
+                        If CDate(PAMlblRenewalDateData.Text) = NullDate Then
                         Else
                             PAMdtpRenewal.Value = CDate(PAMlblRenewalDateData.Text)
                         End If

@@ -1,4 +1,0 @@
-Partial Class PrintManager
-    Inherits System.Windows.Forms.Form
-
-End Class

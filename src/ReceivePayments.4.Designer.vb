@@ -1,4 +1,0 @@
-Partial Class ReceivePayments
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class BillingSoA
-    Inherits System.Windows.Forms.Form
-
-End Class

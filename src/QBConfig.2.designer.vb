@@ -1,4 +1,0 @@
-Partial Class QBConfig
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class QBMain
-    Inherits System.Windows.Forms.Form
-
-End Class

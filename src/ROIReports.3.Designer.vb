@@ -1,4 +1,0 @@
-Partial Class ROIReports
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -38,19 +38,19 @@ Partial Public Class Reporting
 
 
         If foundRecords Then
-            Dim _dbtrxdd As String = ""
-            Dim tsib As String = ""
-            Dim ttbt As String = ""
-            Dim ttac As String = ""
-            Dim ttsa As String = ""
-            Dim ttwp As String = ""
-            Dim ttdi As String = ""
-            Dim ttdc As String = ""
+            Dim ZoneCode As String = ""
+            Dim VehicleLicense As String = ""
+            Dim VehicleVIN As String = ""
+            Dim VehicleMake As String = ""
+            Dim VehicleModel As String = ""
+            Dim VehicleColor As String = ""
+            Dim BillingName As String = ""
+            Dim TruckNumber As String = ""
 
-            Dim rnum As String = ""
-            Dim df As String = ""
-            Dim dz As String = ""
-            Dim tt As String = ""
+            Dim AcctCode As String = ""
+            Dim PDCode As String = ""
+            Dim ReasonCode As String = ""
+            Dim DeptCode As String = ""
             Dim CallNumber As String = ""
 
             Dim DriverName As String = ""
@@ -133,7 +133,7 @@ Partial Public Class Reporting
                 Me.BindingContext(Me.DS_tbl_DISPATCH1, "tbl_DISPATCH").Position = 0
 
                 While i < numrows
-                    GetDSPFindData(i, CallNumber, tsib, ttbt, ttac, ttsa, ttwp, ttdi, RequestedPickupTime, SceneArrivalTime, DropTime, SceneDepartureTime, CallReceived, CallDispatched, rnum, df, dz, tt, _dbtrxdd, ttdc, DriverName, PickupLocation, DropLocation, AgencyName, ExtraInfo)
+                    GetDSPFindData(i, CallNumber, VehicleLicense, VehicleVIN, VehicleMake, VehicleModel, VehicleColor, BillingName, RequestedPickupTime, SceneArrivalTime, DropTime, SceneDepartureTime, CallReceived, CallDispatched, AcctCode, PDCode, ReasonCode, DeptCode, ZoneCode, TruckNumber, DriverName, PickupLocation, DropLocation, AgencyName, ExtraInfo)
 
                     ' Fields are written without quotes. The pickup and drop locations have their
                     ' commas removed, but a comma inside any other value splits it into an extra
@@ -182,39 +182,39 @@ Partial Public Class Reporting
                     End If
                     sb.Append(",")
                     ' The row fields go out in header order, not in the order GetDSPFindData takes
-                    ' them. ttdc lands under TRUCK, rnum under ACCOUNT CODE, df under PD CODE, dz
-                    ' under REASON CODE, tt under DEPARTMENT, _dbtrxdd under ZONE, and tsib
-                    ' through ttdi under LICENSE NUMBER through BILLING NAME. Keep this order in
+                    ' them. TruckNumber lands under TRUCK, AcctCode under ACCOUNT CODE, PDCode under PD CODE, ReasonCode
+                    ' under REASON CODE, DeptCode under DEPARTMENT, ZoneCode under ZONE, and VehicleLicense
+                    ' through BillingName under LICENSE NUMBER through BILLING NAME. Keep this order in
                     ' step with the header block.
-                    sb.Append(ttdc)
+                    sb.Append(TruckNumber)
                     sb.Append(",")
                     sb.Append(DriverName)
                     sb.Append(",")
-                    sb.Append(rnum)
+                    sb.Append(AcctCode)
                     sb.Append(",")
-                    sb.Append(df)
+                    sb.Append(PDCode)
                     sb.Append(",")
-                    sb.Append(dz)
+                    sb.Append(ReasonCode)
                     sb.Append(",")
-                    sb.Append(tt)
+                    sb.Append(DeptCode)
                     sb.Append(",")
-                    sb.Append(_dbtrxdd)
+                    sb.Append(ZoneCode)
                     sb.Append(",")
                     sb.Append(RemoveComma(PickupLocation))
                     sb.Append(",")
                     sb.Append(RemoveComma(DropLocation))
                     sb.Append(",")
-                    sb.Append(tsib)
+                    sb.Append(VehicleLicense)
                     sb.Append(",")
-                    sb.Append(ttbt)
+                    sb.Append(VehicleVIN)
                     sb.Append(",")
-                    sb.Append(ttac)
+                    sb.Append(VehicleMake)
                     sb.Append(",")
-                    sb.Append(ttsa)
+                    sb.Append(VehicleModel)
                     sb.Append(",")
-                    sb.Append(ttwp)
+                    sb.Append(VehicleColor)
                     sb.Append(",")
-                    sb.Append(ttdi)
+                    sb.Append(BillingName)
                     sb.Append(",")
                     sb.Append(AgencyName)
                     sb.Append(vbNewLine)

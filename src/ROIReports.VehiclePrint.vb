@@ -95,12 +95,12 @@ Partial Public Class ROIReports
             AppendSB("View Vehicle ROI Report...")
 
             Try
-                Dim StartT As String
-                Dim LoadT As String
-                Dim UnloadT As String
-                Dim TransT As String
-                Dim EVTW As String
-                Dim ONS As String
+                Dim StartDay As String
+                Dim StartMonth As String
+                Dim StartYear As String
+                Dim EndDay As String
+                Dim EndMonth As String
+                Dim EndYear As String
 
                 Dim CountRecordTruck As Integer
                 Dim CounterTruck As Integer
@@ -120,7 +120,7 @@ Partial Public Class ROIReports
                 Dim TruckMilesHour As Single
                 Dim TruckImpoundStart As Date
                 Dim TruckImpoundEnd As Date
-                Dim TruckAgencyFlet As Boolean
+                Dim TruckAgencyFlat As Boolean
 
                 Dim TruckExpenditures As Single
 
@@ -132,28 +132,28 @@ Partial Public Class ROIReports
                 DS_ROI_Truck1.Clear()
                 DS_ROI_Truck_Impound1.Clear()
                 DS_ROI_Truck_Transport1.Clear()
-                ' StartT, LoadT and UnloadT hold the day, month and year of the start date.
-                ' TransT, EVTW and ONS hold the same parts of the end date.
-                StartT = DatePart(DateInterval.Day, VEHdtpStart.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-                LoadT = DatePart(DateInterval.Month, VEHdtpStart.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-                UnloadT = DatePart(DateInterval.Year, VEHdtpStart.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-                TransT = DatePart(DateInterval.Day, VEHdtpEnd.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-                EVTW = DatePart(DateInterval.Month, VEHdtpEnd.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-                ONS = DatePart(DateInterval.Year, VEHdtpEnd.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                ' StartDay, StartMonth and StartYear hold the day, month and year of the start date.
+                ' EndDay, EndMonth and EndYear hold the same parts of the end date.
+                StartDay = DatePart(DateInterval.Day, VEHdtpStart.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                StartMonth = DatePart(DateInterval.Month, VEHdtpStart.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                StartYear = DatePart(DateInterval.Year, VEHdtpStart.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                EndDay = DatePart(DateInterval.Day, VEHdtpEnd.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                EndMonth = DatePart(DateInterval.Month, VEHdtpEnd.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+                EndYear = DatePart(DateInterval.Year, VEHdtpEnd.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                 ' Day and month are padded to two digits so that start and end form fixed-width
                 ' yyyyMMdd keys. Example: 5 March 2024 becomes "20240305". Then string BETWEEN
                 ' matches date order and includes both end days whatever their time of day.
-                If CDbl(StartT) < 10 Then
-                    StartT = "0" & StartT
+                If CDbl(StartDay) < 10 Then
+                    StartDay = "0" & StartDay
                 End If
-                If CDbl(LoadT) < 10 Then
-                    LoadT = "0" & LoadT
+                If CDbl(StartMonth) < 10 Then
+                    StartMonth = "0" & StartMonth
                 End If
-                If CDbl(TransT) < 10 Then
-                    TransT = "0" & TransT
+                If CDbl(EndDay) < 10 Then
+                    EndDay = "0" & EndDay
                 End If
-                If CDbl(EVTW) < 10 Then
-                    EVTW = "0" & EVTW
+                If CDbl(EndMonth) < 10 Then
+                    EndMonth = "0" & EndMonth
                 End If
 
                 Select Case SQL_DatabaseType
@@ -162,20 +162,20 @@ Partial Public Class ROIReports
                         ' key values use, so both sides compare as equal-width strings.
                         DA_ROI_Truck_Impound.SelectCommand.CommandText = "SELECT TRUCK_NUMBER, INVOICE_NUMBER, AGENCY_HOURLY_RATE, TOTAL_CHARGE, PAYMENT_BASE_AMOUNT, IMPOUND_START, IMPOUND_END, PICKUP_DISTANCE, DROP_DISTANCE, PICKUP_RATE, DROP_RATE, AGENCY_NAME, AGENCY_FLAT FROM qry_IMPOUND_INFO " &
                                                                          "WHERE (FORMAT(YEAR(IMPOUND_END), '000#') & FORMAT(MONTH(IMPOUND_END), '0#') & FORMAT(DAY(IMPOUND_END), '0#')) BETWEEN '" &
-                                                                         UnloadT & LoadT & StartT & "' AND '" &
-                                                                         ONS & EVTW & TransT & "'"
+                                                                         StartYear & StartMonth & StartDay & "' AND '" &
+                                                                         EndYear & EndMonth & EndDay & "'"
                     Case "SQL"
                         ' Style 112 of CONVERT gives yyyymmdd, the same shape as the key built
                         ' above.
                         DA_ROI_Truck_Impound.SelectCommand.CommandText = "SELECT TRUCK_NUMBER, INVOICE_NUMBER, AGENCY_HOURLY_RATE, TOTAL_CHARGE, PAYMENT_BASE_AMOUNT, IMPOUND_START, IMPOUND_END, PICKUP_DISTANCE, DROP_DISTANCE, PICKUP_RATE, DROP_RATE, AGENCY_NAME, AGENCY_FLAT FROM qry_IMPOUND_INFO " &
                                                                          "WHERE (CONVERT(VARCHAR, IMPOUND_END, 112)) BETWEEN '" &
-                                                                         UnloadT & LoadT & StartT & "' AND '" &
-                                                                         ONS & EVTW & TransT & "'"
+                                                                         StartYear & StartMonth & StartDay & "' AND '" &
+                                                                         EndYear & EndMonth & EndDay & "'"
                     Case Else
                         DA_ROI_Truck_Impound.SelectCommand.CommandText = "SELECT TRUCK_NUMBER, INVOICE_NUMBER, AGENCY_HOURLY_RATE, TOTAL_CHARGE, PAYMENT_BASE_AMOUNT, IMPOUND_START, IMPOUND_END, PICKUP_DISTANCE, DROP_DISTANCE, PICKUP_RATE, DROP_RATE, AGENCY_NAME, AGENCY_FLAT FROM qry_IMPOUND_INFO " &
                                                                          "WHERE (FORMAT(YEAR(IMPOUND_END), '000#') & FORMAT(MONTH(IMPOUND_END), '0#') & FORMAT(DAY(IMPOUND_END), '0#')) BETWEEN '" &
-                                                                         UnloadT & LoadT & StartT & "' AND '" &
-                                                                         ONS & EVTW & TransT & "'"
+                                                                         StartYear & StartMonth & StartDay & "' AND '" &
+                                                                         EndYear & EndMonth & EndDay & "'"
                 End Select
 
                 AppendSB("Load Preliminary Data...")
@@ -264,13 +264,13 @@ Partial Public Class ROIReports
                             TruckImpoundEnd = CDate(lblTRKImpoundEnd.Text)
                         End If
                         If lblTRKAgencyFlat.Text = "" Then
-                            TruckAgencyFlet = False
+                            TruckAgencyFlat = False
                         Else
-                            TruckAgencyFlet = CBool(lblTRKAgencyFlat.Text)
+                            TruckAgencyFlat = CBool(lblTRKAgencyFlat.Text)
                         End If
                         ' Hours come from the impound start and end times and the agency flat
                         ' flag. Missing times fall back to 1/1/1901.
-                        TruckMilesHour = CSng(HoursWorked(TruckImpoundStart, TruckImpoundEnd, TruckAgencyFlet))
+                        TruckMilesHour = CSng(HoursWorked(TruckImpoundStart, TruckImpoundEnd, TruckAgencyFlat))
                         If lblTRKIMPPickupDist.Text = "" Then
                             TruckPickupDist = 0
                         Else
@@ -308,18 +308,18 @@ Partial Public Class ROIReports
                     Case "MDE"
                         OleDbSelectCommand3.CommandText = "SELECT TRUCK_NUMBER, INVOICE_NUMBER, BASE_RATE, EXTRA_MILES_RATE, EXTRA_MILES, TOTAL_CHARGE, PAYMENT_BASE_AMOUNT, TOW_START, TOW_END, PICKUP_DISTANCE, DROP_DISTANCE, PICKUP_RATE, DROP_RATE FROM qry_TRANSPORT_INFO " &
                                                           "WHERE (FORMAT(YEAR(TOW_END), '000#') & FORMAT(MONTH(TOW_END), '0#') & FORMAT(DAY(TOW_END), '0#')) BETWEEN '" &
-                                                          UnloadT & LoadT & StartT & "' AND '" &
-                                                          ONS & EVTW & TransT & "'"
+                                                          StartYear & StartMonth & StartDay & "' AND '" &
+                                                          EndYear & EndMonth & EndDay & "'"
                     Case "SQL"
                         OleDbSelectCommand3.CommandText = "SELECT TRUCK_NUMBER, INVOICE_NUMBER, BASE_RATE, EXTRA_MILES_RATE, EXTRA_MILES, TOTAL_CHARGE, PAYMENT_BASE_AMOUNT, TOW_START, TOW_END, PICKUP_DISTANCE, DROP_DISTANCE, PICKUP_RATE, DROP_RATE FROM qry_TRANSPORT_INFO " &
                                                           "WHERE (CONVERT(VARCHAR, TOW_END, 112)) BETWEEN '" &
-                                                          UnloadT & LoadT & StartT & "' AND '" &
-                                                          ONS & EVTW & TransT & "'"
+                                                          StartYear & StartMonth & StartDay & "' AND '" &
+                                                          EndYear & EndMonth & EndDay & "'"
                     Case Else
                         OleDbSelectCommand3.CommandText = "SELECT TRUCK_NUMBER, INVOICE_NUMBER, BASE_RATE, EXTRA_MILES_RATE, EXTRA_MILES, TOTAL_CHARGE, PAYMENT_BASE_AMOUNT, TOW_START, TOW_END, PICKUP_DISTANCE, DROP_DISTANCE, PICKUP_RATE, DROP_RATE FROM qry_TRANSPORT_INFO " &
                                                           "WHERE (FORMAT(YEAR(TOW_END), '000#') & FORMAT(MONTH(TOW_END), '0#') & FORMAT(DAY(TOW_END), '0#')) BETWEEN '" &
-                                                          UnloadT & LoadT & StartT & "' AND '" &
-                                                          ONS & EVTW & TransT & "'"
+                                                          StartYear & StartMonth & StartDay & "' AND '" &
+                                                          EndYear & EndMonth & EndDay & "'"
                 End Select
 
                 Try
@@ -446,18 +446,18 @@ Partial Public Class ROIReports
                     Case "MDE"
                         OleDbSelectCommand4.CommandText = "SELECT MAINTENANCE_COST, MAINTENANCE_EXPENSE_DATE, MAINTENANCE_EXPENSE_DESCRIPTION, MAINTENANCE_FUEL, MAINTENANCE_ID, MAINTENANCE_ODOMETER, MAINTENANCE_TRUCK_NUMBER FROM tbl_TRUCK_MAINTENANCE " &
                                                            "WHERE (FORMAT(YEAR(MAINTENANCE_EXPENSE_DATE), '000#') & FORMAT(MONTH(MAINTENANCE_EXPENSE_DATE), '0#') & FORMAT(DAY(MAINTENANCE_EXPENSE_DATE), '0#')) BETWEEN '" &
-                                                           UnloadT & LoadT & StartT & "' AND '" &
-                                                           ONS & EVTW & TransT & "'"
+                                                           StartYear & StartMonth & StartDay & "' AND '" &
+                                                           EndYear & EndMonth & EndDay & "'"
                     Case "SQL"
                         OleDbSelectCommand4.CommandText = "SELECT MAINTENANCE_COST, MAINTENANCE_EXPENSE_DATE, MAINTENANCE_EXPENSE_DESCRIPTION, MAINTENANCE_FUEL, MAINTENANCE_ID, MAINTENANCE_ODOMETER, MAINTENANCE_TRUCK_NUMBER FROM tbl_TRUCK_MAINTENANCE " &
                                                            "WHERE (CONVERT(VARCHAR, MAINTENANCE_EXPENSE_DATE, 112)) BETWEEN '" &
-                                                           UnloadT & LoadT & StartT & "' AND '" &
-                                                           ONS & EVTW & TransT & "'"
+                                                           StartYear & StartMonth & StartDay & "' AND '" &
+                                                           EndYear & EndMonth & EndDay & "'"
                     Case Else
                         OleDbSelectCommand4.CommandText = "SELECT MAINTENANCE_COST, MAINTENANCE_EXPENSE_DATE, MAINTENANCE_EXPENSE_DESCRIPTION, MAINTENANCE_FUEL, MAINTENANCE_ID, MAINTENANCE_ODOMETER, MAINTENANCE_TRUCK_NUMBER FROM tbl_TRUCK_MAINTENANCE " &
                                                            "WHERE (FORMAT(YEAR(MAINTENANCE_EXPENSE_DATE), '000#') & FORMAT(MONTH(MAINTENANCE_EXPENSE_DATE), '0#') & FORMAT(DAY(MAINTENANCE_EXPENSE_DATE), '0#')) BETWEEN '" &
-                                                           UnloadT & LoadT & StartT & "' AND '" &
-                                                           ONS & EVTW & TransT & "'"
+                                                           StartYear & StartMonth & StartDay & "' AND '" &
+                                                           EndYear & EndMonth & EndDay & "'"
                 End Select
 
                 Try
@@ -579,17 +579,17 @@ Partial Public Class ROIReports
                 ' Zero grouped rows means nothing was staged for the range, so the user is told
                 ' and nothing is sent to the printer.
                 If Me.BindingContext(DS_ROI_Truck1, "tbl_ROI_TRUCK").Count > 0 Then
-                    Dim Unemp As New CR_XI_ROI_TRUCK
-                    Unemp.SetDataSource(DS_ROI_Truck1)
-                    Unemp.PrintOptions.PrinterName = strPrinter
+                    Dim TruckReport As New CR_XI_ROI_TRUCK
+                    TruckReport.SetDataSource(DS_ROI_Truck1)
+                    TruckReport.PrintOptions.PrinterName = strPrinter
                     ' Leaves the report's own paper source alone when no tray was configured.
                     If Not Pkgtray = 7 Then
-                        SetTray(Unemp.PrintOptions.PaperSource, Pkgtray)
+                        SetTray(TruckReport.PrintOptions.PaperSource, Pkgtray)
                     End If
-                    Unemp.PrintOptions.PaperOrientation = PaperOrientation.Landscape
+                    TruckReport.PrintOptions.PaperOrientation = PaperOrientation.Landscape
                     ' Prints one collated copy. Page range 0 to 0 prints every page.
-                    Unemp.PrintToPrinter(1, True, 0, 0)
-                    Unemp.Dispose()
+                    TruckReport.PrintToPrinter(1, True, 0, 0)
+                    TruckReport.Dispose()
                 Else
                     ProcessingPause = True
                     MsgBox("There are no records to print", , "No Records Selected")

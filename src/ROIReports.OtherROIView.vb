@@ -14,14 +14,14 @@ Partial Public Class ROIReports
         XProcessCount += 1
         ' A ClassXProcessing is created on every call, but it is started only when this is the
         ' outermost run.
-        Dim APBB As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
         If XProcessCount > 1 Then
             'nothing...
         Else
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            APBB.Start()
+            xProcess.Start()
         End If
 
         ' An unrecognized report type skips all querying and cleanup, but still logs "Report
@@ -122,7 +122,7 @@ Partial Public Class ROIReports
 
                 Dim intRows As Integer = 0
                 Dim intTotalRows As Integer
-                Dim intPayee As String
+                Dim Payee As String
                 Dim InvoiceNumber As String
                 Dim RateBase As Single
                 Dim RateMileage As Single
@@ -179,28 +179,28 @@ Partial Public Class ROIReports
                         ' together.
                         Case "AGENCY ROI"
                             If DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).AGENCY_NAME = "." Then
-                                intPayee = "UNSPECIFIED"
+                                Payee = "UNSPECIFIED"
                             Else
-                                intPayee = DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).AGENCY_NAME
+                                Payee = DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).AGENCY_NAME
                             End If
                         Case "PROPERTY ROI"
                             If DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).AGENT_NAME = "." Then
-                                intPayee = "UNSPECIFIED"
+                                Payee = "UNSPECIFIED"
                             Else
-                                intPayee = DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).AGENT_NAME
+                                Payee = DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).AGENT_NAME
                             End If
                         Case "CUSTOMER ROI"
                             If DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).BILLING_NAME = "." Then
-                                intPayee = "UNSPECIFIED"
+                                Payee = "UNSPECIFIED"
                             Else
-                                intPayee = DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).BILLING_NAME
+                                Payee = DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(intRows).BILLING_NAME
                             End If
                         Case Else
-                            intPayee = "INVALID"
+                            Payee = "INVALID"
                     End Select
 
                     'add print data to output set...
-                    DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(RateBase * timeworked, 0, InvoiceNumber, (DistancePickup * RatePickup) + (DistanceDrop * RateDrop), ChargeTotal, AmountPayable, starttime, timeworked, intPayee)
+                    DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(RateBase * timeworked, 0, InvoiceNumber, (DistancePickup * RatePickup) + (DistanceDrop * RateDrop), ChargeTotal, AmountPayable, starttime, timeworked, Payee)
 
                     intRows += 1
                     ' Rows are read by index. The binding position is only kept in step with that
@@ -244,13 +244,13 @@ Partial Public Class ROIReports
 
                             'test to see which title we're using...
                             If DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(intRows).BILLING_NAME = "." Then
-                                intPayee = "UNSPECIFIED"
+                                Payee = "UNSPECIFIED"
                             Else
-                                intPayee = DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(intRows).BILLING_NAME
+                                Payee = DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(intRows).BILLING_NAME
                             End If
 
                             'add print data to output set...
-                            DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(RateBase * timeworked, 0, InvoiceNumber, (RateExtraMiles * ExtraMiles) + (DistancePickup * RatePickup) + (DistanceDrop * RateDrop), ChargeTotal, AmountPayable, starttime, timeworked, intPayee)
+                            DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(RateBase * timeworked, 0, InvoiceNumber, (RateExtraMiles * ExtraMiles) + (DistancePickup * RatePickup) + (DistanceDrop * RateDrop), ChargeTotal, AmountPayable, starttime, timeworked, Payee)
 
                             intRows += 1
                             Me.BindingContext(DS_TRN_Print_Data1, "qry_TRANSPORT_PRINT_DATA").Position = intRows
@@ -430,7 +430,7 @@ Partial Public Class ROIReports
         Else
             XProcessCount = 0
             WorkingBit = False
-            APBB = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 

@@ -25,12 +25,12 @@ Partial Public Class ROIReports
         ' Calls can nest. Only the outermost call starts the processing animation, and a count
         ' that dropped below 1 is reset to 1.
         XProcessCount = XProcessCount + 1
-        Dim PDC As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            PDC.Start()
+            xProcess.Start()
         End If
         Dim sb As New System.Text.StringBuilder
 
@@ -42,7 +42,7 @@ Partial Public Class ROIReports
             ' Set query commands by database type
             DA_tbl_COMMISSION.SelectCommand.CommandText = "SELECT " & FieldList_tbl_COMMISSION() & " FROM tbl_COMMISSION WHERE (COMMISSION_TYPE = 'IMP')"
             Load_tbl_COMMISSION()
-            Dim XPR As Single    ' mileage total
+            Dim MileageTotal As Single    ' mileage total
             ' Access stores TRUE for a set Boolean while SQL Server stores 1 for a set bit. Any
             ' other type falls back to the Access form.
             Select Case SQL_DatabaseType
@@ -98,15 +98,15 @@ Partial Public Class ROIReports
                     Try
                         ' Mileage is distance times rate for each leg, in Single. For example, 5
                         ' pickup miles at 2.50 plus 10 drop miles at 3.00 gives 12.5 + 30 = 42.5.
-                        XPR = (DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).PICKUP_DISTANCE * Convert.ToSingle(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).PICKUP_RATE)) + (DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).DROP_DISTANCE * Convert.ToSingle(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).DROP_RATE))
+                        MileageTotal = (DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).PICKUP_DISTANCE * Convert.ToSingle(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).PICKUP_RATE)) + (DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).DROP_DISTANCE * Convert.ToSingle(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).DROP_RATE))
                         Add_tbl_COMMISSION(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).INVOICE_NUMBER, DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).IMPOUND_END, DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).EMPLOYEE_NAME,
-                                           Convert.ToSingle(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).AGENCY_HOURLY_RATE), XPR, "IMP", True, False)
+                                           Convert.ToSingle(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).AGENCY_HOURLY_RATE), MileageTotal, "IMP", True, False)
                         Add_tbl_COMMISSION(DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).INVOICE_NUMBER, DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).IMPOUND_END, DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).EMPLOYEE_NAME,
-                                           DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).BASE_RATE, XPR, "IMP", False, True)      ' 10-10-16 Added to remove the qry dependency
+                                           DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).BASE_RATE, MileageTotal, "IMP", False, True)      ' 10-10-16 Added to remove the qry dependency
                         sb.Append("Add - Impound Invoice: " & DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).INVOICE_NUMBER & _
                                       ", Base Tow: " & DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).AGENCY_HOURLY_RATE & vbCrLf)
                         sb.Append("Add - Impound Invoice: " & DS_IMP_Print_Data1.qry_IMPOUND_PRINT_DATA(x).INVOICE_NUMBER & _
-                                      ", Mileage: " & XPR & vbCrLf)
+                                      ", Mileage: " & MileageTotal & vbCrLf)
                     Catch ex As Exception
                         AppendSB(Me.Name.ToString & ": Verfiy (1.1)")
                         AppendSB("Message: " & ex.Message)
@@ -178,18 +178,18 @@ Partial Public Class ROIReports
                     Try
                         ' Standard tows add a third leg for extra miles. For example, 5 at 2.50
                         ' plus 10 at 3.00 plus 4 at 1.00 gives 46.5.
-                        XPR = (DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).PICKUP_DISTANCE * Convert.ToSingle(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).PICKUP_RATE)) +
+                        MileageTotal = (DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).PICKUP_DISTANCE * Convert.ToSingle(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).PICKUP_RATE)) +
                                   (DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).DROP_DISTANCE * Convert.ToSingle(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).DROP_RATE)) +
                                   (DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).EXTRA_MILES * Convert.ToSingle(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).EXTRA_MILES_RATE))
-                        Add_tbl_COMMISSION(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).INVOICE_NUMBER, DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TOW_START, DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).EMPLOYEE_CODE, Convert.ToSingle(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TRANSPORT_BASE_RATE), XPR, "STD", True, False)
+                        Add_tbl_COMMISSION(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).INVOICE_NUMBER, DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TOW_START, DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).EMPLOYEE_CODE, Convert.ToSingle(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TRANSPORT_BASE_RATE), MileageTotal, "STD", True, False)
                         ' Both STD calls pass the same base rate and mileage; only the two
                         ' trailing flags differ. For impounds, the first call passes
                         ' AGENCY_HOURLY_RATE and the second passes BASE_RATE.
-                        Add_tbl_COMMISSION(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).INVOICE_NUMBER, DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TOW_START, DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).EMPLOYEE_CODE, Convert.ToSingle(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TRANSPORT_BASE_RATE), XPR, "STD", False, True)
+                        Add_tbl_COMMISSION(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).INVOICE_NUMBER, DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TOW_START, DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).EMPLOYEE_CODE, Convert.ToSingle(DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TRANSPORT_BASE_RATE), MileageTotal, "STD", False, True)
                         sb.Append("Add - Std Tow Invoice: " & DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).INVOICE_NUMBER & _
                                       ", Base Tow: " & DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).TRANSPORT_BASE_RATE & vbCrLf)
                         sb.Append("Add - Std Tow Invoice: " & DS_TRN_Print_Data1.qry_TRANSPORT_PRINT_DATA(x).INVOICE_NUMBER & _
-                                      ", Mileage: " & XPR & vbCrLf)
+                                      ", Mileage: " & MileageTotal & vbCrLf)
                     Catch ex As Exception
                         AppendSB(Me.Name.ToString & ": Verfiy (2.1)")
                         AppendSB("Message: " & ex.Message)
@@ -297,7 +297,7 @@ Partial Public Class ROIReports
         If XProcessCount <= 0 Then
             XProcessCount = 0    ' tell timer that the processing has completed
             WorkingBit = False   ' tell timers that database processing is done
-            PDC = Nothing   ' kill the processing animation instance
+            xProcess = Nothing   ' kill the processing animation instance
             GC.Collect()
         End If
 

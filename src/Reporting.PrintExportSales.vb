@@ -254,8 +254,8 @@ Partial Public Class Reporting
     ''' False.
     ''' </summary>
     Private Sub ExportDailyIncome()
-        Dim intScan As Boolean = DailyIncome()
-        If intScan = True Then
+        Dim foundRecords As Boolean = DailyIncome()
+        If foundRecords = True Then
             AppendSB("Scan Complete, Exporting Results")
             Try
                 Dim strExport As New StringBuilder
@@ -374,8 +374,8 @@ Partial Public Class Reporting
     ''' opens it. The row handling and empty-result rules are the same as in ExportDailyIncome.
     ''' </summary>
     Private Sub ExportActivitySales()
-        Dim intScan As Boolean = ActivitySales()
-        If intScan = True Then
+        Dim foundRecords As Boolean = ActivitySales()
+        If foundRecords = True Then
             AppendSB("Scan Complete, Exporting Results")
             Try
                 Dim strExport As New StringBuilder
@@ -449,8 +449,8 @@ Partial Public Class Reporting
     ''' opens it. The row handling and empty-result rules are the same as in ExportDailyIncome.
     ''' </summary>
     Private Sub ExportChargeSales()
-        Dim intScan As Boolean = ChargeSales()
-        If intScan = True Then
+        Dim foundRecords As Boolean = ChargeSales()
+        If foundRecords = True Then
             AppendSB("Scan Complete, Exporting Results")
             Try
                 Dim strExport As New StringBuilder

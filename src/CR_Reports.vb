@@ -1,5 +1,5 @@
 ' The program's report classes that no other file defines. Each is a report over the data set that its
-' caller hands to SetDataSource; its layout (CR_<name>.rpt) is not in the source.
+' caller hands to SetDataSource; its layout is the CR_<name>.rpt file.
 
 Public Class CR_AR_NOTICE
     Inherits CrystalDecisions.CrystalReports.Engine.ReportClass

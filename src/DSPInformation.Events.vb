@@ -91,9 +91,9 @@ Partial Public Class DSPInformation
     ''' <summary>
     ''' Finds the first item of cbo that starts with the typed text. SelLoc is its index (-2 when
     ''' the text is empty or nothing matches), SelText the item, SelStart the typed length and
-    ''' SelTesxt the typed text.
+    ''' TypedText the typed text.
     ''' </summary>
-    Private Sub AutoComplete(ByVal cbo As ComboBox, ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
+    Private Sub AutoComplete(ByVal cbo As ComboBox, ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
         Dim Typed As String = cbo.Text
         SelLoc = -2
         If Typed = "" Then Exit Sub
@@ -102,43 +102,43 @@ Partial Public Class DSPInformation
                 SelLoc = i
                 SelText = cbo.Items(i).ToString
                 SelStart = Typed.Length
-                SelTesxt = Typed
-                If SelText.Length = Typed.Length Then SelTesxt = SelText
+                TypedText = Typed
+                If SelText.Length = Typed.Length Then TypedText = SelText
                 Exit Sub
             End If
         Next
     End Sub
 
-    Private Sub cboCAMPickup(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
-        AutoComplete(TOWcboCAMPickup, SelLoc, SelText, SelStart, SelTesxt)
+    Private Sub cboCAMPickup(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
+        AutoComplete(TOWcboCAMPickup, SelLoc, SelText, SelStart, TypedText)
     End Sub
 
-    Private Sub cboCAMDrop(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
-        AutoComplete(TOWcboCAMDrop, SelLoc, SelText, SelStart, SelTesxt)
+    Private Sub cboCAMDrop(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
+        AutoComplete(TOWcboCAMDrop, SelLoc, SelText, SelStart, TypedText)
     End Sub
 
-    Private Sub cboLoadCAM(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
-        AutoComplete(TOWcboLoadCAM, SelLoc, SelText, SelStart, SelTesxt)
+    Private Sub cboLoadCAM(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
+        AutoComplete(TOWcboLoadCAM, SelLoc, SelText, SelStart, TypedText)
     End Sub
 
-    Private Sub cboPAMPickup(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
-        AutoComplete(TOWcboPAMPickup, SelLoc, SelText, SelStart, SelTesxt)
+    Private Sub cboPAMPickup(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
+        AutoComplete(TOWcboPAMPickup, SelLoc, SelText, SelStart, TypedText)
     End Sub
 
-    Private Sub cboPAMDrop(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
-        AutoComplete(TOWcboPAMDrop, SelLoc, SelText, SelStart, SelTesxt)
+    Private Sub cboPAMDrop(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
+        AutoComplete(TOWcboPAMDrop, SelLoc, SelText, SelStart, TypedText)
     End Sub
 
-    Private Sub cboLoadPAM(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
-        AutoComplete(TOWcboLoadPAM, SelLoc, SelText, SelStart, SelTesxt)
+    Private Sub cboLoadPAM(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
+        AutoComplete(TOWcboLoadPAM, SelLoc, SelText, SelStart, TypedText)
     End Sub
 
-    Private Sub cboTruck(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
-        AutoComplete(TOWcboTruck, SelLoc, SelText, SelStart, SelTesxt)
+    Private Sub cboTruck(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
+        AutoComplete(TOWcboTruck, SelLoc, SelText, SelStart, TypedText)
     End Sub
 
-    Private Sub cboDriver(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef SelTesxt As String)
-        AutoComplete(TOWcboDriver, SelLoc, SelText, SelStart, SelTesxt)
+    Private Sub cboDriver(ByRef SelLoc As Integer, ByRef SelText As String, ByRef SelStart As Integer, ByRef TypedText As String)
+        AutoComplete(TOWcboDriver, SelLoc, SelText, SelStart, TypedText)
     End Sub
 #End Region
 

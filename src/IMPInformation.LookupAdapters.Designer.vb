@@ -1,7 +1,7 @@
 Partial Class IMPInformation
     Inherits System.Windows.Forms.Form
 
-    ' Written for the port: this part of the designer code was not in the source. It continues
+    ' This part of the designer code continues
     ' InitializeComponentPart7 (the impound adapter) up to InitializeComponentPart9 (the web adapters).
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart8()

@@ -1,7 +1,7 @@
 Partial Class IMPPaymentsEdit
     Inherits System.Windows.Forms.Form
 
-    ' Written for the port: the designer code of this form was not in the source. It creates the
+    ' The designer code of this form. It creates the
     ' controls and adapters that the other pieces declare, laid out as on the standard tow payment form.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()

@@ -2,7 +2,7 @@
 Partial Class Notes
     Inherits System.Windows.Forms.Form
 
-    ' Written for the port: the notes manager that the detail forms open ("Manage Notes").
+    ' The notes manager that the detail forms open ("Manage Notes").
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

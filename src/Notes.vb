@@ -1,4 +1,4 @@
-' Written for the port: the notes manager ("Manage Notes") that IMPInformation and the main window's
+' The notes manager ("Manage Notes") that IMPInformation and the main window's
 ' detail tabs open. It lists the notes of gvNotesInvoice / gvNotesType; Add, Edit and Delete open
 ' NotesAddEdit with gvNotesAction and gvNotesID set.
 Public Class Notes

@@ -1,5 +1,5 @@
 ' Stand-in for the JRO (Jet Replication Objects) COM library, which cannot be had here. The program only
-' creates a JetEngine before it runs the repair tool (TowAdminGlobal.3.vb) and calls none of its members.
+' creates a JetEngine before it runs the repair tool (TowAdminGlobal.DatabaseAndRegistry.vb) and calls none of its members.
 Namespace Global.JRO
     Public Class JetEngine
     End Class

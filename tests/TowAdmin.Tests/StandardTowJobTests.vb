@@ -15,7 +15,7 @@ Public Class StandardTowJobTests
     End Sub
 
     ' StartProgram, with the message boxes of the test only and the details tab's Delete enabled as a licensed
-    ' start leaves it (MainWindow.44.vb; StartProgram leaves it off).
+    ' start leaves it (MainWindow.FileMenu.vb; StartProgram leaves it off).
     Private Shared Function Start() As TowAdmin.MainWindow
         Messages.Clear()
         Dim w As TowAdmin.MainWindow = StartProgram()

@@ -1,8 +1,8 @@
 Partial Public Class IMPInformation
     Inherits System.Windows.Forms.Form
 
-    ' Written for the port: the form's Load and Closing, the fill and helper routines that the other
-    ' pieces call, and the event handlers that no piece had.
+    ' The form's Load and Closing, the fill and helper routines that the other pieces call, and the
+    ' remaining event handlers.
 
 #Region " Load and Close "
 

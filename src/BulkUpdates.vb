@@ -74,26 +74,26 @@ Partial Public Class BulkUpdates
             'handles the invoice list for bulk update
             If BUInvoiceList <> "" Then
 
-                Dim MailMeSB As New System.Text.StringBuilder
+                Dim InvoiceListSB As New System.Text.StringBuilder
                 Dim DoneWithInvList As Integer = 0
                 Dim ListItem As String
 
-                MailMeSB.Insert(0, BUInvoiceList) 'move massive string into StringBuilder
+                InvoiceListSB.Insert(0, BUInvoiceList) 'move massive string into StringBuilder
 
-                For DoneWithInvList = 0 To CustomArrayCount(MailMeSB.ToString) - 1 'Loop through all of the items in the array MailMeSB
+                For DoneWithInvList = 0 To CustomArrayCount(InvoiceListSB.ToString) - 1 'Loop through all of the items in the array InvoiceListSB
 
                     Select Case TemplateType
 
                         Case "IMP"
-                            ListItem = ParseCustomArray(MailMeSB.ToString, MailMeSB)
+                            ListItem = ParseCustomArray(InvoiceListSB.ToString, InvoiceListSB)
                             IMPlvwInvoiceList.Items.Add(ListItem)
 
                         Case "TRN"
-                            ListItem = ParseCustomArray(MailMeSB.ToString, MailMeSB)
+                            ListItem = ParseCustomArray(InvoiceListSB.ToString, InvoiceListSB)
                             TRNlvwInvoiceList.Items.Add(ListItem)
 
                         Case "DSP"
-                            ListItem = ParseCustomArray(MailMeSB.ToString, MailMeSB)
+                            ListItem = ParseCustomArray(InvoiceListSB.ToString, InvoiceListSB)
                             DSPlvwInvoiceList.Items.Add(ListItem)
 
                     End Select

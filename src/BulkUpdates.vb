@@ -75,12 +75,12 @@ Partial Public Class BulkUpdates
             If BUInvoiceList <> "" Then
 
                 Dim InvoiceListSB As New System.Text.StringBuilder
-                Dim DoneWithInvList As Integer = 0
+                Dim InvoiceIndex As Integer = 0
                 Dim ListItem As String
 
                 InvoiceListSB.Insert(0, BUInvoiceList) 'move massive string into StringBuilder
 
-                For DoneWithInvList = 0 To CustomArrayCount(InvoiceListSB.ToString) - 1 'Loop through all of the items in the array InvoiceListSB
+                For InvoiceIndex = 0 To CustomArrayCount(InvoiceListSB.ToString) - 1 'Loop through all of the items in the array InvoiceListSB
 
                     Select Case TemplateType
 

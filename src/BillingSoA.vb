@@ -193,10 +193,10 @@ Partial Public Class BillingSoA
             ' This zero padding keeps the cutoff string fixed-width so the text comparison orders
             ' like dates. Day 5 becomes "05", and without it "2021035" would compare wrongly
             ' against "20210305".
-            If Convert.ToDouble(OldInvDate) < 10 Then OldInvDate = "0" & CStr(OldInvDate)
-            If Convert.ToDouble(OldInvMonth) < 10 Then OldInvMonth = "0" & CStr(OldInvMonth)
-            If Convert.ToDouble(CurrentInvDate) < 10 Then CurrentInvDate = "0" & CStr(CurrentInvDate)
-            If Convert.ToDouble(CurrentInvMonth) < 10 Then CurrentInvMonth = "0" & CStr(CurrentInvMonth)
+            If Convert.ToDouble(OldInvDate) < 10 Then OldInvDate = "0" & OldInvDate
+            If Convert.ToDouble(OldInvMonth) < 10 Then OldInvMonth = "0" & OldInvMonth
+            If Convert.ToDouble(CurrentInvDate) < 10 Then CurrentInvDate = "0" & CurrentInvDate
+            If Convert.ToDouble(CurrentInvMonth) < 10 Then CurrentInvMonth = "0" & CurrentInvMonth
             Select Case SQL_DatabaseType
                 Case "MDE"
                     ' The cutoff is compared as text, which works because both sides are

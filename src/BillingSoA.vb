@@ -244,7 +244,7 @@ Partial Public Class BillingSoA
             X = Me.BindingContext.Item(DS_TRN_Print_Data3, "qry_TRANSPORT_PRINT_DATA").Count
             ' The progress maximum is the row count plus one. Each scanned row adds one to
             ' SplashProgress.
-            If X > 0 Then SplashProgressMax = CInt((X) + 1)
+            If X > 0 Then SplashProgressMax = X + 1
         Catch ex As Exception
             AppendSB(Me.Name.ToString & ": FilterBalanceDue_TRN (2)")
             AppendSB("Message: " & ex.Message)

@@ -112,7 +112,7 @@ Partial Public Class BillingSoA
                 ' The caller's flag is saved and then forced on so the update and load routines
                 ' share one open connection. The Finally block restores it even when a step
                 ' throws.
-                Dim gvODK_SAVED As Boolean = KeepDBConnectionOpen
+                Dim SavedKeepDBConnectionOpen As Boolean = KeepDBConnectionOpen
                 KeepDBConnectionOpen = True
                 If Me.OleDbConnection1.State = ConnectionState.Closed Then Me.OleDbConnection1.Open()
 
@@ -123,7 +123,7 @@ Partial Public Class BillingSoA
                     LoadBillingDS()
                     FillListView("BILLING")
                 Finally
-                    KeepDBConnectionOpen = gvODK_SAVED
+                    KeepDBConnectionOpen = SavedKeepDBConnectionOpen
                     ' The connection is closed here only if the restored flag is off and the
                     ' connection is not already closed.
                     If Not KeepDBConnectionOpen AndAlso Me.OleDbConnection1.State.Equals(ConnectionState.Closed) = False Then Me.OleDbConnection1.Close()

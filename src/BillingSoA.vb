@@ -297,18 +297,18 @@ Partial Public Class BillingSoA
                     SplashPause = False
                     ProcessingPause = False
                 Else
-                    Dim gvInvoice As String = ""
+                    Dim InvoiceText As String = ""
                     ' If reading the invoice number also throws, a fixed text is logged so the
                     ' error report can still be shown.
-                    Try : gvInvoice = Me.DS_TRN_Print_Data3.qry_TRANSPORT_PRINT_DATA(TrnCount).INVOICE_NUMBER.ToString : Catch ex2 As Exception : gvInvoice = "Unable to determine Invoice Number" : End Try
+                    Try : InvoiceText = Me.DS_TRN_Print_Data3.qry_TRANSPORT_PRINT_DATA(TrnCount).INVOICE_NUMBER.ToString : Catch ex2 As Exception : InvoiceText = "Unable to determine Invoice Number" : End Try
                     AppendSB(Me.Name.ToString & ": FilterBalanceDue_TRN (3)")
-                    AppendSB("Invoice: " & gvInvoice)
+                    AppendSB("Invoice: " & InvoiceText)
                     AppendSB("Message: " & ex.Message)
                     AppendSB("Stack: " & ex.StackTrace)
                     LogGSB()
                     ProcessingPause = True
                     SplashPause = True
-                    MsgBox("An error has been detected on Invoice " & gvInvoice & ":" & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                    MsgBox("An error has been detected on Invoice " & InvoiceText & ":" & vbCrLf & vbCrLf & ex.Message & vbCrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
                     SplashPause = False
                     ProcessingPause = False
                 End If

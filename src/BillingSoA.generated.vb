@@ -59,7 +59,7 @@ Partial Public Class BillingSoA
 
         AppendSB("Printing Statements, One Moment Please...")
         Dim tSB As New StringBuilder
-        Dim xRegion As String
+        Dim CustomerName As String
         Dim I As Integer = 0
         Dim XMax As Integer = lvwCustomerList.Items.Count()
         If XMax > 0 Then
@@ -74,7 +74,7 @@ Partial Public Class BillingSoA
         ReportType = "CR_XI_BILLING_STATEMENT_TRANSPORT2"
         ReportSource = "CR_XI_BILLING_STATEMENT_TRANSPORT2.rpt"
         Do While I < XMax
-            xRegion = SQLStringPrepSQL(lvwCustomerList.Items(I).Text)
+            CustomerName = SQLStringPrepSQL(lvwCustomerList.Items(I).Text)
             ' On each pass the builder is empty here, because it is cleared at the end of the
             ' loop. Insert at 0 therefore gives the same result as Append.
             tSB.Insert(0, " WHERE IS_PAID = ")
@@ -90,7 +90,7 @@ Partial Public Class BillingSoA
                     tSB.Append("FALSE AND (tbl_TRANSPORTS.BILLING_NAME = '")
             End Select
 
-            tSB.Append(xRegion)
+            tSB.Append(CustomerName)
             tSB.Append("')")
             ' A starting date equal to today's short date means no lower bound is applied, and
             ' every unpaid tow up to the closing date is printed. The check compares display text,
@@ -105,15 +105,15 @@ Partial Public Class BillingSoA
                         ' The same prepared customer name and date literals go into both the WHERE
                         ' clause and the SELECT clause, so both filter the same rows. The SQL
                         ' Server branch orders by the unqualified column name.
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & xRegion & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                     Case "SQL"
                         ' Style 112 yields yyyymmdd with no separators, matching the padded
                         ' literal built from the closing date.
                         tSB.Append(" AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & xRegion & "') AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & CustomerName & "') AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
                     Case Else
                         tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & xRegion & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                 End Select
             Else
                 Select Case SQL_DatabaseType
@@ -122,17 +122,17 @@ Partial Public Class BillingSoA
                         ' closing day are both printed.
                         tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & xRegion & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                   XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                     Case "SQL"
                         tSB.Append(" AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & _
                XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & xRegion & "') AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & _
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & CustomerName & "') AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & _
                   XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
                     Case Else
                         tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & xRegion & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                    XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                 End Select
             End If
@@ -276,7 +276,7 @@ Partial Public Class BillingSoA
             End If
             AppendSB("Printing Selected Statements, One Moment Please...")
             Dim tSB As New StringBuilder
-            Dim xRegion As String
+            Dim CustomerName As String
             Dim I As Integer = 0
             ' This loop counts selected items only, so unselected customers in the list are
             ' skipped.
@@ -292,7 +292,7 @@ Partial Public Class BillingSoA
             Do While I < XMax
                 ' SelectedItems is indexed in its own order, which can differ from the order of
                 ' rows in the list.
-                xRegion = SQLStringPrepSQL(lvwCustomerList.SelectedItems(I).Text)
+                CustomerName = SQLStringPrepSQL(lvwCustomerList.SelectedItems(I).Text)
                 tSB.Insert(0, " WHERE IS_PAID = ")
                 Select Case SQL_DatabaseType
                     Case "MDE"
@@ -302,36 +302,36 @@ Partial Public Class BillingSoA
                     Case Else
                         tSB.Append("FALSE AND (tbl_TRANSPORTS.BILLING_NAME = '")
                 End Select
-                tSB.Append(xRegion)
+                tSB.Append(CustomerName)
                 tSB.Append("')")
                 If dtpStartingDate.Text = FormatDateTime(Now, DateFormat.ShortDate) Then
                     Select Case SQL_DatabaseType
                         Case "MDE"
                             tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & xRegion & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
+                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                         Case "SQL"
                             tSB.Append(" AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER")
-                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & xRegion & "') AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
+                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & CustomerName & "') AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
                         Case Else
                             tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & xRegion & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
+                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                     End Select
                 Else
                     Select Case SQL_DatabaseType
                         Case "MDE"
                             tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                             XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & xRegion & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
+                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                               XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                         Case "SQL"
                             tSB.Append(" AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & _
                             XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER")
-                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & xRegion & "') AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & _
+                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & CustomerName & "') AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & _
                               XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
                         Case Else
                             tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                             XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & xRegion & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
+                            SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                                XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                     End Select
                 End If

@@ -204,7 +204,7 @@ Partial Public Class BillingSoA
         ' The single-selection path sets PrintPrev to True and does not touch XProcessCount or the
         ' splash, while the multi-selection path sets PrintPrev to False.
         If lvwCustomerList.SelectedItems.Count = 1 Then
-            Dim XList As String = SQLStringPrepSQL(lvwCustomerList.SelectedItems(0).Text)
+            Dim CustomerName As String = SQLStringPrepSQL(lvwCustomerList.SelectedItems(0).Text)
             PrintPrev = True
             PrintDS = "TRNDS"
             ReportType = "CR_XI_BILLING_STATEMENT_TRANSPORT2"
@@ -220,7 +220,7 @@ Partial Public Class BillingSoA
                 Case Else
                     tSB.Append("FALSE AND (tbl_TRANSPORTS.BILLING_NAME = '")
             End Select
-            tSB.Append(XList)
+            tSB.Append(CustomerName)
             tSB.Append("')")
             ' When the starting date shows today's date, only the closing date bound is applied,
             ' as in the full-list print.
@@ -228,14 +228,14 @@ Partial Public Class BillingSoA
                 Select Case SQL_DatabaseType
                     Case "MDE"
                         tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & XList & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
 
                     Case "SQL"
                         tSB.Append(" AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & XList & "') AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & CustomerName & "') AND (CONVERT(VARCHAR, TOW_START, 112)) <= '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
                     Case Else
                         tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & XList & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) <= '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
 
                 End Select
             Else
@@ -243,17 +243,17 @@ Partial Public Class BillingSoA
                     Case "MDE"
                         tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                 XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & XList & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                        XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                     Case "SQL"
                         tSB.Append(" AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER")
                         SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = 0 AND (BILLING_NAME = '" & _
-                             XList & "') AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & _
+                             CustomerName & "') AND (CONVERT(VARCHAR, TOW_START, 112)) BETWEEN '" & _
                              XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY INVOICE_NUMBER"
                     Case Else
                         tSB.Append(" AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                 XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER")
-                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & XList & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
+                        SQLSelectClause = "SELECT " & FieldList_qry_TRANSPORT_PRINT_DATA() & " FROM qry_TRANSPORT_PRINT_DATA WHERE IS_PAID = FALSE AND (BILLING_NAME = '" & CustomerName & "') AND (FORMAT(YEAR(TOW_START), '000#') & FORMAT(MONTH(TOW_START), '0#') & FORMAT(DAY(TOW_START), '0#')) BETWEEN '" & _
                        XYear & XMonth & xDay & "' AND '" & yYear & yMonth & yDay & "' ORDER BY tbl_TRANSPORTS.INVOICE_NUMBER"
                 End Select
             End If

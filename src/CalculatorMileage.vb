@@ -288,8 +288,8 @@ Partial Public Class CalculatorMileage
             If TOWcboCAMPickup.Text = "" Then TowAdminGlobal.NoEvents = False
         Else
             TowAdminGlobal.NoEvents = True
-            Dim the_Index As Integer, the_Text As String = "", the_Select1 As Integer, the_Select2 As String = ""
-            cboCAMPickup(the_Index, the_Text, the_Select1, the_Select2)
+            Dim the_Index As Integer, the_Text As String = "", the_Select1 As Integer, the_TypedText As String = ""
+            cboCAMPickup(the_Index, the_Text, the_Select1, the_TypedText)
             ' An index of -2 ends the handler with NoEvents still True. It stays set until
             ' LostFocus clears it in its Finally block.
             If the_Index = -2 Then Exit Sub
@@ -300,7 +300,7 @@ Partial Public Class CalculatorMileage
             TOWcboCAMPickup.Text = the_Text
             ' On a full match, focus moves on to the address. Otherwise the list opens with the
             ' tail selected so further typing replaces it.
-            If the_Text = the_Select2 Then
+            If the_Text = the_TypedText Then
                 TOWtxtPickupAddress.Focus()
             Else
                 TOWcboCAMPickup.DroppedDown = True
@@ -364,13 +364,13 @@ Partial Public Class CalculatorMileage
             If TOWcboCAMDrop.Text = "" Then TowAdminGlobal.NoEvents = False
         Else
             TowAdminGlobal.NoEvents = True
-            Dim the_Index As Integer, the_Text As String = "", the_Select1 As Integer, the_Select2 As String = ""
-            cboCAMDrop(the_Index, the_Text, the_Select1, the_Select2)
+            Dim the_Index As Integer, the_Text As String = "", the_Select1 As Integer, the_TypedText As String = ""
+            cboCAMDrop(the_Index, the_Text, the_Select1, the_TypedText)
             If the_Index = -2 Then Exit Sub
             TOWcboCAMDrop.SelectedIndex = the_Index
             TowAdminGlobal.NoEvents = True
             TOWcboCAMDrop.Text = the_Text
-            If the_Text = the_Select2 Then
+            If the_Text = the_TypedText Then
                 TOWtxtDropAddress.Focus()
             Else
                 TOWcboCAMDrop.DroppedDown = True
@@ -450,13 +450,13 @@ Partial Public Class CalculatorMileage
             If TOWcboPAMPickup.Text = "" Then TowAdminGlobal.NoEvents = False
         Else
             TowAdminGlobal.NoEvents = True
-            Dim the_Index As Integer, the_Text As String = "", the_Select1 As Integer, the_Select2 As String = ""
-            cboPAMPickup(the_Index, the_Text, the_Select1, the_Select2)
+            Dim the_Index As Integer, the_Text As String = "", the_Select1 As Integer, the_TypedText As String = ""
+            cboPAMPickup(the_Index, the_Text, the_Select1, the_TypedText)
             If the_Index = -2 Then Exit Sub
             TOWcboPAMPickup.SelectedIndex = the_Index
             TowAdminGlobal.NoEvents = True
             TOWcboPAMPickup.Text = the_Text
-            If the_Text = the_Select2 Then
+            If the_Text = the_TypedText Then
                 TOWtxtPickupAddress.Focus()
             Else
                 TOWcboPAMPickup.DroppedDown = True

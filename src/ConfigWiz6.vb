@@ -93,7 +93,7 @@ Public Partial Class ConfigWiz6
         If NULLlblBillingName.Text = "" Then NULLlblBillingName.Text = "."
         If NULLlblComments.Text = "" Then NULLlblComments.Text = "."
         If NULLlblDescription.Text = "" Then NULLlblDescription.Text = "."
-        If NULLlblEffectiveDate.Text = "" Then NULLlblEffectiveDate.Text = #1/1/1901#
+        If NULLlblEffectiveDate.Text = "" Then NULLlblEffectiveDate.Text = NullDate
         If NULLlblFax.Text = "" Then NULLlblFax.Text = "."
         If NULLlblMailingAddress.Text = "" Then NULLlblMailingAddress.Text = "."
         If NULLlblMailingCity.Text = "" Then NULLlblMailingCity.Text = "."
@@ -105,9 +105,9 @@ Public Partial Class ConfigWiz6
         If NULLlblOwnerPhone.Text = "" Then NULLlblOwnerPhone.Text = "."
         If NULLlblOwnerState.Text = "" Then NULLlblOwnerState.Text = "."
         If NULLlblOwnerZip.Text = "" Then NULLlblOwnerZip.Text = "."
-        ' A date literal assigned to Text becomes a string in the current culture, and the binding
+        ' A date assigned to Text becomes a string in the current culture, and the binding
         ' parses it back into the date column.
-        If NULLlblRenewalDate.Text = "" Then NULLlblRenewalDate.Text = #1/1/1901#
+        If NULLlblRenewalDate.Text = "" Then NULLlblRenewalDate.Text = NullDate
         If NULLlblType.Text = "" Then NULLlblType.Text = "."
         If NULLlblDataCourtID.Text = "" Then NULLlblDataCourtID.Text = "."
         If NULLlblCompany.Text = "" Then NULLlblCompany.Text = TowAdminCo.CompanyName1

@@ -98,7 +98,7 @@ Public Partial Class DSPAutoUpdate
                             DS_tbl_DISPATCH1.tbl_DISPATCH(0).CURRENT_STATUS = "NOT DISPATCHED"
                             ' Putting the marker back lets the next status step fill the pickup
                             ' estimate again.
-                            DS_tbl_DISPATCH1.tbl_DISPATCH(0).PICKUP_TIME_ESTIMATED = #1/1/1901#
+                            DS_tbl_DISPATCH1.tbl_DISPATCH(0).PICKUP_TIME_ESTIMATED = NullDate
                         ' From here on, each status fills the missing times of its own step and of
                         ' every earlier step, so going straight to COMPLETE sets all four. Times
                         ' that are already set are never overwritten.

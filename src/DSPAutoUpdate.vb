@@ -3,7 +3,7 @@ Public Partial Class DSPAutoUpdate
     Private Sub DSPAutoUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Nested loads are tracked here. The earlier SubFormLoading value is restored at the end,
         ' and only the outermost instance starts the progress display.
-        Dim Statex As Boolean = SubFormLoading
+        Dim SavedSubFormLoading As Boolean = SubFormLoading
         SubFormLoading = True
         WorkingBit = True
         XProcessCount += 1
@@ -40,7 +40,7 @@ Public Partial Class DSPAutoUpdate
             myXProClass = Nothing
             GC.Collect()
         End If
-        SubFormLoading = Statex
+        SubFormLoading = SavedSubFormLoading
         ' The form closes inside its own Load handler. With Opacity 0 and no taskbar entry, it
         ' never appears on screen.
         Me.Close()

@@ -430,7 +430,7 @@ Public Partial Class ConfigWiz8
         ' GetChanges returns Nothing when no row has changed, so the database is not touched then.
         If Not myChangedRecords Is Nothing Then
             Try
-                UpdateDataSource(CType(myChangedRecords, DS_tbl_BILLING))
+                UpdateDataSource(myChangedRecords)
                 ' The changes are merged back and then accepted, so the bound rows are marked
                 ' unchanged and are not sent again on the next save.
                 DS_tbl_BILLING1.Merge(myChangedRecords)

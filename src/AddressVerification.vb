@@ -108,7 +108,7 @@ Public Partial Class AddressVerification
         Dim rowCounter As Integer = 0,
             numRowCount As Integer = Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").Count,
             listRowCount As Integer = 0,
-            coreString As String, stateString As String, cityString As String, addressString As String, problemString As String,
+            zipString As String, stateString As String, cityString As String, addressString As String, problemString As String,
             validZip As Boolean
         AppendSB(CStr(numRowCount) & " invoices found")
         ' Progress starts at 1 and goes up by one per invoice, so it ends at numRowCount + 1,
@@ -117,7 +117,7 @@ Public Partial Class AddressVerification
         SplashProgress = 1
         Do While rowCounter < numRowCount
             '---
-            coreString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_ZIP.ToString
+            zipString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_ZIP.ToString
             stateString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_STATE.ToString
             cityString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_CITY.ToString
             addressString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_ADDRESS.ToString
@@ -129,20 +129,20 @@ Public Partial Class AddressVerification
                 ' The checks run in order: ZIP, then state, then city. Each runs only if the
                 ' previous one passed, so problemString holds only the first failure. For example,
                 ' a wrong state and a wrong city report only "State Mis-Match".
-                validZip = TowAdminGlobal_Alt.VerifyZIP(coreString)
+                validZip = TowAdminGlobal_Alt.VerifyZIP(zipString)
                 If validZip = False Then
                     problemString = "Invalid Zip - CANNOT BE AUTO-CORRECTED"
                 End If
 
                 If validZip = True Then
-                    validZip = TowAdminGlobal_Alt.VerifyState(stateString, coreString, False)
+                    validZip = TowAdminGlobal_Alt.VerifyState(stateString, zipString, False)
                     If validZip = False Then
                         problemString = "Zip Code - State Mis-Match"
                     End If
                 End If
 
                 If validZip = True Then
-                    validZip = TowAdminGlobal_Alt.VerifyCity(cityString, coreString, False)
+                    validZip = TowAdminGlobal_Alt.VerifyCity(cityString, zipString, False)
                     If validZip = False Then
                         problemString = "Zip Code - City Mis-Match"
                     End If
@@ -158,12 +158,12 @@ Public Partial Class AddressVerification
                     lvwAddressList.Items(listRowCount).SubItems.Add(addressString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(cityString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(stateString)
-                    lvwAddressList.Items(listRowCount).SubItems.Add(coreString)
+                    lvwAddressList.Items(listRowCount).SubItems.Add(zipString)
                     listRowCount += 1
                 End If
             End If
 
-            coreString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_ZIP.ToString
+            zipString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_ZIP.ToString
             stateString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_STATE.ToString
             cityString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_CITY.ToString
             addressString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_ADDRESS.ToString
@@ -171,20 +171,20 @@ Public Partial Class AddressVerification
 
             If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_NAME.ToString = "." Then
             Else
-                validZip = TowAdminGlobal_Alt.VerifyZIP(coreString)
+                validZip = TowAdminGlobal_Alt.VerifyZIP(zipString)
                 If validZip = False Then
                     problemString = "Invalid Zip - CANNOT BE AUTO-CORRECTED"
                 End If
 
                 If validZip = True Then
-                    validZip = TowAdminGlobal_Alt.VerifyState(stateString, coreString, False)
+                    validZip = TowAdminGlobal_Alt.VerifyState(stateString, zipString, False)
                     If validZip = False Then
                         problemString = "Zip Code - State Mis-Match"
                     End If
                 End If
 
                 If validZip = True Then
-                    validZip = TowAdminGlobal_Alt.VerifyCity(cityString, coreString, False)
+                    validZip = TowAdminGlobal_Alt.VerifyCity(cityString, zipString, False)
                     If validZip = False Then
                         problemString = "Zip Code - City Mis-Match"
                     End If
@@ -195,12 +195,12 @@ Public Partial Class AddressVerification
                     lvwAddressList.Items(listRowCount).SubItems.Add(addressString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(cityString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(stateString)
-                    lvwAddressList.Items(listRowCount).SubItems.Add(coreString)
+                    lvwAddressList.Items(listRowCount).SubItems.Add(zipString)
                     listRowCount += 1
                 End If
             End If
 
-            coreString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_ZIP.ToString
+            zipString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_ZIP.ToString
             stateString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_STATE.ToString
             cityString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_CITY.ToString
             addressString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_ADDRESS.ToString
@@ -208,20 +208,20 @@ Public Partial Class AddressVerification
 
             If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_NAME.ToString = "." Then
             Else
-                validZip = TowAdminGlobal_Alt.VerifyZIP(coreString)
+                validZip = TowAdminGlobal_Alt.VerifyZIP(zipString)
                 If validZip = False Then
                     problemString = "Invalid Zip - CANNOT BE AUTO-CORRECTED"
                 End If
 
                 If validZip = True Then
-                    validZip = TowAdminGlobal_Alt.VerifyState(stateString, coreString, False)
+                    validZip = TowAdminGlobal_Alt.VerifyState(stateString, zipString, False)
                     If validZip = False Then
                         problemString = "Zip Code - State Mis-Match"
                     End If
                 End If
 
                 If validZip = True Then
-                    validZip = TowAdminGlobal_Alt.VerifyCity(cityString, coreString, False)
+                    validZip = TowAdminGlobal_Alt.VerifyCity(cityString, zipString, False)
                     If validZip = False Then
                         problemString = "Zip Code - City Mis-Match"
                     End If
@@ -232,7 +232,7 @@ Public Partial Class AddressVerification
                     lvwAddressList.Items(listRowCount).SubItems.Add(addressString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(cityString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(stateString)
-                    lvwAddressList.Items(listRowCount).SubItems.Add(coreString)
+                    lvwAddressList.Items(listRowCount).SubItems.Add(zipString)
                     listRowCount += 1
                 End If
             End If
@@ -249,26 +249,26 @@ Public Partial Class AddressVerification
             Dim rowCounterIP As Integer = 0,
                 numRowCountIP As Integer = Me.BindingContext(DS_tbl_INTERESTED_PARTIES1, "tbl_INTERESTED_PARTIES").Count
             Do While rowCounterIP < numRowCountIP
-                coreString = DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_ZIP.ToString
+                zipString = DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_ZIP.ToString
                 stateString = DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_STATE.ToString
                 cityString = DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_CITY.ToString
                 addressString = DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_ADDRESS.ToString
                 problemString = ""
 
-                validZip = TowAdminGlobal_Alt.VerifyZIP(coreString)
+                validZip = TowAdminGlobal_Alt.VerifyZIP(zipString)
                 If validZip = False Then
                     problemString = "Invalid Zip - CANNOT BE AUTO-CORRECTED"
                 End If
 
                 If validZip = True Then
-                    validZip = TowAdminGlobal_Alt.VerifyState(stateString, coreString, False)
+                    validZip = TowAdminGlobal_Alt.VerifyState(stateString, zipString, False)
                     If validZip = False Then
                         problemString = "Zip Code - State Mis-Match"
                     End If
                 End If
 
                 If validZip = True Then
-                    validZip = TowAdminGlobal_Alt.VerifyCity(cityString, coreString, False)
+                    validZip = TowAdminGlobal_Alt.VerifyCity(cityString, zipString, False)
                     If validZip = False Then
                         problemString = "Zip Code - City Mis-Match"
                     End If
@@ -281,7 +281,7 @@ Public Partial Class AddressVerification
                     lvwAddressList.Items(listRowCount).SubItems.Add(addressString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(cityString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(stateString)
-                    lvwAddressList.Items(listRowCount).SubItems.Add(coreString)
+                    lvwAddressList.Items(listRowCount).SubItems.Add(zipString)
                     listRowCount += 1
                 End If
                 rowCounterIP += 1
@@ -328,14 +328,14 @@ Public Partial Class AddressVerification
         Dim rowCounter As Integer = 0,
             numRowCount As Integer = Me.BindingContext(DS_tbl_IMPOUNDS1, "tbl_IMPOUNDS").Count,
             listRowCount As Integer = 0,
-            coreString As String, stateString As String, cityString As String, addressString As String, problemString As String,
+            zipString As String, stateString As String, cityString As String, addressString As String, problemString As String,
             validZip As Boolean
         AppendSB(CStr(numRowCount) & " invoices found")
         SplashProgressMax = numRowCount + 2
         SplashProgress = 1
         Do While rowCounter < numRowCount
             '---
-            coreString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_ZIP.ToString
+            zipString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_ZIP.ToString
             ' City and state are never read in this method. These stay empty for every listed row,
             ' so the list shows blank CITY and STATE columns.
             stateString = ""
@@ -345,7 +345,7 @@ Public Partial Class AddressVerification
 
             If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_NAME.ToString = "." Then
             Else
-                validZip = TowAdminGlobal_Alt.VerifyZIP(coreString)
+                validZip = TowAdminGlobal_Alt.VerifyZIP(zipString)
                 If validZip = False Then
                     problemString = "Invalid Zip - CANNOT BE AUTO-CORRECTED"
                 End If
@@ -353,11 +353,11 @@ Public Partial Class AddressVerification
                 ' State and city are only passed on when the ZIP is valid. Invalid-ZIP parties are
                 ' listed and not touched.
                 If validZip = True Then
-                    TowAdminGlobal_Alt.UpdateState(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_STATE, coreString, False)
+                    TowAdminGlobal_Alt.UpdateState(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_STATE, zipString, False)
                 End If
 
                 If validZip = True Then
-                    TowAdminGlobal_Alt.UpdateCity(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_CITY, coreString, False)
+                    TowAdminGlobal_Alt.UpdateCity(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).RO_CITY, zipString, False)
                 End If
 
                 If validZip = False Then
@@ -366,28 +366,28 @@ Public Partial Class AddressVerification
                     lvwAddressList.Items(listRowCount).SubItems.Add(addressString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(cityString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(stateString)
-                    lvwAddressList.Items(listRowCount).SubItems.Add(coreString)
+                    lvwAddressList.Items(listRowCount).SubItems.Add(zipString)
                     listRowCount += 1
                 End If
             End If
 
-            coreString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_ZIP.ToString
+            zipString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_ZIP.ToString
             addressString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_ADDRESS.ToString
             problemString = ""
 
             If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_NAME.ToString = "." Then
             Else
-                validZip = TowAdminGlobal_Alt.VerifyZIP(coreString)
+                validZip = TowAdminGlobal_Alt.VerifyZIP(zipString)
                 If validZip = False Then
                     problemString = "Invalid Zip - CANNOT BE AUTO-CORRECTED"
                 End If
 
                 If validZip = True Then
-                    TowAdminGlobal_Alt.UpdateState(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_STATE, coreString, False)
+                    TowAdminGlobal_Alt.UpdateState(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_STATE, zipString, False)
                 End If
 
                 If validZip = True Then
-                    TowAdminGlobal_Alt.UpdateCity(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_CITY, coreString, False)
+                    TowAdminGlobal_Alt.UpdateCity(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).LO_CITY, zipString, False)
                 End If
 
                 If validZip = False Then
@@ -396,28 +396,28 @@ Public Partial Class AddressVerification
                     lvwAddressList.Items(listRowCount).SubItems.Add(addressString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(cityString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(stateString)
-                    lvwAddressList.Items(listRowCount).SubItems.Add(coreString)
+                    lvwAddressList.Items(listRowCount).SubItems.Add(zipString)
                     listRowCount += 1
                 End If
             End If
 
-            coreString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_ZIP.ToString
+            zipString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_ZIP.ToString
             addressString = DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_ADDRESS.ToString
             problemString = ""
 
             If DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_NAME.ToString = "." Then
             Else
-                validZip = TowAdminGlobal_Alt.VerifyZIP(coreString)
+                validZip = TowAdminGlobal_Alt.VerifyZIP(zipString)
                 If validZip = False Then
                     problemString = "Invalid Zip - CANNOT BE AUTO-CORRECTED"
                 End If
 
                 If validZip = True Then
-                    TowAdminGlobal_Alt.UpdateState(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_STATE, coreString, False)
+                    TowAdminGlobal_Alt.UpdateState(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_STATE, zipString, False)
                 End If
 
                 If validZip = True Then
-                    TowAdminGlobal_Alt.UpdateCity(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_CITY, coreString, False)
+                    TowAdminGlobal_Alt.UpdateCity(DS_tbl_IMPOUNDS1.tbl_IMPOUNDS(rowCounter).SO_CITY, zipString, False)
                 End If
 
                 If validZip = False Then
@@ -426,7 +426,7 @@ Public Partial Class AddressVerification
                     lvwAddressList.Items(listRowCount).SubItems.Add(addressString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(cityString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(stateString)
-                    lvwAddressList.Items(listRowCount).SubItems.Add(coreString)
+                    lvwAddressList.Items(listRowCount).SubItems.Add(zipString)
                     listRowCount += 1
                 End If
             End If
@@ -440,21 +440,21 @@ Public Partial Class AddressVerification
             ' Any changes to these rows must be saved before the next invoice's load clears this
             ' DataSet. The save right after this loop does that, once per invoice.
             Do While rowCounterIP < numRowCountIP
-                coreString = DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_ZIP.ToString
+                zipString = DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_ZIP.ToString
                 addressString = DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_ADDRESS.ToString
                 problemString = ""
 
-                validZip = TowAdminGlobal_Alt.VerifyZIP(coreString)
+                validZip = TowAdminGlobal_Alt.VerifyZIP(zipString)
                 If validZip = False Then
                     problemString = "Invalid Zip - CANNOT BE AUTO-CORRECTED"
                 End If
 
                 If validZip = True Then
-                    TowAdminGlobal_Alt.UpdateState(DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_STATE, coreString, False)
+                    TowAdminGlobal_Alt.UpdateState(DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_STATE, zipString, False)
                 End If
 
                 If validZip = True Then
-                    TowAdminGlobal_Alt.UpdateCity(DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_CITY, coreString, False)
+                    TowAdminGlobal_Alt.UpdateCity(DS_tbl_INTERESTED_PARTIES1.tbl_INTERESTED_PARTIES(rowCounterIP).IP_CITY, zipString, False)
                 End If
 
                 If validZip = False Then
@@ -463,7 +463,7 @@ Public Partial Class AddressVerification
                     lvwAddressList.Items(listRowCount).SubItems.Add(addressString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(cityString)
                     lvwAddressList.Items(listRowCount).SubItems.Add(stateString)
-                    lvwAddressList.Items(listRowCount).SubItems.Add(coreString)
+                    lvwAddressList.Items(listRowCount).SubItems.Add(zipString)
                     listRowCount += 1
                 End If
 

@@ -16,13 +16,13 @@ Public Partial Class IMPPrintHistory
         ' ClassXProcessing indicator and resets the splash progress to 1 of 100. Every path
         ' through this method must reach the matching decrement below.
         XProcessCount += 1
-        Dim ksp1 As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
 
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            ksp1.Start()
+            xProcess.Start()
         End If
 
         ' gvUseArchive picks the database. The same connection serves all three adapters, for
@@ -191,7 +191,7 @@ Public Partial Class IMPPrintHistory
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            ksp1 = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 
@@ -220,13 +220,13 @@ Public Partial Class IMPPrintHistory
         WorkingBit = True
 
         XProcessCount += 1
-        Dim ksp1 As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
 
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            ksp1.Start()
+            xProcess.Start()
         End If
 
         ' Always connects to the live database. Bulk Repair is disabled in archive mode, so this
@@ -375,7 +375,7 @@ Public Partial Class IMPPrintHistory
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            ksp1 = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 
@@ -396,13 +396,13 @@ Public Partial Class IMPPrintHistory
         WorkingBit = True
 
         XProcessCount += 1
-        Dim ksp1 As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
 
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            ksp1.Start()
+            xProcess.Start()
         End If
 
         'Database Connection for the System
@@ -496,7 +496,7 @@ Public Partial Class IMPPrintHistory
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            ksp1 = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 
@@ -515,13 +515,13 @@ Public Partial Class IMPPrintHistory
         WorkingBit = True
 
         XProcessCount += 1
-        Dim ksp1 As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
 
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            ksp1.Start()
+            xProcess.Start()
         End If
 
         'Database Connection for the System
@@ -609,7 +609,7 @@ Public Partial Class IMPPrintHistory
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            ksp1 = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 
@@ -627,13 +627,13 @@ Public Partial Class IMPPrintHistory
         WorkingBit = True
 
         XProcessCount += 1
-        Dim ksp1 As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
 
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            ksp1.Start()
+            xProcess.Start()
         End If
 
         'Database Connection for the System
@@ -721,7 +721,7 @@ Public Partial Class IMPPrintHistory
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            ksp1 = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 

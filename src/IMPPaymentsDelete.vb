@@ -11,12 +11,12 @@ Public Partial Class IMPPaymentsDelete
         ' XProcessCount counts nested busy sections. Only the outermost one sets the splash
         ' progress and calls Start, and only it clears WorkingBit when the count returns to zero.
         XProcessCount = XProcessCount + 1
-        Dim xDT As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            xDT.Start()
+            xProcess.Start()
         End If
 
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
@@ -133,7 +133,7 @@ Public Partial Class IMPPaymentsDelete
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            xDT = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
         SubFormLoading = False
@@ -193,12 +193,12 @@ Public Partial Class IMPPaymentsDelete
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
         WorkingBit = True
         XProcessCount = XProcessCount + 1
-        Dim xDT As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            xDT.Start()
+            xProcess.Start()
         End If
 
         GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "DELETE IMPOUND PAYMENT", "DELETED", "EXISTING", "tbl_PAYMENTS_IMPOUND", DS_IMP_Payments_Delete1.tbl_PAYMENTS_IMPOUND(0).INVOICE_NUMBER)
@@ -277,7 +277,7 @@ Public Partial Class IMPPaymentsDelete
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            xDT = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 

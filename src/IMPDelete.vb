@@ -20,14 +20,14 @@ Public Partial Class IMPDelete
         ' XProcessCount counts nested busy operations, and only the first one starts the progress
         ' display. Example: 0 becomes 1 and starts it; 1 becomes 2 and does not.
         XProcessCount += 1                                                      'increment process count
-        Dim NewClassX1 As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
         If XProcessCount <= 1 Then                                              'only if first one (1), not if > 0
             ' A count at zero or below is forced to 1, e.g. -1 + 1 = 0 becomes 1, so the matching
             ' decrement at the end brings it back to 0.
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            NewClassX1.Start()
+            xProcess.Start()
         End If
 
         ' Replaces the designer connection string at run time. Database type, server, machine and
@@ -166,7 +166,7 @@ Public Partial Class IMPDelete
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            NewClassX1 = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
         ' Flushes anything appended to the log buffer during Load.
@@ -205,12 +205,12 @@ Public Partial Class IMPDelete
         ProcessingPause = False
         WorkingBit = True
         XProcessCount += 1
-        Dim NewClassX1 As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            NewClassX1.Start()
+            xProcess.Start()
         End If
 
         ' Nothing reaches the database here. If the later Update calls fail, the rows stay marked
@@ -304,7 +304,7 @@ Public Partial Class IMPDelete
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            NewClassX1 = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
         ' Closes whether or not the save succeeded. The failure message above is the only notice.

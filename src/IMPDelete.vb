@@ -602,17 +602,17 @@ Public Partial Class IMPDelete
                         ' Commits any edit in progress on the bound current row so GetChanges sees
                         ' it.
                         Me.BindingContext(DS_tbl_CHARGES_IMPOUND1, "tbl_CHARGES_IMPOUND").EndCurrentEdit()
-                        Dim ChangedRecords6 As New DS_tbl_CHARGES_IMPOUND
-                        ChangedRecords6 = DS_tbl_CHARGES_IMPOUND1.GetChanges
-                        If Not ChangedRecords6 Is Nothing Then
+                        Dim ChangedRecords As New DS_tbl_CHARGES_IMPOUND
+                        ChangedRecords = DS_tbl_CHARGES_IMPOUND1.GetChanges
+                        If Not ChangedRecords Is Nothing Then
                             Try
                                 If CheckDBConnection(True) Then
                                     If OleDbConnection1.State = System.Data.ConnectionState.Closed Then OleDbConnection1.Open()
                                     ' Update runs on the change copy. Merge brings that copy back,
                                     ' and AcceptChanges then drops the Deleted rows and marks the
                                     ' rest Unchanged, so a later GetChanges finds nothing.
-                                    DA_tbl_CHARGES_IMPOUND.Update(ChangedRecords6)
-                                    DS_tbl_CHARGES_IMPOUND1.Merge(ChangedRecords6)
+                                    DA_tbl_CHARGES_IMPOUND.Update(ChangedRecords)
+                                    DS_tbl_CHARGES_IMPOUND1.Merge(ChangedRecords)
                                     DS_tbl_CHARGES_IMPOUND1.AcceptChanges()
                                 Else
                                     Dim EXMSG As New Exception("Database is in use; LocalStack:" & Me.Name & ": SaveDS")
@@ -698,14 +698,14 @@ Public Partial Class IMPDelete
                 Try
                     Try
                         Me.BindingContext(DS_tbl_PAYMENTS_IMPOUND1, "tbl_PAYMENTS_IMPOUND").EndCurrentEdit()
-                        Dim ChangedRecords6 As New DS_tbl_PAYMENTS_IMPOUND
-                        ChangedRecords6 = DS_tbl_PAYMENTS_IMPOUND1.GetChanges
-                        If Not ChangedRecords6 Is Nothing Then
+                        Dim ChangedRecords As New DS_tbl_PAYMENTS_IMPOUND
+                        ChangedRecords = DS_tbl_PAYMENTS_IMPOUND1.GetChanges
+                        If Not ChangedRecords Is Nothing Then
                             Try
                                 If CheckDBConnection(True) Then
                                     If OleDbConnection1.State = System.Data.ConnectionState.Closed Then OleDbConnection1.Open()
-                                    DA_tbl_PAYMENTS_IMPOUND.Update(ChangedRecords6)
-                                    DS_tbl_PAYMENTS_IMPOUND1.Merge(ChangedRecords6)
+                                    DA_tbl_PAYMENTS_IMPOUND.Update(ChangedRecords)
+                                    DS_tbl_PAYMENTS_IMPOUND1.Merge(ChangedRecords)
                                     DS_tbl_PAYMENTS_IMPOUND1.AcceptChanges()
                                 Else
                                     Dim EXMSG As New Exception("Database is in use; LocalStack:" & Me.Name & ": SaveDS")
@@ -789,14 +789,14 @@ Public Partial Class IMPDelete
                 Try
                     Try
                         Me.BindingContext(DS_tbl_COMMISSION1, "tbl_COMMISSION").EndCurrentEdit()
-                        Dim ChangedRecords6 As New DS_tbl_COMMISSION
-                        ChangedRecords6 = DS_tbl_COMMISSION1.GetChanges
-                        If Not ChangedRecords6 Is Nothing Then
+                        Dim ChangedRecords As New DS_tbl_COMMISSION
+                        ChangedRecords = DS_tbl_COMMISSION1.GetChanges
+                        If Not ChangedRecords Is Nothing Then
                             Try
                                 If CheckDBConnection(True) Then
                                     If OleDbConnection1.State = System.Data.ConnectionState.Closed Then OleDbConnection1.Open()
-                                    DA_tbl_COMMISSION.Update(ChangedRecords6)
-                                    DS_tbl_COMMISSION1.Merge(ChangedRecords6)
+                                    DA_tbl_COMMISSION.Update(ChangedRecords)
+                                    DS_tbl_COMMISSION1.Merge(ChangedRecords)
                                     DS_tbl_COMMISSION1.AcceptChanges()
                                 Else
                                     Dim EXMSG As New Exception("Database is in use; LocalStack:" & Me.Name & ": SaveDS")
@@ -885,14 +885,14 @@ Public Partial Class IMPDelete
                         If GDS_tbl_SECLOG.tbl_SECLOG.Count > 0 Then
                             DS_tbl_SECLOG1.Merge(GDS_tbl_SECLOG)
                             Me.BindingContext(DS_tbl_SECLOG1, "tbl_SECLOG").EndCurrentEdit()
-                            Dim ChangedRecords6 As New DS_tbl_SECLOG
-                            ChangedRecords6 = DS_tbl_SECLOG1.GetChanges
-                            If Not ChangedRecords6 Is Nothing Then
+                            Dim ChangedRecords As New DS_tbl_SECLOG
+                            ChangedRecords = DS_tbl_SECLOG1.GetChanges
+                            If Not ChangedRecords Is Nothing Then
                                 Try
                                     If CheckDBConnection(True) Then
                                         If OleDbConnection1.State = System.Data.ConnectionState.Closed Then OleDbConnection1.Open()
-                                        DA_tbl_SECLOG.Update(ChangedRecords6)
-                                        DS_tbl_SECLOG1.Merge(ChangedRecords6)
+                                        DA_tbl_SECLOG.Update(ChangedRecords)
+                                        DS_tbl_SECLOG1.Merge(ChangedRecords)
                                         DS_tbl_SECLOG1.AcceptChanges()
                                     Else
                                         Dim EXMSG As New Exception("Database is in use; LocalStack:" & Me.Name & ": SaveDS")

@@ -462,14 +462,14 @@ Public Partial Class IMPChargeEdit
 
     Private Sub DataStringBuilder()
         'quick prep so the format types work on the lbl
-        Dim matrix As New System.Text.StringBuilder
-        matrix.Remove(0, matrix.Length)
+        Dim sb As New System.Text.StringBuilder
+        sb.Remove(0, sb.Length)
 
         'the following is a data source used for calculations
-        matrix.Insert(0, lblInvoiceNumberData.Text)
+        sb.Insert(0, lblInvoiceNumberData.Text)
         ' This shows the INVOICE_NUMBER of the loaded charge row, read from its bound hidden
         ' label.
-        lblInvoiceNumber.Text = matrix.ToString
+        lblInvoiceNumber.Text = sb.ToString
     End Sub
     Private Sub ComboSelect()
 

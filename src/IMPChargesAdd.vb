@@ -297,7 +297,7 @@ Public Partial Class IMPChargesAdd
             ' Taxable charges take the selected company's TAX_RATE; all others get a rate of 0.
             txtTaxRate.Text = lblCompanyTaxRate.Text
         Else
-            txtTaxRate.Text = CStr(CInt(0))
+            txtTaxRate.Text = CStr(0)
         End If
 
 
@@ -1393,7 +1393,7 @@ Public Partial Class IMPChargesAdd
         If chkChargeTax.Checked Then
             txtTaxRate.Text = lblCompanyTaxRate.Text
         Else
-            txtTaxRate.Text = CStr(CInt(0))
+            txtTaxRate.Text = CStr(0)
         End If
 
     End Sub

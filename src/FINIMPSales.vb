@@ -129,17 +129,17 @@ Partial Public Class FINIMPSales
                 AppendSB("Matching PSID " & TrayValue & " to Tray")
                 Dim PrintDocument1 As New Printing.PrintDocument
                 Dim sources As System.Drawing.Printing.PaperSource
-                Dim Searching As Boolean
+                Dim TrayFound As Boolean
                 Dim CurTray As Integer = 0
                 Dim NumTrays As Integer = PrintDocument1.PrinterSettings.PaperSources.Count
-                Searching = False
+                TrayFound = False
                 If PrintDocument1.PrinterSettings.PaperSources.Count > 0 Then
                     Do While CurTray < NumTrays
                         AppendSB("Tray " & CurTray.ToString & " of " & NumTrays.ToString)
                         sources = PrintDocument1.PrinterSettings.PaperSources(CurTray)
                         If TrayValue = sources.Kind Then
                             oRPT = CType(sources.RawKind, CrystalDecisions.Shared.PaperSource)
-                            Searching = True
+                            TrayFound = True
                             AppendSB(CInt(sources.Kind).ToString & " = True (" & sources.SourceName & ")")
                             ' Jumping to NumTrays ends the loop after the increment below, so the
                             ' first matching tray wins.

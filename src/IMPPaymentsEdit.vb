@@ -491,8 +491,8 @@ Partial Public Class IMPPaymentsEdit
 
     End Sub
     Private Sub TaxStatus(ByVal Reload As Boolean)
-        Dim TaxA As Double
-        Dim Taxable As Double
+        Dim Amount As Double
+        Dim TaxRate As Double
         Dim Untaxed As Double
 
         ' On reload, a failure is only logged, with the lock flags set. No message is shown and
@@ -517,34 +517,34 @@ Partial Public Class IMPPaymentsEdit
             If chkTaxIncluded.Checked = True Then
                 ' An empty amount or rate is treated as 0 rather than failing CDbl.
                 If txtAmountPaid.Text = "" Then
-                    TaxA = 0
+                    Amount = 0
                 Else
-                    TaxA = CDbl(txtAmountPaid.Text)
+                    Amount = CDbl(txtAmountPaid.Text)
                 End If
                 If txtTaxRate.Text = "" Then
-                    Taxable = 0
+                    TaxRate = 0
                 Else
-                    Taxable = CDbl(txtTaxRate.Text)
+                    TaxRate = CDbl(txtTaxRate.Text)
                 End If
 
                 ' Backs the base out of a tax-inclusive amount. With 107.00 paid at a 7 percent
                 ' rate, the base is 107 / 1.07 = 100.00 and the tax is 7.00. At a rate of 0 the
                 ' base equals the whole amount.
-                Untaxed = TaxA / (Taxable / 100 + 1)
+                Untaxed = Amount / (TaxRate / 100 + 1)
 
                 lblBaseData.Text = CStr(Untaxed)
-                lblTaxData.Text = CStr(TaxA - Untaxed)
+                lblTaxData.Text = CStr(Amount - Untaxed)
             Else
                 If txtAmountPaid.Text = "" Then
-                    TaxA = 0
+                    Amount = 0
                 Else
-                    TaxA = CDbl(txtAmountPaid.Text)
+                    Amount = CDbl(txtAmountPaid.Text)
                 End If
                 ' When tax is not included, the rate is forced to 0 and the whole amount becomes
                 ' base.
                 txtTaxRate.Text = CStr(0)
-                Taxable = 0
-                Untaxed = TaxA
+                TaxRate = 0
+                Untaxed = Amount
 
                 lblBaseData.Text = CStr(Untaxed)
                 lblTaxData.Text = CStr(0)

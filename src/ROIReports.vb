@@ -12,7 +12,7 @@ Partial Public Class ROIReports
         SubFormLoading = True
         WorkingBit = True
         XProcessCount += 1
-        Dim y As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
 
         ' Only the outermost caller of the nested-work counter resets it and starts the splash, so
         ' a form opened during other work reuses the running progress display.
@@ -21,7 +21,7 @@ Partial Public Class ROIReports
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            y.Start()
+            xProcess.Start()
         End If
 
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
@@ -54,7 +54,7 @@ Partial Public Class ROIReports
         Else
             XProcessCount = 0
             WorkingBit = False
-            y = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 

@@ -6,12 +6,12 @@ Partial Public Class MainWindow
     Private Sub TRNbtnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TRNbtnDelete.Click
         WorkingBit = True
         XProcessCount = XProcessCount + 1
-        Dim FS As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            FS.Start()
+            xProcess.Start()
         End If
         AppendSB("Transport - Click Delete")
         Try
@@ -57,7 +57,7 @@ Partial Public Class MainWindow
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            FS = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
     End Sub

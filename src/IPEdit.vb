@@ -15,12 +15,12 @@ Public Partial Class IPEdit
         ' XProcessCount counts nested loads. Only the outermost one, at count 1, starts the
         ' progress display, and only the last exit below releases it.
         XProcessCount += 1
-        Dim WP As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            WP.Start()
+            xProcess.Start()
         End If
 
         OleDbConnection1.ConnectionString = SetConnectionString(SQL_DatabaseType, SQL_ServerName, SQL_ComputerName, gvUseArchive)
@@ -79,7 +79,7 @@ Public Partial Class IPEdit
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            WP = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
         SubFormLoading = False

@@ -361,8 +361,8 @@ Public Partial Class IPEdit
                                 Else
                                     ' A failed connection check is raised as an exception, so it
                                     ' goes through the same DBException test as a provider error.
-                                    Dim XX As New Exception("Database is in use; LocalStack:" & Me.Name & ": SaveDS")
-                                    Throw XX
+                                    Dim InUseException As New Exception("Database is in use; LocalStack:" & Me.Name & ": SaveDS")
+                                    Throw InUseException
                                 End If
                             Catch ex As Exception
                                 ' Rows the adapter already wrote are accepted in ChangedRows; they

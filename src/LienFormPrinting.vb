@@ -14,13 +14,13 @@ Public Partial Class LienFormPrinting
         ' XProcessCount counts nested busy sections. Only the outermost one starts the progress
         ' splash, and only the last one to finish clears WorkingBit.
         XProcessCount += 1
-        Dim Dummy As New ClassXProcessing(10)
+        Dim xProcess As New ClassXProcessing(10)
 
         If XProcessCount <= 1 Then
             XProcessCount = 1
             SplashProgressMax = 100
             SplashProgress = 1
-            Dummy.Start()
+            xProcess.Start()
         End If
 
         ' The connection string is rebuilt from the current database settings, replacing the one
@@ -37,7 +37,7 @@ Public Partial Class LienFormPrinting
         If XProcessCount <= 0 Then
             XProcessCount = 0
             WorkingBit = False
-            Dummy = Nothing
+            xProcess = Nothing
             GC.Collect()
         End If
 
@@ -226,13 +226,13 @@ Public Partial Class LienFormPrinting
 
             WorkingBit = True
             XProcessCount += 1
-            Dim Dummy As New ClassXProcessing(10)
+            Dim xProcess As New ClassXProcessing(10)
 
             If XProcessCount <= 1 Then
                 XProcessCount = 1
                 SplashProgressMax = 100
                 SplashProgress = 1
-                Dummy.Start()
+                xProcess.Start()
             End If
 
             Dim varInvoice As String
@@ -272,7 +272,7 @@ Public Partial Class LienFormPrinting
             If XProcessCount <= 0 Then
                 XProcessCount = 0
                 WorkingBit = False
-                Dummy = Nothing
+                xProcess = Nothing
                 GC.Collect()
             End If
 

@@ -242,11 +242,11 @@ Public Partial Class LienFormPrinting
 
             For I As Integer = 0 To lvwPendingPrintQueue.Items.Count - 1
                 varQTY = lvwPendingPrintQueue.Items(I).SubItems(0).Text
-                varInvoice = lvwPendingPrintQueue.Items(I).SubItems(1).Text.ToString
-                varReport = lvwPendingPrintQueue.Items(I).SubItems(2).Text.ToString
+                varInvoice = lvwPendingPrintQueue.Items(I).SubItems(1).Text
+                varReport = lvwPendingPrintQueue.Items(I).SubItems(2).Text
 
                 Dim varStatus As Integer
-                Dim varPrint As String = lvwPendingPrintQueue.Items(I).SubItems(3).Text.ToString
+                Dim varPrint As String = lvwPendingPrintQueue.Items(I).SubItems(3).Text
                 ' The list column holds NOW or LATER. NOW becomes status 1, LATER becomes 0, and
                 ' any other text becomes -1.
                 Select Case varPrint

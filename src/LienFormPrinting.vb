@@ -259,7 +259,7 @@ Public Partial Class LienFormPrinting
                 End Select
 
                 ' Every queued row gets this same fixed date, not the time it was queued.
-                varDate = #1/1/1901#
+                varDate = NullDate
 
                 DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(varDate, varInvoice, varQTY, varReport, varStatus)
             Next

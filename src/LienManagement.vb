@@ -152,11 +152,11 @@ Partial Public Class LienManagement
         fileSpec = TAFiles(True, "IMPOUND", "", True, NewAutoNumber) & parInvoiceNumber & "\DMVReport.txt"
         If File.Exists(fileSpec) = True Then
             Try
-                ' Queues one copy of type DMVREPORT with #1/1/1901#, the same date this form shows
+                ' Queues one copy of type DMVREPORT with NullDate, the same date this form shows
                 ' as "NONE" in the search list. When parSavePrintMGR is False, the row stays only
                 ' in DS_tbl_PRINT_MGR1 until a caller saves, so several reports can share one
                 ' save.
-                DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, parInvoiceNumber, 1, "DMVREPORT", 0)
+                DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, parInvoiceNumber, 1, "DMVREPORT", 0)
                 If parSavePrintMGR = True Then
                     Save_tbl_PRINT_MGR()
                 End If
@@ -179,7 +179,7 @@ Partial Public Class LienManagement
             If File.Exists(TAFiles(True, "IMPOUND", "", True) & parInvoiceNumber & "\DMVReport.txt") = True Then
                 fileSpec = TAFiles(True, "IMPOUND", "", True) & parInvoiceNumber & "\DMVReport.txt"
                 Try
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, parInvoiceNumber, 1, "DMVREPORT", 0)
+                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, parInvoiceNumber, 1, "DMVREPORT", 0)
                     If parSavePrintMGR = True Then
                         Save_tbl_PRINT_MGR()
                     End If
@@ -200,7 +200,7 @@ Partial Public Class LienManagement
                 fileSpec = TAFiles(True, "IMPOUND", "", True, NewAutoNumber) & parInvoiceNumber & "\DMVReport.txt"
                 If File.Exists(fileSpec) = True Then
                     Try
-                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, parInvoiceNumber, 1, "DMVREPORT", 0)
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, parInvoiceNumber, 1, "DMVREPORT", 0)
                         If parSavePrintMGR = True Then
                             Save_tbl_PRINT_MGR()
                         End If
@@ -557,19 +557,19 @@ Partial Public Class LienManagement
                     Me.FNDlvwSearchResults.Items(INTRowCount).SubItems.Add(DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_YEAR.ToString) '8
                     Me.FNDlvwSearchResults.Items(INTRowCount).SubItems.Add(DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_PLATETYPE.ToString) '9
 
-                    ' #1/1/1901# stands for "no date" in these columns and is shown as "NONE"
+                    ' NullDate stands for "no date" in these columns and is shown as "NONE"
                     ' rather than formatted.
-                    If DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_UPLOAD = #1/1/1901# Then
+                    If DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_UPLOAD = NullDate Then
                         Me.FNDlvwSearchResults.Items(INTRowCount).SubItems.Add("NONE") '10
                     Else
                         Me.FNDlvwSearchResults.Items(INTRowCount).SubItems.Add(FormatDateTime(DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_UPLOAD, DateFormat.ShortDate))  '10
                     End If
-                    If DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_DOWNLOAD = #1/1/1901# Then
+                    If DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_DOWNLOAD = NullDate Then
                         Me.FNDlvwSearchResults.Items(INTRowCount).SubItems.Add("NONE") '11
                     Else
                         Me.FNDlvwSearchResults.Items(INTRowCount).SubItems.Add(FormatDateTime(DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_DOWNLOAD, DateFormat.ShortDate)) '11
                     End If
-                    If DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_PROCESSED = #1/1/1901# Then
+                    If DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_PROCESSED = NullDate Then
                         Me.FNDlvwSearchResults.Items(INTRowCount).SubItems.Add("NONE")    '12
                     Else
                         Me.FNDlvwSearchResults.Items(INTRowCount).SubItems.Add(FormatDateTime(DS_DLSData1.tbl_DLSDATA(INTRowCount).DLSDATA_DATE_PROCESSED, DateFormat.ShortDate)) '12

@@ -216,21 +216,21 @@ Partial Public Class PrintManager
 
                             ' Every row queued in this method uses the same date constant and
                             ' trailing 0.
-                            DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, InvoiceNumber, SingleQTY, ReportName, 0)
+                            DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, InvoiceNumber, SingleQTY, ReportName, 0)
 
                             If chkGenerateLienCopy.Checked = True Then
                                 ' A lien copy is always quantity 1, whatever the main quantity is.
-                                DS_tbl_PRINT_MGR3.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, InvoiceNumber, 1, ReportName, 0)
+                                DS_tbl_PRINT_MGR3.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, InvoiceNumber, 1, ReportName, 0)
                             End If
 
                             x = x + 1
 
                         Loop
                     Else
-                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, InvoiceNumber, SingleQTY, ReportName, 0)
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, InvoiceNumber, SingleQTY, ReportName, 0)
 
                         If chkGenerateLienCopy.Checked = True Then
-                            DS_tbl_PRINT_MGR3.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, InvoiceNumber, 1, ReportName, 0)
+                            DS_tbl_PRINT_MGR3.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, InvoiceNumber, 1, ReportName, 0)
 
                         End If
                     End If
@@ -245,7 +245,7 @@ Partial Public Class PrintManager
                         DS_tbl_PRINT_MGR1.Clear()
                         ' The SEPARATOR row is added before the merge so it comes first in the
                         ' lien batch.
-                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, "SEPARATOR", 1, "SEPARATOR", 0)
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, "SEPARATOR", 1, "SEPARATOR", 0)
                         DS_tbl_PRINT_MGR1.Merge(DS_tbl_PRINT_MGR3)
                         ' After the merge the lien rows are held in DS_tbl_PRINT_MGR1, so the
                         ' source is cleared.
@@ -272,20 +272,20 @@ Partial Public Class PrintManager
                                 SingleQTY = DS_tbl_TEMPLATE_PRINT_SET1.tbl_TEMPLATE_PRINT_SET(x).PRINT_SET_QTY
                                 ReportName = DS_tbl_TEMPLATE_PRINT_SET1.tbl_TEMPLATE_PRINT_SET(x).PRINT_SET_REPORT_NAME.ToString
 
-                                DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, InvoiceNumber, SingleQTY, ReportName, 0)
+                                DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, InvoiceNumber, SingleQTY, ReportName, 0)
 
                                 If chkGenerateLienCopy.Checked = True Then
-                                    DS_tbl_PRINT_MGR3.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, InvoiceNumber, 1, ReportName, 0)
+                                    DS_tbl_PRINT_MGR3.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, InvoiceNumber, 1, ReportName, 0)
                                 End If
 
                                 x = x + 1
 
                             Loop
                         Else
-                            DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, InvoiceNumber, SingleQTY, ReportName, 0)
+                            DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, InvoiceNumber, SingleQTY, ReportName, 0)
 
                             If chkGenerateLienCopy.Checked = True Then
-                                DS_tbl_PRINT_MGR3.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, InvoiceNumber, 1, ReportName, 0)
+                                DS_tbl_PRINT_MGR3.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, InvoiceNumber, 1, ReportName, 0)
                             End If
                         End If
 
@@ -297,7 +297,7 @@ Partial Public Class PrintManager
 
                     If chkGenerateLienCopy.Checked = True Then
                         DS_tbl_PRINT_MGR1.Clear()
-                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, "SEPARATOR", 1, "SEPARATOR", 0)
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(NullDate, "SEPARATOR", 1, "SEPARATOR", 0)
                         DS_tbl_PRINT_MGR1.Merge(DS_tbl_PRINT_MGR3)
                         DS_tbl_PRINT_MGR3.Clear()
 

@@ -179,7 +179,7 @@ Public Partial Class Maintenance
             End If
 
             ' 1/1/1901 is treated the same as a missing date.
-            If lblMAIDate.Text = "" OrElse lblMAIDate.Text = #1/1/1901# Then
+            If lblMAIDate.Text = "" OrElse lblMAIDate.Text = NullDate Then
                 MAIDate = "Unknown"
             Else
                 MAIDate = lblMAIDate.Text

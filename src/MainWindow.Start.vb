@@ -685,7 +685,7 @@ Partial Public Class MainWindow
                 Case "COMPLETE" : xItem.BackColor = Color.CornflowerBlue
             End Select
             DSPlvwQueueSum.Items.Add(xItem)
-            If xItem.Text = CStr(DSPlvwSelectedInvoice) Then xItem.Selected = True
+            If xItem.Text = DSPlvwSelectedInvoice Then xItem.Selected = True
         Next
         DSPlvwQueueSum.EndUpdate()
     End Sub

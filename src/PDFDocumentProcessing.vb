@@ -105,7 +105,7 @@ Partial Public Class PDFDocumentProcessing
                 ' before it is taken as no date and prints "-", and the same test guards the time
                 ' field below.
                 If IsDBNull(parPCore.RowData("IMPOUND_END")) = False AndAlso parPCore.RowData.IMPOUND_END > "1/2/1901" Then
-                    Return parPCore.RowData.IMPOUND_END.ToShortDateString.ToString
+                    Return parPCore.RowData.IMPOUND_END.ToShortDateString
                 Else
                     Return "-"
                 End If
@@ -239,7 +239,7 @@ Partial Public Class PDFDocumentProcessing
                 End If
             Case "Date of impoundment"
                 If IsDBNull(parPCore.RowData("IMPOUND_END")) = False AndAlso parPCore.RowData.IMPOUND_END > "1/2/1901" Then
-                    Return parPCore.RowData.IMPOUND_END.ToShortDateString.ToString
+                    Return parPCore.RowData.IMPOUND_END.ToShortDateString
                 Else
                     Return "-"
                 End If

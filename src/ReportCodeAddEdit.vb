@@ -316,7 +316,7 @@ Public Partial Class ReportCodeAddEdit
                             ' The shown number is the count before it is raised, so the first
                             ' retry reads "1 of 5" and the count restarts at 1 after the user
                             ' chooses to wait.
-                            AppendSB("Database is Locked, Retry " & CInt(DBLockedRetry + 1).ToString & " of 5 in One Moment...")
+                            AppendSB("Database is Locked, Retry " & (DBLockedRetry + 1).ToString & " of 5 in One Moment...")
                             DBLockedRetry += 1
                             ' The retry wait spins here until DBLockedPause becomes False; it is
                             ' set back to True right after, so the next retry waits again.
@@ -411,7 +411,7 @@ Public Partial Class ReportCodeAddEdit
                             ProcessingPause = False
                         End If
                         If DBLockedProceed = True Then
-                            AppendSB("Database is Locked, Retry " & CInt(DBLockedRetry + 1).ToString & " of 5 in One Moment...")
+                            AppendSB("Database is Locked, Retry " & (DBLockedRetry + 1).ToString & " of 5 in One Moment...")
                             DBLockedRetry += 1
                             Do Until DBLockedPause = False
                             Loop
@@ -515,7 +515,7 @@ Public Partial Class ReportCodeAddEdit
                             ProcessingPause = False
                         End If
                         If DBLockedProceed = True Then
-                            AppendSB("Database is Locked, Retry " & CInt(DBLockedRetry + 1).ToString & " of 5 in One Moment...")
+                            AppendSB("Database is Locked, Retry " & (DBLockedRetry + 1).ToString & " of 5 in One Moment...")
                             DBLockedRetry += 1
                             Do Until DBLockedPause = False
                             Loop
@@ -610,7 +610,7 @@ Public Partial Class ReportCodeAddEdit
                             ProcessingPause = False
                         End If
                         If DBLockedProceed = True Then
-                            AppendSB("Database is Locked, Retry " & CInt(DBLockedRetry + 1).ToString & " of 5 in One Moment...")
+                            AppendSB("Database is Locked, Retry " & (DBLockedRetry + 1).ToString & " of 5 in One Moment...")
                             DBLockedRetry += 1
                             Do Until DBLockedPause = False
                             Loop

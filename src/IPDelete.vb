@@ -296,20 +296,20 @@ Public Partial Class IPDelete
 
 
     Public Sub UpdateDataSet()
-        Dim myCT As New DS_IP
+        Dim ChangedRows As New DS_IP
         ' Ending the current edit first makes the pending removal part of GetChanges. GetChanges
         ' returns Nothing when there are no changes.
         Me.BindingContext(DS_IP1, "tbl_INTERESTED_PARTIES").EndCurrentEdit()
-        myCT = DS_IP1.GetChanges
+        ChangedRows = DS_IP1.GetChanges
 
-        If myCT Is Nothing Then
+        If ChangedRows Is Nothing Then
             'No changes have been made
         Else
             Try
-                UpdateDataSource(myCT)
+                UpdateDataSource(ChangedRows)
                 ' Merging and then accepting stops DS_IP1 from holding the deleted row as pending,
                 ' so a later update would not send it again.
-                DS_IP1.Merge(myCT)
+                DS_IP1.Merge(ChangedRows)
                 DS_IP1.AcceptChanges()
             Catch ex As Exception
                 AppendSB(Name.ToString & ": UpdateDataset")

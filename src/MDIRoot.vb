@@ -19,9 +19,9 @@ Public Partial Class MDIRoot
         System.Threading.Thread.CurrentThread.CurrentCulture = dateNumber
         System.Threading.Thread.CurrentThread.CurrentUICulture = dateNumber
 
-        Dim customerFormInstance As New MainWindow()
-        customerFormInstance.MdiParent = Me
-        customerFormInstance.Show()
+        Dim mainWindowInstance As New MainWindow()
+        mainWindowInstance.MdiParent = Me
+        mainWindowInstance.Show()
 
     End Sub
 

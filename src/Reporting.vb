@@ -201,34 +201,34 @@ Partial Public Class Reporting
         If DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).CALL_TIME.ToString = "" Then
             ' An empty time becomes #1/1/1901#, so the Date outputs always hold a value. Reports
             ' must treat that date as "no time".
-            parCallTime = #1/1/1901#
+            parCallTime = NullDate
         Else : parCallTime = DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).CALL_TIME
         End If
 
         ' parDispTime is filled from PICKUP_TIME_ESTIMATED.
         If DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).PICKUP_TIME_ESTIMATED.ToString = "" Then
-            parDispTime = #1/1/1901#
+            parDispTime = NullDate
         Else : parDispTime = DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).PICKUP_TIME_ESTIMATED
         End If
 
         If DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).PICKUP_TIME_REQUESTED.ToString = "" Then
-            parReqPickupTime = #1/1/1901#
+            parReqPickupTime = NullDate
         Else : parReqPickupTime = DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).PICKUP_TIME_REQUESTED
         End If
 
         If DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).PICKUP_TIME_ACTUAL.ToString = "" Then
-            parActPickupTime = #1/1/1901#
+            parActPickupTime = NullDate
         Else : parActPickupTime = DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).PICKUP_TIME_ACTUAL
         End If
 
         ' parDepartureTime is filled from DROP_TIME_ESTIMATED.
         If DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).DROP_TIME_ESTIMATED.ToString = "" Then
-            parDepartureTime = #1/1/1901#
+            parDepartureTime = NullDate
         Else : parDepartureTime = DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).DROP_TIME_ESTIMATED
         End If
 
         If DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).DROP_TIME_ACTUAL.ToString = "" Then
-            parActDropTime = #1/1/1901#
+            parActDropTime = NullDate
         Else : parActDropTime = DS_tbl_DISPATCH1.tbl_DISPATCH(parRowCount).DROP_TIME_ACTUAL
         End If
         'END Time

@@ -524,7 +524,7 @@ Partial Public Class TRNInformation
         Dim rc As DS_tbl_RC_DATA.tbl_RC_DATARow = DS_tbl_RC_DATA1.tbl_RC_DATA(0)
         rc.RC_DATA_COLLECTION_READY = BILchkCollections.Checked
         If BILchkCollections.Checked = False Then
-            rc.RC_DATA_COLLECTION_DATE = #1/1/1901#
+            rc.RC_DATA_COLLECTION_DATE = NullDate
             rc.RC_DATA_COLLECTION_AMOUNT = 0
         End If
         Save_tbl_RC_DATA()
@@ -845,7 +845,7 @@ Partial Public Class TRNInformation
         GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "DROP_TIME_ESTIMATED", "01/01/1901 12:00 AM", MSCdtpDepartureTime.Text, "tbl_TRANSPORTS", TRNSQLCriteria)
         GlobalAdd_tbl_SECLOG(Security_Alias, Now.ToString, "PICKUP_TIME_ESTIMATED", "01/01/1901 12:00 AM", MSCdtpEstPickupTime.Text, "tbl_TRANSPORTS", TRNSQLCriteria)
         For Each d As DateTimePicker In New DateTimePicker() {MSCdtpActDropTime, MSCdtpActPickUpTime, MSCdtpCallTime, MSCdtpEstPickupTime, MSCdtpDepartureTime}
-            d.Value = #1/1/1901#
+            d.Value = NullDate
         Next
         MSCchkModifyTimes.Checked = False
     End Sub

@@ -221,9 +221,9 @@ Partial Public Class TRNNewTransport1
                         DS_tbl_TRANSPORTS1.tbl_TRANSPORTS.Addtbl_TRANSPORTSRow(VarNotUsed, ".", ".", VarNotUsed, ".", DEFCommissionON, ".", ".", ".", _
                                                                                        ".", ".", 0, ".", VarNotUsed, ".", ".", _
                                                                                        ".", 0, VarNotUsed, lsCheckNum, ".", ".", 0, _
-                                                                                       ".", VarNotUsed, ".", ".", ".", 0, 0, #1/1/1901#, #1/1/1901#, ".", ".", _
+                                                                                       ".", VarNotUsed, ".", ".", ".", 0, 0, NullDate, NullDate, ".", ".", _
                                                                                        ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", _
-                                                                                       ".", ".", ".", ".", ".", ".", #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, 0, 0, ldDate, False)
+                                                                                       ".", ".", ".", ".", ".", ".", NullDate, NullDate, NullDate, NullDate, NullDate, NullDate, 0, 0, ldDate, False)
                     End If
                 Case "SQL"
                     If QuickCreate Then
@@ -237,9 +237,9 @@ Partial Public Class TRNNewTransport1
                         DS_tbl_TRANSPORTS1.tbl_TRANSPORTS.Addtbl_TRANSPORTSRow(VarNotUsed, ".", ".", VarNotUsed, ".", DEFCommissionON, ".", ".", ".", _
                                                                                        ".", ".", 0, ".", VarNotUsed, ".", ".", _
                                                                                        ".", 0, VarNotUsed, lsCheckNum, ".", ".", 0, _
-                                                                                       ".", VarNotUsed, ".", ".", ".", 0, 0, #1/1/1901#, #1/1/1901#, ".", ".", _
+                                                                                       ".", VarNotUsed, ".", ".", ".", 0, 0, NullDate, NullDate, ".", ".", _
                                                                                        ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", _
-                                                                                       ".", ".", ".", ".", ".", ".", #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, 0, 0, ldDate, False)
+                                                                                       ".", ".", ".", ".", ".", ".", NullDate, NullDate, NullDate, NullDate, NullDate, NullDate, 0, 0, ldDate, False)
                     End If
                 Case Else
                     If QuickCreate Then
@@ -253,9 +253,9 @@ Partial Public Class TRNNewTransport1
                         DS_tbl_TRANSPORTS1.tbl_TRANSPORTS.Addtbl_TRANSPORTSRow(VarNotUsed, ".", ".", VarNotUsed, ".", DEFCommissionON, ".", ".", ".", _
                                                                                        ".", ".", 0, ".", VarNotUsed, ".", ".", _
                                                                                        ".", 0, VarNotUsed, lsCheckNum, ".", ".", 0, _
-                                                                                       ".", VarNotUsed, ".", ".", ".", 0, 0, #1/1/1901#, #1/1/1901#, ".", ".", _
+                                                                                       ".", VarNotUsed, ".", ".", ".", 0, 0, NullDate, NullDate, ".", ".", _
                                                                                        ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", ".", _
-                                                                                       ".", ".", ".", ".", ".", ".", #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, #1/1/1901#, 0, 0, ldDate, False)
+                                                                                       ".", ".", ".", ".", ".", ".", NullDate, NullDate, NullDate, NullDate, NullDate, NullDate, 0, 0, ldDate, False)
                     End If
             End Select
 

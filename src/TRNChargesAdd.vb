@@ -229,15 +229,15 @@ Public Partial Class TRNChargesAdd
         lpcount = 1
     End Sub
     Private Sub NewCharge()
-        Dim TempTaxBit As Boolean
+        Dim CommissionBit As Boolean
         If MSCchkCommission.Checked = True Then
-            TempTaxBit = True
+            CommissionBit = True
         Else
-            TempTaxBit = False
+            CommissionBit = False
         End If
         ' The third argument is the commission flag from MSCchkCommission. The invoice number
         ' stored is TRNSQLCriteria, the same value shown in the invoice label.
-        DS_tbl_CHARGES_TRANSPORT1.tbl_CHARGES_TRANSPORT.Addtbl_CHARGES_TRANSPORTRow(CDec(txtBaseCharge.Text), lblChargeCode.Text, TempTaxBit, txtDescription.Text, CSng(txtQTY.Text), CSng(txtTaxRate.Text), TRNSQLCriteria)
+        DS_tbl_CHARGES_TRANSPORT1.tbl_CHARGES_TRANSPORT.Addtbl_CHARGES_TRANSPORTRow(CDec(txtBaseCharge.Text), lblChargeCode.Text, CommissionBit, txtDescription.Text, CSng(txtQTY.Text), CSng(txtTaxRate.Text), TRNSQLCriteria)
     End Sub
     ''' <summary>
     ''' The hidden zero-size labels and check box are bound to DS_Charge_List1, so they follow the

@@ -303,8 +303,8 @@ Public Partial Class TRNChargesEdit
                 NoEvents = True
                 ' A rate ID of 0 means the employee default rate. Any other value is looked up
                 ' among the custom rates.
-                Dim XC1 As Integer = DS_tbl_COMMISSION1.tbl_COMMISSION(0).COMMISSION_RATE_ID
-                If XC1 = 0 Then
+                Dim rateID As Integer = DS_tbl_COMMISSION1.tbl_COMMISSION(0).COMMISSION_RATE_ID
+                If rateID = 0 Then
                     MSCradRateDefault.Checked() = True
                 Else
                     Dim e As Integer = 1
@@ -316,11 +316,11 @@ Public Partial Class TRNChargesEdit
                         ' MSClblDataRateID is bound to the rate table's current row, so each step
                         ' of the combo index updates it. A saved ID no longer in the table ends on
                         ' the default rate.
-                        Do Until MSClblDataRateID.Text = XC1 Or e = MSCcboRateSelect.Items.Count
+                        Do Until MSClblDataRateID.Text = rateID Or e = MSCcboRateSelect.Items.Count
                             MSCcboRateSelect.SelectedIndex += 1
                             e += 1
                         Loop
-                        If MSClblDataRateID.Text = XC1 Then
+                        If MSClblDataRateID.Text = rateID Then
                             MSCradRateSelect.Checked() = True
                             MSClblRateSelect.Visible = True
                         Else
@@ -490,22 +490,22 @@ Public Partial Class TRNChargesEdit
     ''' </summary>
     Private Sub Add_tbl_COMMISSION()
 
-        Dim XC1 As Integer
+        Dim rateID As Integer
         If MSCradRateDefault.Checked Then
-            XC1 = 0
+            rateID = 0
         Else
             ' With a custom rate chosen, the rate ID comes from the bound label. An empty label
             ' falls back to 0, the default-rate marker.
             If MSClblDataRateID.Text <> "" Then
-                XC1 = MSClblDataRateID.Text
+                rateID = MSClblDataRateID.Text
             Else
-                XC1 = 0
+                rateID = 0
             End If
         End If
 
         If MSCtxtCommissionBase.Text <> "" Then
             If IsNumeric(MSCtxtCommissionBase.Text) Then
-                DS_tbl_COMMISSION1.tbl_COMMISSION.Addtbl_COMMISSIONRow(CDbl(MSCtxtCommissionBase.Text), InvoiceDate, lblChargeDescription.Text, IPType, CDbl("0"), TRNSQLCriteria, CDbl("0"), XC1, "STD")
+                DS_tbl_COMMISSION1.tbl_COMMISSION.Addtbl_COMMISSIONRow(CDbl(MSCtxtCommissionBase.Text), InvoiceDate, lblChargeDescription.Text, IPType, CDbl("0"), TRNSQLCriteria, CDbl("0"), rateID, "STD")
             Else
             End If
         Else
@@ -518,14 +518,14 @@ Public Partial Class TRNChargesEdit
     ''' </summary>
     Private Sub Edit_tbl_COMMISSION()
 
-        Dim XC1 As Integer
+        Dim rateID As Integer
         If MSCradRateDefault.Checked Then
-            XC1 = 0
+            rateID = 0
         Else
             If MSClblDataRateID.Text <> "" Then
-                XC1 = MSClblDataRateID.Text
+                rateID = MSClblDataRateID.Text
             Else
-                XC1 = 0
+                rateID = 0
             End If
         End If
 
@@ -534,7 +534,7 @@ Public Partial Class TRNChargesEdit
                 DS_tbl_COMMISSION1.tbl_COMMISSION(0).COMMISSION_AMOUNT = CDbl(MSCtxtCommissionBase.Text)
                 DS_tbl_COMMISSION1.tbl_COMMISSION(0).COMMISSION_DATE = InvoiceDate
                 DS_tbl_COMMISSION1.tbl_COMMISSION(0).COMMISSION_DESCRIPTION = lblChargeDescription.Text
-                DS_tbl_COMMISSION1.tbl_COMMISSION(0).COMMISSION_RATE_ID = XC1
+                DS_tbl_COMMISSION1.tbl_COMMISSION(0).COMMISSION_RATE_ID = rateID
             Else
             End If
         Else

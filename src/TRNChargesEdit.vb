@@ -218,10 +218,10 @@ Public Partial Class TRNChargesEdit
     ''' </summary>
     Private Sub DataStringBuilder()
         'Invoice # 00000
-        Dim XB1 As New System.Text.StringBuilder
-        XB1.Remove(0, XB1.Length)
-        XB1.Insert(0, "Invoice #" & lblInvoiceNumberData.Text)
-        lblInvoiceNumber.Text() = XB1.ToString
+        Dim sb As New System.Text.StringBuilder
+        sb.Remove(0, sb.Length)
+        sb.Insert(0, "Invoice #" & lblInvoiceNumberData.Text)
+        lblInvoiceNumber.Text() = sb.ToString
     End Sub
     ''' <summary>
     ''' Each walk starts at index 0 and stops on a text match or after Count − 1 steps. With no

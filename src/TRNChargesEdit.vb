@@ -226,24 +226,24 @@ Public Partial Class TRNChargesEdit
     ''' <summary>
     ''' Each walk starts at index 0 and stops on a text match or after Count − 1 steps. With no
     ''' match the last item stays selected. For example, 3 items with no match go index 0→1→2 while
-    ''' key goes 1→2→3 = Count. An empty list throws at SelectedIndex = 0.
+    ''' lpcount goes 1→2→3 = Count. An empty list throws at SelectedIndex = 0.
     ''' </summary>
     Private Sub ComboSelect()
-        Dim key As Integer = 1
+        Dim lpcount As Integer = 1
         'Company
         cboCompanyName.SelectedIndex = 0
-        Do Until cboCompanyName.Text = CurrentCo Or key = cboCompanyName.Items.Count
+        Do Until cboCompanyName.Text = CurrentCo Or lpcount = cboCompanyName.Items.Count
             cboCompanyName.SelectedIndex += 1
-            key += 1
+            lpcount += 1
         Loop
-        key = 1
+        lpcount = 1
         'Charge List ComboBox
         cboChargeList.SelectedIndex = 0
-        Do Until cboChargeList.Text = lblChargeCode.Text Or key = cboChargeList.Items.Count
+        Do Until cboChargeList.Text = lblChargeCode.Text Or lpcount = cboChargeList.Items.Count
             cboChargeList.SelectedIndex += 1
-            key += 1
+            lpcount += 1
         Loop
-        key = 1
+        lpcount = 1
     End Sub
     ''' <summary>
     ''' Fills blank fields before saving so the bound Currency and Single columns get 0 and the

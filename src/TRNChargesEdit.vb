@@ -307,7 +307,7 @@ Public Partial Class TRNChargesEdit
                 If rateID = 0 Then
                     MSCradRateDefault.Checked() = True
                 Else
-                    Dim e As Integer = 1
+                    Dim lpcount As Integer = 1
                     ' A negative index means the rate list is empty, so the radio buttons are left
                     ' as they are.
                     If MSCcboRateSelect.SelectedIndex < 0 Then
@@ -316,9 +316,9 @@ Public Partial Class TRNChargesEdit
                         ' MSClblDataRateID is bound to the rate table's current row, so each step
                         ' of the combo index updates it. A saved ID no longer in the table ends on
                         ' the default rate.
-                        Do Until MSClblDataRateID.Text = rateID Or e = MSCcboRateSelect.Items.Count
+                        Do Until MSClblDataRateID.Text = rateID Or lpcount = MSCcboRateSelect.Items.Count
                             MSCcboRateSelect.SelectedIndex += 1
-                            e += 1
+                            lpcount += 1
                         Loop
                         If MSClblDataRateID.Text = rateID Then
                             MSCradRateSelect.Checked() = True
@@ -327,7 +327,7 @@ Public Partial Class TRNChargesEdit
                             MSCradRateDefault.Checked() = True
                             MSClblRateSelect.Visible = False
                         End If
-                        e = 1
+                        lpcount = 1
                     End If
                 End If
                 NoEvents = False

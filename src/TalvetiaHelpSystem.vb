@@ -141,10 +141,10 @@ Public Partial Class TalvetiaHelpSystem
     End Function
 
     Public Sub LoadDataSet()
-        Dim ChangedRecords As New DS_tbl_DB_PARAMETERS
+        Dim LoadedRecords As New DS_tbl_DB_PARAMETERS
 
         Try
-            FillDataSet(ChangedRecords)
+            FillDataSet(LoadedRecords)
         Catch exp As Exception
             Call AppendSB(Me.Name.ToString & ": LoadDataset (1)")
             Call AppendSB("Message: " & exp.Message)
@@ -155,7 +155,7 @@ Public Partial Class TalvetiaHelpSystem
         Try
             ' The current contents are replaced, not combined with the newly loaded rows.
             DS_tbl_DB_PARAMETERS1.Clear()
-            DS_tbl_DB_PARAMETERS1.Merge(ChangedRecords)
+            DS_tbl_DB_PARAMETERS1.Merge(LoadedRecords)
         Catch exp As Exception
             Call AppendSB(Me.Name.ToString & ": LoadDataset (2)")
             Call AppendSB("Message: " & exp.Message)

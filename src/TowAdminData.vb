@@ -167,7 +167,7 @@ Module TowAdminData
 	''' </summary>
 	Friend Function GlobalLoad_tbl_ZIP() As Integer
 
-		Dim ErrorCode As Integer
+		Dim RowsLoaded As Integer
 		Dim Cst As New Text.StringBuilder
 
 		GConnZIP = New OleDbConnection
@@ -193,7 +193,7 @@ Module TowAdminData
 
 		Try
 			GConnZIP.Open()
-			ErrorCode = GDA_tbl_ZIP.Fill(GDS_tbl_ZIP)
+			RowsLoaded = GDA_tbl_ZIP.Fill(GDS_tbl_ZIP)
 		Catch ex As Exception
 			AppendSB("*** Failed to load ZIP ***")
 			AppendSB("Message: " & ex.Message)
@@ -211,7 +211,7 @@ Module TowAdminData
 			GConnZIP.Close()
 		End Try
 
-		Return ErrorCode
+		Return RowsLoaded
 
 	End Function
 

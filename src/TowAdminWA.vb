@@ -2044,7 +2044,7 @@ Module TowAdminWA
                     dateToday = Format(Now, "MM/dd/yyyy")
 
                     ' Holds the impound-end date at midnight for the day count below.
-                    Dim dblDistanceFromDateAbandonedToImpoundEndDate As Date = Format(EndImpound, "MM/dd/yyyy")
+                    Dim dtmEndImpoundDate As Date = Format(EndImpound, "MM/dd/yyyy")
 
                     If ReleaseDate.ToString = #1/1/1901# Then
                         'release Date is null
@@ -2052,7 +2052,7 @@ Module TowAdminWA
                             ' Compares whole calendar days since the impound-end date with the
                             ' threshold in days. Example: end 3/1 with no deposit shows "will be
                             ' abandoned on 3/6" until 3/6 and "was abandoned" from 3/6 on.
-                            If DateDiff(DateInterval.Day, dblDistanceFromDateAbandonedToImpoundEndDate, dateToday, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) >= dblDistanceFromEndOfImpoundDateToDateVehicleAbandoned Then
+                            If DateDiff(DateInterval.Day, dtmEndImpoundDate, dateToday, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) >= dblDistanceFromEndOfImpoundDateToDateVehicleAbandoned Then
                                 Messages.Remove(0, Messages.Length)
                                 Messages.Insert(0, "Vehicle was abandoned on " & ReturnDate2)
                                 TempString = Messages.ToString

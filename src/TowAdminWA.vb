@@ -128,7 +128,7 @@ Module TowAdminWA
                 If SwapAgencyRateType Then
                     ' Exact hours with no rounding. Example: 90 minutes gives 1.5, and 20 minutes
                     ' is raised to the one-hour minimum.
-                    dblHoursWorked = CDbl(DateDiff(DateInterval.Minute, StartTime, EndTime, vbSunday, FirstWeekOfYear.Jan1) / 60)
+                    dblHoursWorked = DateDiff(DateInterval.Minute, StartTime, EndTime, vbSunday, FirstWeekOfYear.Jan1) / 60
 
                     If dblHoursWorked < 1 Then
                         dblHoursWorked = 1
@@ -2842,7 +2842,7 @@ Module TowAdminWA
 
                     ' The lien uses the non-auction storage charge; the auction figures are kept
                     ' separately in StorageChargesAuction.
-                    parCore.LienAmount = CSng(AmountOfLien(CDbl(parCore.RowData.TOTAL_CHARGE),
+                    parCore.LienAmount = CSng(AmountOfLien(parCore.RowData.TOTAL_CHARGE,
                                                            TempData,
                                                            CDbl(parCore.TowingFee),
                                                            CDbl(parCore.StorageCharges),
@@ -2850,7 +2850,7 @@ Module TowAdminWA
                                                            CDbl(parCore.RowData.TAX_RATE)))
 
 
-                    parCore.LienNoTax = CSng(AmountOfLienNoTax(CDbl(parCore.RowData.TOTAL_CHARGE),
+                    parCore.LienNoTax = CSng(AmountOfLienNoTax(parCore.RowData.TOTAL_CHARGE,
                                                                CDbl(parCore.TowingFee),
                                                                CDbl(parCore.StorageCharges),
                                                                CSng(parCore.RowData.PICKUP_RATE) * parCore.RowData.PICKUP_DISTANCE + CSng(parCore.RowData.DROP_RATE) * parCore.RowData.DROP_DISTANCE,
@@ -2859,12 +2859,12 @@ Module TowAdminWA
 
                     ' COLLECTIONS is passed as the discount argument of BalanceDue, so it reduces
                     ' the balance the same way payments do.
-                    parCore.BalanceDue = BalanceDue(CSng(parCore.LienAmount),
+                    parCore.BalanceDue = BalanceDue(parCore.LienAmount,
                                                     parCore.RowData.PAYMENTS_TOTAL,
                                                     parCore.RowData.COLLECTIONS)
 
 
-                    parCore.BalanceDueNoTax = BalanceDue(CSng(parCore.LienNoTax),
+                    parCore.BalanceDueNoTax = BalanceDue(parCore.LienNoTax,
                                                         CSng(parCore.RowData.PAYMENTS_TOTAL),
                                                         CSng(parCore.RowData.COLLECTIONS))
 

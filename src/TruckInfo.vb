@@ -295,8 +295,7 @@ Public Partial Class TruckInfo
 
         Dim response As Integer
         response = MsgBox("You are about to permanently delete this record. Do you want to proceed?", MsgBoxStyle.YesNo, "Confirm Permanent Delete")
-        ' 6 is the Yes result of a YesNo box.
-        If response <> 6 Then Exit Sub
+        If response <> MsgBoxResult.Yes Then Exit Sub
 
         If Me.BindingContext(DS_tbl_TRUCK1, "tbl_TRUCK").Count > 0 Then
             ' RemoveAt marks the row as deleted. The delete command matches on the original

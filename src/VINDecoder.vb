@@ -51,16 +51,16 @@ Public Partial Class VINDecoder
         Dim bolUnknown As Boolean = False
         intChar = 0
         Dim sbFuel As New StringBuilder()
-        Dim sbFuel2 As New StringBuilder()
-        sbFuel2.Insert(0, txtVIN.Text)
+        Dim sbVIN As New StringBuilder()
+        sbVIN.Insert(0, txtVIN.Text)
 
         ' Only exactly 17 characters passes both length checks; spaces count toward the length,
         ' and an empty box fails the short check.
-        If sbFuel2.Length.ToString() < 17 Then
+        If sbVIN.Length.ToString() < 17 Then
             MsgBox("VIN decoder will only decode Post-1980 Vehicle Identification Numbers. This VIN has less than 17 digits.",, "VIN Too Short")
             VIN_Ok = False
         End If
-        If sbFuel2.Length.ToString > 17 Then
+        If sbVIN.Length.ToString > 17 Then
             MsgBox("VIN decoder will only decode Post-1980 Vehicle Identification Numbers. This VIN has more than 17 digits.",, "VIN Too Long")
             VIN_Ok = False
 
@@ -71,7 +71,7 @@ Public Partial Class VINDecoder
             ' All 17 positions are checked without stopping early, and upper and lower case are
             ' both rejected.
             While (intChar < 17)
-                Select Case (sbFuel2(intChar))
+                Select Case (sbVIN(intChar))
                     Case "I"c, "i"c
                         VIN_Ok = False
                     Case "O"c, "o"c

@@ -467,15 +467,15 @@ Public Partial Class WS_TowWeb
                                     Case "TW_AUCTION_STATUS"
                                         DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_STATUS = CInt(TowWebNewValue)
                                     Case "TW_AUCTION_FULL_VIN"
-                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_FULL_VIN = CStr(TowWebNewValue)
+                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_FULL_VIN = TowWebNewValue
                                     Case "TW_AUCTION_VIN_5"
-                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_VIN5 = CStr(TowWebNewValue)
+                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_VIN5 = TowWebNewValue
                                     Case "TW_AUCTION_MAKE"
-                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_MAKE = CStr(TowWebNewValue)
+                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_MAKE = TowWebNewValue
                                     Case "TW_AUCTION_MODEL"
-                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_MODEL = CStr(TowWebNewValue)
+                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_MODEL = TowWebNewValue
                                     Case "TW_AUCTION_YEAR"
-                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_YEAR = CStr(TowWebNewValue)
+                                        DS_tbl_WS_AUCTION_HISTORY1.tbl_WS_AUCTION_HISTORY(0).WS_AUCTION_HISTORY_YEAR = TowWebNewValue
                                     ' ConnectionBit is reused here as a success flag. An unknown
                                     ' field name clears it, so the local save is skipped and the
                                     ' user is told to synchronise.

@@ -82,7 +82,7 @@ Partial Public Class CA_DMV
                 sbList.Append(vbCrLf)
 
                 If sbList.Length > 3500 Then
-                    iCount = iMax
+                    iMax = iCount + 1
                     ProcessingPause = True
                     MsgBox("Your email list is approaching the maximum size limit for submitting data through the email service. Processed messages will now be submitted, additional data may be sent in another transaction.", MsgBoxStyle.OkOnly, "Nearing Maximum Email Size")
                     ProcessingPause = False
@@ -196,6 +196,8 @@ Partial Public Class CA_DMV
             If iReply = 1 Then 'success
                 MsgBox("Message was successfully routed through the communication server!", MsgBoxStyle.OkOnly, "Text Messaging Success")
                 bolResult = True
+            Else
+                bolResult = False
             End If
             ProcessingPause = False
         End If

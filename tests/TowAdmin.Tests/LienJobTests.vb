@@ -181,6 +181,40 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
+    ' The vehicles checked in the DMV services' list are emailed, as many as the email service takes, and only
+    ' those get the lien fee; a message that the service rejects charges none.
+    <Fact>
+    Public Sub EmailedVehiclesGetTheLienFee()
+        Dbg(Sub()
+        StartServices()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        AddRow("tbl_CHARGES", "CHARGE_CODE", "ALF", "CHARGE_DESCRIPTION", "AUTO LIEN FEE")
+        For i As Integer = 10 To 49
+            NewImpound("E" & i, "VEHICLE_LICENSE_NUMBER", "7ABC1" & i, "VEHICLE_VIN", "1FTFW1ET9DFA123" & i, "VEHICLE_MAKE", "FORD", "VEHICLE_MODEL", "F150", "AGENCY_NAME", "CITY POLICE DEPARTMENT")
+        Next
+        WhenLoaded("CA_DMV", Sub(f)
+                                 Dim d As TowAdmin.CA_DMV = f
+                                 WhenLoaded("DLSConfig", Sub(c)
+                                                             CType(c, TowAdmin.DLSConfig).DLStxtDataUserName.Text = "U1"
+                                                             c.ValidateChildren()
+                                                             Run(CType(c, TowAdmin.DLSConfig).DLSbtnApply, "PerformClick")
+                                                         End Sub, Function() TowAdmin.TowAdminGlobal.DLSConfigReload)
+                                 Run(d.mnuAlletixConfig, "PerformClick")
+                                 Run(d, "mnuRefreshUpload_Click")
+                                 Answer(" ")
+                                 Run(d, "NEWbtnEmailClear_Click")
+                                 Answer("clerk@example.com")
+                                 Run(d, "NEWbtnEmailClear_Click")
+                                 d.Close()
+                             End Sub)
+        Run(w.mnuDMVServices, "PerformClick")
+        Dim sent As Integer = CInt(Scalar("SELECT COUNT(*) FROM tbl_DLSDATA"))
+        Assert.InRange(sent, 1, 39)
+        Assert.Equal(sent, CInt(Scalar("SELECT COUNT(*) FROM tbl_CHARGES_IMPOUND WHERE CHARGE_DESCRIPTION = 'LIEN FEE'")))
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
     ' With cloud auctions on, an auction date set in the lien dialog posts the vehicle to the cloud auction
     ' (the services stand-in), which keeps its record under the auction id the impound keeps.
     <Fact>

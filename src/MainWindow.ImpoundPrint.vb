@@ -985,97 +985,100 @@ Skip35:
                     SplashProgress = 1
                     xClass.Start()
                 End If
-                Dim DMVLoc As String = ""
-                Dim SearchValue As String = DS_Impound_Info1.qry_IMPOUND_INFO.Item(0).INVOICE_NUMBER.ToString
-                ' The salvage value is held as a String, so each comparison below converts it back
-                ' to a number. Text that is not numeric throws at the first comparison.
-                Dim SearchSalvageValue As String = DS_Impound_Info1.qry_IMPOUND_INFO.Item(0).SALVAGE_VALUE
-                Dim SearchImpoundEnd As String = DS_Impound_Info1.qry_IMPOUND_INFO.Item(0).IMPOUND_END
-                Call AppendSB("Printing Lien Sale Packet for Invoice #" & SearchValue)
-                ' The salvage value picks one of three tiers. 500 or less queues REG 256 and REG
-                ' 684 and runs the DMV report. More than 4000 queues the notice of removal and
-                ' billing and REG 168, with no DMV lookup. Anything in between queues REG 168A and
-                ' runs the DMV report. For example, 500 falls in the lowest tier, 4000 in the
-                ' middle one and 4000.01 in the top one.
-                If SearchSalvageValue <= 500 Then
-                    ' Every row in this case is added with the same date, count and final value.
-                    ' Only the invoice and the form name vary.
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 256 LSP", 0)
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 684 LSP", 0)
-                    ' The DMV lookup runs only in the lowest and middle tiers. A blank result
-                    ' shows a message and the packet continues. Rows already queued stay queued
-                    ' and are saved below.
-                    DMVLoc = GetDMVLocation(SearchValue)
-                    If DMVLoc <> "" Then
-                        Call PrintDMVReport(SearchValue, False, SearchImpoundEnd)
+                Try
+                    Dim DMVLoc As String = ""
+                    Dim SearchValue As String = DS_Impound_Info1.qry_IMPOUND_INFO.Item(0).INVOICE_NUMBER.ToString
+                    ' The salvage value is held as a String, so each comparison below converts it back
+                    ' to a number. Text that is not numeric throws at the first comparison.
+                    Dim SearchSalvageValue As String = DS_Impound_Info1.qry_IMPOUND_INFO.Item(0).SALVAGE_VALUE
+                    Dim SearchImpoundEnd As String = DS_Impound_Info1.qry_IMPOUND_INFO.Item(0).IMPOUND_END
+                    Call AppendSB("Printing Lien Sale Packet for Invoice #" & SearchValue)
+                    ' The salvage value picks one of three tiers. 500 or less queues REG 256 and REG
+                    ' 684 and runs the DMV report. More than 4000 queues the notice of removal and
+                    ' billing and REG 168, with no DMV lookup. Anything in between queues REG 168A and
+                    ' runs the DMV report. For example, 500 falls in the lowest tier, 4000 in the
+                    ' middle one and 4000.01 in the top one.
+                    If SearchSalvageValue <= 500 Then
+                        ' Every row in this case is added with the same date, count and final value.
+                        ' Only the invoice and the form name vary.
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 256 LSP", 0)
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 684 LSP", 0)
+                        ' The DMV lookup runs only in the lowest and middle tiers. A blank result
+                        ' shows a message and the packet continues. Rows already queued stay queued
+                        ' and are saved below.
+                        DMVLoc = GetDMVLocation(SearchValue)
+                        If DMVLoc <> "" Then
+                            Call PrintDMVReport(SearchValue, False, SearchImpoundEnd)
+                        Else
+                            ' ProcessingPause is set only while the message box is open.
+                            ProcessingPause = True
+                            MsgBox("No DMV Record Found for invoice " & SearchValue, MsgBoxStyle.OkOnly, "Locate DMV Record")
+                            ProcessingPause = False
+                        End If
+                    ElseIf SearchSalvageValue > 4000 Then
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "NOTICE OF REMOVAL AND BILLING", 0)
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 168 LSP", 0)
+
+                        ' The company name must match CompanyName1 exactly. The extra row is added in
+                        ' the top and middle tiers only, never for a value of 500 or less.
+                        If TowAdminCo.CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
+                            DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "WARRANTY / BUYER PROMISE", 0)
+                        End If
                     Else
-                        ' ProcessingPause is set only while the message box is open.
-                        ProcessingPause = True
-                        MsgBox("No DMV Record Found for invoice " & SearchValue, MsgBoxStyle.OkOnly, "Locate DMV Record")
-                        ProcessingPause = False
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 168A LSP", 0)
+                        DMVLoc = GetDMVLocation(SearchValue)
+                        If DMVLoc <> "" Then
+                            Call PrintDMVReport(SearchValue, False, SearchImpoundEnd)
+                        Else
+                            ProcessingPause = True
+                            MsgBox("No DMV Record Found for invoice " & SearchValue, MsgBoxStyle.OkOnly, "Locate DMV Record")
+                            ProcessingPause = False
+                        End If
+                        If TowAdminCo.CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
+                            DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "WARRANTY / BUYER PROMISE", 0)
+                        End If
                     End If
-                ElseIf SearchSalvageValue > 4000 Then
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "NOTICE OF REMOVAL AND BILLING", 0)
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 168 LSP", 0)
-
-                    ' The company name must match CompanyName1 exactly. The extra row is added in
-                    ' the top and middle tiers only, never for a value of 500 or less.
-                    If TowAdminCo.CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
-                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "WARRANTY / BUYER PROMISE", 0)
-                    End If
-                Else
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 168A LSP", 0)
-                    DMVLoc = GetDMVLocation(SearchValue)
-                    If DMVLoc <> "" Then
-                        Call PrintDMVReport(SearchValue, False, SearchImpoundEnd)
+                    ' The SEPARATOR row divides the packet from the internal copies queued after it.
+                    ' It uses "SEPARATOR" where the other rows carry the invoice number.
+                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, "SEPARATOR", 1, "SEPARATOR", 0)
+                    Call AppendSB("Print Copies for Internal Records")
+                    ' The internal copies repeat the tier test with the same thresholds, so a vehicle
+                    ' always lands in the same tier both times. The copies leave out the DMV report,
+                    ' and in the top tier they also leave out the notice of removal and billing.
+                    If SearchSalvageValue <= 500 Then
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 256 LSP", 0)
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 684 LSP", 0)
+                    ElseIf SearchSalvageValue > 4000 Then
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 168 LSP", 0)
+                        If TowAdminCo.CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
+                            DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "WARRANTY / BUYER PROMISE", 0)
+                        End If
                     Else
-                        ProcessingPause = True
-                        MsgBox("No DMV Record Found for invoice " & SearchValue, MsgBoxStyle.OkOnly, "Locate DMV Record")
-                        ProcessingPause = False
-                    End If
-                    If TowAdminCo.CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
-                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "WARRANTY / BUYER PROMISE", 0)
-                    End If
-                End If
-                ' The SEPARATOR row divides the packet from the internal copies queued after it.
-                ' It uses "SEPARATOR" where the other rows carry the invoice number.
-                DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, "SEPARATOR", 1, "SEPARATOR", 0)
-                Call AppendSB("Print Copies for Internal Records")
-                ' The internal copies repeat the tier test with the same thresholds, so a vehicle
-                ' always lands in the same tier both times. The copies leave out the DMV report,
-                ' and in the top tier they also leave out the notice of removal and billing.
-                If SearchSalvageValue <= 500 Then
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 256 LSP", 0)
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 684 LSP", 0)
-                ElseIf SearchSalvageValue > 4000 Then
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 168 LSP", 0)
-                    If TowAdminCo.CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
-                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "WARRANTY / BUYER PROMISE", 0)
-                    End If
-                Else
-                    DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 168A LSP", 0)
+                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "REG 168A LSP", 0)
 
-                    If TowAdminCo.CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
-                        DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "WARRANTY / BUYER PROMISE", 0)
+                        If TowAdminCo.CompanyName1 = "CITY OF LONG BEACH, TOWING OPERATIONS" Then
+                            DS_tbl_PRINT_MGR1.tbl_PRINT_MGR.Addtbl_PRINT_MGRRow(#1/1/1901#, SearchValue, 1, "WARRANTY / BUYER PROMISE", 0)
+                        End If
                     End If
-                End If
 
 
-                ' The save runs once, after the packet, the separator and the copies are all
-                ' queued.
-                Save_tbl_PRINT_MGR()
-                Call LogGSB()
-                ' Only the run that brings the count back to zero clears WorkingBit and releases
-                ' xClass. The count is clamped so it cannot stay negative.
-                XProcessCount -= 1
-                If XProcessCount <= 0 Then
-                    XProcessCount = 0
-                    WorkingBit = False
-                    ' xClass is local to this case, so setting it to Nothing drops only this run's
-                    ' reference.
-                    xClass = Nothing
-                    GC.Collect()
-                End If
+                    ' The save runs once, after the packet, the separator and the copies are all
+                    ' queued.
+                    Save_tbl_PRINT_MGR()
+                    Call LogGSB()
+                Finally
+                    ' Only the run that brings the count back to zero clears WorkingBit and releases
+                    ' xClass. The count is clamped so it cannot stay negative.
+                    XProcessCount -= 1
+                    If XProcessCount <= 0 Then
+                        XProcessCount = 0
+                        WorkingBit = False
+                        ' xClass is local to this case, so setting it to Nothing drops only this run's
+                        ' reference.
+                        xClass = Nothing
+                        GC.Collect()
+                    End If
+                End Try
                 Try
                     ' These flags are raised after Save_tbl_PRINT_MGR, so the queued rows are
                     ' stored before ShowPrintManager is set.

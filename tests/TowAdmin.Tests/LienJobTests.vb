@@ -215,6 +215,19 @@ Public Class LienJobTests
         End Sub)
     End Sub
 
+    ' The lien sale packet typed in the main window's print list with no impound shown stops with an error and
+    ' leaves no job running.
+    <Fact>
+    Public Sub LienSalePacketWithNoImpoundLeavesNoJobRunning()
+        Dbg(Sub()
+        Dim w As TowAdmin.MainWindow = Start("CA")
+        w.IMPcboPrint.Text = "Print Lien Sale Packet"
+        Assert.ThrowsAny(Of Exception)(Sub() Run(w, "IMPbtnPrint_Click"))
+        Assert.False(TowAdmin.TowAdminGlobal.WorkingBit)
+        w.MdiParent.Close()
+        End Sub)
+    End Sub
+
     ' With cloud auctions on, an auction date set in the lien dialog posts the vehicle to the cloud auction
     ' (the services stand-in), which keeps its record under the auction id the impound keeps.
     <Fact>

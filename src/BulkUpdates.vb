@@ -114,6 +114,8 @@ Partial Public Class BulkUpdates
                 End Select
 
                 If BUAutoRun = True Then
+                    ' The auto-run is taken once, so a later Bulk Update opens as usual.
+                    BUAutoRun = False
 
                     If (BUAutoRunField <> "") And (BUAutoRunValue <> "") Then
 

@@ -86,7 +86,7 @@ Public Class LienJobTests
     End Function
 
     ' The Lien Management Console loads the inventory, and a bulk update sets the auction date of the
-    ' impound checked.
+    ' impound checked; a bulk update opened later from the Tools menu opens as usual.
     <Fact>
     Public Sub LienConsoleSetsTheAuctionDateOfTheImpoundsChecked()
         Dbg(Sub()
@@ -102,6 +102,14 @@ Public Class LienJobTests
         Run(lm.INVbtnBUExecute, "PerformClick")
         Assert.Equal(#3/10/2027#, CDate(Scalar("SELECT AUCTION_DATE FROM tbl_IMPOUNDS WHERE INVOICE_NUMBER = ?", "L21")).Date)
         lm.Close()
+        ' Tools > Bulk Update Tool, opened afterwards, stays open for the user.
+        Dim stays As Boolean = False
+        WhenLoaded("BulkUpdates", Sub(f)
+                                      stays = f.Visible
+                                      f.Close()
+                                  End Sub)
+        Run(w.mnuBulkUpdate, "PerformClick")
+        Assert.True(stays)
         w.MdiParent.Close()
         End Sub)
     End Sub

@@ -670,11 +670,11 @@ Partial Public Class CustomerAccountManager
     Private Sub CAMcboAssignCompany_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CAMcboAssignCompany.SelectedIndexChanged
         If SubFormLoading = False Then
             If NoEvents = False Then
-                ' The label copy only happens on the change that starts the edit.
+                ' Every change is copied to the label; only the first one starts the edit.
                 If InEdit = False Then
                     GoIntoEdit()
-                    CAMlblDataCompany.Text = CAMcboAssignCompany.Text
                 End If
+                CAMlblDataCompany.Text = CAMcboAssignCompany.Text
             End If
         End If
     End Sub

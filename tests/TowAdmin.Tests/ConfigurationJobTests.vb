@@ -136,13 +136,15 @@ Public Class ConfigurationJobTests
                                 End Sub)
     End Sub
 
-    ' A customer account with an authorized agent and a linked file; the companies are offered.
+    ' A customer account with an authorized agent, a linked file and the company chosen last; the companies
+    ' are offered.
     <Fact>
     Public Sub CustomerAccountWithAgentAndLinkedFile()
         Dim w As TowAdmin.MainWindow = StartProgram()
         Dim file As String = IO.Path.Combine(TowAdmin.TowAdminGlobal.DBLocation, "contract.txt")
         IO.File.WriteAllText(file, "terms")
         AddCompany()
+        AddRow("tbl_COMPANY_INFO", "COMPANY_NAME", "Second Co")
         Dim companies As New List(Of String)
         ' Mono's file dialog opens on the desktop folder ("c:\" is not found) and stops at a missing one.
         IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
@@ -155,6 +157,8 @@ Public Class ConfigurationJobTests
                                                 Answer("C100")
                                                 Run(cam.CAMbtnAddNew, "PerformClick")
                                                 cam.CAMtxtCustomerName.Text = "Best Body Shop"
+                                                cam.CAMcboAssignCompany.SelectedIndex = 0
+                                                cam.CAMcboAssignCompany.SelectedIndex = 1
                                                 WhenShown("IPAdd", Sub(d)
                                                                        CType(d, TowAdmin.IPAdd).IPtxtName.Text = "Ann Agent"
                                                                        CType(d, TowAdmin.IPAdd).IPbtnApply.PerformClick()
@@ -167,7 +171,8 @@ Public Class ConfigurationJobTests
                                             End Sub)
         Run(w.mnuAccountManager, "PerformClick")
         Assert.Equal("Best Body Shop", Scalar("SELECT BILLING_NAME FROM tbl_BILLING WHERE BILLING_CODE = 'C100'"))
-        Assert.Equal({"Licensed Co"}, companies)
+        Assert.Equal("Second Co", Scalar("SELECT BILLING_COMPANY FROM tbl_BILLING WHERE BILLING_CODE = 'C100'"))
+        Assert.Equal({"Licensed Co", "Second Co"}, companies)
         Assert.Equal("Ann Agent", Scalar("SELECT IP_NAME FROM tbl_INTERESTED_PARTIES WHERE IP_INVOICE_NUMBER = 'C100' AND IP_TYPE = 'CAM'"))
         Assert.Equal("contract.txt", Scalar("SELECT LINKED_FILE_NAME FROM tbl_LINKED_FILES WHERE LINKED_FILE_INVOICE_NUMBER = 'C100' AND LINKED_FILE_TYPE = 'CAM'"))
         Assert.Empty(Messages)

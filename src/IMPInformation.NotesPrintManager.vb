@@ -205,7 +205,7 @@ Partial Public Class IMPInformation
         End Try
         ' Returns 0 when the user stopped waiting or a non-lock error occurred.
         If DBLockedProceed Then
-            Return BindingContext(DS_tbl_NOTES1, "tbl_NOTES").Count
+            Return BindingContext(DS_tbl_CHARGES_IMPOUND1, "tbl_CHARGES_IMPOUND").Count
         Else
             Return 0
         End If

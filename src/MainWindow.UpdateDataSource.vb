@@ -58,10 +58,11 @@ Partial Public Class MainWindow
                                 ' "Retry 1 of 5".
                                 TowAdminGlobal.AppendSB("Database is Locked, Retry " & TowAdminGlobal.DBLockedRetry + 1 & " of 5 in One Moment...")
                                 TowAdminGlobal.DBLockedRetry += 1
-                                ' Blocks until DBLockedPause is cleared elsewhere, then re-arms it
-                                ' so the next retry waits again.
+                                ' Waits one moment, or less when the splash screen's timer clears
+                                ' DBLockedPause first, then re-arms it so the next retry waits again.
                                 While TowAdminGlobal.DBLockedPause
-                                    'Waiting On User Action To Resume...
+                                    System.Threading.Thread.Sleep(1000)
+                                    TowAdminGlobal.DBLockedPause = False
                                 End While
                                 TowAdminGlobal.DBLockedPause = True
                             End If

@@ -289,7 +289,8 @@ Partial Public Class MainWindow
     End Sub
     ''' <summary>
     ''' Saves pending dispatch changes. A duplicate call number is reported to the user and added to
-    ''' gvListTDCallDup instead of being treated as an error.
+    ''' gvListTDCallDup instead of being treated as an error. It returns False for a duplicate, when
+    ''' the user stops waiting on a lock or when another error occurs.
     ''' </summary>
     Private Function Save_tbl_DISPATCH(ByVal parKeepDBConnOpen As Boolean, ByVal parCallID As String) As Boolean
         Try
@@ -385,6 +386,7 @@ Partial Public Class MainWindow
                 MsgBoxStyle.OkOnly, Me.Text.ToString + " Error")
             SplashPause = False : ProcessingPause = False
         End Try
+        If DBLockedProceed Then Return True Else Return False
     End Function
     ''' <summary>
     ''' Saves pending web-sync rows. It returns False when the user stops waiting on a lock or a

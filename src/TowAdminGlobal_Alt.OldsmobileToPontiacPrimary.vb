@@ -385,7 +385,8 @@ Partial Module TowAdminGlobal_Alt
         ElseIf Cs = "HY" Then
             MyModel = "BONNEVILLE SLE"
 
-        ElseIf Cs = "HZ" Then
+        ElseIf Cs = "HZ" AndAlso Val(MyYear) < 2004 Then
+            ' HZ is the SSEi up to 2003 (or when the year is unknown) and the GXP below from 2004.
             MyModel = "BONNEVILLE SSEi"
 
             '(MODEL POSITION ONE)	C2

@@ -186,7 +186,7 @@ Public Class StandardTowJobTests
     End Sub
 
     ' The tow, vehicle, billing and misc tabs edited, a discount applied and collections set; all read back
-    ' on reopening. A Mercury VIN decoded on the vehicle tab gives its model and body.
+    ' on reopening. A Mercury VIN decoded on the vehicle tab gives its model and body, a 2004 Pontiac its model.
     <Fact>
     Public Sub EditTabsDiscountAndCollections()
         Dim w As TowAdmin.MainWindow = Start()
@@ -204,6 +204,9 @@ Public Class StandardTowJobTests
                                         t.VEHtxtVINDecode.Text = "1MEFM75W8YA000000"
                                         Run(t.VEHbtnDecodeVIN, "PerformClick")
                                         decoded = t.VEHlblVINDecodeModelInfo.Text & " " & t.VEHlblVINDecodeBodyInfo.Text
+                                        t.VEHtxtVINDecode.Text = "1G2HZ54Y74U000000"
+                                        Run(t.VEHbtnDecodeVIN, "PerformClick")
+                                        decoded &= ", " & t.VEHlblVINDecodeYearInfo.Text & " " & t.VEHlblVINDecodeModelInfo.Text
                                         Type(t.VEHtxtMake, "FORD")
                                         t.IMPtbcMain.SelectedIndex = 2
                                         Type(t.BILtxtPONumber, "PO-7")
@@ -225,7 +228,7 @@ Public Class StandardTowJobTests
                                     End Sub)
         Click(w, w.TRNVehicleInformation)
         Assert.Equal("JANE DRV1 RUNS FORD PO-7 5 " & FormatCurrency(45) & " True True CALLED OWNER", seen)
-        Assert.Equal("GRAND MARQUIS LS 4 DR SEDAN", decoded)
+        Assert.Equal("GRAND MARQUIS LS 4 DR SEDAN, 2004 BONNEVILLE GXP", decoded)
         Assert.Equal("DRV1", Saved("SELECT EMPLOYEE_CODE FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-500'"))
         Assert.Empty(Messages)
         w.MdiParent.Close()

@@ -389,7 +389,7 @@ Partial Public Class MainWindow
     End Sub
 
     ''' <summary>
-    ''' Same print settings as the other notices, using CR_CA_CVC22651_07.rpt.
+    ''' Same print settings as the other notices, using CR_CA_CVC22651_07.rpt for the entered invoice.
     ''' </summary>
     Private Sub mnuCATowingFeesAccessNoticePrint_Click(sender As Object, e As EventArgs) Handles mnuCATowingFeesAccessNoticePrint.Click
         Dim ReturnData As New StringBuilder
@@ -402,21 +402,26 @@ Partial Public Class MainWindow
         ReportType = "CR_CA_CVC22651_07"
         ReportSource = "CR_CA_CVC22651_07.rpt"
 
-        tmpIMPInvoice = "TALVETIA"
+        tmpIMPInvoice = InputBox("Please Enter the Invoice Number",
+                       "Print CA Towing Fees and Access Notice", "")
 
-        ReturnData.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
-        ReturnData.Append(tmpIMPInvoice)
-        ReturnData.Append("'")
-        IMPSQLCriteria = tmpIMPInvoice
-        SQLWhereClause = ReturnData.ToString
-        RCReportNumber = tmpIMPInvoice
-        SQLSelectClause = IMPPrintInvoiceNumber(tmpIMPInvoice)
-        TimerBypass = True
-        Using X As New PRINT_VIEW
-            X.ShowDialog(Me)
-        End Using
-        TimerBypass = False
-        RCReportNumber = ""
+        If tmpIMPInvoice = "" Then
+            ' Do Nothing
+        Else
+            ReturnData.Insert(0, " WHERE tbl_IMPOUNDS.INVOICE_NUMBER = '")
+            ReturnData.Append(tmpIMPInvoice.Replace("'", "''"))
+            ReturnData.Append("'")
+            IMPSQLCriteria = tmpIMPInvoice
+            SQLWhereClause = ReturnData.ToString
+            RCReportNumber = tmpIMPInvoice
+            SQLSelectClause = IMPPrintInvoiceNumber(tmpIMPInvoice)
+            TimerBypass = True
+            Using X As New PRINT_VIEW
+                X.ShowDialog(Me)
+            End Using
+            TimerBypass = False
+            RCReportNumber = ""
+        End If
         ReturnData.Remove(0, ReturnData.Length)
         ReturnData = Nothing
         AppendSB("End Print CA Towing Fees and Access Notice")

@@ -41,7 +41,8 @@ Public Class PrintingJobTests
     End Function
 
     ''' <summary>Impound and standard tow invoices, a receipt, a notice and a summary viewed (the invoice printed
-    ''' from the view); an envelope and an address label printed straight to the printer and logged.</summary>
+    ''' from the view); an envelope, an address label and the CA towing fees notice of the invoice entered printed
+    ''' straight to the printer and logged.</summary>
     <Fact>
     Public Sub InvoicesReceiptsEnvelopesAndLabelsPrint()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -58,7 +59,9 @@ Public Class PrintingJobTests
         Assert.True(Printed("Report CR_XI_ENVELOPE_RO_x", "RO " & inv))
         Preview(w.mnuLabelAddressRO, inv)
         Assert.True(Printed("Report CR_XI_ADDRESS_RO", "RO " & inv))
-        Assert.Equal(2L, CLng(Query("SELECT COUNT(*) FROM tbl_PRINT_LOG WHERE PRINT_LOG_INVOICE = ?", inv).Rows(0)(0)))
+        Preview(w.mnuCATowingFeesAccessNoticePrint, inv)
+        Assert.True(Printed("Report CR_CA_CVC22651_07", "RO " & inv))
+        Assert.Equal(3L, CLng(Query("SELECT COUNT(*) FROM tbl_PRINT_LOG WHERE PRINT_LOG_INVOICE = ?", inv).Rows(0)(0)))
         w.MdiParent.Close()
     End Sub
 

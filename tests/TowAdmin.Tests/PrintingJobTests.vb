@@ -89,7 +89,8 @@ Public Class PrintingJobTests
     End Sub
 
     ''' <summary>Payments received from one billing account against two of its standard tow invoices, the second
-    ''' larger than owed (saved in full as the code does; the invoice leaves the list of balances due).</summary>
+    ''' larger than owed (saved in full as the code does; the invoice leaves the list of balances due); a receipt
+    ''' applied to invoices of both kinds counts each payment once in what is left unapplied.</summary>
     <Fact>
     Public Sub PaymentsReceivedAgainstTheInvoicesOfAnAccount()
         Dim w As TowAdmin.MainWindow = StartProgram()
@@ -115,6 +116,12 @@ Public Class PrintingJobTests
         Dim paid As DataTable = Query("SELECT INVOICE_NUMBER, PAYMENT_BASE_AMOUNT, PAYMENT_CASH FROM tbl_PAYMENTS_TRANSPORT ORDER BY INVOICE_NUMBER")
         Assert.Equal({inv & "A", inv & "B"}, paid.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
         Assert.Equal({60D, 95D}, paid.Rows.Cast(Of DataRow).Select(Function(r) CDec(r(1))))
+        ' A receipt of 200 applied to both tows and to an impound (30 + 30 + 40) leaves 100 unapplied.
+        AddRow("tbl_PAYMENTS_RECEIVED", "PAYMENT_ID", inv, "PAYMENT_DATE", Today, "PAYMENT_AMOUNT", 200D)
+        For Each pay As Object() In {({"tbl_PAYMENTS_TRANSPORT", inv & "A", 30D}), ({"tbl_PAYMENTS_TRANSPORT", inv & "B", 30D}), ({"tbl_PAYMENTS_IMPOUND", inv, 40D})}
+            Query("INSERT INTO " & pay(0) & " (INVOICE_NUMBER, PAYMENT_DATE, PAYMENT_BASE_AMOUNT, PAYMENT_TAX_PAID, PAYMENT_RECEIVED_ID) VALUES (?, ?, ?, 0, ?)", pay(1), Today, pay(2), inv)
+        Next
+        Assert.Equal(100D, CDec(Query("SELECT UNAPPLIED_PAYMENT FROM qry_PAYMENTS_RECEIVED_TOTAL WHERE PAYMENT_ID = ?", inv).Rows(0)(0)))
         w.MdiParent.Close()
     End Sub
 

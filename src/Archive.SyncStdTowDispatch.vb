@@ -159,9 +159,7 @@ Partial Public Class Archive
 
             End Try
 
-            ' The result reflects the transfers only. An exception while clearing the source is
-            ' logged above, yet the call still returns True.
-            bStatus = True
+            ' An exception while clearing the source is logged above and the call returns False.
         Else
 
             ' Any failed or throwing transfer ends up here. Each clear gets the opposite flag from
@@ -324,8 +322,7 @@ Partial Public Class Archive
 
             End Try
 
-            ' As above, a clearing error is logged but the result stays True.
-            bStatus = True
+            ' As above, a clearing error is logged and the call returns False.
         Else
 
             ' On failure the reversed flag removes the partial copies at the destination.

@@ -58,11 +58,11 @@ Partial Public Class IMPNewImpound1
         If DBLockedFail Then
             LogGSB()
             ShowNext = False
-            ' Close does not end this handler; the steps below still run.
+            ' Close does not end this handler, so the auto-create below also checks DBLockedFail.
             Me.Close()
         End If
 
-        If DEFByPassIMP Then
+        If DEFByPassIMP AndAlso Not DBLockedFail Then
             Try
                 Dim yy As String
                 Dim MM As String

@@ -58,8 +58,8 @@ Partial Public Class MainWindow
                                 ' "Retry 1 of 5".
                                 TowAdminGlobal.AppendSB("Database is Locked, Retry " & TowAdminGlobal.DBLockedRetry + 1 & " of 5 in One Moment...")
                                 TowAdminGlobal.DBLockedRetry += 1
-                                ' Waits one moment, or less when the splash screen's timer clears
-                                ' DBLockedPause first, then re-arms it so the next retry waits again.
+                                ' Waits one moment, unless the splash screen's timer has cleared
+                                ' DBLockedPause already, then re-arms it so the next retry waits again.
                                 While TowAdminGlobal.DBLockedPause
                                     System.Threading.Thread.Sleep(1000)
                                     TowAdminGlobal.DBLockedPause = False

@@ -355,6 +355,10 @@ Public Partial Class TRNChargesAdd
             MsgBox("No Quantity was entered", MsgBoxStyle.OkOnly, "No Quantity was entered")
             Exit Sub
         End If
+        If Not IsNumeric(txtQTY.Text) OrElse (txtBaseCharge.Text <> "" AndAlso Not IsNumeric(txtBaseCharge.Text)) OrElse (txtTaxRate.Text <> "" AndAlso Not IsNumeric(txtTaxRate.Text)) Then
+            MsgBox("Base Rate, QTY and Tax Rate need to be a number", MsgBoxStyle.OkOnly, "Invalid Number")
+            Exit Sub
+        End If
         WorkingBit = True
         XProcessCount += 1
         Dim workingThread As New ClassXProcessing(10)

@@ -94,7 +94,8 @@ Public Class StandardTowJobTests
         w.MdiParent.Close()
     End Sub
 
-    ' Charges added, edited and deleted from the billing tab; the totals and balance follow them.
+    ' Charges added, edited and deleted from the billing tab; the totals and balance follow them. A quantity
+    ' that is not a number is refused with a message.
     <Fact>
     Public Sub ChargesAddEditDelete()
         Dim w As TowAdmin.MainWindow = Start()
@@ -108,6 +109,10 @@ Public Class StandardTowJobTests
                                                                        Dim a As TowAdmin.TRNChargesAdd = CType(c, TowAdmin.TRNChargesAdd)
                                                                        a.cboChargeList.SelectedIndex = 0
                                                                        Run(a, "cboChargeList_SelectionChangeCommitted")
+                                                                       Type(a.txtQTY, "two")
+                                                                       Run(a.btnUpdate, "PerformClick")
+                                                                       seen.Add(String.Join(",", Messages) & " " & TowAdmin.TowAdminGlobal.XProcessCount)
+                                                                       Messages.Clear()
                                                                        Type(a.txtQTY, "2")
                                                                        Run(a.btnUpdate, "PerformClick")
                                                                    End Sub)
@@ -129,7 +134,7 @@ Public Class StandardTowJobTests
                                         Run(t.IMPbtnApply, "PerformClick")
                                     End Sub)
         Click(w, w.TRNCharges)
-        Assert.Equal({"1 " & FormatCurrency(50) & " " & FormatCurrency(50), "WINCH WINCHING", "1 " & FormatCurrency(75) & " " & FormatCurrency(75), "0 " & FormatCurrency(0) & " " & FormatCurrency(0)}, seen)
+        Assert.Equal({"TowAdmin: OK,Invalid Number: OK 0", "1 " & FormatCurrency(50) & " " & FormatCurrency(50), "WINCH WINCHING", "1 " & FormatCurrency(75) & " " & FormatCurrency(75), "0 " & FormatCurrency(0) & " " & FormatCurrency(0)}, seen)
         Assert.Equal(0, CInt(Saved("SELECT COUNT(*) FROM tbl_CHARGES_TRANSPORT WHERE INVOICE_NUMBER = 'T-200'")))
         Assert.Empty(Messages)
         w.MdiParent.Close()

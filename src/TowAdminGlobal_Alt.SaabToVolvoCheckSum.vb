@@ -454,8 +454,8 @@ Partial Module TowAdminGlobal_Alt
 
                 GetGMBody(TempVIN(5), Body)
 
-            ' For TOYT, Body keeps whatever value the caller passed in.
             Case "TOYT"
+                GetTOYTBody(TempVIN(3), Body)
 
             Case "SUBA"
                 GetSUBABody(TempVIN(4), Body)

@@ -191,7 +191,8 @@ Public Class StandardTowJobTests
     End Sub
 
     ' The tow, vehicle, billing and misc tabs edited, a discount applied and collections set; all read back
-    ' on reopening. A Mercury VIN decoded on the vehicle tab gives its model and body, a 2004 Pontiac its model.
+    ' on reopening. A Mercury VIN decoded on the vehicle tab gives its model and body, a 2004 Pontiac its model,
+    ' a Toyota of a model not listed its body.
     <Fact>
     Public Sub EditTabsDiscountAndCollections()
         Dim w As TowAdmin.MainWindow = Start()
@@ -212,6 +213,9 @@ Public Class StandardTowJobTests
                                         t.VEHtxtVINDecode.Text = "1G2HZ54Y74U000000"
                                         Run(t.VEHbtnDecodeVIN, "PerformClick")
                                         decoded &= ", " & t.VEHlblVINDecodeYearInfo.Text & " " & t.VEHlblVINDecodeModelInfo.Text
+                                        t.VEHtxtVINDecode.Text = "JT2AA00Z0Y0000000"
+                                        Run(t.VEHbtnDecodeVIN, "PerformClick")
+                                        decoded &= ", " & t.VEHlblVINDecodeBodyInfo.Text
                                         Type(t.VEHtxtMake, "FORD")
                                         t.IMPtbcMain.SelectedIndex = 2
                                         Type(t.BILtxtPONumber, "PO-7")
@@ -233,7 +237,7 @@ Public Class StandardTowJobTests
                                     End Sub)
         Click(w, w.TRNVehicleInformation)
         Assert.Equal("JANE DRV1 RUNS FORD PO-7 5 " & FormatCurrency(45) & " True True CALLED OWNER", seen)
-        Assert.Equal("GRAND MARQUIS LS 4 DR SEDAN, 2004 BONNEVILLE GXP", decoded)
+        Assert.Equal("GRAND MARQUIS LS 4 DR SEDAN, 2004 BONNEVILLE GXP, 2D SED", decoded)
         Assert.Equal("DRV1", Saved("SELECT EMPLOYEE_CODE FROM tbl_TRANSPORTS WHERE INVOICE_NUMBER = 'T-500'"))
         Assert.Empty(Messages)
         w.MdiParent.Close()

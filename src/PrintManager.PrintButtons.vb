@@ -40,7 +40,7 @@ Partial Public Class PrintManager
                 If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_DEFAULT_TRAY.ToString = "." Then
                     xPrintTray = CrystalDecisions.Shared.PaperSource.Auto
                 Else
-                    Call SetTray(xPrintTray, CInt(DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_DEFAULT_TRAY))
+                    Call SetTray(xPrintTray, CInt(DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_DEFAULT_TRAY), xPrintName)
                 End If
                 'ENVELOPE PRINTER
                 'ENVELOPE PRINTER TRAY
@@ -52,7 +52,7 @@ Partial Public Class PrintManager
                 If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_ENV_TRAY.ToString = "." Then
                     xPrintEnvTray = CrystalDecisions.Shared.PaperSource.Auto
                 Else
-                    Call SetTray(xPrintEnvTray, CInt(DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_ENV_TRAY))
+                    Call SetTray(xPrintEnvTray, CInt(DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_ENV_TRAY), xPrintEnvName)
                 End If
                 'LABEL PRINTER
                 'LABEL PRINTER TRAY
@@ -64,7 +64,7 @@ Partial Public Class PrintManager
                 If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_LABEL_TRAY.ToString = "." Then
                     xPrintLabelTray = CrystalDecisions.Shared.PaperSource.Auto
                 Else
-                    Call SetTray(xPrintLabelTray, CInt(DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_LABEL_TRAY))
+                    Call SetTray(xPrintLabelTray, CInt(DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG.Item(0).PRINT_LABEL_TRAY), xPrintLabelName)
                 End If
             Else
                 ' Only reached if the reload after saving the placeholder still finds no row.
@@ -124,7 +124,7 @@ Partial Public Class PrintManager
                         ' Auto leaves the report's own paper source as it is.
                         If xPrintEnvTray = CrystalDecisions.Shared.PaperSource.Auto Then
                         Else
-                            Call SetTray(xReport.PrintOptions.PaperSource, xPrintEnvTray)
+                            Call SetTray(xReport.PrintOptions.PaperSource, xPrintEnvTray, xPrintEnvName)
                         End If
                         If PortraitEnv = True Then
                             xReport.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait

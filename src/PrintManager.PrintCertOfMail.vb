@@ -74,7 +74,7 @@ Partial Public Class PrintManager
                     If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_DEFAULT_TRAY.ToString = DEFAULT_DEFAULT_PRINTER Then
                         pso = 7
                     Else
-                        SetTray(pso, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_DEFAULT_TRAY)
+                        SetTray(pso, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_DEFAULT_TRAY, strPrinter)
                     End If
 
 
@@ -87,7 +87,7 @@ Partial Public Class PrintManager
                     If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY.ToString = DEFAULT_ENV_PRINTER Then
                         pse = 7
                     Else
-                        SetTray(pse, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY)
+                        SetTray(pse, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY, envPrinter)
                     End If
 
 
@@ -100,7 +100,7 @@ Partial Public Class PrintManager
                     If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY.ToString = DEFAULT_LABEL_PRINTER Then
                         psl = 7
                     Else
-                        SetTray(psl, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY)
+                        SetTray(psl, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY, lblPrinter)
                     End If
 
                 Else
@@ -326,7 +326,7 @@ Partial Public Class PrintManager
                                     ' The report's paper source is only overridden when a tray was
                                     ' configured.
                                     If pso <> 7 Then
-                                        SetTray(rptCertify.PrintOptions.PaperSource, pso)
+                                        SetTray(rptCertify.PrintOptions.PaperSource, pso, strPrinter)
                                     End If
 
                                     rptCertify.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Landscape
@@ -341,7 +341,7 @@ Partial Public Class PrintManager
                                     rptCertify.PrintOptions.PrinterName = sPrinterName
 
                                     If pso <> 7 Then
-                                        SetTray(rptCertify.PrintOptions.PaperSource, pso)
+                                        SetTray(rptCertify.PrintOptions.PaperSource, pso, strPrinter)
                                     End If
 
                                     rptCertify.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Landscape
@@ -365,7 +365,7 @@ Partial Public Class PrintManager
                                         rptLabel.PrintOptions.PrinterName = sPrinterName
 
                                         If psl <> 7 Then
-                                            SetTray(rptLabel.PrintOptions.PaperSource, psl)
+                                            SetTray(rptLabel.PrintOptions.PaperSource, psl, lblPrinter)
                                         End If
 
                                         rptLabel.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Landscape

@@ -43,7 +43,7 @@ Partial Public Class PrintManager
                     ' treats as "keep the report's own tray".
                     TrayDP = 7
                 Else
-                    SetTray(TrayDP, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_DEFAULT_TRAY)
+                    SetTray(TrayDP, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_DEFAULT_TRAY, PrinterDP)
                 End If
 
                 If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_PRINTER.ToString = "." Then
@@ -54,7 +54,7 @@ Partial Public Class PrintManager
                 If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY.ToString = "." Then
                     TrayENV = 7
                 Else
-                    SetTray(TrayENV, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY)
+                    SetTray(TrayENV, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY, PrinterENV)
                 End If
 
                 If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_PRINTER.ToString = "." Then
@@ -65,7 +65,7 @@ Partial Public Class PrintManager
                 If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY.ToString = "." Then
                     TrayLBL = 7
                 Else
-                    SetTray(TrayLBL, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY)
+                    SetTray(TrayLBL, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY, PrinterLBL)
                 End If
             Else
                 PrinterDP = ""
@@ -227,7 +227,7 @@ Partial Public Class PrintManager
                                 MyReport.PrintOptions.PrinterName = PrinterLBL
                                 ' The tray is overridden only for a configured value; 7 keeps the
                                 ' report's own paper source.
-                                If TrayLBL <> 7 Then SetTray(MyReport.PrintOptions.PaperSource, TrayLBL)
+                                If TrayLBL <> 7 Then SetTray(MyReport.PrintOptions.PaperSource, TrayLBL, PrinterLBL)
                                 MyReport.PrintOptions.PaperOrientation = PaperOrientation.Landscape
                                 ' One copy, collated, with start and end page 0 so that all pages
                                 ' print.
@@ -310,7 +310,7 @@ Partial Public Class PrintManager
                     If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_DEFAULT_TRAY.ToString = "." Then
                         TrayDP = 7
                     Else
-                        SetTray(TrayDP, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_DEFAULT_TRAY)
+                        SetTray(TrayDP, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_DEFAULT_TRAY, PrinterDP)
                     End If
 
                     If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_PRINTER.ToString = "." Then
@@ -321,7 +321,7 @@ Partial Public Class PrintManager
                     If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY.ToString = "." Then
                         TrayENV = 7
                     Else
-                        SetTray(TrayENV, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY)
+                        SetTray(TrayENV, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_ENV_TRAY, PrinterENV)
                     End If
 
                     If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_PRINTER.ToString = "." Then
@@ -332,7 +332,7 @@ Partial Public Class PrintManager
                     If DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY.ToString = "." Then
                         TrayLBL = 7
                     Else
-                        SetTray(TrayLBL, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY)
+                        SetTray(TrayLBL, DS_tbl_PRINT_CONFIG1.tbl_PRINT_CONFIG(0).PRINT_LABEL_TRAY, PrinterLBL)
                     End If
                 Else
                     PrinterDP = ""

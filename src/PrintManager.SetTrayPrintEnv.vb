@@ -6,9 +6,10 @@ Partial Public Class PrintManager
     ''' Windows bin numbers, the same values System.Drawing.Printing.PaperSourceKind uses, so they
     ''' map straight to the named Crystal values. Any other code is looked up among the trays the
     ''' printer reports. oRPT is ByRef and is also returned. When no tray matches, it comes back
-    ''' holding whatever value the caller passed in.
+    ''' holding whatever value the caller passed in. The trays are those of parPrinter, or of the
+    ''' default printer when it is empty.
     ''' </summary>
-    Private Function SetTray(ByRef oRPT As CrystalDecisions.Shared.PaperSource, ByVal TrayValue As Integer) As CrystalDecisions.Shared.PaperSource
+    Private Function SetTray(ByRef oRPT As CrystalDecisions.Shared.PaperSource, ByVal TrayValue As Integer, Optional ByVal parPrinter As String = "") As CrystalDecisions.Shared.PaperSource
 
         Select Case TrayValue
             Case 7
@@ -37,9 +38,10 @@ Partial Public Class PrintManager
                 oRPT = CrystalDecisions.Shared.PaperSource.Upper
             Case Else
                 AppendSB("Matching PSID " & TrayValue & " to Tray")
-                ' A new PrintDocument is bound to the default printer, so the tray list read here
-                ' comes from that printer.
+                ' A new PrintDocument is bound to the default printer; it is pointed at parPrinter
+                ' when one is given, so the tray list read here comes from that printer.
                 Using pDoc As New System.Drawing.Printing.PrintDocument
+                    If parPrinter <> "" Then pDoc.PrinterSettings.PrinterName = parPrinter
                     Dim PaperSource As System.Drawing.Printing.PaperSource
                     Dim TrayFound As Boolean
                     Dim I As Integer = 0
@@ -96,7 +98,7 @@ Partial Public Class PrintManager
                     ' Visual Basic copies the value back into PrintOptions.PaperSource after the
                     ' call. The returned value is not used.
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     ' Only True gives portrait. Any other value prints landscape.
                     If PortraitEnv = True Then
@@ -116,7 +118,7 @@ Partial Public Class PrintManager
                     ' As with the return-address layout, Auto leaves the report's own paper source
                     ' in place.
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -132,7 +134,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -147,7 +149,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -164,7 +166,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -179,7 +181,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -194,7 +196,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -209,7 +211,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -224,7 +226,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -239,7 +241,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -254,7 +256,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -269,7 +271,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -284,7 +286,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
@@ -299,7 +301,7 @@ Partial Public Class PrintManager
                     oRPT.SetDataSource(DS_xds_ADDRESS1)
                     oRPT.PrintOptions.PrinterName = parEnvPrinter
                     If parEnvTray <> CrystalDecisions.Shared.PaperSource.Auto Then
-                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray)
+                        SetTray(oRPT.PrintOptions.PaperSource, parEnvTray, parEnvPrinter)
                     End If
                     If PortraitEnv = True Then
                         oRPT.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait

@@ -147,10 +147,10 @@ Partial Public Class ResourceThreads
                                     ' Access takes the date between # marks and the SQL type
                                     ' between quotes; any other database type uses the Access
                                     ' form. Now is inserted as text, month first for the Access
-                                    ' form and in the current culture's date format for SQL.
+                                    ' form and as an ISO date for SQL, whatever the culture.
                                     DA_tbl_TXTMSGS.SelectCommand.CommandText = "SELECT TXTMSG_BODY1, TXTMSG_BODY2, TXTMSG_DATE, TXTMSG_ID, TXTMSG_RECIPIENT, TXTMSG_STATUS, TXTMSG_SUBJECT FROM tbl_TXTMSGS WHERE (TXTMSG_STATUS = 2) AND (TXTMSG_DATE <= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)"
                                 Case "SQL"
-                                    DA_tbl_TXTMSGS.SelectCommand.CommandText = "SELECT TXTMSG_BODY1, TXTMSG_BODY2, TXTMSG_DATE, TXTMSG_ID, TXTMSG_RECIPIENT, TXTMSG_STATUS, TXTMSG_SUBJECT FROM tbl_TXTMSGS WHERE (TXTMSG_STATUS = 2) AND (TXTMSG_DATE <= '" & Now & "')"
+                                    DA_tbl_TXTMSGS.SelectCommand.CommandText = "SELECT TXTMSG_BODY1, TXTMSG_BODY2, TXTMSG_DATE, TXTMSG_ID, TXTMSG_RECIPIENT, TXTMSG_STATUS, TXTMSG_SUBJECT FROM tbl_TXTMSGS WHERE (TXTMSG_STATUS = 2) AND (TXTMSG_DATE <= '" & Now.ToString("yyyy-MM-ddTHH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "')"
                                 Case Else
                                     DA_tbl_TXTMSGS.SelectCommand.CommandText = "SELECT TXTMSG_BODY1, TXTMSG_BODY2, TXTMSG_DATE, TXTMSG_ID, TXTMSG_RECIPIENT, TXTMSG_STATUS, TXTMSG_SUBJECT FROM tbl_TXTMSGS WHERE (TXTMSG_STATUS = 2) AND (TXTMSG_DATE <= #" & Now.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)"
                             End Select

@@ -187,8 +187,7 @@ Partial Public Class LienManagement
                 Dim dblHoldTime As Double = DS_IMP_Information1.tbl_IMPOUNDS(iI).HOLD_TIME
 
                 ' A failure in one vehicle's state calculation is logged and the loop goes on.
-                ' That row is still listed, using the dblStorage and LienStatusText values left
-                ' from the previous vehicle, or "" for the first.
+                ' That row is still listed, with the status "*Unknown".
                 Try
                     Select Case StateName
                         Case "CA"
@@ -264,6 +263,7 @@ Partial Public Class LienManagement
                     AppendSB("Message: " & ex.Message)
                     AppendSB("Stack: " & ex.StackTrace)
                     LogGSB()
+                    LienStatusText = "*Unknown"
                 End Try
 
                 ' A filter that is empty or contains "Value" anywhere lists every row. Any other

@@ -86,15 +86,24 @@ Public Class LienJobTests
     End Function
 
     ' The Lien Management Console loads the inventory, and a bulk update sets the auction date of the
-    ' impound checked; a bulk update opened later from the Tools menu opens as usual.
+    ' impound checked; a bulk update opened later from the Tools menu opens as usual. A vehicle whose
+    ' lien status cannot be worked out (no INF 1126 date) is listed as "*Unknown".
     <Fact>
     Public Sub LienConsoleSetsTheAuctionDateOfTheImpoundsChecked()
         Dbg(Sub()
         Dim w As TowAdmin.MainWindow = Start("CA")
         NewImpound("L21", "VEHICLE_LICENSE_NUMBER", "7ABC123", "VEHICLE_MAKE", "FORD")
+        For Each inv As String In {"L20A", "L20B"}
+            NewImpound(inv, "VEHICLE_LICENSE_NUMBER", "7" & inv)
+        Next
+        AddRow("tbl_LIEN_CA", "CA_INVOICE_NUMBER", "L20A")
+        AddRow("tbl_LIEN_CA", "CA_ID", 2, "CA_INVOICE_NUMBER", "L20B", "CA_INF1126_PRINT", DBNull.Value)
         Run(w.mnuLienManagement, "PerformClick")
         Dim lm As TowAdmin.LienManagement = Windows.Forms.Application.OpenForms.OfType(Of TowAdmin.LienManagement).Single
         Run(lm.INVbtnLoad, "PerformClick")
+        Dim status = lm.INVlvwImpoundList.Items.Cast(Of Windows.Forms.ListViewItem).ToDictionary(Function(x) x.SubItems(1).Text, Function(x) x.SubItems(2).Text)
+        Assert.NotEqual("*Unknown", status("L20A"))
+        Assert.Equal("*Unknown", status("L20B"))
         Dim item As Windows.Forms.ListViewItem = lm.INVlvwImpoundList.Items.Cast(Of Windows.Forms.ListViewItem).Single(Function(x) x.SubItems(1).Text = "L21")
         item.Checked = True
         lm.INVcboBUList.Text = "Auction Date"

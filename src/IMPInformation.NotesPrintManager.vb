@@ -304,7 +304,7 @@ Partial Public Class IMPInformation
                     ' not touched, and the save counts as a success.
                     If Not IsNothing(LocalChanges) Then
                         Try
-                            OleDbConnection1.Open()
+                            If OleDbConnection1.State = ConnectionState.Closed Then OleDbConnection1.Open()
                             DA_tbl_PRINT_MGR.Update(LocalChanges)
                             ' Merging the saved rows back and then calling AcceptChanges marks
                             ' them unchanged. Otherwise the next save would send the same rows
@@ -359,6 +359,7 @@ Partial Public Class IMPInformation
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
+                        Throw (ex)
                     End If
                 Finally
                     OleDbConnection1.Close()

@@ -514,6 +514,9 @@ Partial Public Class ROIReports
                 Finally
                     OleDbConnection1.Close()
                 End Try
+                ' A truck with no tows in the period gets a row of its own, so its expense is
+                ' still reported.
+                If DS_ROI_Truck1.tbl_ROI_TRUCK.Count = 0 Then DS_ROI_Truck1.tbl_ROI_TRUCK.Addtbl_ROI_TRUCKRow(0, 0, Nothing, 0, 0, 0, #1/1/1901#, 0, Truck)
 
                 If lblROIExpenditures.Text = "" Then
                     PeriodTotal = 0

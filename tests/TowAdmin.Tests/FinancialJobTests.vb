@@ -106,7 +106,7 @@ Public Class FinancialJobTests
         For Each d As Date In {#3/2/2024#, #4/1/2024#}
             Exec("INSERT INTO tbl_COMMISSION (COMMISSION_INVOICE, COMMISSION_DATE, COMMISSION_DESCRIPTION, COMMISSION_TYPE, COMMISSION_AMOUNT, COMMISSION_RATE, COMMISSION_DUE, COMMISSION_RATE_ID, COMMISSION_DRIVER_ID) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?)", "T-1", d, "BASE TOW", "TRN", 100D, 0.0, 0D, 0, "D1")
         Next
-        ' Truck 12 spent 70 in March; truck 99, with no tows, 30.
+        ' Truck 12 spent 70 in March; truck 99, with no tows, 30, which the report still lists.
         Exec("INSERT INTO tbl_TRUCK_MAINTENANCE (MAINTENANCE_TRUCK_NUMBER, MAINTENANCE_EXPENSE_DATE, MAINTENANCE_COST) VALUES (?, ?, ?)", "12", #3/10/2024#, 70.0)
         Exec("INSERT INTO tbl_TRUCK_MAINTENANCE (MAINTENANCE_TRUCK_NUMBER, MAINTENANCE_EXPENSE_DATE, MAINTENANCE_COST) VALUES (?, ?, ?)", "99", #3/11/2024#, 30.0)
         Dim items As New List(Of String)
@@ -131,8 +131,9 @@ Public Class FinancialJobTests
                                     r.btnClose.PerformClick()
                                 End Sub)
         Run(w.mnuROI, "PerformClick")
-        Assert.Equal(1, items.Count)
+        Assert.Equal(2, items.Count)
         Assert.Equal("12,2,2.00 Hours,1.00 Hours,$270.00,$135.00,$70.00,$35.00,$200.00,$100.00", items(0))
+        Assert.Equal({"99", "0", "$30.00"}, items(1).Split(","c).Where(Function(x, i) i = 0 OrElse i = 1 OrElse i = 6))
         Assert.Equal("D1 Total: $10.00 1", total)
         Assert.True(whole)
         Assert.Empty(Messages)

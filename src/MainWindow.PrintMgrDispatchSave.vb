@@ -325,7 +325,7 @@ Partial Public Class MainWindow
                 Catch ex As Exception
                     ' Duplicate keys are found by matching the message text, and this is tested
                     ' before DBException so a duplicate is never retried as a lock. The call
-                    ' number is recorded in gvListTDCallDup, the pending row edit is dropped and
+                    ' number is recorded in gvListTDCallDup, the pending changes are dropped and
                     ' the loop ends with DBLockedFail still False.
                     If ex.Message Like "*primary key*" Or ex.Message Like "*unique*" Or ex.Message Like "*Violation of PRIMARY KEY constraint*" Then 'Duplicate Record
                         ' parCallID is used only for this list and the message, not for the save
@@ -335,7 +335,7 @@ Partial Public Class MainWindow
                         MsgBox("A duplicate call in the cloud was detected: Call Number " & parCallID & " already exists in the local Database.",, "Duplicate Call Number")
                         ProcessingPause = False
                         DBLockedProceed = False : DBLocked = False : ShowNext = False
-                        Me.BindingContext(DS_tbl_DISPATCH1, "tbl_DISPATCH").CancelCurrentEdit()
+                        DS_tbl_DISPATCH1.RejectChanges()
                     ElseIf DBException(ex.Message.ToString) Then
                         If DBLockedRetry >= 5 Then
                             AppendSB("Continue to Wait?")

@@ -162,7 +162,7 @@ Partial Public Class ResourceThreads
                     ' Under the default binary comparison Like is case-sensitive, so the
                     ' upper-case SQL Server wording needs its own pattern. This test runs before
                     ' DBException so a key violation is never retried as a lock. The call ID is
-                    ' recorded in gvListTDCallDup, and the pending edit is cancelled.
+                    ' recorded in gvListTDCallDup, and the pending changes are dropped.
                     If ex.Message Like "*primary key*" Or
                        ex.Message Like "*unique*" Or
                        ex.Message Like "*Violation of PRIMARY KEY constraint*" Then
@@ -174,7 +174,7 @@ Partial Public Class ResourceThreads
                         MyDBLockedProceed = False
                         MyDBLocked = False
                         ShowNext = False
-                        BindingContext(DS_tbl_DISPATCH1, "tbl_DISPATCH").CancelCurrentEdit()
+                        DS_tbl_DISPATCH1.RejectChanges()
                     ElseIf DBException(ex.Message.ToString) Then
                         If MyDBLockedRetry >= 5 Then
                             AppendSB("Continue to Wait?")

@@ -42,6 +42,9 @@ Partial Public Class BulkUpdates
                             AppendSB("Message: " & ex.Message)
                             AppendSB("Stack: " & ex.StackTrace)
                             LogGSB()
+                            ' Rows written before the error are marked unchanged, so a retry
+                            ' does not send them again.
+                            DS_tbl_DISPATCH1.Merge(chgdt_tbl_DISPATCH)
                             ' Passes the error up to the enclosing Catch, which decides from the
                             ' message whether it is a lock to retry or a failure to report.
                             Throw ex
@@ -156,6 +159,7 @@ Partial Public Class BulkUpdates
                             AppendSB("Message: " & ex.Message)
                             AppendSB("Stack: " & ex.StackTrace)
                             LogGSB()
+                            DS_tbl_CHARGES_IMPOUND1.Merge(chgdt_tbl_CHARGES_IMPOUND)
                             Throw ex
                         Finally
                             OleDbConnection1.Close()
@@ -235,6 +239,7 @@ Partial Public Class BulkUpdates
                             AppendSB("Message: " & ex.Message)
                             AppendSB("Stack: " & ex.StackTrace)
                             LogGSB()
+                            DS_tbl_CHARGES_TRANSPORT1.Merge(chgdt_tbl_CHARGES_TRANSPORT)
                             Throw ex
                         Finally
                             OleDbConnection1.Close()
@@ -314,6 +319,7 @@ Partial Public Class BulkUpdates
                             AppendSB("Message: " & ex.Message)
                             AppendSB("Stack: " & ex.StackTrace)
                             LogGSB()
+                            DS_tbl_TEMPLATE_IMPOUNDS1.Merge(chgdt_tbl_TEMPLATE_IMPOUNDS)
                             Throw ex
                         Finally
                             OleDbConnection1.Close()
@@ -394,6 +400,7 @@ Partial Public Class BulkUpdates
                             AppendSB("Message: " & ex.Message)
                             AppendSB("Stack: " & ex.StackTrace)
                             LogGSB()
+                            DS_tbl_TEMPLATE_TRANSPORTS1.Merge(chgdt_tbl_TEMPLATE_TRANSPORTS)
                             Throw ex
                         Finally
                             OleDbConnection1.Close()

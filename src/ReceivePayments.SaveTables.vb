@@ -55,6 +55,9 @@ Partial Public Class ReceivePayments
                             End If
 
                         Catch myException As System.Exception
+                            ' Rows written before the error are marked unchanged, so a retry
+                            ' does not send them again.
+                            Me.DS_tbl_PAYMENTS_RECEIVED1.Merge(ds)
                             Throw myException
                         Finally
                             ' Close on an already closed OleDbConnection does not throw, so
@@ -175,6 +178,7 @@ Partial Public Class ReceivePayments
                             End If
 
                         Catch myException As System.Exception
+                            Me.DS_tbl_PAYMENTS_IMPOUND1.Merge(ds)
                             Throw myException
                         Finally
                             Me.OleDbConnection1.Close()
@@ -280,6 +284,7 @@ Partial Public Class ReceivePayments
                             End If
 
                         Catch myException As System.Exception
+                            Me.DS_tbl_PAYMENTS_TRANSPORT1.Merge(ds)
                             Throw myException
                         Finally
                             Me.OleDbConnection1.Close()
@@ -385,6 +390,7 @@ Partial Public Class ReceivePayments
                             End If
 
                         Catch myException As System.Exception
+                            Me.DS_tbl_BILLING1.Merge(ds)
                             Throw myException
                         Finally
                             Me.OleDbConnection1.Close()
@@ -490,6 +496,7 @@ Partial Public Class ReceivePayments
                             End If
 
                         Catch myException As System.Exception
+                            Me.DS_tbl_PROPERTY1.Merge(ds)
                             Throw myException
                         Finally
                             Me.OleDbConnection1.Close()

@@ -1158,15 +1158,15 @@ Public Partial Class PrintConfig
     ''' <summary>
     ''' Keeps tbl_PRINT_CONFIG at exactly one row. With none, it adds a row holding "." and Auto for
     ''' each area, the same values Reset writes, and saves it. With more than one, it removes all
-    ''' but the first and saves. parLoad loads the table first.
+    ''' but the first and saves. parLoad loads the table first; a load that fails is only logged,
+    ''' and nothing is added.
     ''' </summary>
     Private Sub CleanConfig(ByVal parLoad As Boolean)
         'Get Count of Config
-        If parLoad Then
-            Call LoadDS()
-        End If
-
         Try
+            If parLoad Then
+                Call LoadDS()
+            End If
             Dim cnt As Integer = Me.BindingContext(DS_Print_Config1, "tbl_PRINT_CONFIG").Count
             If cnt < 1 Then
                 DS_Print_Config1.tbl_PRINT_CONFIG.Addtbl_PRINT_CONFIGRow(".", CrystalDecisions.Shared.PaperSource.Auto, _

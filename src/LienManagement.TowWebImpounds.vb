@@ -432,8 +432,8 @@ Partial Public Class LienManagement
 
                 Catch ex As Exception
 
-                    ' A non-lock error is logged and not rethrown, so the loop ends and the
-                    ' linked-files block below still runs.
+                    ' A non-lock error is logged and shown but not rethrown, so the loop ends and
+                    ' the linked-files block below still runs.
                     If DBException(ex.Message.ToString) Then
                         If DBLockedRetry >= 5 Then
                             AppendSB("Continue to Wait?")
@@ -467,6 +467,11 @@ Partial Public Class LienManagement
                         AppendSB("Message: " & ex.Message)
                         AppendSB("Stack: " & ex.StackTrace)
                         LogGSB()
+                        ProcessingPause = True
+                        SplashPause = True
+                        MsgBox("An error has been detected: " & ControlChars.CrLf & ControlChars.CrLf & ex.Message & ControlChars.CrLf & ex.StackTrace, MsgBoxStyle.OkOnly, Me.Text.ToString & " Error")
+                        SplashPause = False
+                        ProcessingPause = False
                         DBLockedProceed = False
                         DBLocked = False
                         DBLockedFail = True
